@@ -1,0 +1,65 @@
+Partial Class frm_cad_caixa
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_tipo_cartao As Label
+    Friend WithEvents bt_mastercard As Button
+    Friend WithEvents bt_outros As Button
+    Friend WithEvents bt_elo As Button
+    Friend WithEvents bt_visa As Button
+    Friend WithEvents NCaixa As DataGridViewTextBoxColumn
+    Friend WithEvents DataCaixa As DataGridViewTextBoxColumn
+    Friend WithEvents CaminhoArquivo As DataGridViewTextBoxColumn
+    Friend WithEvents lbl_cupom_fiscal_emitido As Label
+    Friend WithEvents txt_senha As TextBox
+    Friend WithEvents txt_observacao_produto As TextBox
+    Friend WithEvents lbl_nome_produto As Label
+    Friend WithEvents txt_valor_total_produto As TextBox
+    Friend WithEvents txt_valor_unitario As TextBox
+    Friend WithEvents txt_quantidade As TextBox
+    Friend WithEvents txt_id_produto As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Button15 As Button
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button18 As Button
+    Friend WithEvents Button19 As Button
+    Friend WithEvents bt_salvar_item As Button
+    Friend WithEvents Button23 As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Button24 As Button
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents pnl_entregador As Panel
+    Friend WithEvents Button25 As Button
+    Friend WithEvents cmb_entregador As ComboBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents lbl_cod_entregador As Label
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents mesa As DataGridViewTextBoxColumn
+    Friend WithEvents HdEnt As DataGridViewTextBoxColumn
+    Friend WithEvents UltPedido As DataGridViewTextBoxColumn
+    Friend WithEvents PEDIDOFECHAMENTO As DataGridViewTextBoxColumn
+    Friend WithEvents Cliente As DataGridViewTextBoxColumn
+    Friend WithEvents Garcom As DataGridViewTextBoxColumn
+    Friend WithEvents Ref_02 As DataGridViewTextBoxColumn
+    Friend WithEvents Qtde As DataGridViewTextBoxColumn
+    Friend WithEvents Item As DataGridViewTextBoxColumn
+    Friend WithEvents VlrUnit As DataGridViewTextBoxColumn
+    Friend WithEvents VlrTotal As DataGridViewTextBoxColumn
+    Friend WithEvents APP As DataGridViewTextBoxColumn
+    Friend WithEvents Cancela As DataGridViewTextBoxColumn
+    Friend WithEvents CodInt As DataGridViewTextBoxColumn
+    Friend WithEvents Horario As DataGridViewTextBoxColumn
+    Friend WithEvents IdGarcom As DataGridViewTextBoxColumn
+    Friend WithEvents IDProduto As DataGridViewTextBoxColumn
+    Friend WithEvents Referencia As DataGridViewTextBoxColumn
+    Friend WithEvents Observacao As DataGridViewTextBoxColumn
+    Friend WithEvents Ref_2 As DataGridViewTextBoxColumn
+    Friend WithEvents data_emissao As DataGridViewTextBoxColumn
+    Friend WithEvents lbl_mesa_aberta As Label
+
+    Private WithEvents ImpEntrada As System.Drawing.Printing.PrintDocument
+    Private WithEvents ImpEntrada58mm As System.Drawing.Printing.PrintDocument
+    Private WithEvents ImpSangria As System.Drawing.Printing.PrintDocument
+End Class
