@@ -312,6 +312,7 @@ Partial Public Class frm_gerenciado_impressao
                 vCODIGO_REFERENCIA = TB.Fields("ID_MESA").Value
 
                 vNOME_RETIRA = ""
+                wHorario_Retira = ""
 
                 vNOME_CLIENTE = ""
 
@@ -321,7 +322,7 @@ Partial Public Class frm_gerenciado_impressao
 
                     If TB.Fields("nome_cliente").Value <> "" Then
 
-                        vNOME_CLIENTE = TB.Fields("nome_cliente").Value
+                        vNOME_RETIRA = TB.Fields("nome_cliente").Value
 
                     Else
 

@@ -18,7 +18,7 @@ Partial Public Class frm_gerenciado_impressao
     End Sub
 
     Private Sub Carregar_Port()
-        cmb_port.DataSource = class_ler_arquivo.lerArquivo("c:\Midalin\port.txt", ",")
+        cmb_port.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\Midalin\port.txt", ",")
         ' Whatever the combo shows after binding becomes the port. An empty port.txt leaves wPort
         ' empty.
         wPort = cmb_port.Text
@@ -26,7 +26,7 @@ Partial Public Class frm_gerenciado_impressao
 
     Private Sub Carregar_Servidor()
 
-        cmb_servidor.DataSource = class_ler_arquivo.lerArquivo("c:\MidaLin\empresa.txt", ",")
+        cmb_servidor.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\empresa.txt", ",")
 
         Call Carregar_Dados_Conexao()
 
@@ -42,7 +42,7 @@ Partial Public Class frm_gerenciado_impressao
         MyConex.Name = "Conexão com Mysql"
         MyConex.Host = vLocal_Acesso
         MyConex.User = "root"
-        MyConex.Senha = "YOUR_DB_PASSWORD"
+        MyConex.Senha = "root"
         MyConex.Porta = wPort
         MyConex.Banco = "MidaLin"
 

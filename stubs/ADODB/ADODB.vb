@@ -178,8 +178,17 @@ Namespace ADODB
             Return Value.ToString()
         End Function
 
-        Public Shared Narrowing Operator CType(ByVal f As Field) As String
+        ' rs!name stands where the field's value is meant, as with ADO's default member.
+        Public Shared Widening Operator CType(ByVal f As Field) As String
             Return Microsoft.VisualBasic.CompilerServices.Conversions.ToString(f.Value)
+        End Operator
+
+        Public Shared Operator &(ByVal f As Field, ByVal b As Object) As String
+            Return CStr(Microsoft.VisualBasic.CompilerServices.Operators.ConcatenateObject(f.Value, b))
+        End Operator
+
+        Public Shared Operator &(ByVal a As Object, ByVal f As Field) As String
+            Return CStr(Microsoft.VisualBasic.CompilerServices.Operators.ConcatenateObject(a, f.Value))
         End Operator
     End Class
 
