@@ -82,10 +82,13 @@ Public Class TELVARIX_Assinatura
                     'INICIO DO PROCESSO DE ASSINATURA DIGITAL DO ARQUIVO XML
                     'objetos
                     Dim signedXml As New Security.Cryptography.Xml.SignedXml(xmlDoc)
+                    ' NF-e signatures are RSA-SHA1 with a SHA1 digest; since .NET 4.7.1 SignedXml defaults to SHA256.
+                    signedXml.SignedInfo.SignatureMethod = Security.Cryptography.Xml.SignedXml.XmlDsigRSASHA1Url
                     'chave privada do certificado para assinar
                     signedXml.SigningKey = TELVARIX_Certificado.oCertificado.PrivateKey
                     'reference
                     Dim reference As New Security.Cryptography.Xml.Reference
+                    reference.DigestMethod = Security.Cryptography.Xml.SignedXml.XmlDsigSHA1Url
                     'pegando o valor do atributo Id
                     Dim attributes As XmlAttributeCollection = xmlDoc.GetElementsByTagName(strUri).Item(0).Attributes
                     'percorrendo os atributos da tag que será assinada para pegar o atributo Id

@@ -36,7 +36,7 @@ Public Class TELVARIX_Cancelamento
                                       ByVal Ambiente As Util.eAmbiente, ByVal CodigoEstado As Byte, ByVal CNPJ_CPF As String, ByVal ChaveNotaEmitida As String,
                                       ByVal DataHora As String, ByVal SequEvento As String, ByVal Justificativa As String,
                                       ByVal NumeroProtocoloAutorizacao As String, Optional ByVal CodigoEvento As String = "110111",
-                               Optional ByVal VersaoEvento As String = "1.00", Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional TZD As TELVARIX_DIVERSOS.eTZD = TELVARIX_DIVERSOS.eTZD.TZD_Brasilia) As Boolean
+                               Optional ByVal VersaoEvento As String = "1.00", Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional TZD As TELVARIX_DIVERSOS.eTZD = TELVARIX_DIVERSOS.eTZD.TZD_Brasilia, Optional ByVal Modelo As Util.NFeNFCE = Util.NFeNFCE.NFe) As Boolean
         Dim oAssinatura As New TELVARIX_Assinatura
         Dim oValida As New TELVARIX_Validar
 
@@ -175,7 +175,6 @@ Public Class TELVARIX_Cancelamento
                     ' written under SalvarAutorizado_XML_Em.
                     Util.CriarXmlAutorizado(TELVARIX_LoteNFe.xSalvarLoteEm, PastaArqTemporario + _chaveEvento + "-canProt.xml", SalvarAutorizado_XML_Em, _chaveEvento)
                 End If
-                TELVARIX_Cancelamento = True
             Catch ex As Exception
                 ' Any exception during sending also regenerates the lot with True and reports
                 ' cStat "999".

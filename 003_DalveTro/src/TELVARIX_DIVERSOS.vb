@@ -19,6 +19,8 @@ Imports System.Security.Cryptography
         TZD_HorarioVerao = 3
         '//UTC 0400
         TZD_Manaus = 4
+        HorarioDeBrasilia = 2
+        HorarioVeraoNoBrasil = 3
     End Enum
     ''' <summary>
     ''' FormataCampo tests Tipo against the literals 1, 2 and 3, so Valor, Data and Texto must

@@ -33,7 +33,7 @@ Imports System.Web.Services.Protocols
     ''' exits and caught exceptions return False, with the reason in Retorno where set. Production
     ''' returns False and leaves Retorno as it was.
     ''' </summary>
-    Function Recepcao(ByVal SalvaRetorno As String, ByVal XMLAssinado As String, ByVal CodigoEstado As Integer, ByVal Ambiente As Util.eAmbiente, Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional ByVal VersaoAtualNfe As String = "3.10") As Boolean
+    Function Recepcao(ByVal SalvaRetorno As String, ByVal XMLAssinado As String, ByVal CodigoEstado As Integer, ByVal Ambiente As Util.eAmbiente, Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional ByVal VersaoAtualNfe As String = "3.10", Optional ByVal Modelo As Util.NFeNFCE = Util.NFeNFCE.NFe, Optional ByVal indSinc As Integer = 0, Optional ByVal SalvaArqAutorizadoEm As String = "") As Boolean
         Dim bRetorno As Boolean = False
         Dim xmlRetorno As XmlElement
         Dim cLerXml As New DalveTro.TELVARIX_LerXML()
@@ -95,6 +95,8 @@ Imports System.Web.Services.Protocols
                             TELVARIX_LoteNFe.GerarLoteNfe(XMLAssinado, Util.eLote.LoteNFe, SalvaRetorno, VersaoAtualNfe, SalvaRetorno, False)
                             ' Reads the batch file whose path GerarLoteNfe left in xSalvarLoteEm.
                             LoteNFe = Util.XmlToString(TELVARIX_LoteNFe.xSalvarLoteEm)
+                            ' indSinc 1 asks for the synchronous answer, which carries the protocol itself.
+                            If indSinc <> 0 Then LoteNFe = LoteNFe.Replace("<indSinc>0</indSinc>", "<indSinc>" & indSinc & "</indSinc>")
 
                             Try
 
@@ -181,6 +183,8 @@ Imports System.Web.Services.Protocols
                                         Me.Retorno.cStat = "999"
                                     End If
                                 End If
+                                ' A synchronous batch processed (104) is merged with its protocol into -procNFe.xml.
+                                If indSinc <> 0 AndAlso Me.Retorno.cStat = "104" AndAlso Trim(SalvaArqAutorizadoEm) <> "" Then CreateObject("GALNEVO.TELVARIX_GeraImpressao").CriarXmlDistNFe(XMLAssinado, "", SalvaArqAutorizadoEm, LoteNFe, indSinc)
                                 System.Threading.Thread.Sleep(50)
                                 bRetorno = True
                             Catch ex As Exception

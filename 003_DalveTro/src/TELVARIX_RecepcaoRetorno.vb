@@ -48,7 +48,7 @@ Public Class TELVARIX_RecepcaoRetorno
     ''' mismatch, so callers must read Retorno.cStat and xMotivo. Every early exit and every
     ''' exception returns False.
     ''' </summary>
-    Public Function RetRecepcao(ByVal SalvaRetorno As String, ByVal SalvaArqAutorizadoEm As String, ByVal XMLAssinado As String, ByVal NumRecibo As String, ByVal CodigoEstado As Byte, ByVal Ambiente As Util.eAmbiente, Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional ByVal VersaoAtualNfe As String = "3.10") As Boolean
+    Public Function RetRecepcao(ByVal SalvaRetorno As String, ByVal SalvaArqAutorizadoEm As String, ByVal XMLAssinado As String, ByVal NumRecibo As String, ByVal CodigoEstado As Byte, ByVal Ambiente As Util.eAmbiente, Optional ByVal Contigencia As Util.TipoEmissao = Util.TipoEmissao.NORMAL, Optional ByVal VersaoAtualNfe As String = "3.10", Optional ByVal Modelo As Util.NFeNFCE = Util.NFeNFCE.NFe, Optional ByVal indSinc As Integer = 0) As Boolean
 
         Dim RetornoOD As Boolean = False
 
@@ -385,23 +385,23 @@ Public Class TELVARIX_RecepcaoRetorno
                                 Select Case _cStat
                                     Case "100"
 
-                                        Dim NFeProcessada As New DalveTro.TELVARIX_GeraImpressao
+                                        Dim NFeProcessada As Object = CreateObject("GALNEVO.TELVARIX_GeraImpressao")
 
                                         ' The whole reply text is passed, not just this protocol,
                                         ' together with the shared PastaImpressao.
-                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML)
+                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML, 0)
                                         NFeProcessada = Nothing
                                     Case "150"
-                                        Dim NFeProcessada As New DalveTro.TELVARIX_GeraImpressao
+                                        Dim NFeProcessada As Object = CreateObject("GALNEVO.TELVARIX_GeraImpressao")
 
-                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML)
+                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML, 0)
                                         NFeProcessada = Nothing
                                     Case "301" 'Denegado
 
                                     Case "302" 'Denegado
-                                        Dim NFeProcessada As New DalveTro.TELVARIX_GeraImpressao
+                                        Dim NFeProcessada As Object = CreateObject("GALNEVO.TELVARIX_GeraImpressao")
 
-                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML)
+                                        Call NFeProcessada.CriarXmlDistNFe(strArquivoNFe, NomeArquivoAutorizado, PastaImpressao, TextoXML, 0)
                                         NFeProcessada = Nothing
                                 End Select
                                 ' Only the first infProt of each protNFe is handled.

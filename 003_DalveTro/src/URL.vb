@@ -766,6 +766,7 @@ Module URL
         End If
         ' The structure is returned by value. Changes the caller makes to the result do not affect
         ' later calls, which each build a fresh ListaUrl.
+        pl_url = EnderecoConfigurado(pl_url)
         Return pl_url
     End Function
 End Module

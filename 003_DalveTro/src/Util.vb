@@ -12,12 +12,16 @@ Imports System.Xml.XPath
     Public Enum eAmbiente
         Amb_Producao = 1
         Amb_Homologacao = 2
+        Producao = 1
+        Homologacao = 2
     End Enum
 
     Public Enum TipoEmissao
         NORMAL = 1 'Emissão normal (não em contingência)
         SVC_AN = 6 'Contingência SVC (Sefaz Virtual de Contingência) - Ambiente Nacional
         SVC_RS = 7 'Contingência SVC (Sefaz Virtual de Contingência) - Rio Grande do Sul
+        teNormal = 1
+        tpEmis_Normal = 1
     End Enum
 
     Public Enum eLote
