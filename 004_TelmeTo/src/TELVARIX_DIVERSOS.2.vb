@@ -365,6 +365,8 @@ Partial Public Class TELVARIX_DIVERSOS
             oRetorno.valorTotalCFe = dados(9)
             oRetorno.CPFCNPJValue = dados(10)
             oRetorno.assinaturaQRCODE = dados(11)
+        Else
+            oRetorno.xml = ""
         End If
         oRetorno.Retorno = retorno
         Return oRetorno

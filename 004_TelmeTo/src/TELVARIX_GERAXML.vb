@@ -1,7 +1,6 @@
 Imports System.IO
 
 
-<System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)> _
 <ComClass()> _
 Public Class TELVARIX_GERAXML
     ''' <summary>

@@ -1,0 +1,109 @@
+Imports System.IO
+Imports Xunit
+
+' Printing a SAT receipt from the authorised XML, on the serial ESC/POS printer (TELVARIX_IMPRESSAO) and
+' on an installed printer (TELVARIX_IMPRESSAOINSTALADA), read back from the printers' stand-ins.
+Public Class ImpressaoTests
+
+    ' Runs a stand-in script of stubs/ and gives back what it printed.
+    Private Shared Function Stub(ByVal script As String, ByVal argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Env.RepoRoot, "stubs", script) & """ " & argumentos) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim saida = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        Assert.True(p.ExitCode = 0, saida)
+        Return saida
+    End Function
+
+    ' Prints through the CUPS queue "SAT" (a PDF printer) and gives back the page's text; the images
+    ' drawn on it go to imagem-NNN.png.
+    Private Shared Function ImprimirInstalada(ByVal c As Caixa, ByVal xml As String) As String
+        Dim saida = Path.Combine(c.Pasta, "impresso")
+        Stub("Printers/printers", """" & saida & """ SAT")
+        Dim impressora As New WELDERIO.TELVARIX_IMPRESSAOINSTALADA
+        impressora.Impressao(xml, "SAT")
+        Dim pdf As String = Nothing
+        For i = 1 To 300
+            pdf = Directory.GetFiles(Path.Combine(saida, "SAT"), "*.pdf").FirstOrDefault()
+            If pdf IsNot Nothing AndAlso New FileInfo(pdf).Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.NotNull(pdf)
+        Threading.Thread.Sleep(500)
+        Process.Start("pdfimages", "-png """ & pdf & """ """ & Path.Combine(c.Pasta, "imagem") & """").WaitForExit()
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim texto = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return texto
+    End Function
+
+    ' The 44 digits of the key in groups of four, as both printers write them under the barcode.
+    Private Shared Function ChaveAgrupada(ByVal chaveConsulta As String) As String
+        Dim chave = chaveConsulta.Substring(3)
+        Return String.Join(" ", Enumerable.Range(0, 11).Select(Function(i) chave.Substring(i * 4, 4)))
+    End Function
+
+    <Fact>
+    Public Sub Extrato_da_venda_na_impressora_serial()
+        Dim c As New Caixa
+        Dim venda = c.VendaAutorizada()
+        Dim captura = Path.Combine(c.Pasta, "com5.bin")
+        Stub("SerialPrinter/serialprinter", """" & c.Pasta & """ """ & captura & """")
+        Dim anterior = Environment.CurrentDirectory
+        Dim ok As Boolean
+        Try
+            Environment.CurrentDirectory = c.Pasta
+            ok = New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml", "", "", "COM5", 0, False, "", 7, 115200)
+            Threading.Thread.Sleep(500)
+        Finally
+            Environment.CurrentDirectory = anterior
+            Stub("SerialPrinter/serialprinter", "stop """ & c.Pasta & """")
+        End Try
+        Dim impresso = Text.Encoding.ASCII.GetString(File.ReadAllBytes(captura))
+
+        Assert.True(ok, String.Join(" / ", Dialogs.Shown))
+        Assert.Contains("Extrato No. 000001", impresso)
+        Assert.Contains("X-Burguer", impresso)
+        Assert.Contains("2.0000 UN x 12.50 (0,00)* = 25.00", impresso)
+        Assert.Contains("Total".PadRight(20) & "31.00".PadLeft(35), impresso)
+        Assert.Contains("Dinheiro".PadRight(20) & "50.00".PadLeft(35), impresso)
+        Assert.Contains("Troco".PadRight(20) & "19.00".PadLeft(35), impresso)
+        Assert.Contains(ChaveAgrupada(venda.RETORNO.chaveConsulta), impresso)
+        ' The QR code goes to the printer's memory (GS ( k ... 1 P 0) with the CF-e's QR fields.
+        Assert.Contains(Chr(&H31) & Chr(&H50) & Chr(&H30) & venda.RETORNO.chaveConsulta & "|", impresso)
+        ' Paper cut at the end.
+        Assert.EndsWith(Chr(29) & "V1" & vbLf, impresso)
+    End Sub
+
+    <Fact>
+    Public Sub Extrato_da_venda_na_impressora_instalada()
+        Dim c As New Caixa
+        Dim venda = c.VendaAutorizada()
+
+        Dim texto = ImprimirInstalada(c, c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml")
+
+        Assert.Contains("EXTRATO NO. 000001", texto)
+        Assert.Contains("X-Burguer", texto)
+        Assert.Contains("31.00", texto)
+        Assert.Contains(ChaveAgrupada(venda.RETORNO.chaveConsulta), texto)
+        Assert.DoesNotContain("CANCELAMENTO", texto)
+        ' The barcode holds the key, the QR code the CF-e's QR fields.
+        Dim codigos = Directory.GetFiles(c.Pasta, "imagem-*.png").Select(Function(f) New ZXing.BarcodeReader().Decode(New Bitmap(f))).ToList()
+        Assert.Contains(codigos, Function(r) r IsNot Nothing AndAlso r.BarcodeFormat = ZXing.BarcodeFormat.CODE_128 AndAlso r.Text = venda.RETORNO.chaveConsulta.Substring(3))
+        Assert.Contains(codigos, Function(r) r IsNot Nothing AndAlso r.BarcodeFormat = ZXing.BarcodeFormat.QR_CODE AndAlso r.Text.StartsWith(venda.RETORNO.chaveConsulta & "|"))
+    End Sub
+
+    <Fact>
+    Public Sub Extrato_do_cancelamento_na_impressora_instalada()
+        Dim c As New Caixa
+        c.VendaAutorizada()
+        Dim canc As New TelmeTo.CancelaUltimaVenda
+        canc.CancelarUltimaVenda("12345678", "16716114000172", "SGR-SAT", "001", "12345678909", c.Pasta & "\Aprovados", 0)
+
+        Dim texto = ImprimirInstalada(c, c.Pasta & "\Aprovados\" & canc.RETORNO.chaveConsulta & "_CANCELAMENTO.xml")
+
+        Assert.Contains("CANCELAMENTO", texto)
+        Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 31.00", texto)
+        Assert.Contains(ChaveAgrupada(canc.RETORNO.chaveConsulta), texto)
+    End Sub
+End Class
