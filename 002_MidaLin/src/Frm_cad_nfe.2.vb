@@ -1,7 +1,7 @@
 Partial Public Class Frm_cad_nfe
     Inherits Form
 
-    Private Sub Frm_cad_nfe_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Frm_cad_nfe_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Insert Then
             Cadastrar_Produto()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -9,7 +9,7 @@ Partial Public Class Frm_cad_nfe
         End If
     End Sub
 
-    Private Sub Frm_cad_nfe_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_cad_nfe_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -211,7 +211,7 @@ Partial Public Class Frm_cad_nfe
         Return cmd
     End Function
 
-    Private Sub cmb_cliente_LostFocus(sender As Object, e As EventArgs) Handles cmb_cliente.LostFocus
+    Private Sub cmb_cliente_LostFocus(sender As Object, e As EventArgs) Handles cmb_cliente.LostFocus, cmb_cliente.SelectedIndexChanged
         If Me.cmb_cliente.Text <> "" Then
             ' Only this exact text selects the customer table. Any other text, including an empty
             ' one, takes the supplier branch.

@@ -37,13 +37,13 @@ Partial Public Class frm_cad_NFCe
             Dim GeraXMl As New GALNEVO.TELVARIX_GERAXML
             ' Sending is asynchronous, so the reply to Recepcao carries a receipt number rather
             ' than the final status. The status comes from RetRecepcao below.
-            Dim lRecepcao As New GALNEVO.TELVARIX_Recepcao
+            Dim lRecepcao As New DalveTro.TELVARIX_Recepcao
             'Envio Recepcao: Assincrono
             lRecepcao.Recepcao("c:\MidaLin\nfe\caixadeentrada\" & vPasta & "\",
                                   txtdanfe.Text,
-                                  cUF, tpAmb, GALNEVO.Util.TipoEmissao.tpEmis_Normal,
+                                  cUF, tpAmb, DalveTro.Util.TipoEmissao.tpEmis_Normal,
                                   "4.00",
-                                  GALNEVO.Util.NFeNFCE.NFCe, 0, "")
+                                  DalveTro.Util.NFeNFCE.NFCe, 0, "")
 
             ' nRec is the only link between the send and the fetch, and both RetRecepcao calls
             ' reuse it.
@@ -51,7 +51,7 @@ Partial Public Class frm_cad_NFCe
 
             ' The same object serves both fetches, so the status checks below read Retorno after
             ' whichever call ran last.
-            Dim xRecepcao As New GALNEVO.TELVARIX_RecepcaoRetorno
+            Dim xRecepcao As New DalveTro.TELVARIX_RecepcaoRetorno
             ' These folder paths have no trailing backslash, unlike the inbox path passed to
             ' Recepcao. The layout version "4.00", the emission type and NFCe are the same as in
             ' the send and should stay in step with it.
@@ -59,9 +59,9 @@ Partial Public Class frm_cad_NFCe
                                 "c:\MidaLin\nfe\Aprovados\" & vPasta,
                                 txtdanfe.Text,
                                         nRec, cUF, tpAmb,
-                                        GALNEVO.Util.TipoEmissao.tpEmis_Normal,
+                                        DalveTro.Util.TipoEmissao.tpEmis_Normal,
                                         "4.00",
-                                        GALNEVO.Util.NFeNFCE.NFCe, 0)
+                                        DalveTro.Util.NFeNFCE.NFCe, 0)
             ' One extra fetch runs for cStat "204" or "105", with the same receipt and arguments
             ' and no wait in between. It runs once only. If the answer is still "204", the message
             ' list shows it. A second "105" has no entry below, so it ends with no message at all.
@@ -70,9 +70,9 @@ Partial Public Class frm_cad_NFCe
                                         "c:\MidaLin\nfe\Aprovados\" & vPasta,
                                         txtdanfe.Text,
                                         nRec, cUF, tpAmb,
-                                        GALNEVO.Util.TipoEmissao.tpEmis_Normal,
+                                        DalveTro.Util.TipoEmissao.tpEmis_Normal,
                                         "4.00",
-                                        GALNEVO.Util.NFeNFCE.NFCe, 0)
+                                        DalveTro.Util.NFeNFCE.NFCe, 0)
             End If
 
             ' The status is compared as text, so only the exact string "100" counts as approved.
@@ -83,12 +83,12 @@ Partial Public Class frm_cad_NFCe
                 Dim Imprimir As New GALNEVO.TELVARIX_IMPRESSAOINSTALADA
                 ' The printed file is ChaveGerada plus "-procnfe.xml" in the Aprovados subfolder.
                 ' The printer comes from vImpressoraSAT, which is set outside this method.
-                Imprimir.Impressao("c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & GeraXMl.ChaveGerada & "-procnfe.xml", vImpressoraSAT)
+                Imprimir.Impressao("c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & xRecepcao.Retorno.chNFe & "-procNFe.xml", vImpressoraSAT)
                 ' The saved file differs from the printed one only in its suffix: "-nfe.xml"
                 ' instead of "-procnfe.xml". Salvar_Cupom_Fiscal is called with no arguments, so
                 ' any path it uses has to come from fields such as this one. Keep this assignment
                 ' ahead of the call.
-                vCaminhoCupom = "c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & GeraXMl.ChaveGerada & "-nfe.xml"
+                vCaminhoCupom = "c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & xRecepcao.Retorno.chNFe & "-nfe.xml"
                 Call Salvar_Cupom_Fiscal()
 
             Else

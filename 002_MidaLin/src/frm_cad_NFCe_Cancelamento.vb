@@ -2,8 +2,8 @@ Imports MySql.Data.MySqlClient
 Imports System
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
-Imports GALNEVO
-Imports GALNEVO.Util
+Imports DalveTro
+Imports DalveTro.Util
 Imports System.IO.Compression
 Imports System.Data.SqlClient
 Imports System.Drawing.Printing

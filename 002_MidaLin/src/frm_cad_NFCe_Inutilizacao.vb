@@ -24,13 +24,13 @@ Public Class frm_cad_NFCe_Inutilização
             End If
 
             'Declaração da classe TELVARIX
-            Dim TELVARIX As GALNEVO.TELVARIX_Inutiliza
-            TELVARIX = New GALNEVO.TELVARIX_Inutiliza
+            Dim TELVARIX As DalveTro.TELVARIX_Inutiliza
+            TELVARIX = New DalveTro.TELVARIX_Inutiliza
 
             TELVARIX.InutilizaNFe("c:\MidaLin\nfe\Aprovados\" & vPasta_Inut & "\", "c:\midalin\nfe\esquema2\", "65", "001",
                               txt_numero_inicial.Text, txt_numero_final.Text, vAno_Inut, TB("cnpj").Value,
-                            txt_canc_motivo_nf.Text, TB("codigo_uf").Value, vStatusNFCe, GALNEVO.Util.TipoEmissao.Normal,
-                            "4.00", GALNEVO.Util.NFeNFCE.NFCe)
+                            txt_canc_motivo_nf.Text, TB("codigo_uf").Value, vStatusNFCe, DalveTro.Util.TipoEmissao.Normal,
+                            "4.00", DalveTro.Util.NFeNFCE.NFCe)
 
             MsgBox(TELVARIX.Retorno.xMotivo)
 

@@ -36,15 +36,31 @@ Partial Public Class frm_cad_acesso
 #Region " ---------- CARREGAR PORT E SERVIDOR DO ARQUIVO TXT "
 
     Private Sub Carregar_Port()
-        cmb_port.DataSource = class_ler_arquivo.lerArquivo("c:\Midalin\port.txt", ",")
+        cmb_port.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\Midalin\port.txt", ",")
         wPort = cmb_port.Text
     End Sub
 
     Private Sub Carregar_Servidor()
-        cmb_servidor.DataSource = class_ler_arquivo.lerArquivo("c:\MidaLin\empresa.txt", ",")
+        cmb_servidor.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\empresa.txt", ",")
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Sem o arquivo com a localização do banco (empresa.txt), frm_x_config_local_bd o cria. A
+    ''' checagem de bloqueio vem depois da conexão, pois lê a empresa local.
+    ''' </summary>
+    Private Sub frm_cad_acesso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            Carregar_Servidor()
+        Catch ex As System.IO.IOException
+            frm_x_config_local_bd.ShowDialog()
+            Carregar_Servidor()
+        End Try
+        Carregar_Port()
+        Carregar_Dados_Conexao()
+        Verificar_Bloqueio()
+    End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         End

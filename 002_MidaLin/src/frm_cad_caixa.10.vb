@@ -12,7 +12,6 @@ Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
 Imports MySql.Data
 Imports MySql.Data.MySqlClient
-Imports System.Text.RegularExpressions.Regex
 Imports System.Threading.Thread
 Imports System.Security.Permissions
 Imports GALNEVO
@@ -108,7 +107,7 @@ Partial Public Class frm_cad_caixa
             TBPESQ.Close()
             'Montando as variaveis do local padrao de impressao do cupom
             arq1.WriteLine("CONTROLE A RECEBER N.: " & vProx_CTREC)
-            arq1.WriteLine("Data:" & Format(lbl_data.Text, "") & " - " & Format(lbl_hora.Text, ""))
+            arq1.WriteLine("Data:" & Strings.Format(lbl_data.Text, "") & " - " & Strings.Format(lbl_hora.Text, ""))
             arq1.WriteLine("------------------------------------------")
             arq1.WriteLine(" Qtde Produto   ")
             For i As Integer = 0 To dbg_itens.RowCount - 1 Step 1
@@ -164,7 +163,7 @@ Partial Public Class frm_cad_caixa
                 vPesquisa = TB!id_interno.value
                 vPesquisa1 = TB!id_referencia.value
                 ' Reference, timestamp and internal id make each print a separate file.
-                Dim nome_do_arquivo_1 As String = vPesquisa1 & Format(Now(), "ddMMyyyyhhmmss") & vPesquisa & "CT.txt"
+                Dim nome_do_arquivo_1 As String = vPesquisa1 & Strings.Format(Now(), "ddMMyyyyhhmmss") & vPesquisa & "CT.txt"
                 Dim arq1 As StreamWriter
                 arq1 = File.CreateText("c:\MidaLin\Comandas\" & nome_do_arquivo_1)
                 'Tabela da Empresa
@@ -178,14 +177,14 @@ Partial Public Class frm_cad_caixa
                 TBPESQ.Close()
                 'Montando as variaveis do local padrao de impressao do cupom
                 arq1.WriteLine("COMANDA MESA/TELEFONE: " & vPesquisa1)
-                arq1.WriteLine("Data:" & Format(lbl_data.Text, "") & " - " & Format(lbl_hora.Text, ""))
+                arq1.WriteLine("Data:" & Strings.Format(lbl_data.Text, "") & " - " & Strings.Format(lbl_hora.Text, ""))
                 arq1.WriteLine("------------------------------------------")
                 arq1.WriteLine("Qtde Produto              Vlr.Unit.  Total")
                 While Not TB.EOF
                     ' The widths 4+1+24+6+7 add up to the 42-character rule and header. PadLeft
                     ' never truncates, so an amount from 1000.00 up is wider than its column and
                     ' shifts the line.
-                    arq1.WriteLine(TB!quantidade.value.tostring.PadLeft(4, CChar(" ")) & " " & Mid(TB!descricao_produto.value, 1, 24).padright(24, CChar(" ")) & Format(TB!valor_unitario.value, "##0.00").PadLeft(6, CChar(" ")) & Format(TB!valor_total.value, "##0.00").PadLeft(7, CChar(" ")))
+                    arq1.WriteLine(TB!quantidade.value.tostring.PadLeft(4, CChar(" ")) & " " & Mid(TB!descricao_produto.value, 1, 24).padright(24, CChar(" ")) & Strings.Format(TB!valor_unitario.value, "##0.00").PadLeft(6, CChar(" ")) & Strings.Format(TB!valor_total.value, "##0.00").PadLeft(7, CChar(" ")))
                     TB.MoveNext()
                 End While
                 arq1.WriteLine("------------------------------------------")
@@ -197,8 +196,8 @@ Partial Public Class frm_cad_caixa
                 arq1.WriteLine("Valor Pagamento Parcial (-)......." & txt_valor_pagamento_parcial.Text.PadLeft(8, CChar(" ")))
                 ' The total less discount less earlier partial payments: 100.00 - 10.00 - 30.00 =
                 ' 60.00.
-                Dim vValorComDesconto As Double = Format((CDbl(txt_valor_total.Text) - CDbl(txt_valor_desconto.Text) - CDbl(txt_valor_pagamento_parcial.Text)), "##0.00")
-                arq1.WriteLine("Valor com desconto (=)............" & Format(vValorComDesconto, "0.00").ToString.PadLeft(8, CChar(" ")))
+                Dim vValorComDesconto As Double = Strings.Format((CDbl(txt_valor_total.Text) - CDbl(txt_valor_desconto.Text) - CDbl(txt_valor_pagamento_parcial.Text)), "##0.00")
+                arq1.WriteLine("Valor com desconto (=)............" & Strings.Format(vValorComDesconto, "0.00").ToString.PadLeft(8, CChar(" ")))
                 ' A negative remainder means overpayment and is printed as positive change: -5.50
                 ' prints as 5.5, since ToString has no fixed decimals here.
                 Dim vTroco As Double = Math.Abs(CDbl(txt_valor_falta.Text))
@@ -287,7 +286,7 @@ Partial Public Class frm_cad_caixa
                         Comando_Sql(sql, lbl_prox_caixa.Text, txt_usuario.Text, vHora_Abertura, lbl_hora.Text, lbl_data.Text, Replace(txt_valor_desconto.Text, ",", "."), Replace(txt_valor_dinheiro.Text, ",", "."), Replace(txt_valor_cheque.Text, ",", "."), Replace(txt_valor_cartao_debito.Text, ",", "."), Replace(txt_valor_cartao_credito.Text, ",", "."), Replace(txt_valor_ticket.Text, ",", "."), Replace(txt_valor_assina.Text, ",", "."), Replace(vVALOR_ENTREGA, ",", "."), Replace(txt_valor_pagamento_parcial.Text, ",", "."), vCLIENTERETIROU, cmb_turno.Text, txt_comanda.Text, lbl_hora.Text & lbl_data.Text & txt_usuario.Text, Replace(txt_valor_app_delivery.Text, ",", ".")).Execute()
                         log_data = Now()
                         log_Usuario = txt_usuario.Text
-                        log_movimento = "Feito pagamento parcial de R$ " & Format(vValor, "#0.00") & " da mesa de nr. " & txt_comanda.Text
+                        log_movimento = "Feito pagamento parcial de R$ " & Strings.Format(vValor, "#0.00") & " da mesa de nr. " & txt_comanda.Text
                         log_formulario = Me.Name
                         ' The log entry is written before any printing, so it exists even when a
                         ' print fails.
@@ -325,7 +324,7 @@ Partial Public Class frm_cad_caixa
                             ' One title per payment, with parcel 999. Principal and total both
                             ' equal the assina amount, and the due and entry dates are both today.
                             sql = "insert into contas_Receber (id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_juros,valor_multa,valor_desconto,valor_total, data_vencimento,observacao,data_lancamento,status) values (?, '999', ?, ?,?,'0','0', '0',?,?, 'Lançado pelo ASSINA do caixa. ',?,'Aberto')"
-                            Comando_Sql(sql, vProx_CTREC, vPesquisa_Cliente_Fiado, vNome_Cliente_Fiado, Replace(txt_valor_assina.Text, ",", "."), Replace(txt_valor_assina.Text, ",", "."), Format(lbl_data.Value, "yyyy-MM-dd"), Format(lbl_data.Value, "yyyy-MM-dd")).Execute()
+                            Comando_Sql(sql, vProx_CTREC, vPesquisa_Cliente_Fiado, vNome_Cliente_Fiado, Replace(txt_valor_assina.Text, ",", "."), Replace(txt_valor_assina.Text, ",", "."), Strings.Format(lbl_data.Value, "yyyy-MM-dd"), Strings.Format(lbl_data.Value, "yyyy-MM-dd")).Execute()
                             'Funcao Imprimir
                             Imprimir_Via_Do_Fiado()
                             vPesquisa_Cliente_Fiado = ""

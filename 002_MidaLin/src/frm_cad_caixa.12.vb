@@ -1,7 +1,6 @@
 Imports System.ComponentModel.Design.ObjectSelectorEditor
 Imports System.Data.Common
 Imports System.Data.OleDb
-Imports System.IO.File
 Imports System.Security.Cryptography.X509Certificates
 Imports ADODB
 Imports MySql.Data.MySqlClient

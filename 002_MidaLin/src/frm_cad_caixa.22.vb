@@ -203,7 +203,7 @@ Partial Public Class frm_cad_caixa
         NomeArquivoAprovado = "c:\MidaLin\SAT\aprovados\"
         VugoparaAprovados = "c:\MidaLin\SAT\aprovados\"
 
-        Dim WELDERIO As WELDERIO.EnviarDadosVenda = New WELDERIO.EnviarDadosVenda
+        Dim WELDERIO As TelmeTo.SalesDataSender = New TelmeTo.SalesDataSender
 
         ' Sends using the activation code from CMB_IMPFISCALCODIGOATIVACAO, the inbox file, and
         ' the aprovados folder.
@@ -316,6 +316,7 @@ Partial Public Class frm_cad_caixa
     ''' </summary>
     Private Sub temp()
         Dim wConc As String
+        Dim n, p As Date
         dbg_mesas.Rows.Clear()
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient

@@ -6,15 +6,6 @@ Imports System.Media
 Partial Public Class frm_cad_caixa
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Doubles backslashes and single quotes so the value can sit inside a single-quoted MySQL
-    ''' literal. Nothing and DBNull become an empty string.
-    ''' </summary>
-    Private Function Texto_Sql(ByVal vValor As Object) As String
-        If vValor Is Nothing OrElse IsDBNull(vValor) Then Return ""
-        Return Replace(Replace(CStr(vValor), "\", "\\"), "'", "''")
-    End Function
-
     Public Sub Rotina_Cancelar_Mesa()
         If txt_comanda.Text <> "" Then
             vPesquisa = MsgBox("Deseja realmente excluir os lançamentos desta mesa?", vbQuestion + vbYesNo, "Exclusão de Mesa.")

@@ -259,10 +259,10 @@ Partial Public Class frm_cad_caixa
         Limpar_Form_Lancamento()
         'VERIFICAR SE A CONTINGENCIA ESTA ENTRANDO
         If CMB_IMPFISCAL.Text = "xx" Then
-            Dim certificado As GALNEVO.TELVARIX_Certificado = New GALNEVO.TELVARIX_Certificado()
-            Dim StatusServico As GALNEVO.TELVARIX_StatusServico
-            StatusServico = New TELVARIX_StatusServico
-            StatusServico.StatusServico("c:\", vCODIGOCAIXA, GALNEVO.Util.eAmbiente.Producao, GALNEVO.Util.TipoEmissao.teNormal, "4.00", GALNEVO.Util.NFeNFCE.teNFCE)
+            Dim certificado As DalveTro.TELVARIX_Certificado = New DalveTro.TELVARIX_Certificado()
+            Dim StatusServico As DalveTro.TELVARIX_StatusServico
+            StatusServico = New DalveTro.TELVARIX_StatusServico
+            StatusServico.StatusServico("c:\", vCodigoUF, DalveTro.Util.eAmbiente.Producao, DalveTro.Util.TipoEmissao.teNormal, "4.00", DalveTro.Util.NFeNFCE.teNFCE)
             MsgBox(StatusServico.Retorno.xMotivo)
             StatusServico = Nothing
         End If

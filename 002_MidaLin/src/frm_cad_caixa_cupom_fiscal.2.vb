@@ -10,9 +10,9 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
     ''' </summary>
     Private Sub Cancelar_Cupom_Fiscal()
 
-        Dim objIndentificacao As WELDERIO.CancelaUltimaVenda
+        Dim objIndentificacao As TelmeTo.CancelaUltimaVenda
 
-        objIndentificacao = New WELDERIO.CancelaUltimaVenda()
+        objIndentificacao = New TelmeTo.CancelaUltimaVenda()
 
         ' Only when vAmbienteSAT is "1" is the configured emitter CNPJ sent. Any other value sends
         ' the fixed CNPJ in the Else branch.
@@ -182,5 +182,12 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
 
         pnl_cupom_fiscal.Visible = False
 
+    End Sub
+
+    ''' <summary>
+    ''' Cupom fiscal na impressora fiscal (ECF), quando a empresa usa "CF" em vez do SAT.
+    ''' </summary>
+    Private Sub Imprimir_CF()
+        imprimir_m266a()
     End Sub
 End Class

@@ -43,9 +43,9 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
         Conexao.Execute(sql)
 
         Dim vCodigoDeAtivacao As String
-        Dim objSAT As TELVARIX_GERAXML
+        Dim objSAT As TelmeTo.TELVARIX_GERAXML
 
-        objSAT = New TELVARIX_GERAXML
+        objSAT = New TelmeTo.TELVARIX_GERAXML
 
 
         'PARTE DE CIMA DO CUPOM ===================
@@ -127,11 +127,11 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
                         ' with factor 0.9 gives 2.00, so the item is sent at 18.00.
                         vVALOR_REDUCAO_ITEM = Format((CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value) * (1 - vVALOR_DESCONTO)), "#0.00")
 
-                        objSAT.TELVARIX_Produto(vContador, frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value, "", frm_cad_caixa.dbg_itens.Rows(i).Cells(1).Value, TBPESQ.Fields("ncm").Value, TBPESQ.Fields("id_cfop").Value, TBPESQ.Fields("UM").Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(0).Value, (CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value) - vVALOR_REDUCAO_ITEM), TELVARIX_DIVERSOS.indRegra.irTruncamento, "0", "0", "0", "0", "0", "0")
+                        objSAT.TELVARIX_Produto(vContador, frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value, "", frm_cad_caixa.dbg_itens.Rows(i).Cells(1).Value, TBPESQ.Fields("ncm").Value, TBPESQ.Fields("id_cfop").Value, TBPESQ.Fields("UM").Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(0).Value, (CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value) - vVALOR_REDUCAO_ITEM), TelmeTo.TELVARIX_DIVERSOS.indRegra.Truncamento, "0", "0", "0", "0", "0", "0")
 
                     Else
 
-                        objSAT.TELVARIX_Produto(vContador, frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value, "", frm_cad_caixa.dbg_itens.Rows(i).Cells(1).Value, TBPESQ.Fields("ncm").Value, TBPESQ.Fields("id_cfop").Value, TBPESQ.Fields("UM").Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(0).Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value, TELVARIX_DIVERSOS.indRegra.irTruncamento, "0", "0", "0", "0", "0", "0")
+                        objSAT.TELVARIX_Produto(vContador, frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value, "", frm_cad_caixa.dbg_itens.Rows(i).Cells(1).Value, TBPESQ.Fields("ncm").Value, TBPESQ.Fields("id_cfop").Value, TBPESQ.Fields("UM").Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(0).Value, frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value, TelmeTo.TELVARIX_DIVERSOS.indRegra.Truncamento, "0", "0", "0", "0", "0", "0")
 
                     End If
 
@@ -169,7 +169,7 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
                 lTotalProduto = Format(CDbl(frm_cad_caixa.txt_valor_total.Text), "")
                 ' Service fee is one extra item with quantity 1 and the txt_valor_garcom amount;
                 ' it is added to the running total below.
-                objSAT.TELVARIX_Produto(vContador, "999999", "", "Taxa de servico", "99", "5102", "1", "1", frm_cad_caixa.txt_valor_garcom.Text, TELVARIX_DIVERSOS.indRegra.irTruncamento, "0", "0", "0", "0", "0", "0")
+                objSAT.TELVARIX_Produto(vContador, "999999", "", "Taxa de servico", "99", "5102", "1", "1", frm_cad_caixa.txt_valor_garcom.Text, TelmeTo.TELVARIX_DIVERSOS.indRegra.Truncamento, "0", "0", "0", "0", "0", "0")
                 objSAT.TELVARIX_Produto_ICMS("0", "102", "0", "0")
                 objSAT.TELVARIX_Produto_PIS("07", "0", "0", "0", "0", "0")
                 objSAT.TELVARIX_Produto_COFINS("07", "0", "0", "0", "0", "0")
@@ -196,26 +196,26 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
             ' Every method whose field is not exactly "0,00" is sent with the whole
             ' vAcumuloValorCupom, not its own field's amount. The test depends on the
             ' comma-decimal text format.
-            objSAT.TELVARIX_Pagamento(TELVARIX_DIVERSOS.cMP.cmpDinheiro, (Format(vAcumuloValorCupom, "#0.00")), "", "0")
+            objSAT.TELVARIX_Pagamento(TelmeTo.TELVARIX_DIVERSOS.PaymentMethod.Dinheiro, (Format(vAcumuloValorCupom, "#0.00")), "", "0")
         End If
         'cheque
         If frm_cad_caixa.txt_valor_cheque.Text <> "0,00" Then
-            objSAT.TELVARIX_Pagamento(TELVARIX_DIVERSOS.cMP.cmpCheque, Format(vAcumuloValorCupom, "#0.00"), "", "0")
+            objSAT.TELVARIX_Pagamento(TelmeTo.TELVARIX_DIVERSOS.PaymentMethod.Cheque, Format(vAcumuloValorCupom, "#0.00"), "", "0")
         End If
 
         'cartao de debito
         If frm_cad_caixa.txt_valor_cartao_debito.Text <> "0,00" Then
-            objSAT.TELVARIX_Pagamento(TELVARIX_DIVERSOS.cMP.cmpCartaoDeDebito, Format(vAcumuloValorCupom, "#0.00"), "", "0")
+            objSAT.TELVARIX_Pagamento(TelmeTo.TELVARIX_DIVERSOS.PaymentMethod.CartaoDebito, Format(vAcumuloValorCupom, "#0.00"), "", "0")
         End If
 
         'cartao de credito
         If frm_cad_caixa.txt_valor_cartao_credito.Text <> "0,00" Then
-            objSAT.TELVARIX_Pagamento(TELVARIX_DIVERSOS.cMP.cmpCartaoDeCredito, Format(vAcumuloValorCupom, "#0.00"), "", "0")
+            objSAT.TELVARIX_Pagamento(TelmeTo.TELVARIX_DIVERSOS.PaymentMethod.CartaoCredito, Format(vAcumuloValorCupom, "#0.00"), "", "0")
         End If
 
         'ticket
         If frm_cad_caixa.txt_valor_ticket.Text <> "0,00" Then
-            objSAT.TELVARIX_Pagamento(TELVARIX_DIVERSOS.cMP.cmpTodos, Format(vAcumuloValorCupom, "#0.00"), "", "0")
+            objSAT.TELVARIX_Pagamento(TelmeTo.TELVARIX_DIVERSOS.PaymentMethod.ValeRefeicao, Format(vAcumuloValorCupom, "#0.00"), "", "0")
         End If
 
         objSAT.TELVARIX_Pagamento_Fecha()
@@ -249,8 +249,8 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
         vArquivoDeConsulta = "c:\MidaLin\SAT\aprovados\" & vPasta & "\"
 
         vCodigoDeAtivacao = "CODIGO_DE_ATIVACAO"
-        Dim objsat1 As EnviarDadosVenda
-        objsat1 = New EnviarDadosVenda
+        Dim objsat1 As TelmeTo.SalesDataSender
+        objsat1 = New TelmeTo.SalesDataSender
 
         If vAmbienteSAT = "1" Then
             objsat1.EnviarDadosVenda(vCodigoDeAtivacao, vArquivoDeEntrada, vPathAssinaDigital, 0, "", "")

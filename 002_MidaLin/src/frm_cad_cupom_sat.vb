@@ -6,15 +6,15 @@ Imports System.IO
 ''' </summary>
 Public Class frm_cad_cupom_sat
     Private Sub bt_consultar_SAT_Click(sender As Object, e As EventArgs) Handles bt_consultar_SAT.Click
-        Dim ConsultarSAT As New WELDERIO.ConsultarSAT
-        Call ConsultarSAT.ConsultarSAT(0, "")
+        Dim ConsultarSAT As New TelmeTo.SatStatusQuery
+        Call ConsultarSAT.ConsultarSAT(0)
         txt_consulta.Text = ""
         txt_consulta.Text = ConsultarSAT.RETORNO.mensagem
 
     End Sub
 
     Private Sub bt_consultar_status_operacional_Click(sender As Object, e As EventArgs) Handles bt_consultar_status_operacional.Click
-        Dim consulta_status As New WELDERIO.ConsultarStatusOperacional
+        Dim consulta_status As New TelmeTo.ConsultarStatusOperacional
         Call consulta_status.StatusOperacional(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text, 0)
         txt_consulta.Text = ""
         txt_consulta.Text = consulta_status.RETORNO.nSerie
@@ -22,7 +22,7 @@ Public Class frm_cad_cupom_sat
     End Sub
 
     Private Sub bt_extrair_logs_Click(sender As Object, e As EventArgs) Handles bt_extrair_logs.Click
-        Dim extrair_logs As New WELDERIO.ExtrairLogs
+        Dim extrair_logs As New TelmeTo.LogExtractor
         Call extrair_logs.ExtrairLogs(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text, 1, "c:\MidaLin\Sat\")
         txt_consulta.Text = ""
         txt_consulta.Text = extrair_logs.RETORNO.Log
@@ -34,7 +34,7 @@ Public Class frm_cad_cupom_sat
         vrecebe_cpf_parametro = InputBox("Informe o numero do CPF para o cancelamento.", "CPF nr.")
         ' InputBox returns "" on Cancel too, so cancelling shows the required-CPF message.
         If vrecebe_cpf_parametro <> "" Then
-            Dim Cancelar_Ultima_Venda As New WELDERIO.CancelaUltimaVenda
+            Dim Cancelar_Ultima_Venda As New TelmeTo.CancelaUltimaVenda
             Call Cancelar_Ultima_Venda.CancelarUltimaVenda(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text,
                                                            vCNPJEmitente,
                                                            frm_cad_caixa.cmb_assinatura_digital.Text,
@@ -49,7 +49,7 @@ Public Class frm_cad_cupom_sat
     End Sub
 
     Private Sub bt_consultar_numero_sessao_Click(sender As Object, e As EventArgs) Handles bt_consultar_numero_sessao.Click
-        Dim Consulta_Numero_Sessao As New WELDERIO.ConsultarNumeroSessao
+        Dim Consulta_Numero_Sessao As New TelmeTo.SessionNumberQuery
         vValor = InputBox("Informe o numero da sessão.", "Pesquisando numero da sessão.")
         ' CInt raises an error on empty or non-numeric input. InputBox returns "" on Cancel.
         vValor = CInt(vValor)

@@ -2,7 +2,7 @@ Imports ADODB
 Partial Public Class frm_cad_empresa
     Inherits System.Windows.Forms.Form
 
-    Private Sub frm_cad_empresa_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm_cad_empresa_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             Rotina_Gravar_Empresa()
         ElseIf e.KeyCode = Keys.F3 Then
@@ -16,7 +16,7 @@ Partial Public Class frm_cad_empresa
 
     End Sub
 
-    Private Sub frm_cad_empresa_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub frm_cad_empresa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter is turned into a Tab so focus moves to the next control in tab order; Handled
         ' stops the Enter key from reaching the focused control.
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
@@ -29,7 +29,7 @@ Partial Public Class frm_cad_empresa
     ''' The state, product and printer lists are filled before Pesquisar_Empresa runs, so they
     ''' already hold their entries when it runs.
     ''' </summary>
-    Private Sub frm_cad_empresa_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cad_empresa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Carregar_Estado()
         Carregar_Produtos()
         Carregar_Impressoras()

@@ -188,13 +188,13 @@ Partial Public Class frm_cad_empresa
     End Sub
 
 
-    Private Sub txt_percentual_garcom_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_percentual_garcom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_percentual_garcom.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub
 
-    Private Sub txt_percentual_garcom_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_percentual_garcom_LostFocus(sender As Object, e As EventArgs) Handles txt_percentual_garcom.LostFocus
         If txt_percentual_garcom.Text <> "" Then
             ' "#0.00" always shows two decimals using the current culture's separator, so 5 is
             ' shown as "5,00" under a comma culture.

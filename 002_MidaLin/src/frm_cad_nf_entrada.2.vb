@@ -4,7 +4,7 @@ Partial Public Class frm_cad_nf_entrada
     ''' <summary>
     ''' F2 saves, F5 clears and Esc closes the form, so these shortcuts act from any field.
     ''' </summary>
-    Private Sub frm_cad_nf_entrada_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm_cad_nf_entrada_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
             Rotina_Salvar()
         ElseIf e.KeyCode = Keys.F5 Then
@@ -14,7 +14,7 @@ Partial Public Class frm_cad_nf_entrada
         End If
     End Sub
 
-    Private Sub frm_cad_nf_entrada_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub frm_cad_nf_entrada_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' Enter moves to the next field like Tab, and marking it handled stops the default Enter
         ' behavior.
         If e.KeyChar = Convert.ToChar(Keys.Return) Then
@@ -23,7 +23,7 @@ Partial Public Class frm_cad_nf_entrada
         End If
     End Sub
 
-    Private Sub frm_cad_nf_entrada_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cad_nf_entrada_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The three lists are filled before the clearing routines run.
         Carregar_CFOP()

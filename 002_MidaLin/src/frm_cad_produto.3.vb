@@ -123,7 +123,7 @@ Partial Public Class frm_cad_produto
         'FIM CADASTRAMENTO DE OPCIONAIS PELO MENU PRODUTO
     End Sub
 
-    Private Sub frm_cad_produto_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cad_produto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The combo loaders run before Rotina_Limpar_Produto. Apart from Carregar_Produtos they
         ' append without clearing, so calling them again lists each entry twice.
         Carregar_CFOP()

@@ -370,14 +370,14 @@ Partial Public Class frm_cad_produto
         txt_descricao.Text = txt_descricao.Text.ToUpper
     End Sub
 
-    Private Sub txt_valor_comodato_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_valor_comodato_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_comodato.KeyPress
         Dim Key As Short = Asc(e.KeyChar)
         Key = SoNumeros(Key)
         If (Key = 0) Then
             e.Handled = True
         End If
     End Sub
-    Private Sub txt_valor_comodato_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txt_valor_comodato_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_comodato.LostFocus
         If txt_valor_comodato.Text <> "" Then
             Dim n As Double = txt_valor_comodato.Text
             txt_valor_comodato.Text = n.ToString("#0.00")

@@ -19,7 +19,7 @@ Partial Public Class frm_cad_produto
             End If
         End If
     End Sub
-    Private Sub txt_prazo_validade_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_prazo_validade_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_prazo_validade.KeyPress
         Dim KeyAscii As Short = 0
         KeyAscii = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)

@@ -209,4 +209,19 @@ Public Class frm_cad_transferencia_produto
         ' This runs even on an empty box, so an empty value becomes "0000".
         txt_para_2.Text = (txt_para_2.Text).PadLeft(4, "0"c)
     End Sub
+
+    ''' <summary>
+    ''' Limpa os dados do item lido antes, para que um item não encontrado não leve os valores do
+    ''' anterior.
+    ''' </summary>
+    Private Sub Zerar_Variaveis_Produtos()
+        id_referencia = "" : Id_Usuario = "" : Quantidade = 0
+        Id_Produto = "" : vObservacao = "" : Data_Emissao = ""
+        Pago = "" : Impresso = "" : Valor_Unitario = ""
+        Valor_Total = "" : Baixa_Estoque = "" : Um = ""
+        Id_Caixa = "" : Descricao_Produto = "" : Id_comanda = ""
+        Codigo_Barras = "" : Porta_Saida = "" : Pedido_APP = ""
+        Id_Mesas = "" : Horario_Lcto = "" : Cliente_Retira = ""
+        Id_Familias = "" : Turno = ""
+    End Sub
 End Class

@@ -342,4 +342,15 @@ Public Class frm_pesq_apuracao_caixa
     Private Sub txt_codigo_usuario_final_TextChanged(sender As Object, e As EventArgs) Handles txt_codigo_usuario_final.TextChanged
 
     End Sub
+
+    Private Sub frm_pesq_apuracao_caixa_Load(sender As Object, e As EventArgs)
+        ' Destino da reimpressão (bt_reimprimir_caixa), lido da lista de impressoras do caixa.
+        cmb_impressora_caixa.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\caixa.txt", ",")
+
+        dbg_apura_caixa.EnableHeadersVisualStyles = False
+        For Each vColuna As DataGridViewColumn In dbg_apura_caixa.Columns
+            vColuna.HeaderCell.Style.BackColor = Color.SteelBlue
+            vColuna.HeaderCell.Style.ForeColor = Color.White
+        Next
+    End Sub
 End Class

@@ -120,7 +120,7 @@ Partial Public Class frm_pesq_gerencia
 
     End Sub
 
-    Private Sub frm_pesq_gerencia_Load(sender As Object, e As EventArgs)
+    Private Sub frm_pesq_gerencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dt_data_inicial.Value = Now()
         dt_data_final.Value = Now()
         ' The printer list comes from a comma-separated file at this fixed path.
@@ -206,7 +206,7 @@ Partial Public Class frm_pesq_gerencia
 
     End Sub
 
-    Private Sub bt_pesquisar_horario_Click(sender As Object, e As EventArgs)
+    Private Sub bt_pesquisar_horario_Click(sender As Object, e As EventArgs) Handles bt_pesquisar_horario.Click
 
         Gerar_Por_Hora()
 

@@ -21,7 +21,7 @@ Module mod_Imprimir_SAT
         ' If InputBox is cancelled it returns an empty string, and that empty value goes on as the
         ' buyer's CPF.
         vCPF_SAT = InputBox("Informe o cpf para o cupom fiscal", "Nota Fiscal Paulista?")
-        Dim xml As WELDERIO.TELVARIX_GERAXML = New WELDERIO.TELVARIX_GERAXML()
+        Dim xml As TelmeTo.TELVARIX_GERAXML = New TelmeTo.TELVARIX_GERAXML()
         xml.TELVARIX_INICIA_XML("c:\lanlevo\SAT", "00000000000000", frm_cad_caixa.cmb_assinatura_digital.Text, "001", vPROX_CUPOM, "0.07")
         Call xml.TELVARIX_Emitente(TB2.Fields("cnpj").Value, TB2.Fields("razao_social").Value, TB2.Fields("nome_fantasia").Value, TB2.Fields("endereco").Value, TB2.Fields("numero_predio").Value, "", TB2.Fields("bairro").Value, TB2.Fields("cidade").Value, TB2.Fields("cep").Value, TB2.Fields("ie").Value, "", "", "S", "")
         Call xml.TELVARIX_Destinatario(vCPF_SAT, "")
@@ -93,7 +93,7 @@ Module mod_Imprimir_SAT
         End If
         Call xml.TELVARIX_Pagamento_Fecha()
         Call xml.TELVARIX_FECHA_XML()
-        Dim dev As WELDERIO.EnviarDadosVenda = New WELDERIO.EnviarDadosVenda()
+        Dim dev As TelmeTo.SalesDataSender = New TelmeTo.SalesDataSender()
         ' The file is looked up by vARQUIVOCUPOM, which was built from the same number passed to
         ' TELVARIX_INICIA_XML. Both must stay in step.
         dev.EnviarDadosVenda(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text, "C:\LANLEVO\SAT\CaixaDeEntrada\" & vARQUIVOCUPOM, "C:\LANLEVO\SAT\Aprovados\", 2, "C:\LANLEVO\SAT\Aprovados\", "")

@@ -10,7 +10,7 @@ Module mod_conexao
     ''' The string is built once, when the module is first used, so later changes to wLocal_Acesso
     ''' or wPort do not reach caminho or Conn.
     ''' </summary>
-    Public caminho As String = "server=" & wLocal_Acesso & ";port=" & wPort & ";database=midalin;user id=root;password=YOUR_PASSWORD;allow zero datetime=true"
+    Public caminho As String = "server=" & wLocal_Acesso & ";port=" & wPort & ";database=MidaLin;user id=root;password=root;allow zero datetime=true"
     Public Conn As MySqlConnection = New MySqlConnection(caminho)
     Public MyCommand As New MySqlCommand
     Public MyAdapter As New MySqlDataAdapter

@@ -219,6 +219,15 @@ Public Class frm_cad_recebimento
                 Loop
 
             End If
+            ' Marks the items whose stock was lowered, here and in the copy the cashier reads, so a
+            ' later payment of the same tab does not lower it again.
+            For Each wTabela As String In New String() {"comanda_b", "comanda_b_temp"}
+                Dim cmdBaixa As New ADODB.Command
+                cmdBaixa.ActiveConnection = Conexao
+                cmdBaixa.CommandText = "update " & wTabela & " set baixa_estoque = 'Sim' where id_referencia = ? and baixa_estoque = 'Nao'"
+                cmdBaixa.Parameters.Append(cmdBaixa.CreateParameter("id_referencia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, frm_cad_pdv.txt_id_comanda.Text))
+                cmdBaixa.Execute()
+            Next
             ' The order header is written as paid ('Sim') under the same caixa id and turno as the
             ' caixa row.
             Conexao.Execute("insert into comanda_a(id_comanda,data_emissao,valor,id_caixa,id_referencia,pago,id_cliente,observacao,id_entregador,turno) values ( '" & Sql_Texto(frm_cad_pdv.txt_id_ncomanda.Text) & "', '" & Format(frm_cad_pdv.dt_data_emissao.Value, "yyyy/MM/dd") & "','" & Sql_Texto(Replace(txt_total.Text, ",", ".")) & "','" & vCodigoCaixa & "','" & Sql_Texto(frm_cad_pdv.txt_id_comanda.Text) & "', 'Sim','" & "','" & "','" & "','" & vTurno & "')")

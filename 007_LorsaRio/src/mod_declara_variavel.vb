@@ -74,6 +74,8 @@ Module mod_declara_variavel
     Public vVALOR_GARCOM, vVALOR_ENTREGA, vVALOR_TROCO, vVALOR_ABERTURA As Double
     Public vcontagem As Double
     Public vIndexar_Cliente_Comanda As String
+    ' Set to 1 by the product and waiter pickers while they fill their tiles.
+    Public vDocumento As Integer
     Public vSoma_Valor_delivery, vSoma_Valor, vSoma_Quantidade As Double
     Public vQTDE_VIAS_IMPRESSAO_DELIVERY As Int32
     Public vPercTaxa, vTaxa_APP_Delivery, vValor_Adicional_Produto As Double

@@ -147,9 +147,17 @@ Namespace ADODB
             Return c
         End Function
 
-        Public Function Execute() As Recordset
+        ' RecordsAffected gets the count of rows written; Parameters, when given, are the values of the "?" marks.
+        Public Function Execute(Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Parameters As Object = Nothing,
+                                Optional ByVal Options As Integer = -1) As Recordset
+            If Parameters IsNot Nothing Then
+                Me.Parameters.List.Clear()
+                For Each value In DirectCast(Parameters, Object())
+                    Me.Parameters.Append(CreateParameter(Value:=value))
+                Next
+            End If
             Using c = Build()
-                c.ExecuteNonQuery()
+                RecordsAffected = c.ExecuteNonQuery()
             End Using
             Return Nothing
         End Function

@@ -35,7 +35,10 @@ Public Module Dialogs
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), first)
                 f.Close()
             ElseIf OnForm IsNot Nothing Then
-                OnForm(f)
+                ' Run from the message loop, not from inside the tick, so the timer still answers a
+                ' message box the handler opens.
+                Dim handler = OnForm
+                f.BeginInvoke(New Action(Sub() handler(f)))
             Else
                 f.Close()
             End If

@@ -5,11 +5,11 @@ Imports System.IO
 Public Module Env
     Private prepared As Boolean
 
-    ' The checkout's root: the first folder above the test assembly holding Directory.Build.props.
+    ' The checkout's root: the first folder above the test assembly holding the solution.
     Public ReadOnly Property RepoRoot As String
         Get
             Dim d = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(d.FullName, "Directory.Build.props"))
+            Do Until File.Exists(Path.Combine(d.FullName, "MidaLin.slnx"))
                 d = d.Parent
             Loop
             Return d.FullName

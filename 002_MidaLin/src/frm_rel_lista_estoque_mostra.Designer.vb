@@ -1,0 +1,72 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_rel_lista_estoque_mostra
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.rpt_relatorio = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.rpt_lista_estoque1 = New MidaLin.rpt_lista_estoque()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'rpt_relatorio
+        '
+        Me.rpt_relatorio.ActiveViewIndex = 0
+        Me.rpt_relatorio.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.rpt_relatorio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.rpt_relatorio.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.rpt_relatorio.Location = New System.Drawing.Point(0, 0)
+        Me.rpt_relatorio.Name = "rpt_relatorio"
+        Me.rpt_relatorio.ReportSource = Me.rpt_lista_estoque1
+        Me.rpt_relatorio.Size = New System.Drawing.Size(1306, 662)
+        Me.rpt_relatorio.TabIndex = 1
+        Me.rpt_relatorio.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.Red
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button1.ForeColor = System.Drawing.Color.White
+        Me.Button1.Location = New System.Drawing.Point(496, 5)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 2
+        Me.Button1.Text = "Sair"
+        Me.Button1.UseVisualStyleBackColor = False
+        '
+        'frm_rel_lista_estoque_mostra
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1306, 662)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.rpt_relatorio)
+        Me.Name = "frm_rel_lista_estoque_mostra"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Relação de estoque de produtos"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents rpt_relatorio As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents rpt_lista_estoque1 As rpt_lista_estoque
+    Friend WithEvents Button1 As Button
+End Class
