@@ -16,14 +16,16 @@ Public Module Env
         End Get
     End Property
 
-    ' Runs the tests from a run folder made like the one the start script makes: "c:/MidaLin" holds the
-    ' settings files, and the case variants the code writes point at it.
+    ' Runs the tests from a run folder made as the start script makes it: "c:/MidaLin" holds the settings
+    ' files. Where MYSQL_TCP_PORT names another server (the mariadb client reads it too), port.txt names it.
     Public Sub Prepare()
         If prepared Then Return
         prepared = True
         Dim run = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "run")
         Shell("bash", """" & Path.Combine(RepoRoot, "scripts", "runfolder") & """ """ & run & """")
         Environment.CurrentDirectory = run
+        Dim port = Environment.GetEnvironmentVariable("MYSQL_TCP_PORT")
+        If port <> "" Then File.WriteAllText("c:/MidaLin/port.txt", port)
     End Sub
 
     ' Drops the database and loads the schema again (first-run state).
