@@ -1,5 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
 Imports Xunit
 Imports MidaLin
 
@@ -8,36 +6,13 @@ Imports MidaLin
 Public Class LoginTests
     Implements IDisposable
 
-    Private ReadOnly Forms As MidaLin.My.MyProject.MyForms = MidaLin.My.MyProject.Forms
-
     Public Sub New()
         Env.Prepare()
         Env.FreshDatabase()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-    End Sub
-
-    ' Shows the login as the program does at its start and enters with the given user and password.
-    Private Function Entrar(usuario As String, senha As String) As frm_cad_acesso
-        ' The program runs in Brazilian Portuguese (the start sets LANG=pt_BR.UTF-8); the message boxes
-        ' are answered on the thread that shows the forms.
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-        Dialogs.Reset()
-        Dim login = Forms.frm_cad_acesso
-        login.Show()
-        login.txt_usuario.Text = usuario
-        login.txt_senha.Text = senha
-        login.bt_entrar.PerformClick()
-        Application.DoEvents()
-        Return login
-    End Function
-
-    Private Sub Empresa_Cadastrada()
-        Env.Sql("update empresa set razao_social = 'Restaurante Teste', cnpj = '11222333000181', contrato_lido = 'S', local_backup = 'backup'")
+        Fechar_Telas()
     End Sub
 
     <Fact>
@@ -93,7 +68,7 @@ Public Class LoginTests
         permissao.chk_cad_bairro.Checked = True
         permissao.chk_rel_cliente.Checked = True
         permissao.bt_salvar.PerformClick()
-        Dispose()
+        Fechar_Telas()
 
         Dim login = Entrar("ANA", "123")
 

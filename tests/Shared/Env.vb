@@ -25,7 +25,8 @@ Public Module Env
         Shell("bash", """" & Path.Combine(RepoRoot, "scripts", "runfolder") & """ """ & run & """")
         Environment.CurrentDirectory = run
         Dim port = Environment.GetEnvironmentVariable("MYSQL_TCP_PORT")
-        If port <> "" Then File.WriteAllText("c:/MidaLin/port.txt", port)
+        If port = "" Then port = File.ReadAllText(Path.Combine(RepoRoot, "002_MidaLin", "settings", "port.txt"))
+        File.WriteAllText("c:/MidaLin/port.txt", port)
     End Sub
 
     ' Drops the database and loads the schema again (first-run state).
