@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+﻿Imports System.Data.OleDb
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Drawing
 Imports System.Drawing.Printing
@@ -417,8 +417,11 @@ Public Class frm_menu
             End If
 
             If Permissao_Liberada("carregar_pesquisa_gerencial") Then
+                ' The dashboard's Load opens its queries in the shared TB, which still holds this permission row.
+                Dim vPermissao = TB
                 frm_pesq_gerencia.MdiParent = Me
                 frm_pesq_gerencia.Show()
+                TB = vPermissao
             End If
 
             If Permissao_Liberada("config_welriza") Then
