@@ -170,6 +170,7 @@ Public Class frm_cad_cliente
         txt_numero.Text = ""
         txt_complemento.Text = ""
         cmb_bairro.Text = ""
+        txt_id_bairro.Text = ""
         cmb_uf.Text = ""
         cmb_cidade.Text = ""
         txt_cep.Text = ""
