@@ -386,9 +386,9 @@ Public Class frm_menu
             End If
 
             If Permissao_Liberada("cad_baixa_varios_titulos_cp") Then
-                frm_cad_ct_pagar_baixa_varios_titulos.Enabled = True
+                SM_Baixa_Varios_Titulos_CP.Enabled = True
             Else
-                frm_cad_ct_pagar_baixa_varios_titulos.Enabled = False
+                SM_Baixa_Varios_Titulos_CP.Enabled = False
             End If
 
             If Permissao_Liberada("baixa_ct_rec") Then
