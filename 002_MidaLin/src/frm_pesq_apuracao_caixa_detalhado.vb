@@ -100,7 +100,7 @@ Public Class frm_pesq_apuracao_caixa_detalhado
     Private Sub Bloqueando_Colunas()
         ' A name lookup in the column collection ignores case, so "referencia" finds the
         ' Referencia column.
-        dbg_grid_detalhado.Columns("referencia").ReadOnly = True
+        dbg_grid_detalhado.Columns("Referencia").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorTotal").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorDesconto").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorDinheiro").ReadOnly = True
@@ -141,7 +141,7 @@ Public Class frm_pesq_apuracao_caixa_detalhado
             ' A client-side cursor is used so RecordCount returns the real number of rows; a
             ' server-side cursor can report -1.
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPESQ.Open("Select * from caixa where id_caixa = '" & CDbl(lbl_id_caixa.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TBPESQ.Open("Select * from caixa where id_caixa = '" & lbl_id_caixa.Text & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' The spacer and totals rows are only added when the session has at least one record.
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()

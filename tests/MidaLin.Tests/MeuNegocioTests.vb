@@ -1,0 +1,241 @@
+Imports System.IO
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports Xunit
+Imports MidaLin
+
+' Meu Negócio (issue 13): the management searches over what the setup and the cashier wrote, and
+' deleting a finished sale.
+Public Class MeuNegocioTests
+    Inherits TelaDeContas
+
+    ' Two days of a restaurant, the rows written as the setup forms and the cashier write them: the
+    ' waiter ANA, the courier BETO, three products in two groups, a customer; register 7 on 10/03/2025
+    ' with table 0012 (2 pizzas and a soft drink, cash) and a delivery to the customer (a lasagne, R$ 7
+    ' fee, Visa credit), register 8 on 11/03/2025 with table 0005 (6 soft drinks, cash), both closed.
+    Private Shared Sub Dois_Dias_de_Vendas()
+        Env.Sql("insert into usuario (id_usuario,nome,senha,funcao,acesso_sistema,funcionario_ativo) values ('ANA','Ana','1','Garcom','Sim','Sim'),('BETO','Beto','2','Entregador','Nao','Sim');" &
+            "insert into familia (id_familia,descricao_familia,aparecer_app) values ('000001','MASSAS','Nao'),('000002','BEBIDAS','Nao');" &
+            "insert into produto (id_produto,descricao,um,produto_ativo,id_familia,valor_custo,valor_venda,quantidade_estoque,estoque_minimo,estoque_maximo) values " &
+            "('000001','PIZZA','UN','Sim','000001','10.00','25.00',20,5,40),('000002','REFRIGERANTE','UN','Sim','000002','2.00','5.00',50,10,100),('000003','LASANHA','UN','Sim','000001','15.00','35.00',10,2,20);" &
+            "insert into cliente (id_cliente,data_cadastro,razao_social,telefone_1,endereco,numero,bairro,status) values ('000001','2025/01/10','MARIA SILVA','11999990001','RUA A','10','CENTRO','Sim');" &
+            "insert into caixa_AF (id_caixa,id_usuario,hora_abertura,data_abertura,valor_abertura,turno,status,hora_fechamento,data_fechamento,valor_total,valor_dinheiro,valor_cartao_credito,credito_visa,valor_entrega,qtde_pessoa) values " &
+            "('000000007','ANA','18:00','2025/03/10','100.00','NOITE','Fechado','11:50','2025/03/10','97.00','55.00','42.00','42.00','7.00',3)," &
+            "('000000008','ANA','18:00','2025/03/11','100.00','NOITE','Fechado','11:40','2025/03/11','30.00','30.00','0','0','0',2)")
+        Venda("0012", "000000101", "000000007", "2025-03-10", "55.00", "55.00", "0", "S", {"2|000001|PIZZA|25.00|000001", "1|000002|REFRIGERANTE|5.00|000002"})
+        Venda("11999990001", "000000102", "000000007", "2025-03-10", "42.00", "0", "42.00", "N", {"1|000003|LASANHA|35.00|000001"})
+        Venda("0005", "000000103", "000000008", "2025-03-11", "30.00", "30.00", "0", "N", {"6|000002|REFRIGERANTE|5.00|000002"})
+        Env.Sql("insert into delivery (telefone,nome_cliente,id_comanda,data_emissao,data_entrega,horario_pedido,valor,valor_taxa,forma_pgto,id_usuario_motoboy,pago,status_acompanhamento) values " &
+            "('11999990001','MARIA SILVA','000000102','2025-03-10','2025-03-10','20:15','42.00','7.00','CR','BETO','Sim','Entregue')")
+    End Sub
+
+    ' A bill the cashier closed: its register entry (caixa), the tab (comanda_a) and its items, paid
+    ' (comanda_b, and comanda_b_temp where they were launched), each item "quantity|product|name|price|group".
+    Private Shared Sub Venda(ByVal referencia As String, ByVal comanda As String, ByVal caixa As String, ByVal data As String, ByVal total As String, ByVal dinheiro As String, ByVal credito As String, ByVal cupom As String, ByVal itens As String())
+        Dim dia = Date.Parse(data)
+        Env.Sql("insert into caixa (id_caixa,id_usuario,hora_abertura,hora_fechamento,data_fechamento,valor_total,valor_dinheiro,valor_cartao_credito,credito_visa,status,turno,id_referencia,chave,cupom_fiscal_emitido,qtde_pessoa,status_pagamento) values ('" &
+            caixa & "','ANA','" & Format(dia, "dd/MM/yyyy") & " 19:00:00','21:30','" & Format(dia, "dd/MM/yyyy") & "','" & total & "','" & dinheiro & "','" & credito & "','" & credito & "','Pago','NOITE','" & referencia & "','21:30" & Format(dia, "dd/MM/yyyy") & "ANA','" & cupom & "',1,'PT');" &
+            "insert into comanda_a (id_comanda,data_emissao,valor,id_caixa,id_referencia,pago,turno,hora_abertura) values ('" & comanda & "','" & data & "','" & total & "','" & caixa & "','" & referencia & "','Sim','NOITE','19:00')")
+        For Each item In itens
+            Dim c = item.Split("|"c)
+            For Each tabela In {"comanda_b", "comanda_b_temp"}
+                Env.Sql("insert into " & tabela & " (id_referencia,id_usuario,quantidade,id_produto,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque,um,id_caixa,descricao_produto,id_comanda,horario_lcto,turno,id_familia) values ('" &
+                    referencia & "','ANA'," & c(0) & ",'" & c(1) & "','" & data & "','Sim','Sim','" & c(3) & "','" & Val(c(0)) * Val(c(3)) & "','Sim','UN','" & caixa & "','" & c(2) & "','" & comanda & "','19:10','NOITE','" & c(4) & "')")
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Painel_gerencial_abre_com_o_menu_e_refaz_totais_e_graficos_do_periodo()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into contas_receber (id_titulo,id_parcela,id_cliente,razao_social,valor_principal,valor_total,status) values ('000000001','001','000001','MARIA SILVA','40.00','40.00','Aberto');" &
+            "insert into contas_pagar (id_titulo,id_parcela,id_fornecedor,razao_social,valor_principal,valor_total,data_vencimento,status) values ('000000010','001','000001','DISTRIBUIDORA','120.00','120.00','2025-03-11','Aberto');" &
+            "insert into movimento_despesa (data_lancamento,valor,desc_despesa,cod_usuario) values ('2025/03/10','20.00','GELO','ANA')")
+
+        Menu_do_Master()
+        Dim painel = Forms.frm_pesq_gerencia
+        Assert.True(painel.Visible)
+        Assert.Equal({"LASANHA", "PIZZA", "REFRIGERANTE"}, Coluna(painel.dbg_pesquisa, 1))
+        painel.dt_data_inicial.Value = New Date(2025, 3, 10)
+        painel.dt_data_final.Value = New Date(2025, 3, 11)
+        painel.bt_pesquisar.PerformClick()
+        painel.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"127,00", "3", "85,00", "42,00", "127,00", "40,00", "120,00", "20,00", "107,00"},
+                     {painel.lbl_valor_faturado.Text, painel.lbl_quantidade_atendimento.Text, painel.lbl_valor_dinheiro.Text, painel.lbl_valor_credito.Text,
+                      painel.lbl_total.Text, painel.lbl_valor_receber.Text, painel.lbl_valor_pagar.Text, painel.lbl_valor_despesas.Text, painel.lbl_valor_realizado.Text})
+        Assert.Equal({"Mesa: 2", "Delivery: 1"}, Pontos(painel.CHA_Mesa_Delivery))
+        Assert.Equal({"Mesa: 85", "Delivery: 42"}, Pontos(painel.CHT_VALORES_MESA_DELIVERY))
+        Assert.Equal({"Emitidos: 55", "Não Emitidos: 72"}, Pontos(painel.cht_cupom))
+        Assert.Equal({"Manhã: 0", "Tarde: 0", "Noite: 127"}, Pontos(painel.cht_turno))
+        Assert.Equal({"LASANHA", "PIZZA", "REFRIGERANTE"}, Coluna(painel.dbg_pesquisa, 1))
+        Assert.Equal({"DISTRIBUIDORA"}, Coluna(painel.dbg_contas_pagar, 1))
+        Assert.Equal(" Segunda (76,38%)", painel.lbl_segunda.Text)
+        painel.TabControl1.SelectedTab = painel.TabPage7
+        painel.bt_pesquisar_horario.PerformClick()
+        Assert.Equal("20: 1", Pontos(painel.cht_por_hora)(20))
+
+        painel.bt_sair.PerformClick()
+        Assert.False(painel.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Apuracao_de_caixa_lista_os_caixas_do_periodo_detalha_um_e_imprime_o_faturamento()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Menu_do_Master().ApuraçãoCaixaToolStripMenuItem.PerformClick()
+        Dim apuracao = Forms.frm_pesq_apuracao_caixa
+
+        apuracao.dt_data_inicial.Value = New Date(2025, 3, 10)
+        apuracao.dt_data_final.Value = New Date(2025, 3, 11)
+        apuracao.bt_pesquisar.PerformClick()
+        apuracao.cmb_status.Text = "Fechado"
+        apuracao.bt_pesquisar.PerformClick()
+        Assert.Equal({"000000007", "000000008", ""}, Coluna(apuracao.dbg_apura_caixa, 0))
+        Assert.Equal({"97,00", "30,00", "127,00"}, Coluna(apuracao.dbg_apura_caixa, 5))
+        Assert.Equal({"10/03/2025", "11/03/2025", ""}, Coluna(apuracao.dbg_apura_caixa, 2))
+        apuracao.CMB_TURNO.Text = "MANHA"
+        apuracao.bt_pesquisar.PerformClick()
+        Assert.Empty(Coluna(apuracao.dbg_apura_caixa, 0))
+        apuracao.CMB_TURNO.Text = ""
+        apuracao.bt_pesquisar.PerformClick()
+
+        Clicar(apuracao.dbg_apura_caixa, 0, 0, duasVezes:=True)
+        Dim detalhe = Forms.frm_pesq_apuracao_caixa_detalhado
+        Assert.Equal({"0012", "11999990001"}, Coluna(detalhe.dbg_grid_detalhado, 0).Take(2))
+        Assert.Equal({"55,00", "42,00"}, Coluna(detalhe.dbg_grid_detalhado, 1).Take(2))
+        detalhe.bt_sair.PerformClick()
+
+        apuracao.Button1.PerformClick()
+        apuracao.bt_reimprimir_caixa.PerformClick()
+
+        Assert.Equal({"Escolha uma opção. Esta é inválida.", "Não foi informado nenhum arquivo para reimpressão."}, Dialogs.Shown)
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("RECEBIMENTOS POR DIA", pagina)
+        Assert.Contains("10/03/2025 97,00", pagina)
+    End Sub
+
+    <Fact>
+    Public Sub Pesquisa_de_consumos_lista_as_comandas_pagas_seus_itens_e_imprime_a_segunda_via()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Menu_do_Master().RelVendasToolStripMenuItem.PerformClick()
+        Dim consumos = Forms.frm_pesq_relacao_comandas
+
+        consumos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        consumos.dt_data_final.Value = New Date(2025, 3, 10)
+        consumos.bt_pesquisar.PerformClick()
+        Assert.Equal({"0012", "11999990001"}, Coluna(consumos.dbg_comandas, 0))
+        Assert.Equal("97,00", consumos.txt_total.Text)
+        Clicar(consumos.dbg_comandas, 0, 0, duasVezes:=True)
+        Assert.Equal({"PIZZA", "REFRIGERANTE"}, Coluna(consumos.dbg_itens_comanda, 1))
+
+        consumos.bt_imprimir.PerformClick()
+        consumos.chk_segunda_via.Checked = True
+        consumos.bt_imprimir.PerformClick()
+        Clicar(consumos.dbg_comandas, 0, 1, duasVezes:=True)
+        consumos.bt_imprimir.PerformClick()
+
+        Assert.Equal({"Escolha um tipo de relatório para gerar a impressão."}, Dialogs.Shown)
+        Dim paginas = Impressos()
+        Assert.Equal(2, paginas.Count)
+        Assert.Contains("PIZZA", paginas(0))
+        Assert.Contains("SEGUNDA VIA DE CONTA", paginas(1))
+        Assert.Contains("MARIA SILVA", paginas(1))
+        Assert.Contains("LASANHA", paginas(1))
+    End Sub
+
+    <Fact>
+    Public Sub Atendimento_do_garcom_soma_suas_vendas_e_detalha_itens_custo_e_adiantamentos()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into movimento_despesa (data_lancamento,valor,id_despesa,desc_despesa,cod_usuario,tipo_despesa) values ('2025/03/10','30.00','ANA','VALE','ANA','fu'),('2025/03/20','50.00','ANA','VALE','ANA','fu')")
+        Menu_do_Master().RelAtendGarçomToolStripMenuItem.PerformClick()
+        Dim garcom = Forms.frm_pesq_atend_garcom
+
+        garcom.dt_data_inicial.Value = New Date(2025, 3, 10)
+        garcom.dt_data_final.Value = New Date(2025, 3, 11)
+        garcom.bt_pesquisar.PerformClick()
+        Assert.Equal({"ANA"}, Coluna(garcom.dbg_resultado, 0))
+        Assert.Equal({"10", "120,00", "12,00"}, {2, 3, 4}.Select(Function(c) Coluna(garcom.dbg_resultado, c)(0)))
+        Clicar(garcom.dbg_resultado, 0, 0, duasVezes:=True)
+
+        Dim producao = Forms.frm_pesq_prod_garcom
+        Assert.Equal({"PIZZA", "REFRIGERANTE", "LASANHA", "REFRIGERANTE"}, Coluna(producao.dbg_resultado, 3))
+        Assert.Equal({"49,00", "120,00", "30,00", "19,00"}, {producao.lbl_total_custo.Text, producao.lbl_total_venda.Text, producao.lbl_total_adiantamentos.Text, producao.lbl_total_liquido.Text})
+    End Sub
+
+    <Fact>
+    Public Sub Itens_excluidos_do_periodo_e_dos_usuarios_escolhidos_sao_listados_somados_e_impressos()
+        Impressora_Padrao()
+        Env.Sql("insert into itens_excluidos (id_usuario,id_caixa,data_exclusao,hora_exclusao,quantidade,valor_unitario,valor_total,descricao_produto,id_referencia,turno,status,motivo_cancelamento,id_usuario_garcom) values " &
+            "('ANA','000000007','2025-03-10','20:05',1,'25.00','25.00','PIZZA','0012','NOITE','E','CLIENTE DESISTIU','ANA')," &
+            "('BETO','000000008','2025-03-11','19:30',2,'5.00','10.00','REFRIGERANTE','0005','NOITE','E','ERRO','ANA')," &
+            "('ANA','000000009','2025-03-12','19:30',1,'35.00','35.00','LASANHA','0007','NOITE','E','ERRO','ANA')")
+        Menu_do_Master().PesqItensExcluidosToolStripMenuItem.PerformClick()
+        Dim excluidos = Forms.frm_pesq_itens_excluidos
+
+        excluidos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        excluidos.dt_data_final.Value = New Date(2025, 3, 11)
+        excluidos.bt_pesquisar.PerformClick()
+        Assert.Equal({"PIZZA", "REFRIGERANTE"}, Coluna(excluidos.dbg_itens_excluidos, 4))
+        Assert.Equal(35D, Decimal.Parse(excluidos.txt_valor_cancelado.Text, Globalization.NumberStyles.Currency))
+        excluidos.txt_usuario_inicial.Text = "ANA"
+        excluidos.txt_usuario_final.Text = "ANA"
+        excluidos.bt_pesquisar.PerformClick()
+        Assert.Equal({"CLIENTE DESISTIU"}, Coluna(excluidos.dbg_itens_excluidos, 10))
+        excluidos.Button1.PerformClick()
+
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("PIZZA", pagina)
+        Assert.DoesNotContain("REFRIGERANTE", pagina)
+    End Sub
+
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_soma_quantidade_custo_venda_e_margem_por_produto_e_grupo()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Menu_do_Master().PesqResumoEProdutosVendidosToolStripMenuItem.PerformClick()
+        Dim resumo = Forms.frm_pesq_resumo_produtos_vendidos
+
+        resumo.dt_data_inicial.Value = New Date(2025, 3, 10)
+        resumo.dt_data_final.Value = New Date(2025, 3, 11)
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Equal({"REFRIGERANTE", "PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
+        Assert.Equal({"7,00", "2,00", "1,00"}, Coluna(resumo.dbg_pesquisa, 2))
+        Assert.Equal({"21,00", "30,00", "20,00"}, Coluna(resumo.dbg_pesquisa, 5))
+        Assert.Equal({"10,00", "120,00", "49,00", "71,00", "3", "5"},
+                     {resumo.lbl_total_produto.Text, resumo.lbl_venda.Text, resumo.lbl_custo.Text, resumo.lbl_lucro.Text, resumo.lbl_quantidade_atendimento.Text, resumo.lbl_quantidade_pessoas.Text})
+        resumo.Button3.PerformClick()
+        Assert.Equal({"LASANHA", "PIZZA", "REFRIGERANTE"}, Coluna(resumo.dbg_pesquisa, 1))
+        Digitar(resumo.cmb_nome_familia, "MASSAS")
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Equal({"PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
+        resumo.Button1.PerformClick()
+
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("LASANHA", pagina)
+        Assert.DoesNotContain("REFRIGERANTE", pagina)
+    End Sub
+
+    <Fact>
+    Public Sub Log_lista_o_que_o_usuario_fez_no_dia_e_pede_o_usuario()
+        Env.Sql("insert into log (data,id_usuario,movimento,formulario) values ('10/03/2025 18:00:02','ANA','ABERTURA DE CAIXA 000000007','frm_cad_caixa')," &
+            "('10/03/2025 23:50:10','ANA','FECHAMENTO DE CAIXA 000000007','frm_cad_caixa'),('11/03/2025 18:01:00','ANA','ABERTURA DE CAIXA 000000008','frm_cad_caixa')," &
+            "('10/03/2025 20:00:00','BETO','CANCELAMENTO','frm_cad_caixa')")
+        Menu_do_Master().PesqLogToolStripMenuItem1.PerformClick()
+        Dim log = Forms.frm_pesq_log
+
+        log.bt_pesquisar.PerformClick()
+        log.dt_data.Value = New Date(2025, 3, 10)
+        log.txt_codigo_usuario.Text = "ANA"
+        log.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"Informe o código do usuário a ser consultado."}, Dialogs.Shown)
+        Assert.Equal({"ABERTURA DE CAIXA 000000007", "FECHAMENTO DE CAIXA 000000007"}, Coluna(log.dbg_log, 2))
+    End Sub
+
+    ' The points a chart shows, "name: value".
+    Private Shared Function Pontos(ByVal grafico As Chart) As String()
+        Return grafico.Series(0).Points.Select(Function(p) p.AxisLabel & ": " & p.YValues(0)).ToArray()
+    End Function
+
+End Class
