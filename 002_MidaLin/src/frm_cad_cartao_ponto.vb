@@ -445,9 +445,9 @@ Public Class frm_cad_cartao_ponto
 
                         dtHoraTrabalhada = TB.Fields("horatrabalhada").Value
                         dtHoraNormal = TB.Fields("hora_normal").Value
-                        ' This is expected minus worked. Example: expected 08:00, worked 06:30
-                        ' gives 01:30:00.
-                        Dim tDiferencaHora As TimeSpan = dtHoraNormal.Subtract(dtHoraTrabalhada)
+                        ' The gap between expected and worked, kept as hours owed or as overtime
+                        ' below. Example: expected 08:00, worked 06:30 or 09:30 gives 01:30:00.
+                        Dim tDiferencaHora As TimeSpan = dtHoraNormal.Subtract(dtHoraTrabalhada).Duration()
                         lbl_hora_extra.Text = tDiferencaHora.ToString
 
                         If TB.Fields("horatrabalhada").Value > TB.Fields("hora_normal").Value Then

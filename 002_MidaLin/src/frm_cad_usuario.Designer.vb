@@ -41,6 +41,7 @@ Partial Class frm_cad_usuario
         Me.funcao = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.bt_sair = New System.Windows.Forms.Button()
         Me.bt_permissao = New System.Windows.Forms.Button()
+        Me.bt_cartao_ponto = New System.Windows.Forms.Button()
         Me.bt_limpar = New System.Windows.Forms.Button()
         Me.bt_pesquisar = New System.Windows.Forms.Button()
         Me.bt_excluir = New System.Windows.Forms.Button()
@@ -255,6 +256,22 @@ Partial Class frm_cad_usuario
         Me.ToolTip1.SetToolTip(Me.bt_permissao, "Permissões do usuário informado")
         Me.bt_permissao.UseVisualStyleBackColor = False
         '
+        'bt_cartao_ponto
+        '
+        Me.bt_cartao_ponto.BackColor = System.Drawing.Color.White
+        Me.bt_cartao_ponto.FlatAppearance.BorderSize = 0
+        Me.bt_cartao_ponto.Font = New System.Drawing.Font("Arial Rounded MT Bold", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_cartao_ponto.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.bt_cartao_ponto.Image = Global.MidaLin.My.Resources.Resources.nbtrelogio
+        Me.bt_cartao_ponto.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_cartao_ponto.Location = New System.Drawing.Point(12, 342)
+        Me.bt_cartao_ponto.Name = "bt_cartao_ponto"
+        Me.bt_cartao_ponto.Size = New System.Drawing.Size(138, 50)
+        Me.bt_cartao_ponto.TabIndex = 13
+        Me.bt_cartao_ponto.Text = "Cartão Ponto [F7]"
+        Me.bt_cartao_ponto.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.bt_cartao_ponto.UseVisualStyleBackColor = False
+        '
         'bt_limpar
         '
         Me.bt_limpar.BackColor = System.Drawing.Color.White
@@ -362,6 +379,7 @@ Partial Class frm_cad_usuario
         Me.Controls.Add(Me.bt_limpar)
         Me.Controls.Add(Me.bt_permissao)
         Me.Controls.Add(Me.bt_sair)
+        Me.Controls.Add(Me.bt_cartao_ponto)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.KeyPreview = True
         Me.Name = "frm_cad_usuario"
@@ -391,6 +409,7 @@ Partial Class frm_cad_usuario
     Friend WithEvents funcao As DataGridViewTextBoxColumn
     Friend WithEvents bt_sair As Button
     Friend WithEvents bt_permissao As Button
+    Friend WithEvents bt_cartao_ponto As Button
     Friend WithEvents bt_limpar As Button
     Friend WithEvents bt_pesquisar As Button
     Friend WithEvents bt_excluir As Button

@@ -27,6 +27,10 @@ Public Class frm_cad_usuario
 
             Call Abrir_Permissao()
 
+        ElseIf e.KeyCode = Keys.F7 Then
+
+            Call Abrir_Cartao_Ponto()
+
         ElseIf e.KeyCode = Keys.Escape Then
 
             Me.Close()
@@ -273,6 +277,23 @@ Public Class frm_cad_usuario
             txt_id_usuario.Focus()
 
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The employees' time card (frm_cad_cartao_ponto, and from it the holidays): the months and hours of
+    ''' the users marked funcionario_ativo = 'Sim'. Nothing else in the program opens it.
+    ''' </summary>
+    Private Sub Abrir_Cartao_Ponto()
+
+        frm_cad_cartao_ponto.MdiParent = frm_menu
+        frm_cad_cartao_ponto.Show()
+
+    End Sub
+
+    Private Sub bt_cartao_ponto_Click(sender As Object, e As EventArgs) Handles bt_cartao_ponto.Click
+
+        Call Abrir_Cartao_Ponto()
 
     End Sub
 

@@ -76,6 +76,8 @@ Public Class frm_pesq_cartao
         dbg_cartao.Rows.Clear()
 
         vPrazo = lbl_prazo.Text
+        ' The takings credited on the chosen date are the card's sales of prazo days before.
+        dt_data_pesquisa.Value = dt_data_credito.Value.AddDays(-vPrazo)
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient

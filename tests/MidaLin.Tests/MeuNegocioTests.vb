@@ -233,6 +233,175 @@ Public Class MeuNegocioTests
         Assert.Equal({"ABERTURA DE CAIXA 000000007", "FECHAMENTO DE CAIXA 000000007"}, Coluna(log.dbg_log, 2))
     End Sub
 
+    <Fact>
+    Public Sub Cartao_mostra_o_que_cai_na_data_do_credito_com_a_taxa_e_o_prazo_da_bandeira()
+        Dois_Dias_de_Vendas()
+        Env.Sql("update empresa set taxa_credito_visa = '3.50', prazo_credito_visa = 30, taxa_debito_visa = '1.50', prazo_debito_visa = 1;" &
+            "insert into caixa (id_caixa,id_usuario,data_fechamento,valor_total,valor_cartao_credito,credito_visa,status,id_referencia) values ('000000007','ANA','10/03/2025','58.00','58.00','58.00','Pago','0020')")
+        Menu_do_Master().menu_pesq_cartao.PerformClick()
+        Dim cartao = Forms.frm_pesq_cartao
+
+        Digitar(cartao.cmb_cartao, "Credito Visa")
+        Assert.Equal({"30", "3,50"}, {cartao.lbl_prazo.Text, cartao.lbl_taxa.Text})
+        cartao.dt_data_credito.Value = New Date(2025, 4, 9)
+        cartao.bt_pesquisar.PerformClick()
+
+        Assert.Equal(New Date(2025, 3, 10), cartao.dt_data_pesquisa.Value.Date)
+        Assert.Equal({"10/03/2025", "10/03/2025"}, Coluna(cartao.dbg_cartao, 0))
+        Assert.Equal({42D, 58D}, Coluna(cartao.dbg_cartao, 1).Select(Function(v) Decimal.Parse(v, Globalization.NumberStyles.Currency)))
+        Assert.Equal({40.53D, 55.97D}, Coluna(cartao.dbg_cartao, 3).Select(Function(v) Decimal.Parse(v, Globalization.NumberStyles.Currency)))
+        Assert.Equal({100D, 3.5D, 96.5D}, {cartao.lbl_valor_total_bruto.Text, cartao.lbl_valor_descontado.Text, cartao.lbl_valor_final_a_receber.Text}.Select(Function(v) Decimal.Parse(v, Globalization.NumberStyles.Currency)))
+
+        Digitar(cartao.cmb_cartao, "Debito Visa")
+        cartao.dt_data_credito.Value = New Date(2025, 3, 11)
+        cartao.bt_pesquisar.PerformClick()
+        Assert.Empty(Coluna(cartao.dbg_cartao, 0))
+        Assert.Equal(0D, Decimal.Parse(cartao.lbl_valor_total_bruto.Text, Globalization.NumberStyles.Currency))
+    End Sub
+
+    <Fact>
+    Public Sub Comparacao_de_periodos_soma_cada_dia_com_caixa_e_da_a_diferenca_em_percentual()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into caixa_AF (id_caixa,id_usuario,data_abertura,status,valor_total) values ('000000009','ANA','2025/03/11','Fechado','20.00')")
+        Menu_do_Master().PesquisaComparaçãoDePeríodoToolStripMenuItem.PerformClick()
+        Dim compara = Forms.frm_pesq_compara_periodo
+
+        compara.dt_data_inicial_p1.Value = New Date(2025, 3, 9)
+        compara.dt_data_final_p1.Value = New Date(2025, 3, 10)
+        compara.dt_data_inicial_p2.Value = New Date(2025, 3, 11)
+        compara.dt_data_final_p2.Value = New Date(2025, 3, 12)
+        compara.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"10/03/2025"}, Coluna(compara.dbg_p1, 0))
+        Assert.Equal({"11/03/2025"}, Coluna(compara.dbg_p2, 0))
+        Assert.Equal({"97,00", "50,00", "-48,45"}, {compara.txt_total_p1.Text, compara.txt_total_p2.Text, compara.lbl_diferença.Text})
+        Assert.Equal(New Date(2025, 3, 9), compara.dt_data_inicial_p1.Value.Date)
+    End Sub
+
+    <Fact>
+    Public Sub Entregas_do_entregador_no_periodo_com_totais_por_forma_de_pagamento_e_impressao()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Env.Sql("insert into delivery (telefone,nome_cliente,id_comanda,data_entrega,valor,valor_taxa,forma_pgto,id_usuario_motoboy,pago) values " &
+            "('11977776666','JOAO','000000104','2025-03-11','28.00','5.00','DI','BETO','Sim'),('11955554444','PEDRO','000000105','2025-03-20','19.00','5.00','DI','BETO','Sim')")
+        Menu_do_Master().PesquisaEntregasToolStripMenuItem.PerformClick()
+        Dim entregas = Forms.frm_pesq_entrega
+
+        Digitar(entregas.cmb_entregador, "Carlos")
+        Digitar(entregas.cmb_entregador, "Beto")
+        entregas.dt_data_inicial.Value = New Date(2025, 3, 10)
+        entregas.dt_data_final.Value = New Date(2025, 3, 11)
+        entregas.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"Registro não encontrado."}, Dialogs.Shown)
+        Assert.Equal({"MARIA SILVA", "JOAO"}, Coluna(entregas.dbg_pesquisa, 2))
+        Assert.Equal({"2", "12,00", "70,00", "28,00", "42,00"}, {entregas.lbl_quantidade_entrega.Text, entregas.lbl_total.Text, entregas.lbl_total_geral.Text, entregas.txt_valor_dinheiro.Text, entregas.txt_valor_cartao_credito.Text})
+        entregas.bt_sair.PerformClick()
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("RELAÇÃO DE ENTREGAS", pagina)
+        Assert.Contains("Entregador: BETO- Beto", pagina)
+        Assert.Contains("Quantidade de entregas realizadas: 2", pagina)
+    End Sub
+
+    <Fact>
+    Public Sub Movimento_de_despesas_lanca_tipo_e_despesa_com_comprovante_e_lista_completo_resumido_e_sangrias()
+        Impressora_Padrao()
+        Env.Sql("insert into tipo_despesa (desc_despesa) values ('GAS');" &
+            "insert into movimento_despesa (data_lancamento,valor,desc_despesa,cod_usuario) values ('" & Format(Today, "yyyy/MM/dd") & "','80.00','GAS','ANA'),('" & Format(Today, "yyyy/MM/dd") & "','15.00','GELO','ANA');" &
+            "insert into caixa (id_caixa,id_usuario,data_fechamento,valor_sangria,observacao,status) values ('000000007','ANA','" & Format(Today, "dd/MM/yyyy") & "','50.00','GAS','Pago')")
+        Menu_do_Master().MovimentoDeDepesasToolStripMenuItem.PerformClick()
+        Dim despesa = Forms.frm_pesq_movimento_despesa
+
+        despesa.cmb_motivo_sangria.Text = "GELO"
+        despesa.Button4.PerformClick()
+        Assert.Equal({"GAS", "GELO"}, despesa.cmb_motivo_sangria.Items.Cast(Of String))
+        despesa.txt_valor_sangria.Text = ""
+        despesa.Button1.PerformClick()
+        despesa.txt_valor_sangria.Text = "20"
+        despesa.cmb_motivo_sangria.Text = ""
+        despesa.Button1.PerformClick()
+        despesa.cmb_motivo_sangria.Text = "GELO"
+        despesa.Button1.PerformClick()
+        Assert.Equal({"Informe o valor da sangria.", "Informe o motivo da sangria."}, Dialogs.Shown)
+        Assert.Contains("Valor R$: 20", Assert.Single(Impressos()))
+
+        despesa.dt_data_inicial.Value = Today
+        despesa.dt_data_final.Value = Today
+        despesa.Button5.PerformClick()
+        Assert.Equal({"GAS", "GELO", "GELO", "TOTAL"}, Coluna(despesa.dbg_itens, 1))
+        Assert.Equal("115,00", Coluna(despesa.dbg_itens, 2).Last())
+        despesa.chk_resumido.Checked = True
+        despesa.Button5.PerformClick()
+        Assert.Equal({"80,00", "35,00", "115,00"}, Coluna(despesa.dbg_itens, 2))
+        despesa.chk_geral.Checked = True
+        despesa.Button5.PerformClick()
+        Assert.Equal({"GAS", "TOTAL"}, Coluna(despesa.dbg_itens, 1))
+        Assert.Equal({"50,00", "50,00"}, Coluna(despesa.dbg_itens, 2))
+    End Sub
+
+    <Fact>
+    Public Sub Produtos_comprados_pelo_cliente_pelo_nome_ou_telefone()
+        Dois_Dias_de_Vendas()
+        Menu_do_Master().PesquisaProdutosCompradosPorClienteToolStripMenuItem.PerformClick()
+        Dim compras = Forms.frm_pesquisa_produto_cliente
+
+        compras.Button1.PerformClick()
+        Digitar(compras.txt_cliente, "11900000000")
+        Digitar(compras.cmb_cliente, "MARIA SILVA")
+        compras.Button1.PerformClick()
+
+        Assert.Equal({"Não existe informação para consulta.", "Registro não encontrado."}, Dialogs.Shown)
+        Assert.Equal("11999990001", compras.txt_cliente.Text)
+        Assert.Equal({"LASANHA"}, Coluna(compras.dbg_pesquisa, 2))
+        Assert.Equal("35,00", compras.lbl_soma_total.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Ultimo_pedido_lista_os_clientes_de_delivery_do_periodo_e_o_que_compraram()
+        Dois_Dias_de_Vendas()
+        Dim menu = Menu_do_Master()
+        Dim pedidos As String() = Nothing
+        Dim produtos As String() = Nothing
+        Dialogs.OnForm = Sub(f)
+                             Dim ultimo = DirectCast(f, frm_pesq_ult_pedido)
+                             ultimo.dt_data_inicial.Value = New Date(2025, 3, 1)
+                             ultimo.dt_data_final.Value = New Date(2025, 3, 31)
+                             ultimo.bt_pesquisar.PerformClick()
+                             pedidos = Coluna(ultimo.dbg_pedidos, 2)
+                             Clicar(ultimo.dbg_pedidos, 1, 0)
+                             produtos = Coluna(ultimo.dbg_produtos, 1)
+                             f.Close()
+                         End Sub
+
+        menu.Mnu_Pesq_Ult_Pedido.PerformClick()
+
+        Assert.Equal({"MARIA SILVA"}, pedidos)
+        Assert.Equal({"LASANHA"}, produtos)
+    End Sub
+
+    <Fact>
+    Public Sub Excluir_venda_finalizada_recalcula_o_caixa_devolve_o_estoque_e_registra_no_kardex()
+        Dois_Dias_de_Vendas()
+        Menu_do_Master().CancelarVendaEfetuadaToolStripMenuItem.PerformClick()
+        Dim excluir = Forms.frm_cad_excluir_venda_finalizada
+
+        Digitar(excluir.txt_telefone, "11900000000")
+        Digitar(excluir.txt_telefone, "11999990001")
+        Assert.Equal("MARIA SILVA", excluir.lbl_nome.Text)
+        Clicar(excluir.dbg_pedidos, 0, 0, duasVezes:=True)
+        Assert.Equal({"LASANHA"}, Coluna(excluir.dbg_produtos, 0))
+        excluir.opt_1.Checked = True
+        excluir.bt_excluir.PerformClick()
+
+        Assert.Equal({"Telefone não encontrado.", "Venda excluída."}, Dialogs.Shown)
+        Assert.Equal("55.00" & vbTab & "55.00" & vbTab & "0.00" & vbTab & "0.00", Env.Sql("select valor_total, valor_dinheiro, valor_cartao_credito, credito_visa from caixa_af where id_caixa = '000000007'"))
+        Assert.Equal("0012", Env.Sql("select id_referencia from caixa where id_caixa = '000000007'"))
+        Assert.Equal("11", Env.Sql("select quantidade_estoque from produto where id_produto = '000003'"))
+        Assert.Equal("000003" & vbTab & "LASANHA" & vbTab & "1" & vbTab & "35.00" & vbTab & "10" & vbTab & "11" & vbTab & "X",
+                     Env.Sql("select id_produto, descricao_produto, quantidade, valor_unitario, estoque_anterior, estoque_atual, tipo_movimento from kardex"))
+        Assert.Equal("0" & vbTab & "0" & vbTab & "0", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000102'), (select count(*) from comanda_b where id_comanda = '000000102'), (select count(*) from delivery)"))
+    End Sub
+
     ' The points a chart shows, "name: value".
     Private Shared Function Pontos(ByVal grafico As Chart) As String()
         Return grafico.Series(0).Points.Select(Function(p) p.AxisLabel & ": " & p.YValues(0)).ToArray()
