@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+﻿Imports System.Data.OleDb
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Drawing
 Imports System.Drawing.Printing
@@ -386,9 +386,9 @@ Public Class frm_menu
             End If
 
             If Permissao_Liberada("cad_baixa_varios_titulos_cp") Then
-                frm_cad_ct_pagar_baixa_varios_titulos.Enabled = True
+                SM_Baixa_Varios_Titulos_CP.Enabled = True
             Else
-                frm_cad_ct_pagar_baixa_varios_titulos.Enabled = False
+                SM_Baixa_Varios_Titulos_CP.Enabled = False
             End If
 
             If Permissao_Liberada("baixa_ct_rec") Then
@@ -417,8 +417,11 @@ Public Class frm_menu
             End If
 
             If Permissao_Liberada("carregar_pesquisa_gerencial") Then
+                ' The dashboard's Load opens its queries in the shared TB, which still holds this permission row.
+                Dim vPermissao = TB
                 frm_pesq_gerencia.MdiParent = Me
                 frm_pesq_gerencia.Show()
+                TB = vPermissao
             End If
 
             If Permissao_Liberada("config_welriza") Then
