@@ -1,0 +1,254 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+Imports MidaLin
+
+' The Parâmetros menu (issue 12): company setup with its tabs and output printers, the vendor account
+' link and billing upload (their server refuses), users and permissions, tables and tabs,
+' neighbourhoods and delivery fees, exit; and the first-run database location the login opens.
+Public Class ParametrosTests
+    Implements IDisposable
+
+    Public Sub New()
+        Env.Prepare()
+        Env.FreshDatabase()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fechar_Telas()
+    End Sub
+
+    <Fact>
+    Public Sub Cadastro_da_empresa_grava_as_abas_as_impressoras_e_os_arquivos_do_fiscal()
+        Dim menu = Menu_do_Master()
+        menu.CadEmpresaToolStripMenuItem.PerformClick()
+        Dim empresa = Forms.frm_cad_empresa
+        Assert.Equal("Restaurante Teste", empresa.txt_razao_social.Text)
+        Assert.Equal("00:00", empresa.txt_hora_inicial_couvert.Text)
+
+        ' Impressoras da Cozinha: two output ports and their printers.
+        empresa.TabControl1.SelectedTab = empresa.TabPage6
+        empresa.dbg_impressora.Rows.Add("COZ1", "ES_COZINHA")
+        empresa.dbg_impressora.Rows.Add("BAR1", "ES_BAR")
+        empresa.Button5.PerformClick()
+        ' Fiscal: the SAT activation code and the NFC-e signature go to the files the cashier reads.
+        empresa.TabControl1.SelectedTab = empresa.TabPage7
+        empresa.cmb_tipo_cupom_fiscal.Text = "SAT"
+        Sair(empresa.cmb_tipo_cupom_fiscal)
+        Assert.True(empresa.txt_codigo_ativacao.Visible)
+        empresa.txt_codigo_ativacao.Text = "123456789"
+        Sair(empresa.txt_codigo_ativacao)
+        empresa.txt_assinatura_digital.Text = "ASSINATURA-SAT"
+        empresa.Button2.PerformClick()
+        ' Caixa, Internet and Couvert Artístico.
+        empresa.txt_percentual_garcom.Text = "10,00"
+        empresa.cmb_email_baixa_manual_estoque.Text = "Sim"
+        empresa.txt_email_proprietario.Text = "dono@restaurante.example"
+        empresa.cmb_cobrar_couvert.Text = "Sim"
+        empresa.txt_hora_inicial_couvert.Text = "19:30"
+        empresa.txt_hora_final_couvert.Text = "23:00"
+        empresa.txt_telefone_1.Text = ""
+        Dialogs.Shown.Clear()
+        empresa.bt_salvar.PerformClick()
+        Assert.Equal({"Informe o telefone da empresa"}, Dialogs.Shown)
+        empresa.txt_telefone_1.Text = "1155550100"
+        empresa.txt_email.Text = "contato@restaurante.example"
+        empresa.txt_endereco.Text = "Rua A"
+        empresa.txt_bairro.Text = "Centro"
+        empresa.bt_salvar.PerformClick()
+
+        Assert.False(empresa.Visible)
+        Assert.Equal("BAR1" & vbTab & "ES_BAR" & vbLf & "COZ1" & vbTab & "ES_COZINHA", Env.Sql("select porta_saida, caminho from impressora order by porta_saida"))
+        Assert.Equal("123456789", File.ReadAllText("c:/MidaLin/ImpFiscalCODATIVACAO.txt"))
+        Assert.Equal("ASSINATURA-SAT", File.ReadAllText("c:/MidaLin/ASSINATURADIGITAL.txt"))
+        Assert.Equal("SAT	ASSINATURA-SAT	10	Sim	dono@restaurante.example	Sim	19:30:00	23:00:00",
+                     Env.Sql("select impfiscal, assinatura_digital, percentual_garcom, email_baixa_manual_estoque, email_proprietario, cobrar_couvert, hora_inicial_couvert, hora_final_couvert from empresa"))
+        menu.CadEmpresaToolStripMenuItem.PerformClick()
+        Assert.Equal("19:30", Forms.frm_cad_empresa.txt_hora_inicial_couvert.Text)
+        Assert.Equal(2, Forms.frm_cad_empresa.dbg_impressora.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+    End Sub
+
+    <Fact>
+    Public Sub Empresa_excluida_e_gravada_de_novo_guarda_os_horarios_do_couvert()
+        Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
+        Dim empresa = Forms.frm_cad_empresa
+        Tecla(empresa, Keys.F3)
+        Assert.Equal("0", Env.Sql("select count(*) from empresa"))
+
+        empresa.txt_razao_social.Text = "Restaurante Novo"
+        empresa.txt_telefone_1.Text = "1155550100"
+        empresa.txt_email.Text = "contato@restaurante.example"
+        empresa.txt_endereco.Text = "Rua B"
+        empresa.txt_bairro.Text = "Centro"
+        empresa.txt_hora_inicial_couvert.Text = "20:00"
+        empresa.txt_hora_final_couvert.Text = "01:00"
+        empresa.bt_salvar.PerformClick()
+
+        Assert.Equal("001" & vbTab & "Restaurante Novo" & vbTab & "20:00:00" & vbTab & "01:00:00",
+                     Env.Sql("select id_empresa, razao_social, hora_inicial_couvert, hora_final_couvert from empresa"))
+    End Sub
+
+    ' The vendor's servers (client link, billing upload) can't be reached: Pesquisar and Salvar stop
+    ' with the error of the closed connection, as the code has no handler there; the upload skips
+    ' every register and ends with its message; nothing local changes.
+    <Fact>
+    Public Sub Vinculo_e_faturamento_com_o_servidor_do_fornecedor_recusado()
+        Env.Sql("insert into caixa_af(id_caixa, id_usuario) values ('000001', 'MASTER10')")
+        Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
+        Dim empresa = Forms.frm_cad_empresa
+
+        Assert.IsType(Of MySql.Data.MySqlClient.MySqlException)(Record.Exception(Sub() empresa.Button6.PerformClick()))
+        empresa.TabControl1.SelectedTab = empresa.TabPage8
+        empresa.txt_codigo_cliente.Text = "123"
+        empresa.txt_senha_acesso.Text = "segredo"
+        Assert.IsType(Of MySql.Data.MySqlClient.MySqlException)(Record.Exception(Sub() empresa.Button8.PerformClick()))
+        empresa.Button7.PerformClick()
+
+        Assert.Contains("Exportação efetuada com sucesso.", Dialogs.Shown)
+        Assert.Equal("Restaurante Teste", empresa.txt_razao_social.Text)
+        Assert.Equal("Restaurante Teste" & vbTab & vbTab & "0", Env.Sql("select razao_social, codigo_cliente_vali, welriza_habilitado from empresa"))
+    End Sub
+
+    <Fact>
+    Public Sub Usuarios_e_permissoes()
+        Dim menu = Menu_do_Master()
+        menu.CadUsuarioToolStripMenuItem.PerformClick()
+        Dim usuario = Forms.frm_cad_usuario
+        usuario.txt_id_usuario.Text = "BIA"
+        usuario.bt_salvar.PerformClick()
+        Assert.Equal({"Informe o código e o nome do usuário."}, Dialogs.Shown)
+        For Each u In {"BIA|Beatriz|Gerente", "CAIO|Caio|Entregador"}
+            Dim c = u.Split("|"c)
+            usuario.txt_id_usuario.Text = c(0)
+            usuario.txt_nome.Text = c(1)
+            usuario.txt_senha.Text = "1"
+            usuario.cmb_funcao.Text = c(2)
+            usuario.bt_salvar.PerformClick()
+        Next
+        Assert.Equal(2, usuario.dbg_usuario.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+
+        usuario.txt_id_usuario.Text = "CAIO"
+        usuario.bt_permissao.PerformClick()
+        Forms.frm_cad_permissao.chk_cad_estoque.Checked = True
+        Forms.frm_cad_permissao.bt_salvar.PerformClick()
+        Duplo_Clique(usuario.dbg_usuario, 0)
+        Assert.Equal("Beatriz", usuario.txt_nome.Text)
+        Dialogs.Answers.Enqueue(DialogResult.Yes)
+        usuario.bt_excluir.PerformClick()
+
+        Assert.Equal("CAIO" & vbTab & "Caio" & vbTab & "Entregador", Env.Sql("select id_usuario, nome, funcao from usuario"))
+        Assert.Equal("CAIO" & vbTab & "1" & vbTab & "0", Env.Sql("select id_usuario, cad_estoque, cad_empresa from permissao where id_usuario <> 'MASTER10'"))
+    End Sub
+
+    <Fact>
+    Public Sub Mesas_e_comandas_numeradas_bloqueadas_e_liberadas()
+        Menu_do_Master().CadMesaToolStripMenuItem.PerformClick()
+        Dim mesa = Forms.frm_cad_mesa
+        mesa.bt_bloquear.PerformClick()
+        Assert.Equal({"Informe o codigo da mesa a ser bloqueada."}, Dialogs.Shown)
+        mesa.txt_mesa_inicial.Text = "1"
+        Sair(mesa.txt_mesa_inicial)
+        mesa.txt_mesa_final.Text = "3"
+        Sair(mesa.txt_mesa_final)
+        mesa.bt_salvar.PerformClick()
+        For Each id In {"0002", "0003"}
+            mesa.txt_mesa_inicial.Text = id
+            mesa.bt_bloquear.PerformClick()
+        Next
+        mesa.txt_mesa_inicial.Text = "0003"
+        mesa.bt_desbloquear.PerformClick()
+
+        Assert.Equal("0001	Nao" & vbLf & "0002	Sim" & vbLf & "0003	Nao", Env.Sql("select id_mesa, comanda_bloqueada from mesa order by id_mesa"))
+        Assert.Equal({"0001", "0002", "0003"}, mesa.dbg_status_mesa.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+        Assert.Equal(Color.Red, mesa.dbg_status_mesa.Rows(1).Cells(0).Style.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub Bairros_e_taxas_de_entrega_com_a_pesquisa()
+        Env.Sql("insert into cliente(id_cliente, razao_social, id_bairro, taxa_entrega) values ('000001', 'Ana', '0001', 3)")
+        Menu_do_Master().CadBairroToolStripMenuItem.PerformClick()
+        Dim bairro = Forms.frm_cad_bairro
+        bairro.txt_taxa.Text = "5,00"
+        bairro.bt_salvar.PerformClick()
+        Assert.Equal({"Informe a descrição do bairro."}, Dialogs.Shown)
+        For Each b In {"Centro|4,50", "Vila Nova|7,00"}
+            bairro.txt_nome.Text = b.Split("|"c)(0)
+            bairro.txt_taxa.Text = b.Split("|"c)(1)
+            bairro.bt_salvar.PerformClick()
+        Next
+
+        bairro.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_bairro
+        Assert.Equal(2, pesquisa.dbg_pesquisa_bairro.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        pesquisa.txt_pesquisa_bairro.Text = "Cen"
+        Assert.Equal("4,50", pesquisa.dbg_pesquisa_bairro.Rows(0).Cells(2).Value)
+        Duplo_Clique(pesquisa.dbg_pesquisa_bairro, 0)
+        Sair(bairro.txt_id_bairro)
+        Assert.Equal("Centro", bairro.txt_nome.Text)
+        bairro.txt_taxa.Text = "6,00"
+        bairro.bt_salvar.PerformClick()
+
+        Assert.Equal("0001	Centro	6.00" & vbLf & "0002	Vila Nova	7.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
+        Assert.Equal("6.00", Env.Sql("select taxa_entrega from cliente"))
+    End Sub
+
+    <Fact>
+    Public Sub Sair_do_sistema_pergunta_antes()
+        Dim menu = Menu_do_Master()
+        Dialogs.Answers.Enqueue(DialogResult.No)
+        menu.SairDoSistemaToolStripMenuItem.PerformClick()
+
+        Assert.Equal({"Deseja realmente sair do sistema?"}, Dialogs.Shown)
+        Assert.True(menu.Visible)
+    End Sub
+
+    ' Without c:\MidaLin\empresa.txt the login asks where the database is and writes the file.
+    <Fact>
+    Public Sub Login_sem_o_arquivo_do_banco_cria_o_arquivo_e_entra()
+        File.Delete("c:/MidaLin/empresa.txt")
+        Try
+            Empresa_Cadastrada()
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+            Dialogs.Reset()
+            Dialogs.OnForm = Sub(f)
+                                 Dim local = DirectCast(f, frm_x_config_local_bd)
+                                 local.opt_terminal.Checked = True
+                                 local.bt_entrar.PerformClick()
+                                 local.opt_servidor.Checked = True
+                                 local.bt_entrar.PerformClick()
+                             End Sub
+            Dim login = Forms.frm_cad_acesso
+            login.Show()
+            login.txt_usuario.Text = "MASTER10"
+            login.txt_senha.Text = "MASTER11"
+            login.bt_entrar.PerformClick()
+
+            Assert.Equal({"Informe o IP do servidor."}, Dialogs.Shown)
+            Assert.Equal("localhost", File.ReadAllText("c:/MidaLin/empresa.txt"))
+            Assert.True(Forms.frm_menu.Visible)
+        Finally
+            File.WriteAllText("c:/MidaLin/empresa.txt", "localhost")
+        End Try
+    End Sub
+
+End Class
+
+' Small helpers the job tests share: what a user does besides clicking.
+Friend Module Usuario
+    ' Leaving a field (Tab or a click elsewhere): the field's LostFocus handler runs.
+    Public Sub Sair(ByVal campo As Control)
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
+    End Sub
+
+    ' A function key pressed on a form (its KeyDown handler runs, as with KeyPreview).
+    Public Sub Tecla(ByVal tela As Form, ByVal tecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {New KeyEventArgs(tecla)})
+    End Sub
+
+    ' A double click on a row of a grid.
+    Public Sub Duplo_Clique(ByVal grade As DataGridView, ByVal linha As Integer)
+        grade.CurrentCell = grade.Rows(linha).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(grade, {New DataGridViewCellEventArgs(0, linha)})
+    End Sub
+End Module
