@@ -163,7 +163,7 @@ Partial Public Class frm_cad_produto
         sql = "insert into produto (id_produto,descricao,codigo_barras,ncm,um,produto_ativo,id_familia,valor_custo,margem_venda,valor_venda,estoque_minimo,estoque_maximo,porta_saida,remover_produto,adicionar_produto," & _
                     "quantidade_estoque,taxa_servico,id_cfop,id_origem_icms,descricao_origem_icms, id_st,descricao_st,aliq_icms,letra_aliquota,descricao_completa,produto_comodato," & _
                     "valor_comodato,produto_imprimir_1,produto_imprimir_2, impressora_produto_imprimir_1,impressora_produto_imprimir_2,prazo_validade,descricao_cfop,carregar_opcao_automatico,imp_compl,flacionar_produto,id_fornecedor, razao_social,imprimir_no_cupom_fiscal,cod_opcao,cest,caminho_imagem," & _
-                    "imagem,valor_produto_welriza,valor_promocao_welriza,venda_pausada_comer,maior_preco,produto_adicional, produto_com_adicional,quantidade_opcionais_gratis,tipo_adicional,tp_adic_mis,tp_adic_gua,tp_adic_adi,tp_adic_pon,tp_adic_out,tp_adic_opc,valor_produto_link, perc_iva,perc_red_icms,id_ipi,desc_ipi,classe_enquadramento,perc_ipi,classificacao_fiscal_ipi,id_pis,desc_pis,perc_pis,id_cofins,desc_cofins, perc_cofins,tempo_de_preparo) " & _
+                    "imagem,valor_produto_welriza,valor_promocao_welriza,venda_pausada_welriza,maior_preco,produto_adicional, produto_com_adicional,quantidade_opcionais_gratis,tipo_adicional,tp_adic_mis,tp_adic_gua,tp_adic_adi,tp_adic_pon,tp_adic_out,tp_adic_opc,valor_produto_link, perc_iva,perc_red_icms,id_ipi,desc_ipi,classe_enquadramento,perc_ipi,classificacao_fiscal_ipi,id_pis,desc_pis,perc_pis,id_cofins,desc_cofins, perc_cofins,tempo_de_preparo) " & _
                     "values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                     "?, ?, ?, ?, ?, '0.00', " & _
                     "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
@@ -173,13 +173,13 @@ Partial Public Class frm_cad_produto
                     "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, " & _
                     "?, ?, ?, ?, ?, ?)"
         ' Decimal fields are typed with a comma and sent with a dot, e.g. "12,50" becomes "12.50".
-        ' The imagem value is caminho_imagem from its 22nd character on, at most 200 characters. A
-        ' path shorter than 22 characters gives an empty string.
+        ' The imagem value is caminho_imagem from its 24th character on (the file name after
+        ' c:\evrevo\fotos_evrevo\), at most 200 characters. A shorter path gives an empty string.
         Criar_Comando(sql, txt_id_codigo.Text, txt_descricao.Text, txt_codigo_barras.Text, txt_ncm.Text, txt_um.Text, cmb_produto_ativo.Text, txt_id_familia.Text, Replace(txt_valor_custo.Text, ",", "."), Replace(txt_margem_venda.Text, ",", "."), Replace(txt_valor_venda.Text, ",", "."), _
                       Replace(txt_estoque_minimo.Text, ",", "."), Replace(txt_estoque_maximo.Text, ",", "."), cmb_porta_saida.Text, cmb_remover_produto.Text, cmb_adicionar_produto.Text, _
                       cmb_taxa_servico.Text, txt_id_cfop.Text, txt_id_sit_icms.Text, cmb_desc_sit_icms.Text, txt_id_ST.Text, cmb_desc_ST.Text, Replace(txt_aliq_icms.Text, ",", "."), txt_letra_aliquota.Text, txt_descricao_completa.Text, cmb_produto_comodato.Text, _
                       Replace(txt_valor_comodato.Text, ",", "."), txt_produto_imprimir_1.Text, txt_produto_imprimir_2.Text, cmb_impressora_produto_imprimir_1.Text, cmb_impressora_produto_imprimir_2.Text, txt_prazo_validade.Text, cmb_desc_cfop.Text, cmb_carregar_opcao_automatico.Text, txt_imprimir_complemento.Text, cmb_flacionar_produto.Text, _
-                      txt_fornecedor.Text, cmb_fornecedor.Text, cmb_imprimir_no_cupom_fiscal.Text, txt_cod_opcao.Text, txt_cest.Text, txt_caminho_imagem.Text, Mid(txt_caminho_imagem.Text, 22, 200), Replace(txt_valor_produto_welriza.Text, ",", "."), Replace(txt_valor_promocao_welriza.Text, ",", "."), cmb_venda_pausada_welriza.Text, _
+                      txt_fornecedor.Text, cmb_fornecedor.Text, cmb_imprimir_no_cupom_fiscal.Text, txt_cod_opcao.Text, txt_cest.Text, txt_caminho_imagem.Text, Mid(txt_caminho_imagem.Text, 24, 200), Replace(txt_valor_produto_welriza.Text, ",", "."), Replace(txt_valor_promocao_welriza.Text, ",", "."), cmb_venda_pausada_welriza.Text, _
                       cmb_maior_preco.Text, cmb_produto_adicional.Text, cmb_produto_com_adicional.Text, txt_quantidade_opcionais_gratis.Text, cmb_tipo_adicional.Text, vTp_Adic_Mis, vTP_Adic_Gua, vTP_Adic_Adi, vTP_Adic_Pon, vTP_Adic_Out, _
                       vTP_Adic_Opc, Replace(txt_valor_produto_link.Text, ",", "."), Replace(txt_perc_iva.Text, ",", "."), Replace(txt_perc_red_icms.Text, ",", "."), txt_id_ipi.Text, cmb_desc_ipi.Text, txt_classe_enquadramento.Text, Replace(txt_perc_ipi.Text, ",", "."), txt_classificacao_fiscal.Text, txt_id_pis.Text, _
                       cmb_desc_pis.Text, Replace(txt_perc_pis.Text, ",", "."), txt_id_cofins.Text, cmb_desc_cofins.Text, Replace(txt_perc_cofins.Text, ",", "."), txt_tempo_de_preparo.Text).Execute()

@@ -10,8 +10,8 @@ Partial Public Class frm_cad_produto
 
         ' Every value, numbers included, is sent as a quoted string. The decimal fields swap comma
         ' for dot first, so "12,50" typed in a box is sent as 12.50. The imagem column keeps the
-        ' path from character 22 on, at most 200 characters. A 30-character path yields its last 9
-        ' characters, and a path of 21 characters or fewer gives an empty string.
+        ' path from character 24 on (the file name after c:\evrevo\fotos_evrevo\), at most 200
+        ' characters. A path of 23 characters or fewer gives an empty string.
         sql = "update produto set descricao = '" & Sql_Texto(txt_descricao.Text) & "', " &
               "codigo_barras = '" & Sql_Texto(txt_codigo_barras.Text) & "', " &
               "ncm = '" & Sql_Texto(txt_ncm.Text) & "', " &
@@ -52,7 +52,7 @@ Partial Public Class frm_cad_produto
               "cod_opcao = '" & Sql_Texto(txt_cod_opcao.Text) & "', " &
               "cest = '" & Sql_Texto(txt_cest.Text) & "', " &
               "caminho_imagem = '" & Sql_Texto(txt_caminho_imagem.Text) & "', " &
-              "imagem = '" & Sql_Texto(Mid(txt_caminho_imagem.Text, 22, 200)) & "', " &
+              "imagem = '" & Sql_Texto(Mid(txt_caminho_imagem.Text, 24, 200)) & "', " &
               "adicionar_produto = '" & Sql_Texto(cmb_adicionar_produto.Text) & "', " &
               "valor_produto_welriza = '" & Sql_Texto(Replace(txt_valor_produto_welriza.Text, ",", ".")) & "', " &
               "valor_promocao_welriza = '" & Sql_Texto(Replace(txt_valor_promocao_welriza.Text, ",", ".")) & "', " &

@@ -306,16 +306,16 @@ Partial Public Class frm_cad_produto
 
                 If TB.RecordCount = 0 Then
 
-                    ' foto_produto keeps up to 100 characters starting at position 22 of the local
-                    ' path. Decimal commas become dots, and every value is sent as a quoted
-                    ' string.
-                    sql = "insert into produto(id_produto,nome_produto,descricao_produto,valor_produto,valor_promocao,foto_produto,venda_pausada_produto, id_restaurante,id_familia,maior_preco,fracionar_produto,produto_adicional,produto_com_adicional,quantidade_opcionais_gratis, tipo_adicional,tp_adic_mis,tp_adic_gua,tp_adic_adi,tp_adic_pon,tp_adic_out,tp_adic_opc,valor_produto_link) values ('" & Texto_Sql(txt_id_codigo.Text) & "', '" & Texto_Sql(txt_descricao.Text) & "', '" & Texto_Sql(txt_descricao_completa.Text) & "', '" & Texto_Sql(Replace(txt_valor_produto_welriza.Text, ",", ".")) & "', '" & Texto_Sql(Replace(txt_valor_promocao_welriza.Text, ",", ".")) & "', '" & Texto_Sql(Mid(txt_caminho_imagem.Text, 22, 100)) & "', '" & vStatusVenda & "','" & vCodigoEmpresa & "','" & Texto_Sql(txt_id_familia.Text) & "', '" & Texto_Sql(cmb_maior_preco.Text) & "','" & Texto_Sql(cmb_flacionar_produto.Text) & "','" & Texto_Sql(cmb_produto_adicional.Text) & "','" & Texto_Sql(cmb_produto_com_adicional.Text) & "', '" & Texto_Sql(txt_quantidade_opcionais_gratis.Text) & "','" & Texto_Sql(cmb_tipo_adicional.Text) & "','" & vTp_Adic_Mis & "','" & vTP_Adic_Gua & "','" & vTP_Adic_Adi & "', '" & vTP_Adic_Pon & "','" & vTP_Adic_Out & "','" & vTP_Adic_Opc & "','" & Texto_Sql(Replace(txt_valor_produto_link.Text, ",", ".")) & "')"
+                    ' foto_produto keeps up to 100 characters starting at position 24 of the local
+                    ' path (the file name after c:\evrevo\fotos_evrevo\). Decimal commas become dots,
+                    ' and every value is sent as a quoted string.
+                    sql = "insert into produto(id_produto,nome_produto,descricao_produto,valor_produto,valor_promocao,foto_produto,venda_pausada_produto, id_restaurante,id_familia,maior_preco,fracionar_produto,produto_adicional,produto_com_adicional,quantidade_opcionais_gratis, tipo_adicional,tp_adic_mis,tp_adic_gua,tp_adic_adi,tp_adic_pon,tp_adic_out,tp_adic_opc,valor_produto_link) values ('" & Texto_Sql(txt_id_codigo.Text) & "', '" & Texto_Sql(txt_descricao.Text) & "', '" & Texto_Sql(txt_descricao_completa.Text) & "', '" & Texto_Sql(Replace(txt_valor_produto_welriza.Text, ",", ".")) & "', '" & Texto_Sql(Replace(txt_valor_promocao_welriza.Text, ",", ".")) & "', '" & Texto_Sql(Mid(txt_caminho_imagem.Text, 24, 100)) & "', '" & vStatusVenda & "','" & vCodigoEmpresa & "','" & Texto_Sql(txt_id_familia.Text) & "', '" & Texto_Sql(cmb_maior_preco.Text) & "','" & Texto_Sql(cmb_flacionar_produto.Text) & "','" & Texto_Sql(cmb_produto_adicional.Text) & "','" & Texto_Sql(cmb_produto_com_adicional.Text) & "', '" & Texto_Sql(txt_quantidade_opcionais_gratis.Text) & "','" & Texto_Sql(cmb_tipo_adicional.Text) & "','" & vTp_Adic_Mis & "','" & vTP_Adic_Gua & "','" & vTP_Adic_Adi & "', '" & vTP_Adic_Pon & "','" & vTP_Adic_Out & "','" & vTP_Adic_Opc & "','" & Texto_Sql(Replace(txt_valor_produto_link.Text, ",", ".")) & "')"
 
                     ConexaoK.Execute(sql)
 
                 Else
 
-                    sql = "update produto set nome_produto = '" & Texto_Sql(txt_descricao.Text) & "', descricao_produto = '" & Texto_Sql(txt_descricao_completa.Text) & "', valor_produto = '" & Texto_Sql(Replace(txt_valor_produto_welriza.Text, ",", ".")) & "', valor_promocao = '" & Texto_Sql(Replace(txt_valor_promocao_welriza.Text, ",", ".")) & "', foto_produto = '" & Texto_Sql(Mid(txt_caminho_imagem.Text, 22, 100)) & "', venda_pausada_produto = '" & vStatusVenda & "', id_familia = '" & Texto_Sql(txt_id_familia.Text) & "', maior_preco = '" & Texto_Sql(cmb_maior_preco.Text) & "', produto_adicional = '" & Texto_Sql(cmb_produto_adicional.Text) & "', produto_com_adicional = '" & Texto_Sql(cmb_produto_com_adicional.Text) & "', quantidade_opcionais_gratis = '" & Texto_Sql(txt_quantidade_opcionais_gratis.Text) & "', tipo_adicional = '" & Texto_Sql(cmb_tipo_adicional.Text) & "', tp_adic_mis = '" & vTp_Adic_Mis & "', tp_adic_gua = '" & vTP_Adic_Gua & "', tp_adic_adi = '" & vTP_Adic_Adi & "', tp_adic_pon = '" & vTP_Adic_Pon & "', tp_adic_out = '" & vTP_Adic_Out & "', tp_adic_opc = '" & vTP_Adic_Opc & "', valor_produto_link ='" & Texto_Sql(Replace(txt_valor_produto_link.Text, ",", ".")) & "', fracionar_produto = '" & Texto_Sql(cmb_flacionar_produto.Text) & "' where id_produto = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_restaurante = '" & vCodigoEmpresa & "'"
+                    sql = "update produto set nome_produto = '" & Texto_Sql(txt_descricao.Text) & "', descricao_produto = '" & Texto_Sql(txt_descricao_completa.Text) & "', valor_produto = '" & Texto_Sql(Replace(txt_valor_produto_welriza.Text, ",", ".")) & "', valor_promocao = '" & Texto_Sql(Replace(txt_valor_promocao_welriza.Text, ",", ".")) & "', foto_produto = '" & Texto_Sql(Mid(txt_caminho_imagem.Text, 24, 100)) & "', venda_pausada_produto = '" & vStatusVenda & "', id_familia = '" & Texto_Sql(txt_id_familia.Text) & "', maior_preco = '" & Texto_Sql(cmb_maior_preco.Text) & "', produto_adicional = '" & Texto_Sql(cmb_produto_adicional.Text) & "', produto_com_adicional = '" & Texto_Sql(cmb_produto_com_adicional.Text) & "', quantidade_opcionais_gratis = '" & Texto_Sql(txt_quantidade_opcionais_gratis.Text) & "', tipo_adicional = '" & Texto_Sql(cmb_tipo_adicional.Text) & "', tp_adic_mis = '" & vTp_Adic_Mis & "', tp_adic_gua = '" & vTP_Adic_Gua & "', tp_adic_adi = '" & vTP_Adic_Adi & "', tp_adic_pon = '" & vTP_Adic_Pon & "', tp_adic_out = '" & vTP_Adic_Out & "', tp_adic_opc = '" & vTP_Adic_Opc & "', valor_produto_link ='" & Texto_Sql(Replace(txt_valor_produto_link.Text, ",", ".")) & "', fracionar_produto = '" & Texto_Sql(cmb_flacionar_produto.Text) & "' where id_produto = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_restaurante = '" & vCodigoEmpresa & "'"
 
                     ConexaoK.Execute(sql)
 
@@ -365,13 +365,13 @@ Partial Public Class frm_cad_produto
 
                     Dim vDiretorioImagem As String
 
-                    vDiretorioImagem = Mid(txt_caminho_imagem.Text, 22, 100)
+                    vDiretorioImagem = Mid(txt_caminho_imagem.Text, 24, 100)
 
                     ' The remote file name is the same substring that was stored as foto_produto,
                     ' so the published record points at the uploaded file. Files go in one folder
-                    ' per vCodigoEmpresa. The upload shows the progress dialog and has a 500 ms
-                    ' connection timeout.
-                    My.Computer.Network.UploadFile(txt_caminho_imagem.Text, "ftp://ftp.servidor-imagens.example/produtos/" & vCodigoEmpresa & "/" & Mid(txt_caminho_imagem.Text, 22, 100), "usuario@servidor-imagens.example", "<SENHA_FTP>", True, 500)
+                    ' per vCodigoEmpresa. The upload has a 500 ms connection timeout and shows no
+                    ' progress dialog: Mono's (showUI True) throws before anything is sent.
+                    My.Computer.Network.UploadFile(txt_caminho_imagem.Text, "ftp://ftp.servidor-imagens.example/produtos/" & vCodigoEmpresa & "/" & Mid(txt_caminho_imagem.Text, 24, 100), "usuario@servidor-imagens.example", "<SENHA_FTP>", False, 500)
 
 
                 End If

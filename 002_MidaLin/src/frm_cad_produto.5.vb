@@ -53,11 +53,11 @@ Partial Public Class frm_cad_produto
         txt_valor_ultima_compra.Text = Format(TB.Fields("valor_ultima_compra").Value, "#0.00")
         txt_cod_opcao.Text = TB.Fields("cod_opcao").Value
         txt_cest.Text = TB.Fields("cest").Value
-        cmb_maior_preco.Text = TB.Fields("maio_valor").Value
+        cmb_maior_preco.Text = TB.Fields("maior_preco").Value
         txt_valor_produto_welriza.Text = Format(TB.Fields("valor_produto_welriza").Value, "#0.00")
         txt_valor_produto_link.Text = Format(TB.Fields("valor_produto_link").Value, "#0.00")
         txt_valor_promocao_welriza.Text = Format(TB.Fields("valor_promocao_welriza").Value, "#0.00")
-        cmb_venda_pausada_welriza.Text = TB.Fields("venda_pausa").Value
+        cmb_venda_pausada_welriza.Text = TB.Fields("venda_pausada_welriza").Value
         txt_caminho_imagem.Text = TB.Fields("caminho_imagem").Value
         pct_imagem.ImageLocation = txt_caminho_imagem.Text
         cmb_produto_adicional.Text = TB.Fields("produto_adicional").Value
@@ -70,7 +70,7 @@ Partial Public Class frm_cad_produto
         cmb_desc_ipi.Text = TB.Fields("desc_ipi").Value
         txt_classe_enquadramento.Text = TB.Fields("classe_enquadramento").Value
         txt_perc_ipi.Text = Format(TB.Fields("perc_ipi").Value, "#0.00")
-        txt_classificacao_fiscal.Text = TB.Fields("classificao_fiscal_ipi").Value
+        txt_classificacao_fiscal.Text = TB.Fields("classificacao_fiscal_ipi").Value
         txt_id_pis.Text = TB.Fields("id_pis").Value
         cmb_desc_pis.Text = TB.Fields("desc_pis").Value
         txt_perc_pis.Text = Format(TB.Fields("perc_pis").Value, "#0.00")
