@@ -7,8 +7,8 @@ Imports ADODB
 ''' </summary>
 Public Class frm_cad_importar
 
-    Dim cn As New System.Data.OleDb.OleDbConnection
-    Dim cm As New System.Data.OleDb.OleDbCommand
+    Dim cn As System.Data.OleDb.OleDbConnection
+    Dim cm As System.Data.OleDb.OleDbCommand
     Dim rd As System.Data.OleDb.OleDbDataReader
     Dim adp As System.Data.OleDb.OleDbDataAdapter
     ''' <summary>

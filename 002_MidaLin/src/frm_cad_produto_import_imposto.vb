@@ -4,8 +4,8 @@ Imports System.IO
 Imports System.Data.OleDb
 Public Class frm_cad_produto_import_imposto
 
-    Dim cn As New OleDbConnection
-    Dim cm As New OleDbCommand
+    Dim cn As OleDbConnection
+    Dim cm As OleDbCommand
     Dim rd As OleDbDataReader
     Dim adp As OleDbDataAdapter
     Dim dt As New DataTable

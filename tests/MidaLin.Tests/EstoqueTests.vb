@@ -129,6 +129,222 @@ Public Class EstoqueTests
         Assert.Equal(File.ReadAllBytes("c:/MidaLin/mesa.jpg"), File.ReadAllBytes("ftp/produtos/" & Loja & "/xburguer.jpg"))
     End Sub
 
+    ' Option groups and add-ons, from the product form's buttons, locally and online; then a product
+    ' takes free add-ons of a group.
+    <Fact>
+    Public Sub Grupos_de_adicionais_e_adicionais_locais_e_na_venda_online()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia) values ('000001', 'X-BURGUER', 'UN', 'Sim', '000001')")
+        Menu_com_Venda_Online().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.bt_grupo_adicionais.PerformClick()
+        Dim grupo = Forms.frm_cad_categoria_opcao
+        grupo.bt_salvar.PerformClick()
+        Assert.Equal({"Informe a descrição da categoria de opção."}, Dialogs.Shown)
+        For Each g In {"PONTO|True", "MOLHOS|False"}
+            grupo.txt_descricao.Text = g.Split("|"c)(0)
+            grupo.chk_salvar_welriza.Checked = CBool(g.Split("|"c)(1))
+            grupo.bt_salvar.PerformClick()
+        Next
+        grupo.txt_id_categoria.Text = "1"
+        Sair(grupo.txt_id_categoria)
+        Assert.Equal("PONTO", grupo.txt_descricao.Text)
+        grupo.txt_descricao.Text = "PONTO DA CARNE"
+        grupo.bt_salvar.PerformClick()
+        grupo.bt_pesquisar.PerformClick()
+        Clique(Forms.frm_pesq_categoria_opcao.dbg_pesquisa_categoria, 1)
+        Assert.Equal("000002", grupo.txt_id_categoria.Text)
+
+        produto.bt_adicionais_de_produto.PerformClick()
+        Dim adicional = Forms.frm_cad_adicional
+        adicional.bt_salvar.PerformClick()
+        Assert.Equal("Informe a descrição do produto.", Dialogs.Shown.Last())
+        For Each a In {"BACON|3,50|2,00|True", "CHEDDAR|2,50||False"}
+            Dim c = a.Split("|"c)
+            adicional.txt_descricao.Text = c(0)
+            adicional.dbg_categorias.Rows(0).Cells(2).Value = c(1)
+            adicional.dbg_categorias.Rows(1).Cells(2).Value = c(2)
+            adicional.cmb_venda_pausada_welriza.Text = "N"
+            adicional.chk_salvar_welriza.Checked = CBool(c(3))
+            adicional.bt_salvar.PerformClick()
+        Next
+        adicional.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_prod_adicional
+        pesquisa.txt_pesquisa_produto.Text = "C"
+        pesquisa.bt_pesquisar_familia.PerformClick()
+        Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
+        Assert.Equal("CHEDDAR", adicional.txt_descricao.Text)
+        ' The add-on's prices are listed below the blank category rows.
+        adicional.dbg_categorias.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "2,50").Cells(2).Value = "3,00"
+        adicional.bt_salvar.PerformClick()
+
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        produto.TabControl1.SelectedTab = produto.TabPage5
+        produto.chk_possui_adicionais.Checked = True
+        produto.dbg_categorias.Rows(0).Cells(2).Value = "2"
+        produto.bt_salvar.PerformClick()
+
+        Assert.Equal("000001	PONTO DA CARNE" & vbLf & "000002	MOLHOS", Env.Sql("select id_categoria, descricao_categoria from categoria_opcao order by id_categoria"))
+        Assert.Equal(Loja & "	000001	PONTO DA CARNE", Env.Sql("select id_restaurante, id_categoria, descricao_categoria from evrevo_evrevo.categoria_opcao"))
+        Assert.Equal("000001	000001	BACON	3.50	N" & vbLf & "000001	000002	BACON	2.00	N" & vbLf & "000002	000001	CHEDDAR	3.00	N",
+                     Env.Sql("select id_adicional, id_categoria, descricao_adicional, valor_adicional, venda_pausada from produto_adicional order by id_adicional, id_categoria"))
+        Assert.Equal(Loja & "	000001	000001	3.50" & vbLf & Loja & "	000001	000002	2.00",
+                     Env.Sql("select id_restaurante, id_adicional, id_categoria, valor_adicional from evrevo_evrevo.produto_adicional order by id_categoria"))
+        Assert.Equal("000001	000001	2.00", Env.Sql("select id_categoria, id_produto, gratuitos from categoria_opcao_produto"))
+    End Sub
+
+    ' Three groups of one product each, priced 10, 20 and 30.
+    Private Sub Tres_Grupos()
+        Env.Sql("insert into familia(id_familia, descricao_familia, aparecer_app) values ('000001', 'LANCHES', 'Sim'), ('000002', 'BEBIDAS', 'Sim'), ('000003', 'DOCES', 'Sim')")
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values " &
+                "('000001', 'X-BURGUER', 'UN', 'Sim', '000001', 5, 10), ('000002', 'SUCO', 'UN', 'Sim', '000002', 8, 20), ('000003', 'PUDIM', 'UN', 'Sim', '000003', 12, 30)")
+    End Sub
+
+    ' Aumento Geral raises the sale price of every product of a range of groups by a percentage,
+    ' typed with a decimal comma. Its button is hidden in the form's designer (Visible = False), so
+    ' its click handler is run as the button would run it.
+    <Fact>
+    Public Sub Aumento_geral_de_precos_por_faixa_de_grupos()
+        Tres_Grupos()
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        Dim aumento_geral = Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(produto.Button6, {EventArgs.Empty})
+        aumento_geral()
+        Assert.True(produto.pnl_aumento_geral.Visible)
+        produto.bt_salvar.PerformClick()
+        Assert.Equal({"Informe a familia inicial."}, Dialogs.Shown)
+        For Each faixa In {"1|2|10", "3|3|12,5"}
+            Dim c = faixa.Split("|"c)
+            aumento_geral()
+            produto.txt_familia_inicial.Text = c(0)
+            Sair(produto.txt_familia_inicial)
+            produto.txt_familia_final.Text = c(1)
+            Sair(produto.txt_familia_final)
+            produto.txt_percentual_aumento.Text = c(2)
+            produto.bt_salvar.PerformClick()
+        Next
+
+        Assert.False(produto.pnl_aumento_geral.Visible)
+        Assert.Equal("11.00" & vbLf & "22.00" & vbLf & "33.75", Env.Sql("select valor_venda from produto order by id_produto"))
+    End Sub
+
+    ' Duplicar Familia copies a group's products into another group under the next codes, with
+    ' part of the description replaced.
+    <Fact>
+    Public Sub Duplicar_grupo_de_produtos()
+        Tres_Grupos()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values ('000004', 'X-SALADA', 'UN', 'Sim', '000001', 6, 12)")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Forms.frm_cad_produto.Button11.PerformClick()
+        Dim duplicar = Forms.frm_cad_dup_familia
+        duplicar.cmb_familia_origem.Text = "LANCHES"
+        Sair(duplicar.cmb_familia_origem)
+        duplicar.bt_salvar.PerformClick()
+        Assert.Equal({"Escolha familia de destino."}, Dialogs.Shown)
+        duplicar.cmb_familia_destino.Text = "DOCES"
+        Sair(duplicar.cmb_familia_destino)
+        duplicar.txt_id_codigo.Text = "000004"
+        duplicar.txt_tira.Text = "X-"
+        duplicar.txt_entra.Text = "MINI "
+        duplicar.bt_salvar.PerformClick()
+
+        Assert.Equal("000005	MINI BURGUER	000003	10.00	0" & vbLf & "000006	MINI SALADA	000003	12.00	0",
+                     Env.Sql("select id_produto, descricao, id_familia, valor_venda, quantidade_estoque from produto where id_produto > '000004' order by id_produto"))
+    End Sub
+
+    ' Compor em lote replaces the recipe of the product on screen with the quantities typed against
+    ' the products of a group (0,5 SUCO at 20 and 2 MATE at 2,50 make 15,00), each at its sale
+    ' price; rows left at zero are not kept.
+    <Fact>
+    Public Sub Composicao_em_lote_substitui_a_receita_pelos_itens_com_quantidade()
+        Tres_Grupos()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values ('000004', 'MATE', 'UN', 'Sim', '000002', 1, 2.5)")
+        Env.Sql("insert into composicao_produto(id_produto, id_produto_comp, quantidade, valor_unitario, valor_total, descricao) values ('000001', '000003', 1, 30, 30, 'PUDIM')")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        Assert.Equal("30,00", produto.lbl_total.Text)
+        Ao_Abrir(Of frm_cad_produto_comp_lote)(Sub(lote)
+                             lote.cmb_familia.Text = "BEBIDAS"
+                             Sair(lote.cmb_familia)
+                             lote.dbg_produto_composicao.Rows(0).Cells(3).Value = "0,5"
+                             lote.dbg_produto_composicao.Rows(1).Cells(3).Value = "2"
+                             Entrar_na_Celula(lote.dbg_produto_composicao, 0, 3)
+                             Assert.Equal("15,00", lote.lbl_total.Text)
+                             lote.dbg_produto_composicao.Rows(0).Cells(3).Value = "0"
+                             Entrar_na_Celula(lote.dbg_produto_composicao, 1, 3)
+                             lote.bt_salvar.PerformClick()
+                         End Sub)
+        produto.TabControl1.SelectedTab = produto.TabPage4
+        produto.Button14.PerformClick()
+
+        Assert.Null(Falha)
+        Assert.Equal({"Composição efetuada."}, Dialogs.Shown)
+        Assert.Equal("000001	000004	MATE	2	2.50	5.00", Env.Sql("select id_produto, id_produto_comp, descricao, quantidade, valor_unitario, valor_total from composicao_produto"))
+        Assert.Equal("5,00", produto.lbl_total.Text)
+    End Sub
+
+    ' F12 on the product form reads a ';' file (code;description;NCM;CFOP) and sets each product's
+    ' NCM, CFOP and the tax situations that go with the CFOP.
+    <Fact>
+    Public Sub Importar_impostos_de_arquivo()
+        Tres_Grupos()
+        File.WriteAllText("impostos.txt", "1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90;5405" & vbLf & "3;;0000.00.00;5102" & vbLf)
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
+                             importar.txt_arquivo.Text = "impostos.txt"
+                             importar.bt_carregar.PerformClick()
+                             importar.Button1.PerformClick()
+                             importar.Close()
+                         End Sub)
+        Tecla(Forms.frm_cad_produto, Keys.F12)
+
+        Assert.Null(Falha)
+        Assert.Equal("16025000	5102	VENDA	102	07" & vbLf & "20098990	5405	VENDA ST	500	07" & vbLf & "	5102	Venda	102",
+                     Env.Sql("select ncm, id_cfop, descricao_cfop, id_st, id_pis from produto order by id_produto"))
+    End Sub
+
+    ' NCM: registered from the product form, searched and put in the product, and the check of the
+    ' products whose NCM is not registered.
+    <Fact>
+    Public Sub Ncm_cadastro_pesquisa_e_verificacao_dos_produtos()
+        Tres_Grupos()
+        Env.Sql("update produto set ncm = '21069090' where id_produto = '000001'")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.TabControl1.SelectedTab = produto.TabPage1
+        produto.Button8.PerformClick()
+        Dim ncm = Forms.frm_cad_ncm
+        ncm.bt_salvar.PerformClick()
+        Assert.Equal({"Faltam dados. Verifique!"}, Dialogs.Shown)
+        For Each n In {"21069090|Preparacoes alimenticias|13,45", "20098990|Sucos de frutas|11,50"}
+            Dim c = n.Split("|"c)
+            ncm.txt_ncm.Text = c(0)
+            ncm.txt_descricao.Text = c(1)
+            ncm.txt_imposto_federal.Text = c(2)
+            ncm.bt_salvar.PerformClick()
+        Next
+
+        produto.Button9.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_ncm
+        Assert.Equal(2, pesquisa.dbg_pesq_ncm.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        pesquisa.txt_pesquisa.Text = "Sucos"
+        Sair(pesquisa.txt_pesquisa)
+        Duplo_Clique(pesquisa.dbg_pesq_ncm, 0)
+        Assert.Equal("20098990", produto.txt_ncm.Text)
+
+        produto.Button10.PerformClick()
+        Dim verificar = Forms.frm_pesq_ncm_x_produto
+        Assert.Equal({"000002", "000003"}, verificar.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).OrderBy(Function(x) x))
+        Duplo_Clique(verificar.dbg_pesq_produto, 1)
+        Sair(produto.txt_id_codigo)
+        Assert.Equal("SUCO", produto.txt_descricao.Text)
+
+        Assert.Equal("20098990	Sucos de frutas	11.5" & vbLf & "21069090	Preparacoes alimenticias	13.45",
+                     Env.Sql("select ncm, descricao, imposto_federal from tbl_ncm order by ncm"))
+    End Sub
+
     ' The general data of a product as the user types it: cost and margin give the sale price.
     Private Sub Preencher_Produto(ByVal produto As frm_cad_produto, ByVal descricao As String, ByVal custo As String, ByVal margem As String)
         produto.cmb_produto_ativo.Text = "Sim"

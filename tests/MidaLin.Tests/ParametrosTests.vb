@@ -235,6 +235,22 @@ End Class
 
 ' Small helpers the job tests share: what a user does besides clicking.
 Friend Module Usuario
+    Public Falha As Exception
+
+    ' What the user does on the modal form of type T the code opens next; a failure closes the form
+    ' and is kept in Falha, so the test goes on and reports it.
+    Public Sub Ao_Abrir(Of T As Form)(ByVal acao As Action(Of T))
+        Falha = Nothing
+        Dialogs.OnForm = Sub(f)
+                             Try
+                                 acao(DirectCast(f, T))
+                             Catch ex As Exception
+                                 Falha = ex
+                                 f.Close()
+                             End Try
+                         End Sub
+    End Sub
+
     ' Leaving a field (Tab or a click elsewhere): the field's LostFocus handler runs.
     Public Sub Sair(ByVal campo As Control)
         GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
@@ -243,6 +259,19 @@ Friend Module Usuario
     ' A function key pressed on a form (its KeyDown handler runs, as with KeyPreview).
     Public Sub Tecla(ByVal tela As Form, ByVal tecla As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {New KeyEventArgs(tecla)})
+    End Sub
+
+    ' A click on a cell of a row of a grid.
+    Public Sub Clique(ByVal grade As DataGridView, ByVal linha As Integer)
+        grade.CurrentCell = grade.Rows(linha).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(grade, {New DataGridViewCellEventArgs(0, linha)})
+    End Sub
+
+    ' Moving into a cell of a grid (its CellEnter handler runs).
+    Public Sub Entrar_na_Celula(ByVal grade As DataGridView, ByVal linha As Integer, ByVal coluna As Integer)
+        GetType(DataGridView).GetMethod("OnCellEnter", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
     End Sub
 
     ' A double click on a row of a grid.
