@@ -216,6 +216,7 @@ Partial Class frm_pesq_mov_produto
         Me.cmb_status.Name = "cmb_status"
         Me.cmb_status.Size = New System.Drawing.Size(125, 21)
         Me.cmb_status.TabIndex = 23
+        Me.cmb_status.Text = "Tipo de Movimento"
         '
         'bt_imprimir
         '

@@ -1,6 +1,8 @@
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports Xunit
 Imports MidaLin
+Imports Smtp
 
 ' The Estoque menu (issue 12) and the online-ordering mirroring of its saves (issue 9): groups,
 ' products with prices, stock limits, fiscal data, recipe and photo, option groups and add-ons, the
@@ -11,6 +13,15 @@ Public Class EstoqueTests
 
     ' The restaurant's code on the online-ordering server: empresa.codigo_cliente_vali, 9 digits.
     Private Const Loja = "000000123"
+
+    ' The printer stand-in's queue the slips and reports of these jobs go to, as the Windows default
+    ' printer (CUPS reads PRINTER before Mono lists the printers, once a run), and its PDFs.
+    Private Const Impressora = "ES_ESTOQUE"
+    Private Shared ReadOnly Impressos As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("PRINTER", Impressora)
+    End Sub
 
     Public Sub New()
         Env.Prepare()
@@ -344,6 +355,184 @@ Public Class EstoqueTests
         Assert.Equal("20098990	Sucos de frutas	11.5" & vbLf & "21069090	Preparacoes alimenticias	13.45",
                      Env.Sql("select ncm, descricao, imposto_federal from tbl_ncm order by ncm"))
     End Sub
+
+    ' Two products and a supplier for the stock jobs.
+    Private Sub Produtos_em_Estoque()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda, quantidade_estoque) values " &
+                "('000001', 'CERVEJA', 'UN', 'Sim', '000001', 3, 8, 10), ('000002', 'REFRIGERANTE', 'LT', 'Sim', '000001', 2, 5, 0)")
+        Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'DISTRIBUIDORA')")
+    End Sub
+
+    ' Entries add to the stock, a removal takes from it after a question; each goes to the ledger,
+    ' an entry prints its slip on the default printer and a removal e-mails the owner.
+    <Fact>
+    Public Sub Entrada_e_saida_manual_de_estoque_com_kardex_comprovante_e_email()
+        Produtos_em_Estoque()
+        Env.Sql("update empresa set email_baixa_manual_estoque = 'Sim', email_proprietario = 'dono@restaurante.example'")
+        Dim emails = Path.GetFullPath("email-estoque")
+        If Directory.Exists(emails) Then Directory.Delete(emails, True)
+        Preparar_Impressora()
+        Using smtp = Servidor_de_Email(emails)
+            Menu_do_Master().CadAvulsoEstoqueToolStripMenuItem.PerformClick()
+            Dim estoque = Forms.frm_cad_estoque
+            estoque.bt_salvar.PerformClick()
+            Assert.Equal({"Informe um produto."}, Dialogs.Shown)
+            For Each m In {"CERVEJA|24|3,50", "REFRIGERANTE|12|2"}
+                Dim c = m.Split("|"c)
+                estoque.cmb_descricao_produto.Text = c(0)
+                Sair(estoque.cmb_descricao_produto)
+                estoque.txt_quantidade.Text = c(1)
+                Sair(estoque.txt_quantidade)
+                estoque.txt_valor_unitario.Text = c(2)
+                estoque.cmb_nome_fornecedor.Text = "DISTRIBUIDORA"
+                Sair(estoque.cmb_nome_fornecedor)
+                estoque.bt_salvar.PerformClick()
+            Next
+            estoque.cmb_descricao_produto.Text = "CERVEJA"
+            Sair(estoque.cmb_descricao_produto)
+            Assert.Equal("34,00", estoque.txt_estoque_atual.Text)
+            estoque.txt_quantidade.Text = "4"
+            Sair(estoque.txt_quantidade)
+            estoque.cmb_motivo_saida_estoque.Text = "Acerto de estoque"
+            estoque.bt_excluir.PerformClick()
+            Assert.Equal("Informe o motivo para estar diminuindo o estoque.", Dialogs.Shown.Last())
+            estoque.txt_observacao.Text = "Garrafas quebradas"
+            estoque.bt_excluir.PerformClick()
+            Assert.Equal("Deseja realmente diminuir o estoque?", Dialogs.Shown.Last())
+        End Using
+
+        Assert.Equal("30" & vbLf & "12", Env.Sql("select quantidade_estoque from produto order by id_produto"))
+        Assert.Equal("000001	E	24	3.50	84.00	10	34	DISTRIBUIDORA	LCTO.ENTRADA	" & vbLf &
+                     "000002	E	12	2.00	24.00	0	12	DISTRIBUIDORA	LCTO.ENTRADA	" & vbLf &
+                     "000001	S	4	8.00	32.00	34	30		LCTO.SAIDA	Acerto de estoque",
+                     Env.Sql("select id_produto, tipo_movimento, quantidade, valor_unitario, valor_total, estoque_anterior, estoque_atual, nome_fornecedor, id_cliente, motivo_saida_estoque from kardex where data = curdate()"))
+        Dim comprovantes = Impressos_Na_Fila(2)
+        Assert.Equal(2, comprovantes.Count)
+        Assert.Contains("ENTRADA DE ESTOQUE", comprovantes(0))
+        Assert.Contains("Produto 000001-CERVEJA", comprovantes(0))
+        Assert.Matches("Quantidade\s+24,00", comprovantes(0))
+        Assert.Contains("Restaurante Teste", comprovantes(1))
+        Dim email = File.ReadAllText(Directory.GetFiles(emails, "*.eml").Single())
+        Assert.Contains("To: dono@restaurante.example", email)
+        Assert.Contains("Subject: Baixa Manual de estoque", email)
+        Dim corpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(email.Substring(email.IndexOf(vbCrLf & vbCrLf)).Replace(vbCrLf, "")))
+        Assert.Equal("Foi feita uma baixa manual do estoque do produto CERVEJA Quantidade baixada: 4,00 Observação infomada: Garrafas quebradas", corpo)
+    End Sub
+
+    ' Pesquisa Kardex lists a product's movements of a period by type, totalling entries and
+    ' removals (S and C) apart; Acerto lists the manual adjustments of every product.
+    <Fact>
+    Public Sub Pesquisa_kardex_por_tipo_de_movimento()
+        Produtos_em_Estoque()
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, estoque_anterior, estoque_atual, tipo_movimento, id_cliente) values " &
+                "(curdate(), '000001', 'CERVEJA', 24, 10, 34, 'E', 'LCTO.ENTRADA'), (curdate(), '000001', 'CERVEJA', 2, 34, 32, 'C', '000010'), " &
+                "(curdate(), '000001', 'CERVEJA', 4, 32, 28, 'S', 'LCTO.SAIDA'), (curdate(), '000002', 'REFRIGERANTE', 6, 0, 6, 'E', 'LCTO.ENTRADA'), " &
+                "(curdate() - interval 40 day, '000001', 'CERVEJA', 1, 9, 10, 'E', 'LCTO.ENTRADA')")
+        Menu_do_Master().PesquisaKardexToolStripMenuItem.PerformClick()
+        Dim kardex = Forms.frm_pesq_kardex
+        kardex.bt_pesquisar.PerformClick()
+        Assert.Equal({"Escolha um tipo de movimento"}, Dialogs.Shown)
+        kardex.dt_data_inicial.Value = Today.AddDays(-7)
+        kardex.cmb_descricao_produto.Text = "CERVEJA"
+        Sair(kardex.cmb_descricao_produto)
+        Dim linhas = Function() kardex.dbg_kardex.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(6).Value & " " & r.Cells(3).Value).ToList()
+
+        kardex.cmb_status.Text = "Todos"
+        kardex.bt_pesquisar.PerformClick()
+        Assert.Equal({"E 24,00", "C 2,00", "S 4,00"}, linhas())
+        Assert.Equal({"24,00", "6,00"}, {kardex.lbl_valor_entrada.Text, kardex.lbl_valor_saida.Text})
+        kardex.cmb_status.Text = "Saida"
+        kardex.bt_pesquisar.PerformClick()
+        Assert.Equal({"S 4,00"}, linhas())
+        kardex.cmb_status.Text = "Acerto"
+        kardex.bt_pesquisar.PerformClick()
+        Assert.Equal({"E 24,00", "S 4,00", "E 6,00"}, linhas())
+        Assert.Equal({"30,00", "4,00"}, {kardex.lbl_valor_entrada.Text, kardex.lbl_valor_saida.Text})
+    End Sub
+
+    ' Pesquisa Movimento Produto lists the movements of a range of products in a period and prints
+    ' them on the default printer.
+    <Fact>
+    Public Sub Movimento_de_produtos_listado_e_impresso()
+        Produtos_em_Estoque()
+        Env.Sql("update empresa set nome_fantasia = 'Bar do Teste'")
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, tipo_movimento) values " &
+                "(curdate(), '000001', 'CERVEJA', 24, 'E'), (curdate(), '000002', 'REFRIGERANTE', 6, 'S'), (curdate(), '000002', 'REFRIGERANTE', 3, 'E')")
+        Preparar_Impressora()
+        Menu_do_Master().PesquisaMovimentoProdutoToolStripMenuItem.PerformClick()
+        Dim movimento = Forms.frm_pesq_mov_produto
+        movimento.bt_pesquisar_familia.PerformClick()
+        Assert.Equal({"Escolha um tipo de movimento"}, Dialogs.Shown)
+        movimento.cmb_produto_inicial.Text = "CERVEJA"
+        movimento.cmb_produto_final.Text = "REFRIGERANTE"
+        movimento.cmb_status.Text = "Entrada"
+        movimento.bt_pesquisar_familia.PerformClick()
+        Assert.Equal({"CERVEJA 24,00", "REFRIGERANTE 3,00"},
+                     movimento.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value & " " & r.Cells(3).Value))
+        movimento.bt_imprimir.PerformClick()
+
+        Dim relatorio = Impressos_Na_Fila(1).Single()
+        Assert.Contains("Bar do Teste", relatorio)
+        Assert.Contains("PRODUTOS LANÇADOS", relatorio)
+        Assert.Matches("24,00\s+CERVEJA", relatorio)
+        Assert.Matches("3,00\s+REFRIGERANTE", relatorio)
+    End Sub
+
+    ' The mail server stand-in (stubs/Smtp) on the port the code sends to, keeping each message in
+    ' the folder; another test run may hold the port for a moment.
+    Private Function Servidor_de_Email(ByVal pasta As String) As IDisposable
+        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Smtp", "preparar") & """")
+        Dim servidor As New ServidorSmtp(587, pasta, ServidorSmtp.CarregarCertificado(ServidorSmtp.CertificadoPadrao))
+        Dim limite = Date.Now.AddSeconds(60)
+        Do
+            Try
+                servidor.Iniciar()
+                Return New Parada(AddressOf servidor.Parar)
+            Catch ex As Net.Sockets.SocketException When Date.Now < limite
+                Threading.Thread.Sleep(500)
+            End Try
+        Loop
+    End Function
+
+    Private Class Parada
+        Implements IDisposable
+        Private ReadOnly Acao As Action
+        Public Sub New(ByVal acao As Action)
+            Me.Acao = acao
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Acao()
+        End Sub
+    End Class
+
+    ' The default printer's queue on the printer stand-in (made once a run), emptied.
+    Private Shared FilaPronta As Boolean
+    Private Sub Preparar_Impressora()
+        If Not FilaPronta Then Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressos & """ " & Impressora)
+        FilaPronta = True
+        For Each f In Directory.GetFiles(Path.Combine(Impressos, Impressora), "*.pdf")
+            File.Delete(f)
+        Next
+    End Sub
+
+    ' The text of the pages the queue printed, in job order, once the PDF stand-in has written them.
+    Private Function Impressos_Na_Fila(ByVal quantos As Integer) As List(Of String)
+        Dim pdfs = Function() Directory.GetFiles(Path.Combine(Impressos, Impressora), "*.pdf")
+        Dim limite = Date.Now.AddSeconds(60)
+        Do While (pdfs().Length < quantos OrElse Executar("lpstat", "-o " & Impressora) <> "") AndAlso Date.Now < limite
+            Threading.Thread.Sleep(200)
+        Loop
+        Return pdfs().OrderBy(Function(f) CInt(Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).
+            Select(Function(f) Executar("pdftotext", "-layout """ & f & """ -")).ToList()
+    End Function
+
+    Private Function Executar(ByVal programa As String, ByVal argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+        Dim saida = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return saida.Trim()
+    End Function
 
     ' The general data of a product as the user types it: cost and margin give the sale price.
     Private Sub Preencher_Produto(ByVal produto As frm_cad_produto, ByVal descricao As String, ByVal custo As String, ByVal margem As String)
