@@ -8,6 +8,10 @@ Partial Public Class frm_cad_empresa
         ElseIf e.KeyCode = Keys.F3 Then
             Rotina_Excluir_Empresa()
         ElseIf e.KeyCode = Keys.F4 Then
+            ' The import of a new installation's groups, products, taxes, customers and
+            ' neighbourhoods from ';' files, which nothing else opens.
+            frm_cad_importar.MdiParent = MdiParent
+            frm_cad_importar.Show()
         ElseIf e.KeyCode = Keys.F5 Then
             Rotina_Limpar_Empresa()
         ElseIf e.KeyCode = Keys.Escape Then

@@ -86,7 +86,8 @@ Public Class EstoqueTests
     End Sub
 
     ' Two products, one with a recipe of the other, published online with its photo (FTP stand-in);
-    ' the product read back shows its fiscal and online settings.
+    ' the product found by the search shows its fiscal and online settings and is listed among the
+    ' online products; the other product is deleted.
     <Fact>
     Public Sub Produtos_com_precos_estoque_fiscal_composicao_e_foto_na_venda_online()
         Env.Sql("insert into familia(id_familia, descricao_familia, aparecer_app) values ('000001', 'LANCHES', 'Sim'), ('000002', 'BEBIDAS', 'Sim')")
@@ -115,7 +116,12 @@ Public Class EstoqueTests
         produto.txt_caminho_imagem.Text = "c:\evrevo\fotos_evrevo\xburguer.jpg"
         produto.bt_salvar.PerformClick()
 
-        produto.txt_id_codigo.Text = "2"
+        produto.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_produto
+        Assert.Equal(2, pesquisa.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        pesquisa.txt_pesquisa_produto.Text = "X"
+        Sair(pesquisa.txt_pesquisa_produto)
+        Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
         Sair(produto.txt_id_codigo)
         Assert.Equal({"X-BURGUER", "Sim", "Sim", "01", "500", "12,00"},
                      {produto.txt_descricao.Text, produto.cmb_maior_preco.Text, produto.cmb_venda_pausada_welriza.Text,
@@ -128,9 +134,17 @@ Public Class EstoqueTests
         produto.Button1.PerformClick()
         Assert.Equal("1,00", produto.lbl_total.Text)
         produto.bt_salvar.PerformClick()
+        produto.TabControl1.SelectedTab = produto.TabPage5
+        produto.Button13.PerformClick()
+        Forms.frm_pesq_prod_welriza.bt_pesquisar_familia.PerformClick()
+        Assert.Equal("X-BURGUER 12,00 0,00", String.Join(" ", Forms.frm_pesq_prod_welriza.dbg_pesq_produto.Rows(0).Cells.Cast(Of DataGridViewCell).Skip(1).Take(3).Select(Function(c) c.Value)))
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        Dialogs.Answers.Enqueue(DialogResult.Yes)
+        produto.bt_excluir.PerformClick()
 
-        Assert.Equal(1, Dialogs.Shown.Count)
-        Assert.Equal("000001	PAO	000001	0.50	1.00	0	Nao" & vbLf & "000002	X-BURGUER	000001	8.00	12.00	5	Sim",
+        Assert.Equal({"Deseja realmente excluir este registro?"}, Dialogs.Shown.Skip(1))
+        Assert.Equal("000002	X-BURGUER	000001	8.00	12.00	5	Sim",
                      Env.Sql("select id_produto, descricao, id_familia, valor_custo, valor_venda, estoque_minimo, no_welriza from produto order by id_produto"))
         Assert.Equal("21069090	500	01	Sim	Sim	xburguer.jpg",
                      Env.Sql("select ncm, id_st, classificacao_fiscal_ipi, maior_preco, venda_pausada_welriza, imagem from produto where id_produto = '000002'"))
