@@ -34,17 +34,11 @@ Public Class EstoqueTests
 
     ' A company that sells online: the menu opens the online-ordering server (ConexaoK) at its load.
     Private Function Menu_com_Venda_Online() As frm_menu
-        Shell("mariadb -uroot -proot -e 'DROP DATABASE IF EXISTS evrevo_evrevo; DROP DATABASE IF EXISTS welriza_welriza' && mariadb -uroot -proot < '" &
-              Path.Combine(Env.RepoRoot, "stubs", "OnlineOrdering", "OnlineOrdering.sql") & "'")
+        Executar("bash", "-c ""mariadb -uroot -proot -e 'DROP DATABASE IF EXISTS evrevo_evrevo; DROP DATABASE IF EXISTS welriza_welriza' && mariadb -uroot -proot < '" &
+                 Path.Combine(Env.RepoRoot, "stubs", "OnlineOrdering", "OnlineOrdering.sql") & "'""")
         Env.Sql("update empresa set usa_welriza = 'Sim', welriza_habilitado = '1', codigo_cliente_vali = '" & Loja & "'")
         Return Menu_do_Master()
     End Function
-
-    Private Sub Shell(ByVal comando As String)
-        Dim p = Process.Start(New ProcessStartInfo("bash", "-c """ & comando & """") With {.UseShellExecute = False})
-        p.WaitForExit()
-        Assert.Equal(0, p.ExitCode)
-    End Sub
 
     <Fact>
     Public Sub Grupos_de_produtos_locais_e_na_venda_online()
@@ -87,7 +81,7 @@ Public Class EstoqueTests
 
     ' Two products, one with a recipe of the other, published online with its photo (FTP stand-in);
     ' the product found by the search shows its fiscal and online settings and is listed among the
-    ' online products; the other product is deleted.
+    ' online products; the other product's new cost reaches the recipe before it is deleted.
     <Fact>
     Public Sub Produtos_com_precos_estoque_fiscal_composicao_e_foto_na_venda_online()
         Env.Sql("insert into familia(id_familia, descricao_familia, aparecer_app) values ('000001', 'LANCHES', 'Sim'), ('000002', 'BEBIDAS', 'Sim')")
@@ -138,6 +132,13 @@ Public Class EstoqueTests
         produto.Button13.PerformClick()
         Forms.frm_pesq_prod_welriza.bt_pesquisar_familia.PerformClick()
         Assert.Equal("X-BURGUER 12,00 0,00", String.Join(" ", Forms.frm_pesq_prod_welriza.dbg_pesq_produto.Rows(0).Cells.Cast(Of DataGridViewCell).Skip(1).Take(3).Select(Function(c) c.Value)))
+        ' A new cost of a component reaches the recipes it is part of.
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        produto.txt_valor_custo.Text = "0,60"
+        Sair(produto.txt_valor_custo)
+        produto.chk_cadastrar_produto_welriza.Checked = False
+        produto.bt_salvar.PerformClick()
         produto.txt_id_codigo.Text = "1"
         Sair(produto.txt_id_codigo)
         Dialogs.Answers.Enqueue(DialogResult.Yes)
@@ -148,7 +149,7 @@ Public Class EstoqueTests
                      Env.Sql("select id_produto, descricao, id_familia, valor_custo, valor_venda, estoque_minimo, no_welriza from produto order by id_produto"))
         Assert.Equal("21069090	500	01	Sim	Sim	xburguer.jpg",
                      Env.Sql("select ncm, id_st, classificacao_fiscal_ipi, maior_preco, venda_pausada_welriza, imagem from produto where id_produto = '000002'"))
-        Assert.Equal("000002	000001	2	1.00", Env.Sql("select id_produto, id_produto_comp, quantidade, valor_total from composicao_produto"))
+        Assert.Equal("000002	000001	2	0.60	1.20", Env.Sql("select id_produto, id_produto_comp, quantidade, valor_unitario, valor_total from composicao_produto"))
         Assert.Equal(Loja & "	000002	X-BURGUER	12.00	xburguer.jpg	S	Sim",
                      Env.Sql("select id_restaurante, id_produto, nome_produto, valor_produto, foto_produto, venda_pausada_produto, maior_preco from evrevo_evrevo.produto"))
         Assert.Equal(File.ReadAllBytes("c:/MidaLin/mesa.jpg"), File.ReadAllBytes("ftp/produtos/" & Loja & "/xburguer.jpg"))
@@ -545,6 +546,7 @@ Public Class EstoqueTests
             .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
         Dim saida = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
+        Assert.Equal(0, p.ExitCode)
         Return saida.Trim()
     End Function
 

@@ -264,7 +264,7 @@ Public Class ParametrosTests
 End Class
 
 ' Small helpers the job tests share: what a user does besides clicking.
-Friend Module Usuario
+Friend Module Gestos
     Public Falha As Exception
 
     ' What the user does on the modal form of type T the code opens next; a failure closes the form
