@@ -197,7 +197,7 @@ Partial Public Class frm_cad_nf_entrada
                 ' Errors from here to the end of the handler are skipped, leaving txt_id_usuario
                 ' unchanged if the lookup fails.
                 On Error Resume Next
-                If TB.Fields("id_usuario.text").Value <> "" Then
+                If TB.Fields("id_usuario").Value <> "" Then
                     txt_id_usuario.Text = TB.Fields("id_usuario").Value
                 End If
             Else
