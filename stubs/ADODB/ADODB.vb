@@ -2,7 +2,8 @@
 ' Only the members that 002_MidaLin, 005_IxnoTor and 007_LorsaRio call are here; the work is done
 ' over MySql.Data. Recordsets are read into memory (a client cursor); writes go through SQL text.
 ' A host name in an ODBC connection string may be pointed elsewhere by the appSettings key
-' "ADODB.Host.<name>" of the program's .config.
+' "ADODB.Host.<name>" of the program's .config; such a host is the local MariaDB, reached at the
+' port its client names in MYSQL_TCP_PORT when that is set (another server than 3306 for tests).
 Imports System.Configuration
 Imports System.Runtime.InteropServices
 Imports MySql.Data.MySqlClient
@@ -66,18 +67,24 @@ Namespace ADODB
             Dim b As New MySqlConnectionStringBuilder With {
                 .SslMode = MySqlSslMode.None, .ConvertZeroDateTime = True, .TreatTinyAsBoolean = False,
                 .AllowUserVariables = True, .CharacterSet = "utf8mb4", .ConnectionTimeout = 5, .Pooling = False}
+            Dim local As String = Nothing
             For Each part In Me.ConnectionString.Split(";"c)
                 Dim i = part.IndexOf("="c)
                 If i < 0 Then Continue For
                 Dim value = part.Substring(i + 1).Trim()
                 Select Case part.Substring(0, i).Trim().ToUpperInvariant()
-                    Case "SERVER" : b.Server = If(ConfigurationManager.AppSettings("ADODB.Host." & value), value)
+                    Case "SERVER"
+                        local = ConfigurationManager.AppSettings("ADODB.Host." & value)
+                        b.Server = If(local, value)
                     Case "PORT" : If value <> "" Then b.Port = CUInt(value)
                     Case "DATABASE" : b.Database = value
                     Case "UID" : b.UserID = value
                     Case "PWD" : b.Password = value
                 End Select
             Next
+            If local IsNot Nothing AndAlso Environment.GetEnvironmentVariable("MYSQL_TCP_PORT") <> "" Then
+                b.Port = CUInt(Environment.GetEnvironmentVariable("MYSQL_TCP_PORT"))
+            End If
             Db = New MySqlConnection(b.ConnectionString)
             ' Its finalizer would reach MySql.Data's pool timer while Mono shuts down.
             GC.SuppressFinalize(Db)
