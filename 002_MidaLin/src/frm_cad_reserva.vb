@@ -104,7 +104,7 @@ Public Class frm_cad_reserva
         ' Answering No also clears the form.
         If vPergunta = vbNo Then Limpar_Formulario_Reservas() : Exit Sub
 
-        Conexao.Execute("delete from reservas where id_interno = '" & CInt(txt_codigo.Text) & "'")
+        Conexao.Execute("delete from reservas where id_codigo = '" & CInt(txt_codigo.Text) & "'")
         Limpar_Formulario_Reservas()
     End Sub
 

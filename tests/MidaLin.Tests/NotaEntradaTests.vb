@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Xunit
 Imports MidaLin
 
@@ -118,9 +117,7 @@ Public Class NotaEntradaTests
         Assert.Equal(46.0, CDbl(nota.txt_base_calculo_icms.Text))
         Assert.Equal(52.0, CDbl(nota.txt_valor_total_nota.Text))
 
-        nota.dbg_produtos.CurrentCell = nota.dbg_produtos.Rows(0).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(nota.dbg_produtos, {New DataGridViewCellEventArgs(6, 0)})
+        Clicar_Duas_Vezes(nota.dbg_produtos, 1, 0)
         Assert.Equal(18.0, CDbl(nota.txt_valor_total_nota.Text))
         Assert.Equal("000002", Env.Sql("select id_produto from nf_compra_b"))
 
@@ -165,9 +162,7 @@ Public Class NotaEntradaTests
         Assert.Equal(58.5, CDbl(pesquisa.lbl_total.Text))
 
         Dim linha = linhas.First(Function(r) CStr(r.Cells(2).Value) = "000000123")
-        pesquisa.dbg_pesquisa.CurrentCell = linha.Cells(2)
-        Dim clique = GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        clique.Invoke(pesquisa.dbg_pesquisa, {New DataGridViewCellEventArgs(2, linha.Index)})
+        Clicar_Duas_Vezes(pesquisa.dbg_pesquisa, 2, linha.Index)
         Dim itens = Forms.frm_pesq_nf_entrada_produto.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
         Assert.Equal({"ARROZ 5KG", "FEIJAO 1KG"}, itens.Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(n) n))
 
@@ -175,15 +170,3 @@ Public Class NotaEntradaTests
         Assert.Contains("'Bebidas Beta'", Forms.frm_pesq_nf_entrada_produto_mostra.rel_nf_entrada1.RecordSelectionFormula)
     End Sub
 End Class
-
-' What a user does in a field: types and leaves it (its LostFocus runs), or only leaves it.
-Friend Module CampoFiscal
-    Public Sub Digitar(campo As Control, texto As String)
-        campo.Text = texto
-        Sair(campo)
-    End Sub
-
-    Public Sub Sair(campo As Control)
-        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
-    End Sub
-End Module

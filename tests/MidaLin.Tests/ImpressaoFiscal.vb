@@ -1,0 +1,115 @@
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+
+' What the fiscal, toolbar and Sobre tests share: a user's typing and clicks, and the printers, queues of
+' the printer stand-in (stubs/Printers) whose pages are read back as text.
+Friend Module ImpressaoFiscal
+    Private ReadOnly Saida As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
+
+    ' Types into a field and leaves it (its LostFocus runs), or only leaves it: as the Tab key does, or,
+    ' where the screen cannot take the focus, by raising the field's LostFocus.
+    Public Sub Digitar(campo As Control, texto As String)
+        campo.Focus()
+        campo.Text = texto
+        Sair(campo)
+    End Sub
+
+    Public Sub Sair(campo As Control)
+        If campo.Focused Then
+            campo.FindForm().SelectNextControl(campo, True, True, True, True)
+            Application.DoEvents()
+            If Not campo.Focused Then Return
+        End If
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
+    End Sub
+
+    ' A double click on the content of a grid cell, which also makes it the current cell.
+    Public Sub Clicar_Duas_Vezes(grade As DataGridView, coluna As Integer, linha As Integer)
+        grade.CurrentCell = grade(coluna, linha)
+        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
+    End Sub
+
+    ' Opens a modal screen and works in it as the user does, then closes it; what fails in it fails here.
+    Public Sub Na_Tela(Of T As Form)(abrir As Action, acao As Action(Of T))
+        Dim falha As Exception = Nothing
+        Dialogs.OnForm = Sub(f)
+                             Try
+                                 acao(DirectCast(f, T))
+                             Catch ex As Exception
+                                 falha = ex
+                             Finally
+                                 If f.Visible Then f.Close()
+                             End Try
+                         End Sub
+        Try
+            abrir()
+        Finally
+            Dialogs.OnForm = Nothing
+        End Try
+        If falha IsNot Nothing Then Throw New Exception(falha.Message, falha)
+    End Sub
+
+    ' The text of one column of a grid, one item a row.
+    Public Function Coluna(grade As DataGridView, indice As Integer) As String()
+        Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(indice).Value)).ToArray()
+    End Function
+
+    ' Makes the queue of an installed printer (its pages emptied first) and gives back its name.
+    Public Function Impressora(nome As String) As String
+        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Saida & """ " & nome)
+        Esvaziar(nome)
+        Return nome
+    End Function
+
+    ' The program's default printer. Mono takes it once per process from PRINTER; when another test
+    ' class of this run has already chosen it, its queue is used.
+    Public Function Impressora_Padrao() As String
+        If Environment.GetEnvironmentVariable("PRINTER") = "" Then
+            Impressora("FI_Padrao")
+            Environment.SetEnvironmentVariable("PRINTER", "FI_Padrao")
+        End If
+        Dim nome = New PrinterSettings().PrinterName
+        Esvaziar(nome)
+        Return nome
+    End Function
+
+    ' The text of each page the printer got, in job order, runs of blanks made one.
+    Public Function Impressos(nome As String) As List(Of String)
+        EsperarFila(nome)
+        Return Directory.GetFiles(Pasta(nome), "*.pdf").
+            OrderBy(Function(f) CInt(Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).
+            Select(Function(f) Regex.Replace(Executar("pdftotext", "-layout """ & f & """ -"), "[ \t]+", " ")).ToList()
+    End Function
+
+    Private Sub Esvaziar(nome As String)
+        EsperarFila(nome)
+        For Each f In Directory.GetFiles(Pasta(nome), "*.pdf")
+            File.Delete(f)
+        Next
+    End Sub
+
+    ' The folder the stand-in's queue writes into (its cups-pdf setting).
+    Private Function Pasta(nome As String) As String
+        Return File.ReadAllLines("/etc/cups/cups-pdf-" & nome & ".conf").First(Function(l) l.StartsWith("Out ")).Substring(4)
+    End Function
+
+    Private Sub EsperarFila(nome As String)
+        Dim limite = Date.Now.AddSeconds(60)
+        Do While Executar("lpstat", "-o " & nome) <> "" AndAlso Date.Now < limite
+            Threading.Thread.Sleep(200)
+        Loop
+    End Sub
+
+    Public Function Executar(programa As String, argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
+            .StandardOutputEncoding = Text.Encoding.UTF8})
+        Dim saida = p.StandardOutput.ReadToEnd()
+        p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        Return saida.Trim()
+    End Function
+End Module
