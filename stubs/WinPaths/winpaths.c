@@ -4,7 +4,9 @@
  * File.Exists, Directory.* or images. Here every path holding a drive ("c:\", "C:/", also after a
  * folder, as Path.GetFullPath makes it) is taken as the folder "c:" of the current folder: backslashes
  * become slashes and each name is matched without regard to letter case, as Windows does. Other paths
- * pass unchanged. */
+ * pass unchanged. So does the program a process is started from (Shell, Process.Start); and as Mono's
+ * MONO_IOMAP drops the drive of "c:\MidaLin\x" when it starts a program by the shell, leaving
+ * "/MidaLin/x", a program whose first folder is not at the root is looked for in the "c:" folder. */
 #define _GNU_SOURCE
 #include <dirent.h>
 #include <dlfcn.h>
@@ -72,6 +74,22 @@ static const char *map(const char *path, char *buf) {
     return buf;
 }
 
+/* The path of a program to start (Mono checks it with stat and access, then runs it): mapped as above,
+ * or, for "/Folder/x" when the root has no Folder, the file "c:/Folder/x" of the current folder when
+ * there is one. */
+static const char *map_program(const char *path, char *buf) {
+    char first[PATH_MAX], drive[PATH_MAX];
+    const char *m = map(path, buf);
+    if (m != path || path[0] != '/' || strlen(path) + 3 >= PATH_MAX) return m;
+    size_t len = strcspn(path + 1, "/");
+    memcpy(first, path, len + 1);
+    first[len + 1] = 0;
+    if (len == 0 || exists(first)) return path;
+    snprintf(drive, sizeof drive, "c:%s", path);
+    m = map(drive, buf);
+    return exists(m) ? m : path;
+}
+
 #define PATH1(ret, name, params, args) \
     ret name params { char b[PATH_MAX]; REAL(name); return real_##name args; }
 
@@ -89,13 +107,13 @@ int openat(int fd, const char *path, int flags, ...) {
 }
 PATH1(FILE *, fopen, (const char *p, const char *m), (map(p, b), m))
 PATH1(FILE *, fopen64, (const char *p, const char *m), (map(p, b), m))
-PATH1(int, stat, (const char *p, struct stat *s), (map(p, b), s))
+PATH1(int, stat, (const char *p, struct stat *s), (map_program(p, b), s))
 PATH1(int, lstat, (const char *p, struct stat *s), (map(p, b), s))
 PATH1(int, stat64, (const char *p, struct stat64 *s), (map(p, b), s))
 PATH1(int, lstat64, (const char *p, struct stat64 *s), (map(p, b), s))
 PATH1(int, fstatat, (int fd, const char *p, struct stat *s, int f), (fd, map(p, b), s, f))
 PATH1(int, fstatat64, (int fd, const char *p, struct stat64 *s, int f), (fd, map(p, b), s, f))
-PATH1(int, access, (const char *p, int m), (map(p, b), m))
+PATH1(int, access, (const char *p, int m), (map_program(p, b), m))
 PATH1(DIR *, opendir, (const char *p), (map(p, b)))
 PATH1(int, mkdir, (const char *p, mode_t m), (map(p, b), m))
 PATH1(int, rmdir, (const char *p), (map(p, b)))
@@ -107,6 +125,9 @@ PATH1(int, truncate, (const char *p, off_t l), (map(p, b), l))
 PATH1(char *, realpath, (const char *p, char *r), (map(p, b), r))
 int rename(const char *from, const char *to) {
     char b1[PATH_MAX], b2[PATH_MAX]; REAL(rename); return real_rename(map(from, b1), map(to, b2));
+}
+int execve(const char *p, char *const argv[], char *const envp[]) {
+    char b[PATH_MAX]; REAL(execve); return real_execve(map_program(p, b), argv, envp);
 }
 int __xstat(int v, const char *p, struct stat *s) { char b[PATH_MAX]; REAL(__xstat); return real___xstat(v, map(p, b), s); }
 int __lxstat(int v, const char *p, struct stat *s) { char b[PATH_MAX]; REAL(__lxstat); return real___lxstat(v, map(p, b), s); }
