@@ -160,9 +160,10 @@ Public Class frm_cad_cupom_sat
             vCaminhoPasta = Format(y, "0000") & Format(x, "00")
         End If
 
-        ' The zip is written inside the folder it compresses, so the GetFiles call below lists it
-        ' along with the loose XML files.
-        Call System.IO.Compression.ZipFile.CreateFromDirectory("C:\midalin\sat\aprovados\" & vCaminhoPasta, "C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
+        ' The zip is made beside the folder it compresses, then moved into it, so the GetFiles call
+        ' below lists it along with the loose XML files.
+        Call System.IO.Compression.ZipFile.CreateFromDirectory("C:\midalin\sat\aprovados\" & vCaminhoPasta, "C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip")
+        File.Move("C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
 
 
         Dim mail As New System.Net.Mail.MailMessage

@@ -126,6 +126,9 @@ PATH1(char *, realpath, (const char *p, char *r), (map(p, b), r))
 int rename(const char *from, const char *to) {
     char b1[PATH_MAX], b2[PATH_MAX]; REAL(rename); return real_rename(map(from, b1), map(to, b2));
 }
+int link(const char *from, const char *to) {
+    char b1[PATH_MAX], b2[PATH_MAX]; REAL(link); return real_link(map(from, b1), map(to, b2));
+}
 int execve(const char *p, char *const argv[], char *const envp[]) {
     char b[PATH_MAX]; REAL(execve); return real_execve(map_program(p, b), argv, envp);
 }

@@ -52,6 +52,50 @@ Friend Module ImpressaoFiscal
         If falha IsNot Nothing Then Throw New Exception(falha.Message, falha)
     End Sub
 
+    ' Types the file's full name in Mono's open or save dialog and presses its Open / Save button.
+    Public Sub Escolher_Arquivo(dialogo As Form, arquivo As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim dono As Object = Nothing
+        Dim t = dialogo.GetType()
+        Do While dono Is Nothing AndAlso t IsNot Nothing
+            Dim campo = t.GetField("owner", flags)
+            If campo IsNot Nothing Then dono = campo.GetValue(dialogo)
+            t = t.BaseType
+        Loop
+        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dono), ComboBox).Text = arquivo
+        DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dono), Button).PerformClick()
+    End Sub
+
+    ' Answers an input box (the Visual Basic runtime's own form): the text typed, OK; or Cancel.
+    Public Sub Responder(caixa As Form, texto As String)
+        If texto Is Nothing Then
+            caixa.DialogResult = DialogResult.Cancel
+        Else
+            Todos(caixa).OfType(Of TextBox)().First().Text = texto
+            caixa.DialogResult = DialogResult.OK
+        End If
+    End Sub
+
+    Private Function Todos(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    ' The mail server stand-in (stubs/Smtp) on the port the code sends to, keeping each message in the
+    ' folder; another test run may hold the port for a moment.
+    Public Function Servidor_de_Email(pasta As String) As Smtp.ServidorSmtp
+        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Smtp", "preparar") & """")
+        Dim servidor As New Smtp.ServidorSmtp(587, pasta, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
+        Dim limite = Date.Now.AddSeconds(60)
+        Do
+            Try
+                servidor.Iniciar()
+                Return servidor
+            Catch ex As Net.Sockets.SocketException When Date.Now < limite
+                Threading.Thread.Sleep(500)
+            End Try
+        Loop
+    End Function
+
     ' The text of one column of a grid, one item a row.
     Public Function Coluna(grade As DataGridView, indice As Integer) As String()
         Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(indice).Value)).ToArray()

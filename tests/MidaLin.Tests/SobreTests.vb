@@ -89,7 +89,7 @@ Public Class SobreTests
         Na_Tela(Of Form)(AddressOf menu.FazerBackupToolStripMenuItem.PerformClick, Sub(dialogo) dialogo.Close())
         Assert.Equal({"Backup cancelado."}, Dialogs.Shown)
 
-        Na_Tela(Of Form)(AddressOf menu.FazerBackupToolStripMenuItem.PerformClick, Sub(dialogo) Salvar_Como(dialogo, arquivo))
+        Na_Tela(Of Form)(AddressOf menu.FazerBackupToolStripMenuItem.PerformClick, Sub(dialogo) Escolher_Arquivo(dialogo, arquivo))
         Assert.Equal({"Backup cancelado.", "Backup Realizado com Sucesso."}, Dialogs.Shown)
         ' mysqldump runs on its own (Shell does not wait); its file ends with "Dump completed".
         Dim limite = Date.Now.AddSeconds(60)
@@ -100,19 +100,6 @@ Public Class SobreTests
         Assert.Contains("CREATE DATABASE /*!32312 IF NOT EXISTS*/ `midalin`", dump)
         Assert.Contains("'000777'", dump)
         Assert.Contains("Cliente Do Backup", dump)
-    End Sub
-
-    ' Types the file's full name in Mono's save dialog and presses its Save button.
-    Private Shared Sub Salvar_Como(dialogo As Form, arquivo As String)
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim campo As FieldInfo = Nothing
-        Dim dono As Object = Nothing
-        For Each t In {dialogo.GetType(), dialogo.GetType().BaseType}
-            campo = t.GetField("owner", flags)
-            If campo IsNot Nothing Then dono = campo.GetValue(dialogo) : Exit For
-        Next
-        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dono), ComboBox).Text = arquivo
-        DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dono), Button).PerformClick()
     End Sub
 
     <Fact>
