@@ -11,7 +11,6 @@ Partial Public Class frm_cad_NFCe
 
     Friend WithEvents lstanexos As ListBox
 
-    Dim vEmailContador As String
     Dim vCaminhoPasta As String
 
     Function EnviarEmail() As Boolean
@@ -35,9 +34,10 @@ Partial Public Class frm_cad_NFCe
         ' The folder name used from here on is the current year and month in yyyyMM form.
         vCaminhoPasta = Format(Now, "yyyy") & Format(Now, "MM")
 
-        ' Throws if the zip already exists, for example when this runs twice in a month; it sits
-        ' before On Error and is not skipped.
-        ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
+        ' The zip is made beside the folder, then moved into it. Throws if it is there already, for
+        ' example when this runs twice in a month; it sits before On Error and is not skipped.
+        ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip")
+        File.Move("C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         ' From here on any runtime error is skipped and execution continues, so a failed
         ' attachment or send is not reported; the function never assigns a return value and yields
         ' False.
