@@ -74,7 +74,12 @@ Namespace ADODB
                 Dim value = part.Substring(i + 1).Trim()
                 Select Case part.Substring(0, i).Trim().ToUpperInvariant()
                     Case "SERVER"
-                        local = ConfigurationManager.AppSettings("ADODB.Host." & value)
+                        ' The .config file is read itself: once a web-service client exists (the NF-e
+                        ' calls), Mono's System.Web.Services may have ConfigurationManager.AppSettings
+                        ' read another configuration.
+                        Dim mapa As New ExeConfigurationFileMap With {.ExeConfigFilename = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile}
+                        Dim item = ConfigurationManager.OpenMappedExeConfiguration(mapa, ConfigurationUserLevel.None).AppSettings.Settings("ADODB.Host." & value)
+                        If item IsNot Nothing Then local = item.Value
                         b.Server = If(local, value)
                     Case "PORT" : If value <> "" Then b.Port = CUInt(value)
                     Case "DATABASE" : b.Database = value

@@ -51,7 +51,7 @@ Public Class BarraDeFerramentasTests
         romaneio.opt_entrega.Checked = True
         romaneio.chk_incluir_produto.Checked = True
         romaneio.Button1.PerformClick()
-        Dim pagina = Impressos(impressora).Single()
+        Dim pagina = Impressos(impressora, 1).Single()
         Assert.Contains("COMANDA DE ENTREGA", pagina)
         Assert.Contains("67999990001 Ana Lima", pagina)
         Assert.Contains("2 - PIZZA GRANDE", pagina)
@@ -138,7 +138,7 @@ Public Class BarraDeFerramentasTests
 
         Menu_do_Master().ToolStripButton10.PerformClick()
 
-        Dim paginas = Impressos(impressora)
+        Dim paginas = Impressos(impressora, 2)
         Assert.Equal(2, paginas.Count)
         Assert.Contains("MESA: 0004", paginas(0))
         Assert.Contains("1 - BORDA CATUPIRY", paginas(0))
@@ -177,7 +177,7 @@ Public Class BarraDeFerramentasTests
         Next
         Assert.Equal("Ana Lima" & vbTab & "4" & vbTab & "MASTER10" & vbLf & "Bruno Dias" & vbTab & "4" & vbTab & "MASTER10",
                      Env.Sql("select contato, quantidade_pessoas, usuario from reservas order by id_codigo"))
-        Dim paginas = Impressos(impressora)
+        Dim paginas = Impressos(impressora, 2)
         Assert.Equal(2, paginas.Count)
         Assert.Contains("RESERVA DE MESA", paginas(0))
         Assert.Contains("Cliente: Ana Lima", paginas(0))
@@ -223,7 +223,7 @@ Public Class BarraDeFerramentasTests
                 bilhete.bt_salvar.PerformClick()
             End Sub)
 
-        Dim paginas = Impressos(impressora)
+        Dim paginas = Impressos(impressora, 2)
         Assert.Equal(2, paginas.Count)
         Assert.Contains("Olá Ana", paginas(0))
         Assert.Contains("Obrigado pela visita!", paginas(0))

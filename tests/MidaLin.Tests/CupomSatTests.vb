@@ -97,7 +97,7 @@ Public Class CupomSatTests
         Na_Tela(Of Form)(AddressOf sat.Button2.PerformClick, Sub(dialogo) dialogo.Close())
         Na_Tela(Of Form)(AddressOf sat.Button2.PerformClick, Sub(dialogo) Escolher_Arquivo(dialogo, Path.GetFullPath(cupom)))
 
-        Dim pagina = Impressos(fila).Single()
+        Dim pagina = Impressos(fila, 1).Single()
         Assert.Contains("X-BURGUER", pagina)
         Assert.Contains("REFRIGERANTE", pagina)
         Assert.Contains("Total 31.00", pagina)

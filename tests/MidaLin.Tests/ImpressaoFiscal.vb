@@ -103,25 +103,38 @@ Friend Module ImpressaoFiscal
 
     ' Makes the queue of an installed printer (its pages emptied first) and gives back its name.
     Public Function Impressora(nome As String) As String
-        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Saida & """ " & nome)
+        Escolher_Padrao()
+        Fila(nome)
         Esvaziar(nome)
         Return nome
     End Function
 
-    ' The program's default printer. Mono takes it once per process from PRINTER; when another test
-    ' class of this run has already chosen it, its queue is used.
+    ' The program's default printer, emptied. Mono takes it once per process from PRINTER, when it
+    ' first prints; when another test class of this run has already chosen it, its queue is used.
     Public Function Impressora_Padrao() As String
-        If Environment.GetEnvironmentVariable("PRINTER") = "" Then
-            Impressora("FI_Padrao")
-            Environment.SetEnvironmentVariable("PRINTER", "FI_Padrao")
-        End If
+        Escolher_Padrao()
         Dim nome = New PrinterSettings().PrinterName
         Esvaziar(nome)
         Return nome
     End Function
 
-    ' The text of each page the printer got, in job order, runs of blanks made one.
-    Public Function Impressos(nome As String) As List(Of String)
+    Private Sub Escolher_Padrao()
+        If Environment.GetEnvironmentVariable("PRINTER") <> "" Then Return
+        Fila("FI_Padrao")
+        Environment.SetEnvironmentVariable("PRINTER", "FI_Padrao")
+    End Sub
+
+    Private Sub Fila(nome As String)
+        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Saida & """ " & nome)
+    End Sub
+
+    ' The text of each page the printer got, in job order, runs of blanks made one, once the stand-in
+    ' has written the pages expected.
+    Public Function Impressos(nome As String, quantos As Integer) As List(Of String)
+        Dim limite = Date.Now.AddSeconds(60)
+        Do While Directory.GetFiles(Pasta(nome), "*.pdf").Length < quantos AndAlso Date.Now < limite
+            Threading.Thread.Sleep(200)
+        Loop
         EsperarFila(nome)
         Return Directory.GetFiles(Pasta(nome), "*.pdf").
             OrderBy(Function(f) CInt(Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).

@@ -27,6 +27,9 @@ Public Class NFCeTests
             Directory.CreateDirectory(String.Format(Pasta, nome))
         Next
         Env.Sql("update empresa set impfiscal = 'CF', codigo_uf = '50', status_nfce = 'Homologação', email_contador = 'contador@escritorio.example'")
+        ' The DANFE goes to vImpressoraSAT, which the cashier and the SAT tools set when opened; in a
+        ' session that opened neither (a test before may have), it is the default printer.
+        GetType(frm_menu).Assembly.GetType("MidaLin.mod_variavel").GetField("vImpressoraSAT").SetValue(Nothing, Nothing)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -83,7 +86,7 @@ Public Class NFCeTests
 
         Assert.Empty(Dialogs.Shown)
         Assert.Equal(notas.Select(Function(n) "c:\MidaLin\nfe\Aprovados\201911\" & n.Chave & "-nfe.xml"), Env.Sql("select caminho from cupom_fiscal order by id_interno").Replace("\\", "\").Split(CChar(vbLf)))
-        Dim danfes = Impressos(fila)
+        Dim danfes = Impressos(fila, 2)
         Assert.Equal(2, danfes.Count)
         Assert.Contains("PRATO FEITO", danfes(0))
         Assert.Contains("EMITIDA EM AMBIENTE DE", danfes(0))

@@ -125,7 +125,8 @@ Public Class SobreTests
             Do Until (File.Exists(registro) AndAlso File.ReadAllLines(registro).Length = 4) OrElse Date.Now > limite
                 Thread.Sleep(100)
             Loop
-            Assert.Equal(nomeados, File.ReadAllLines(registro))
+            ' Each program starts on its own, so they may write in any order.
+            Assert.Equal(nomeados.OrderBy(Function(n) n), File.ReadAllLines(registro).OrderBy(Function(n) n))
         Finally
             For Each nome In nomeados
                 File.Delete(nome)
