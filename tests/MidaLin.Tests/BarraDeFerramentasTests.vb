@@ -5,6 +5,7 @@ Imports MidaLin
 ' linking tabs by name, delivery numbering, daily tabs, order complements, the call panel, table
 ' reservations, the greeting note; and today's launched items.
 Public Class BarraDeFerramentasTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Public Sub New()

@@ -8,6 +8,7 @@ Imports TelmeTo.TELVARIX_DIVERSOS
 ' device's queries (stubs/SAT), reprinting a coupon from its XML on the installed SAT printer, and
 ' last month's XMLs zipped and e-mailed to the accountant (stubs/Smtp).
 Public Class CupomSatTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Private ReadOnly Equipamento As String = Path.Combine(Environment.CurrentDirectory, "sat-fi", Guid.NewGuid().ToString("N"))

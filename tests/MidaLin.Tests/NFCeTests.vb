@@ -7,6 +7,7 @@ Imports MidaLin
 ' cancelling an authorised NFC-e, voiding a number range, and the month's XMLs zipped and e-mailed to
 ' the accountant; against the tax authority's replacement (stubs/Sefaz) with the test certificate.
 Public Class NFCeTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Private Const CNPJ As String = "11222333000181"

@@ -4,6 +4,7 @@ Imports MidaLin
 ' Purchase invoices (issue 15, Fiscal menu): entry with items and instalments, which raises stock and
 ' last cost and opens the payables; deleting one; the search with its items.
 Public Class NotaEntradaTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Public Sub New()

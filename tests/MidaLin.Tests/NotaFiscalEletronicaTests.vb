@@ -5,6 +5,7 @@ Imports MidaLin
 ' (customers for "1 - Saída", suppliers for "0 - Entrada"), the customer fills the addressee's fields and
 ' the products fill the items and totals. Its "Emitir" button is empty in the code.
 Public Class NotaFiscalEletronicaTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Public Sub New()

@@ -9,6 +9,7 @@ Imports MidaLin
 ' mysqldump by its install path, which the run folder leads to MariaDB's), and the launches of outside
 ' programs and web pages.
 Public Class SobreTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     Public Sub New()

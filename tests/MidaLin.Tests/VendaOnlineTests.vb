@@ -6,6 +6,7 @@ Imports MidaLin
 ' online sales and ratings searches and the products on the platform, against the online-ordering
 ' replacement (stubs/OnlineOrdering) that the menu opens as ConexaoK.
 Public Class VendaOnlineTests
+    Inherits TelaFiscal
     Implements IDisposable
 
     ' codigo_cliente_vali padded to 9 digits is the restaurant's id on the platform (vCodigoEmpresa).

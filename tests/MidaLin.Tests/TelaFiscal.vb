@@ -3,20 +3,20 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' What the fiscal, toolbar and Sobre tests share: a user's typing and clicks, and the printers, queues of
-' the printer stand-in (stubs/Printers) whose pages are read back as text.
-Friend Module ImpressaoFiscal
-    Private ReadOnly Saida As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
+' What the fiscal, toolbar and Sobre tests share (issue 15): a user's typing and clicks, and the printers,
+' queues of the printer stand-in (stubs/Printers) whose pages are read back as text.
+Public MustInherit Class TelaFiscal
+    Private Shared ReadOnly Saida As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
 
     ' Types into a field and leaves it (its LostFocus runs), or only leaves it: as the Tab key does, or,
     ' where the screen cannot take the focus, by raising the field's LostFocus.
-    Public Sub Digitar(campo As Control, texto As String)
+    Protected Shared Sub Digitar(campo As Control, texto As String)
         campo.Focus()
         campo.Text = texto
         Sair(campo)
     End Sub
 
-    Public Sub Sair(campo As Control)
+    Protected Shared Sub Sair(campo As Control)
         If campo.Focused Then
             campo.FindForm().SelectNextControl(campo, True, True, True, True)
             Application.DoEvents()
@@ -26,14 +26,14 @@ Friend Module ImpressaoFiscal
     End Sub
 
     ' A double click on the content of a grid cell, which also makes it the current cell.
-    Public Sub Clicar_Duas_Vezes(grade As DataGridView, coluna As Integer, linha As Integer)
+    Protected Shared Sub Clicar_Duas_Vezes(grade As DataGridView, coluna As Integer, linha As Integer)
         grade.CurrentCell = grade(coluna, linha)
         GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
     End Sub
 
     ' Opens a modal screen and works in it as the user does, then closes it; what fails in it fails here.
-    Public Sub Na_Tela(Of T As Form)(abrir As Action, acao As Action(Of T))
+    Protected Shared Sub Na_Tela(Of T As Form)(abrir As Action, acao As Action(Of T))
         Dim falha As Exception = Nothing
         Dialogs.OnForm = Sub(f)
                              Try
@@ -53,7 +53,7 @@ Friend Module ImpressaoFiscal
     End Sub
 
     ' Types the file's full name in Mono's open or save dialog and presses its Open / Save button.
-    Public Sub Escolher_Arquivo(dialogo As Form, arquivo As String)
+    Protected Shared Sub Escolher_Arquivo(dialogo As Form, arquivo As String)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim dono As Object = Nothing
         Dim t = dialogo.GetType()
@@ -67,7 +67,7 @@ Friend Module ImpressaoFiscal
     End Sub
 
     ' Answers an input box (the Visual Basic runtime's own form): the text typed, OK; or Cancel.
-    Public Sub Responder(caixa As Form, texto As String)
+    Protected Shared Sub Responder(caixa As Form, texto As String)
         If texto Is Nothing Then
             caixa.DialogResult = DialogResult.Cancel
         Else
@@ -76,13 +76,13 @@ Friend Module ImpressaoFiscal
         End If
     End Sub
 
-    Private Function Todos(c As Control) As IEnumerable(Of Control)
+    Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
     ' The mail server stand-in (stubs/Smtp) on the port the code sends to, keeping each message in the
     ' folder; another test run may hold the port for a moment.
-    Public Function Servidor_de_Email(pasta As String) As Smtp.ServidorSmtp
+    Protected Shared Function Servidor_de_Email(pasta As String) As Smtp.ServidorSmtp
         Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Smtp", "preparar") & """")
         Dim servidor As New Smtp.ServidorSmtp(587, pasta, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
         Dim limite = Date.Now.AddSeconds(60)
@@ -97,12 +97,12 @@ Friend Module ImpressaoFiscal
     End Function
 
     ' The text of one column of a grid, one item a row.
-    Public Function Coluna(grade As DataGridView, indice As Integer) As String()
+    Protected Shared Function Coluna(grade As DataGridView, indice As Integer) As String()
         Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(indice).Value)).ToArray()
     End Function
 
     ' Makes the queue of an installed printer (its pages emptied first) and gives back its name.
-    Public Function Impressora(nome As String) As String
+    Protected Shared Function Impressora(nome As String) As String
         Escolher_Padrao()
         Fila(nome)
         Esvaziar(nome)
@@ -111,26 +111,26 @@ Friend Module ImpressaoFiscal
 
     ' The program's default printer, emptied. Mono takes it once per process from PRINTER, when it
     ' first prints; when another test class of this run has already chosen it, its queue is used.
-    Public Function Impressora_Padrao() As String
+    Protected Shared Function Impressora_Padrao() As String
         Escolher_Padrao()
         Dim nome = New PrinterSettings().PrinterName
         Esvaziar(nome)
         Return nome
     End Function
 
-    Private Sub Escolher_Padrao()
+    Private Shared Sub Escolher_Padrao()
         If Environment.GetEnvironmentVariable("PRINTER") <> "" Then Return
         Fila("FI_Padrao")
         Environment.SetEnvironmentVariable("PRINTER", "FI_Padrao")
     End Sub
 
-    Private Sub Fila(nome As String)
+    Private Shared Sub Fila(nome As String)
         Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Saida & """ " & nome)
     End Sub
 
     ' The text of each page the printer got, in job order, runs of blanks made one, once the stand-in
     ' has written the pages expected.
-    Public Function Impressos(nome As String, quantos As Integer) As List(Of String)
+    Protected Shared Function Impressos(nome As String, quantos As Integer) As List(Of String)
         Dim limite = Date.Now.AddSeconds(60)
         Do While Directory.GetFiles(Pasta(nome), "*.pdf").Length < quantos AndAlso Date.Now < limite
             Threading.Thread.Sleep(200)
@@ -141,7 +141,7 @@ Friend Module ImpressaoFiscal
             Select(Function(f) Regex.Replace(Executar("pdftotext", "-layout """ & f & """ -"), "[ \t]+", " ")).ToList()
     End Function
 
-    Private Sub Esvaziar(nome As String)
+    Private Shared Sub Esvaziar(nome As String)
         EsperarFila(nome)
         For Each f In Directory.GetFiles(Pasta(nome), "*.pdf")
             File.Delete(f)
@@ -149,18 +149,18 @@ Friend Module ImpressaoFiscal
     End Sub
 
     ' The folder the stand-in's queue writes into (its cups-pdf setting).
-    Private Function Pasta(nome As String) As String
+    Private Shared Function Pasta(nome As String) As String
         Return File.ReadAllLines("/etc/cups/cups-pdf-" & nome & ".conf").First(Function(l) l.StartsWith("Out ")).Substring(4)
     End Function
 
-    Private Sub EsperarFila(nome As String)
+    Private Shared Sub EsperarFila(nome As String)
         Dim limite = Date.Now.AddSeconds(60)
         Do While Executar("lpstat", "-o " & nome) <> "" AndAlso Date.Now < limite
             Threading.Thread.Sleep(200)
         Loop
     End Sub
 
-    Public Function Executar(programa As String, argumentos As String) As String
+    Protected Shared Function Executar(programa As String, argumentos As String) As String
         Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
             .StandardOutputEncoding = Text.Encoding.UTF8})
@@ -169,4 +169,4 @@ Friend Module ImpressaoFiscal
         p.WaitForExit()
         Return saida.Trim()
     End Function
-End Module
+End Class
