@@ -66,7 +66,8 @@ Public Class NotaEntradaTests
         ' O segundo valor difere do custo do cadastro: o programa avisa.
         Assert.Contains("O valor que esta sendo lançado é  MAIOR do que o VALOR DE CUSTO informado no CADASTRO DO PRODUTO.", Dialogs.Shown)
 
-        nota.bt_salvar.PerformClick()
+        ' F2 saves from any field (the form previews its keys).
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nota, {New KeyEventArgs(Keys.F2)})
 
         Assert.Equal("000000123" & vbTab & "Distribuidora Alfa" & vbTab & "46.00" & vbTab & "1102" & vbTab & "ANA",
                      Env.Sql("select numero_nf, razao_social, valor_total_nota, id_cfop, id_recebedor from nf_compra_a"))

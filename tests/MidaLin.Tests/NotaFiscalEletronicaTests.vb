@@ -50,7 +50,10 @@ Public Class NotaFiscalEletronicaTests
         Assert.Equal({" Falta email."}, Dialogs.Shown)
 
         Lancar_Produto(nfe, "PIZZA GRANDE", "2")
-        Lancar_Produto(nfe, "REFRIGERANTE", "3")
+        Digitar(nfe.cmb_produto, "REFRIGERANTE")
+        Digitar(nfe.txt_quantidade, "3")
+        ' Insert adds the item from any field (the form previews its keys).
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nfe, {New KeyEventArgs(Keys.Insert)})
         Assert.Equal(2, nfe.dbg_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Assert.Equal(125.5, CDbl(nfe.txt_valor_total_nota.Text))
         Assert.Equal(125.5, CDbl(nfe.txt_valor_total_produtos.Text))
