@@ -26,6 +26,8 @@ Public Module Dialogs
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Handled.Contains(f) Then Continue For
             Handled.Add(f)
+            ' A form the program shows again (its default instance) is answered again.
+            AddHandler f.FormClosed, Sub() Handled.Remove(f)
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
                 Shown.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))

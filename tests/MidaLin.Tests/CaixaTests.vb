@@ -1,0 +1,335 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+Imports MidaLin
+
+' The cashier (issue 14): the toolbar's Caixa button (its licence check refuses, as its server is out
+' of reach, and the release-code screen it then shows is closed without a code), then the cashier's
+' own buttons, keys and dialogs, as the cashier uses them. Printed pages are read back from the
+' printer stand-ins; the e-mail from the mail stand-in.
+Public Class CaixaTests
+    Implements IDisposable
+
+    ' What the input boxes are answered, in order, and the program's own modal forms met so far;
+    ' Acoes says what is done in a modal form of a given name (else it is closed).
+    Private ReadOnly Respostas As New Queue(Of String)
+    Private ReadOnly Telas As New List(Of String)
+    Private ReadOnly Acoes As New Dictionary(Of String, Action(Of Form))
+
+    Public Sub New()
+        Env.Prepare()
+        Env.FreshDatabase()
+        ' The installed printer the cashier prints to without naming one (CUPS takes PRINTER).
+        Environment.SetEnvironmentVariable("PRINTER", "CX_Caixa")
+        Preparar_Filas()
+        For Each f In Directory.GetFiles("c:/MidaLin/impressoras").Concat(Directory.GetFiles("c:/MidaLin/Caixa"))
+            File.Delete(f)
+        Next
+        Env.Sql("update empresa set usa_welriza = 'Nao', percentual_garcom = 10, perguntar_imprimir_via_cliente = 'Nao', " &
+                "email_proprietario = 'dono@restaurante.example'")
+        Env.Sql("insert into usuario(id_usuario, nome, senha, acesso_sistema) values ('ANA', 'Ana', '123', 'Sim'), ('GERENTE', 'Gerente', '999', 'Sim')")
+        Env.Sql("insert into permissao(id_usuario, abre_caixa, permite_cancelar_item) values ('ANA', '1', '0'), ('GERENTE', '1', '1')")
+        Env.Sql("insert into mesa(id_mesa, mesa_aberta) values ('0001', 'Nao'), ('0002', 'Nao'), ('0003', 'Nao'), ('0004', 'Nao')")
+        Env.Sql("insert into produto(id_produto, descricao, valor_venda, produto_ativo, taxa_servico, um, quantidade_estoque, porta_saida) values " &
+                "('000001', 'X-Burguer', 12.50, 'Sim', 'Sim', 'UN', 20, 'CX_Cozinha'), ('000002', 'Refrigerante', 6.00, 'Sim', 'Nao', 'UN', 30, ''), " &
+                "('000003', 'Pao', 1.00, 'Sim', 'Nao', 'UN', 100, ''), ('000004', 'Carne', 30.00, 'Sim', 'Nao', 'KG', 10, ''), " &
+                "('000005', 'Suco de caixa', 5.00, 'Nao', 'Nao', 'UN', 10, '')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fechar_Telas()
+    End Sub
+
+    ' ---- how a user drives the screens ----
+
+    Private Sub Responder(ByVal f As Form)
+        Telas.Add(f.Name)
+        Dim acao As Action(Of Form) = Nothing
+        If Acoes.TryGetValue(f.Name, acao) Then
+            acao(f)
+            Return
+        End If
+        ' An input box (the Visual Basic runtime's own form): its text box gets the answer.
+        Dim caixa = Todos(f).OfType(Of TextBox)().FirstOrDefault()
+        If f.GetType().Assembly IsNot GetType(frm_menu).Assembly AndAlso caixa IsNot Nothing AndAlso Respostas.Count > 0 Then
+            caixa.Text = Respostas.Dequeue()
+            f.DialogResult = DialogResult.OK
+        End If
+        f.Close()
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    ' Raises a control's own event, as leaving the field, clicking it or pressing a key does.
+    Private Shared Sub Evento(ByVal c As Control, ByVal metodo As String, ByVal args As EventArgs)
+        c.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
+    End Sub
+
+    ' Leaving a field: the cursor goes into it (the field left before loses the focus) and on with Tab.
+    Private Shared Sub Sair(ByVal c As Control)
+        If c.Focus() Then
+            c.FindForm().SelectNextControl(c, True, True, True, True)
+        End If
+        If c.Focused Then Evento(c, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Clicar(ByVal c As Control)
+        Evento(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Tecla(ByVal f As Form, ByVal k As Keys)
+        Evento(f, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    Private Shared Sub Duplo_Clique(ByVal grade As DataGridView, ByVal coluna As Integer, ByVal linha As Integer)
+        grade.CurrentCell = grade.Rows(linha).Cells(coluna)
+        Evento(grade, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(coluna, linha))
+    End Sub
+
+    Private Shared Sub Clique_Celula(ByVal grade As DataGridView, ByVal coluna As Integer, ByVal linha As Integer)
+        grade.CurrentCell = grade.Rows(linha).Cells(coluna)
+        Evento(grade, "OnCellContentClick", New DataGridViewCellEventArgs(coluna, linha))
+    End Sub
+
+    ' Menu, Caixa button, then the register opened with shift, user, password and float.
+    Private Function Abrir_Caixa(Optional ByVal troco As String = "50,00") As frm_cad_caixa
+        Dim menu = Menu_do_Master()
+        Dialogs.OnForm = AddressOf Responder
+        menu.bt_caixa.PerformClick()
+        Dim caixa = Forms.frm_cad_caixa
+        caixa.cmb_turno.Text = "NOITE"
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        Respostas.Enqueue(troco)
+        caixa.bt_abrir.PerformClick()
+        Return caixa
+    End Function
+
+    ' A product launched on a table: its code, the quantity, a note, then "Lançar Produto".
+    Private Shared Sub Lancar(ByVal caixa As frm_cad_caixa, ByVal mesa As String, ByVal produto As String, ByVal quantidade As String, Optional ByVal observacao As String = "")
+        caixa.txt_comanda.Text = mesa
+        Sair(caixa.txt_comanda)
+        caixa.txt_id_produto.Text = produto
+        Sair(caixa.txt_id_produto)
+        caixa.txt_quantidade.Text = quantidade
+        Sair(caixa.txt_quantidade)
+        caixa.txt_observacao_produto.Text = observacao
+        caixa.bt_salvar_item.PerformClick()
+    End Sub
+
+    Private Shared Sub Abrir_Mesa(ByVal caixa As frm_cad_caixa, ByVal mesa As String)
+        Clicar(caixa.flow_mesas.Controls(mesa))
+    End Sub
+
+    ' ---- the printer stand-ins ----
+
+    Private Shared ReadOnly Impressos As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
+    Private Shared filasProntas As Boolean
+
+    Private Shared Sub Preparar_Filas()
+        If Not filasProntas Then
+            Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressos & """ CX_Caixa CX_SAT CX_Cozinha")
+            filasProntas = True
+        End If
+        For Each f In Directory.GetFiles(Impressos, "*.pdf", SearchOption.AllDirectories)
+            File.Delete(f)
+        Next
+    End Sub
+
+    ' The pages the queue printed, as text, in print order.
+    Private Shared Function Impresso(ByVal fila As String) As List(Of String)
+        Dim limite = Date.Now.AddSeconds(60)
+        Do While Executar("lpstat", "-o " & fila) <> "" AndAlso Date.Now < limite
+            Threading.Thread.Sleep(200)
+        Loop
+        Return Directory.GetFiles(Path.Combine(Impressos, fila), "*.pdf").
+            OrderBy(Function(f) CInt(Text.RegularExpressions.Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).
+            Select(Function(f) Text.RegularExpressions.Regex.Replace(Executar("pdftotext", "-layout """ & f & """ -"), "[ \t]+", " ")).ToList()
+    End Function
+
+    Private Shared Function Executar(ByVal programa As String, ByVal argumentos As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(programa, argumentos) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
+            .StandardOutputEncoding = Text.Encoding.UTF8})
+        Dim saida = p.StandardOutput.ReadToEnd()
+        p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        Return saida.Trim()
+    End Function
+
+    ' ---- the jobs ----
+
+    <Fact>
+    Public Sub Abrir_o_caixa_com_turno_usuario_senha_e_troco()
+        Dim menu = Menu_do_Master()
+        Dialogs.OnForm = AddressOf Responder
+        menu.bt_caixa.PerformClick()
+
+        ' The licence server is out of reach: the release-code screen shows; it is closed without a
+        ' code and the button goes on to the cashier.
+        Assert.Equal({"frm_x_codigo_liberacao"}, Telas)
+        Dim caixa = Forms.frm_cad_caixa
+        Assert.True(caixa.Visible)
+        Assert.Equal("Sim", Env.Sql("select ved from empresa"))
+
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        caixa.bt_abrir.PerformClick()
+        caixa.cmb_turno.Text = "NOITE"
+        caixa.txt_senha.Text = "321"
+        caixa.bt_abrir.PerformClick()
+        Assert.Equal({"Escolha um turno válido.", "Usuário ou senha incorretos."}, Dialogs.Shown)
+        Assert.False(caixa.pnl_controle.Visible)
+
+        Dialogs.Shown.Clear()
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        Respostas.Enqueue("50,00")
+        caixa.bt_abrir.PerformClick()
+
+        Assert.Equal({"Confirma o valor de R$ 50,00 para a abertura do caixa?"}, Dialogs.Shown)
+        Assert.True(caixa.pnl_controle.Visible)
+        Assert.Equal("000000001", caixa.lbl_prox_caixa.Text)
+        Assert.Equal("000000001" & vbTab & "ANA" & vbTab & "NOITE" & vbTab & "50.00" & vbTab & "Aberto",
+                     Env.Sql("select id_caixa, id_usuario, turno, valor_abertura, status from caixa_af"))
+        Assert.Equal("2", Env.Sql("select proximo_caixa from empresa"))
+        Assert.Equal("Abertura de caixa no valor de R$ 50,00", Env.Sql("select movimento from log"))
+
+        ' The cashier screen opened again finds the register still open and takes it up.
+        caixa.Close()
+        Dialogs.Shown.Clear()
+        menu.bt_caixa.PerformClick()
+        caixa = Forms.frm_cad_caixa
+        caixa.cmb_turno.Text = "NOITE"
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        caixa.bt_abrir.PerformClick()
+        Assert.Equal(New String() {}, Dialogs.Shown)
+        Assert.Equal("000000001", caixa.lbl_prox_caixa.Text)
+        Assert.Equal("1", Env.Sql("select count(*) from caixa_af"))
+    End Sub
+    <Fact>
+    Public Sub Mesas_comanda_e_delivery_abrem_no_caixa()
+        Env.Sql("update empresa set colocar_credito = 'Sim'")
+        Env.Sql("insert into cliente(id_cliente, razao_social, telefone_1, endereco, numero, bairro, valor_credito) values " &
+                "('000001', 'Maria', '11999990000', 'Rua B', '10', 'Centro', 5)")
+        Env.Sql("insert into delivery(telefone, nome_cliente, pago, valor_taxa) values ('11999990000', 'Maria', 'Nao', 5)")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Lancar(caixa, "2", "2", "3")
+
+        ' One tile per open table and per unpaid delivery; a tile opens its bill.
+        Assert.Equal({"0001", "0002", "11999990000"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+        Abrir_Mesa(caixa, "0001")
+        Assert.Equal("0001", caixa.txt_comanda.Text)
+        Assert.Equal({"X-Burguer", "Refrigerante"}, caixa.dbg_itens.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+        Abrir_Mesa(caixa, "0002")
+        Assert.Equal("18,00", caixa.txt_valor_total.Text)
+
+        ' A delivery order is its phone: its items and its delivery fee; the customer by phone.
+        Lancar(caixa, "11999990000", "2", "2")
+        Assert.Equal("12,00", caixa.txt_valor_sub_total.Text)
+        Assert.Equal("5,00", caixa.txt_valor_garcom.Text)
+        Assert.Equal("17,00", caixa.txt_valor_total.Text)
+        Evento(caixa.txt_comanda, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Dim cliente = Forms.frm_pesq_cad_cliente_caixa
+        Assert.True(cliente.Visible)
+        Assert.Equal("Maria", cliente.lbl_nome.Text)
+        Assert.Equal("Rua B,10", cliente.lbl_endereco.Text)
+        cliente.Close()
+
+        ' A phone with no delivery order open takes no items here.
+        Lancar(caixa, "11888880000", "1", "1")
+        Assert.Equal({"Tipo de lançamento não permitido. Na tela do caixa, são permitidos apenas lançamentos para mesas e comandas. Use o PDV para lançar delivery."}, Dialogs.Shown.Skip(1))
+        Assert.Equal("0", Env.Sql("select count(*) from comanda_b_temp where id_referencia = '11888880000'"))
+
+        ' Tab 0000 puts credit on a customer's card: the customer, then the amount, paid in cash.
+        Acoes("frm_cad_caixa_informar_cliente") =
+            Sub(f)
+                Dim credito = DirectCast(f, frm_cad_caixa_informar_cliente)
+                credito.txt_id_cliente.Text = "1"
+                Sair(credito.txt_id_cliente)
+                Assert.Equal("Maria", credito.lbl_nome_cliente.Text)
+                credito.txt_valor_credito.Text = "20,00"
+                credito.bt_salvar.PerformClick()
+            End Sub
+        caixa.txt_comanda.Text = "0"
+        Sair(caixa.txt_comanda)
+        Assert.Equal("20,00", caixa.txt_valor_total.Text)
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("25.00", Env.Sql("select valor_credito from cliente"))
+        Assert.Equal("0000" & vbTab & "20.00", Env.Sql("select id_referencia, valor_dinheiro from caixa"))
+    End Sub
+    <Fact>
+    Public Sub Lancar_itens_com_adicionais_e_observacao_para_a_fila_de_impressao()
+        Env.Sql("insert into categoria_opcao_produto(id_produto, id_categoria) values ('000001', '1')")
+        Env.Sql("insert into produto_adicional(id_categoria, descricao_adicional, valor_adicional) values ('1', 'Bacon', 3), ('1', 'Queijo', 2)")
+        Dim caixa = Abrir_Caixa()
+
+        ' The product's add-ons open on leaving the quantity: the ticked ones go to the note and
+        ' their price onto the unit price; the note goes with the item on leaving it.
+        Acoes("frm_cad_adicionar_item") =
+            Sub(f)
+                Dim adicionais = DirectCast(f, frm_cad_adicionar_item)
+                Assert.Equal({"Bacon", "Queijo"}, adicionais.dbg_adicionar.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(2).Value)))
+                adicionais.dbg_adicionar.Rows(0).Cells(1).Value = True
+                adicionais.bt_salvar.PerformClick()
+            End Sub
+        caixa.txt_comanda.Text = "1"
+        Sair(caixa.txt_comanda)
+        caixa.txt_id_produto.Text = "1"
+        Sair(caixa.txt_id_produto)
+        Assert.Equal("X-Burguer", caixa.lbl_nome_produto.Text)
+        caixa.txt_quantidade.Text = "2"
+        Sair(caixa.txt_quantidade)
+        Assert.Equal("15,50", caixa.txt_valor_unitario.Text)
+        caixa.txt_observacao_produto.Text &= "SEM CEBOLA"
+        Sair(caixa.txt_observacao_produto)
+
+        ' A product picked from the product list.
+        Acoes("frm_cad_caixa_produto_escolha") =
+            Sub(f)
+                Dim lista = DirectCast(f, frm_cad_caixa_produto_escolha)
+                lista.txt_pesquisa_produto.Text = "Ref"
+                Assert.Equal(1, lista.dbg_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                Tecla(lista, Keys.Enter)
+            End Sub
+        caixa.Button16.PerformClick()
+        Assert.Equal("Refrigerante", caixa.lbl_nome_produto.Text)
+        caixa.txt_quantidade.Text = "3"
+        Sair(caixa.txt_quantidade)
+        caixa.bt_salvar_item.PerformClick()
+
+        ' A product not for sale is refused.
+        caixa.txt_id_produto.Text = "5"
+        Sair(caixa.txt_id_produto)
+        Assert.Equal("Venda do produto não permitida.", Dialogs.Shown.Last())
+
+        ' The items wait, not printed, for the print manager, each with its printer.
+        Assert.Equal("0001" & vbTab & "X-Burguer" & vbTab & "2.00" & vbTab & "15.50" & vbTab & "31.00" & vbTab & "   1-bacon/sem cebola" & vbTab & "Nao" & vbTab & "CX_Cozinha" & vbLf &
+                     "0001" & vbTab & "Refrigerante" & vbTab & "3.00" & vbTab & "6.00" & vbTab & "18.00" & vbTab & "" & vbTab & "Nao",
+                     Env.Sql("select id_referencia, descricao_produto, quantidade, valor_unitario, valor_total, replace(replace(observacao, char(13), ''), char(10), '/'), impresso, porta_saida from comanda_b_temp order by id_interno"))
+        Assert.Equal("2", Env.Sql("select count(*) from comanda_b where pago = 'Nao'"))
+
+        ' The table's note, kept on the table and shown when its bill is opened again.
+        Acoes("frm_cad_caixa_observacao_mesa") =
+            Sub(f)
+                Dim nota = DirectCast(f, frm_cad_caixa_observacao_mesa)
+                nota.txt_observacao.Text = "Aniversario da Maria"
+                nota.bt_salvar.PerformClick()
+            End Sub
+        caixa.Button5.PerformClick()
+        Assert.Equal("Aniversario da Maria", Env.Sql("select observacao from mesa where id_mesa = '0001'"))
+        Telas.Clear()
+        Acoes("frm_cad_caixa_observacao_mesa") = Sub(f)
+                                                      Assert.Equal("Aniversario da Maria", DirectCast(f, frm_cad_caixa_observacao_mesa).txt_observacao.Text)
+                                                      f.Close()
+                                                  End Sub
+        Abrir_Mesa(caixa, "0001")
+        Assert.Equal({"frm_cad_caixa_observacao_mesa"}, Telas)
+    End Sub
+End Class
