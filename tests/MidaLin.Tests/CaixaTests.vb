@@ -332,4 +332,224 @@ Public Class CaixaTests
         Abrir_Mesa(caixa, "0001")
         Assert.Equal({"frm_cad_caixa_observacao_mesa"}, Telas)
     End Sub
+    <Fact>
+    Public Sub Conta_impressa_com_taxa_de_servico_pix_e_divisao_por_pessoa()
+        Env.Sql("update empresa set chave_pix = 'pix@restaurante.example', imprimir_divisao_conta = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Lancar(caixa, "2", "2", "2")
+
+        Abrir_Mesa(caixa, "0001")
+        caixa.bt_imprimir_conta.PerformClick()
+
+        Dim conta = Impresso("CX_Caixa").Single()
+        Assert.Contains("2 X-Burguer 12,50 25,00", conta)
+        Assert.Contains("Subtotal.................................................... 31,00", conta)
+        Assert.Contains("Taxa de servico (+)................................. 2,50", conta)
+        Assert.Contains("Total 33,50", conta)
+        Assert.Contains("CHAVE PIX: pix@restaurante.example", conta)
+        Assert.Contains("2P = 16,75 3P = 11,17 4P = 8,38", conta)
+        Assert.Contains("5P = 6,70 6P = 5,58 7P = 4,79", conta)
+        Assert.Equal("e", Env.Sql("select pedido_fechamento from mesa where id_mesa = '0001'"))
+
+        ' An item launched elsewhere after the bill was opened: the screen must be brought up to date.
+        Abrir_Mesa(caixa, "0002")
+        Env.Sql("insert into comanda_b_temp(id_referencia, descricao_produto, quantidade, valor_unitario, valor_total, pago) values ('0002', 'Refrigerante', 1, 6, 6, 'Nao')")
+        caixa.bt_imprimir_conta.PerformClick()
+        Assert.Equal("Atualize a conta para a impressão.", Dialogs.Shown.Last())
+        Assert.Single(Impresso("CX_Caixa"))
+    End Sub
+
+    <Fact>
+    Public Sub Fechar_conta_em_dinheiro_com_desconto_baixa_estoque_pela_ficha_e_libera_a_mesa()
+        Env.Sql("update empresa set imp_como_foi_recebido = 'Sim'")
+        Env.Sql("insert into composicao_produto(id_produto, id_produto_comp, quantidade) values ('000001', '000003', 1), ('000001', '000004', 0.15)")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+
+        ' Closing with nothing paid is refused.
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("Dados incorretos para a baixa da conta.", Dialogs.Shown.Last())
+        Assert.Equal("0", Env.Sql("select count(*) from caixa"))
+
+        ' 10% off the subtotal and the service fee, paid with 50,00 in cash.
+        Respostas.Enqueue("10")
+        caixa.Button24.PerformClick()
+        Assert.Equal("3,35", caixa.txt_valor_desconto.Text)
+        Assert.Equal("30,15", caixa.txt_valor_total.Text)
+        caixa.txt_valor_dinheiro.Text = "50"
+        Sair(caixa.txt_valor_dinheiro)
+        Assert.Equal("-19,85", caixa.txt_valor_falta.Text)
+        Assert.Equal("TROCO", caixa.Label12.Text)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.Equal("0001" & vbTab & "30.15" & vbTab & "3.35" & vbTab & "2.50" & vbTab & "50.00" & vbTab & "-19.85" & vbTab & "PT",
+                     Env.Sql("select id_referencia, valor_total, valor_desconto, valor_garcom, valor_dinheiro, valor_troco, status_pagamento from caixa"))
+        ' The refused close took comanda number 1 already.
+        Assert.Equal("000000002" & vbTab & "30.15", Env.Sql("select id_comanda, valor from comanda_a"))
+        Assert.Equal("2", Env.Sql("select count(*) from comanda_b where pago = 'Sim' and id_comanda = '000000002'"))
+        Assert.Equal("Nao", Env.Sql("select mesa_aberta from mesa where id_mesa = '0001'"))
+        Assert.Empty(caixa.flow_mesas.Controls)
+        ' Stock down for what was sold and, by the recipe, for what it is made of, each in the kardex.
+        Assert.Equal("000001" & vbTab & "18" & vbLf & "000002" & vbTab & "29" & vbLf & "000003" & vbTab & "98" & vbLf & "000004" & vbTab & "9.7",
+                     Env.Sql("select id_produto, quantidade_estoque from produto where id_produto < '000005' order by id_produto"))
+        Assert.Equal("000001" & vbTab & "S" & vbTab & "2" & vbTab & "20" & vbTab & "18" & vbLf &
+                     "000002" & vbTab & "S" & vbTab & "1" & vbTab & "30" & vbTab & "29" & vbLf &
+                     "000003" & vbTab & "C" & vbTab & "2" & vbTab & "100" & vbTab & "98" & vbLf &
+                     "000004" & vbTab & "C" & vbTab & "0.3" & vbTab & "10" & vbTab & "9.7",
+                     Env.Sql("select id_produto, tipo_movimento, quantidade, estoque_anterior, estoque_atual from kardex order by id_produto"))
+        ' The receipt of how it was paid.
+        Dim recibo = Impresso("CX_Caixa").Single()
+        Assert.Contains("Mesa:0001", recibo)
+        Assert.Contains("Total da Conta 30,15", recibo)
+        Assert.Contains("Dinheiro 50,00", recibo)
+        Assert.Contains("Troco -19,85", recibo)
+    End Sub
+    <Fact>
+    Public Sub Fechar_contas_no_cartao_com_bandeira_pix_ticket_e_app()
+        Env.Sql("update empresa set separar_cartao = 'Sim'")
+        Env.Sql("insert into delivery(telefone, nome_cliente, pago, valor_taxa) values ('11999990000', 'Maria', 'Nao', 5)")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "2", "2", "2")
+        Lancar(caixa, "3", "1", "1")
+        Lancar(caixa, "4", "2", "1")
+        Lancar(caixa, "11999990000", "2", "1")
+
+        ' Debit on Visa and the rest by PIX; change on a card is refused.
+        Abrir_Mesa(caixa, "0002")
+        caixa.txt_valor_cartao_debito.Text = "20"
+        Sair(caixa.txt_valor_cartao_debito)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("Não se pode dar troco para uma forma de pagamento que não tenha dinheiro.", Dialogs.Shown.Last())
+        caixa.txt_valor_cartao_debito.Text = "7"
+        Sair(caixa.txt_valor_cartao_debito)
+        Assert.True(caixa.pnl_cartao.Visible)
+        Assert.Equal("DÉBITO", caixa.lbl_tipo_cartao.Text)
+        caixa.bt_visa.PerformClick()
+        caixa.txt_valor_cheque.Text = "5"
+        Sair(caixa.txt_valor_cheque)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        ' Credit on Mastercard, ticket, and the delivery order paid through the app.
+        Abrir_Mesa(caixa, "0003")
+        caixa.txt_valor_cartao_credito.Text = "13,75"
+        Sair(caixa.txt_valor_cartao_credito)
+        caixa.bt_mastercard.PerformClick()
+        caixa.bt_fechar_mesa.PerformClick()
+        Abrir_Mesa(caixa, "0004")
+        Clicar(caixa.Label11)
+        caixa.bt_fechar_mesa.PerformClick()
+        Abrir_Mesa(caixa, "11999990000")
+        Clicar(caixa.Label29)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.Equal("0002" & vbTab & "12.00" & vbTab & "5.00" & vbTab & "7.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "7.00" & vbTab & "0.00" & vbLf &
+                     "0003" & vbTab & "13.75" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "13.75" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "13.75" & vbLf &
+                     "0004" & vbTab & "6.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "6.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbLf &
+                     "11999990000" & vbTab & "11.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "0.00" & vbTab & "11.00" & vbTab & "0.00" & vbTab & "0.00",
+                     Env.Sql("select id_referencia, valor_total, valor_cheque, valor_cartao_debito, valor_cartao_credito, valor_ticket, valor_app_delivery, debito_visa, credito_mastercard from caixa order by id_referencia"))
+        Assert.Equal("5.00", Env.Sql("select valor_entrega from caixa where id_referencia = '11999990000'"))
+        Assert.Equal("Sim" & vbTab & "11.00", Env.Sql("select pago, valor from delivery"))
+        Assert.Equal("0", Env.Sql("select count(*) from mesa where mesa_aberta = 'Sim'"))
+    End Sub
+
+    <Fact>
+    Public Sub Conta_assinada_vai_para_o_contas_a_receber_do_cliente()
+        Env.Sql("insert into cliente(id_cliente, razao_social, telefone_1) values ('000001', 'Maria', '11999990000'), ('000002', 'Mario', '11888880000')")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "2")
+        Lancar(caixa, "2", "1", "1")
+
+        ' Signed, the customer search opens; closed with no customer chosen, the close is refused.
+        Abrir_Mesa(caixa, "0001")
+        caixa.txt_valor_assina.Text = "12"
+        Sair(caixa.txt_valor_assina)
+        Forms.frm_pesq_cliente.bt_sair.PerformClick()
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("Obrigatório informar o código do cliente na qual será lançado no contas à receber.", Dialogs.Shown.Last())
+
+        ' "Assina" takes the whole bill and opens the customer search; the customer is picked there.
+        Clicar(caixa.Label20)
+        Dim pesquisa = Forms.frm_pesq_cliente
+        Assert.True(pesquisa.Visible)
+        pesquisa.txt_pesquisa.Text = "Mari"
+        pesquisa.bt_pesquisar_cliente.PerformClick()
+        Assert.Equal({"Maria", "Mario"}, pesquisa.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+        Duplo_Clique(pesquisa.dbg_pesquisa, 0, 1)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.Equal("000000001" & vbTab & "999" & vbTab & "000002" & vbTab & "Mario" & vbTab & "12.00" & vbTab & "Aberto",
+                     Env.Sql("select id_titulo, id_parcela, id_cliente, razao_social, valor_total, status from contas_receber"))
+        Assert.Equal("12.00", Env.Sql("select valor_fiado from caixa"))
+        Assert.Equal("2", Env.Sql("select prox_ctrec from empresa"))
+        ' The slip the customer signs, one copy.
+        Dim via = Impresso("CX_Caixa").Single()
+        Assert.Contains("CONTROLE A RECEBER N.: 000000001", via)
+        Assert.Contains("Declaro dever o valor de R$ 12,00", via)
+        Assert.Contains("Nome: Mario", via)
+    End Sub
+    <Fact>
+    Public Sub Couvert_e_cobrado_uma_vez_na_mesa_que_aceita()
+        Env.Sql("update empresa set cobrar_couvert = 'Sim', id_produto_couvert = '000006', hora_inicial_couvert = '00:00', hora_final_couvert = '23:59'")
+        Env.Sql("insert into produto(id_produto, descricao, valor_venda, produto_ativo, taxa_servico, um) values ('000006', 'Couvert artistico', 15, 'Sim', 'Nao', 'UN')")
+        Dim caixa = Abrir_Caixa()
+        Dim resposta = "Sim"
+        Acoes("frm_cad_caixa_cobrar_couvert") = Sub(f)
+                                                     Dim couvert = DirectCast(f, frm_cad_caixa_cobrar_couvert)
+                                                     If resposta = "Sim" Then couvert.Button1.PerformClick() Else couvert.Button2.PerformClick()
+                                                 End Sub
+        Lancar(caixa, "1", "1", "1")
+        Lancar(caixa, "1", "2", "1")
+        resposta = "Nao"
+        Lancar(caixa, "2", "2", "1")
+
+        Assert.Equal("0001" & vbTab & "Couvert artistico" & vbTab & "15.00" & vbLf & "0001" & vbTab & "X-Burguer" & vbTab & "12.50" & vbLf &
+                     "0001" & vbTab & "Refrigerante" & vbTab & "6.00" & vbLf & "0002" & vbTab & "Refrigerante" & vbTab & "6.00",
+                     Env.Sql("select id_referencia, descricao_produto, valor_total from comanda_b_temp order by id_interno"))
+        Abrir_Mesa(caixa, "0001")
+        Assert.Equal("33,50", caixa.txt_valor_sub_total.Text)
+        Assert.Equal("1,25", caixa.txt_valor_garcom.Text)
+    End Sub
+    <Fact>
+    Public Sub Pagamento_parcial_abate_da_conta_da_mesa()
+        Env.Sql("update empresa set imprimir_pagamento_parcial = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+
+        caixa.bt_pagamento_parcial.PerformClick()
+        caixa.txt_valor_dinheiro.Text = "40"
+        Sair(caixa.txt_valor_dinheiro)
+        caixa.bt_pagamento_parcial.PerformClick()
+        Assert.Equal({"Informe um valor de rececimento.", "Valor parcial a ser pago, não pode ser maior que o valor total."}, Dialogs.Shown.Skip(1))
+
+        ' 10,00 in cash, then 5,00 on debit.
+        caixa.txt_valor_dinheiro.Text = "10"
+        Sair(caixa.txt_valor_dinheiro)
+        caixa.bt_pagamento_parcial.PerformClick()
+        Abrir_Mesa(caixa, "0001")
+        caixa.txt_valor_cartao_debito.Text = "5"
+        Sair(caixa.txt_valor_cartao_debito)
+        caixa.bt_pagamento_parcial.PerformClick()
+        Assert.Equal("15.00", Env.Sql("select pagamento_parcial from mesa where id_mesa = '0001'"))
+        Assert.Equal("PP" & vbTab & "10.00" & vbTab & "0.00" & vbLf & "PP" & vbTab & "0.00" & vbTab & "5.00",
+                     Env.Sql("select status_pagamento, valor_dinheiro, valor_cartao_debito from caixa"))
+        Dim recibos = Impresso("CX_Caixa")
+        Assert.Equal(2, recibos.Count)
+        Assert.Contains("PAGAMENTO PARCIAL", recibos(0))
+        Assert.Contains("Dinheiro 10,00", recibos(0))
+
+        ' The rest of the bill.
+        Abrir_Mesa(caixa, "0001")
+        Assert.Equal("15,00", caixa.txt_valor_pagamento_parcial.Text)
+        Assert.Equal("18,50", caixa.txt_valor_total.Text)
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("18.50" & vbTab & "15.00", Env.Sql("select valor_total, valor_pagamento_parcial from caixa where status_pagamento = 'PT'"))
+        Assert.Equal("Nao" & vbTab & "0.00", Env.Sql("select mesa_aberta, pagamento_parcial from mesa where id_mesa = '0001'"))
+    End Sub
 End Class
