@@ -662,7 +662,7 @@ CREATE TABLE IF NOT EXISTS `mesa` (
   `hora_mesa_final` varchar(10) DEFAULT '',
   `hora_mesa_inicial` time,
   `hora_ultimo_pedido` time,
-  `id_comanda` varchar(20) DEFAULT '',
+  `id_comanda` varchar(20) NOT NULL DEFAULT '',
   `id_mesa` varchar(30) DEFAULT '',
   `mesa_aberta` varchar(10) DEFAULT '',
   `nome_cliente` varchar(100) DEFAULT '',

@@ -46,7 +46,14 @@ Public Class CaixaTests
         Telas.Add(f.Name)
         Dim acao As Action(Of Form) = Nothing
         If Acoes.TryGetValue(f.Name, acao) Then
-            acao(f)
+            Try
+                acao(f)
+            Catch ex As Exception
+                ' Thrown inside the dialog's message loop it would be lost; it is kept with the forms met.
+                Telas.Add(ex.ToString())
+            End Try
+            ' A form the code left open (after its own message) is left by its user.
+            If f.Visible Then f.Close()
             Return
         End If
         ' An input box (the Visual Basic runtime's own form): its text box gets the answer.
@@ -551,5 +558,74 @@ Public Class CaixaTests
         caixa.bt_fechar_mesa.PerformClick()
         Assert.Equal("18.50" & vbTab & "15.00", Env.Sql("select valor_total, valor_pagamento_parcial from caixa where status_pagamento = 'PT'"))
         Assert.Equal("Nao" & vbTab & "0.00", Env.Sql("select mesa_aberta, pagamento_parcial from mesa where id_mesa = '0001'"))
+    End Sub
+    <Fact>
+    Public Sub Juncao_de_mesas_leva_os_itens_para_a_mesa_de_destino()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "2", "2", "1")
+        Dim origem = "", destino = ""
+        Acoes("frm_cad_caixa_juncao") = Sub(f)
+                                             Dim juncao = DirectCast(f, frm_cad_caixa_juncao)
+                                             juncao.txt_mesa_origem.Text = origem
+                                             juncao.txt_mesa_destino.Text = destino
+                                             juncao.BT_Juntar_Mesa.PerformClick()
+                                         End Sub
+
+        ' A table with nothing launched has nothing to join.
+        origem = "3" : destino = "1"
+        caixa.bt_juncao_mesa.PerformClick()
+        Assert.Equal("Não existe itens nesta mesa para serem transferidos.", Dialogs.Shown.Last())
+
+        ' Table 1 into table 2, which is open: asked, then joined; table 2 then moves to the free table 4.
+        origem = "1" : destino = "2"
+        caixa.bt_juncao_mesa.PerformClick()
+        Assert.Equal("Mesa encontra-se em aberto. Confirma?", Dialogs.Shown.Last())
+        origem = "2" : destino = "4"
+        caixa.bt_juncao_mesa.PerformClick()
+
+        Assert.Equal("0004" & vbTab & "X-Burguer" & vbLf & "0004" & vbTab & "Refrigerante",
+                     Env.Sql("select id_referencia, descricao_produto from comanda_b_temp order by id_interno"))
+        Assert.Equal("0001" & vbTab & "Nao" & vbLf & "0002" & vbTab & "Nao" & vbLf & "0003" & vbTab & "Nao" & vbLf & "0004" & vbTab & "Sim",
+                     Env.Sql("select id_mesa, mesa_aberta from mesa order by id_mesa"))
+        Assert.Equal({"0004"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+        Abrir_Mesa(caixa, "0004")
+        Assert.Equal("33,50", caixa.txt_valor_total.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Transferir_item_para_outra_mesa()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "3")
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+        Dim quantidade = "", mesa = ""
+        Acoes("frm_cad_transferencia_produto") = Sub(f)
+                                                      Dim transferir = DirectCast(f, frm_cad_transferencia_produto)
+                                                      Assert.Equal("X-Burguer", transferir.txt_descricao_produto.Text)
+                                                      Assert.Equal("3,00", transferir.txt_quantidade.Text)
+                                                      transferir.txt_transferir.Text = quantidade
+                                                      transferir.txt_para_1.Text = mesa
+                                                      Sair(transferir.txt_para_1)
+                                                      transferir.Button1.PerformClick()
+                                                  End Sub
+
+        ' More than was launched is refused.
+        quantidade = "4" : mesa = "3"
+        Duplo_Clique(caixa.dbg_itens, 1, 0)
+        Assert.Equal("Valor da transferencia não pode ser maior que o valor lançado.", Dialogs.Shown.Last())
+
+        ' One of the three X-Burguers goes to table 3, which opens.
+        quantidade = "1"
+        Abrir_Mesa(caixa, "0001")
+        Duplo_Clique(caixa.dbg_itens, 1, 0)
+        Assert.Equal("0001" & vbTab & "X-Burguer" & vbTab & "2.00" & vbTab & "25.00" & vbLf &
+                     "0001" & vbTab & "Refrigerante" & vbTab & "1.00" & vbTab & "6.00" & vbLf &
+                     "0003" & vbTab & "X-Burguer" & vbTab & "1.00" & vbTab & "12.50",
+                     Env.Sql("select id_referencia, descricao_produto, quantidade, valor_total from comanda_b_temp order by id_referencia, id_interno"))
+        Assert.Equal("1", Env.Sql("select count(*) from comanda_b where id_referencia = '0003'"))
+        Assert.Equal("Sim", Env.Sql("select mesa_aberta from mesa where id_mesa = '0003'"))
+        Abrir_Mesa(caixa, "0003")
+        Assert.Equal("13,75", caixa.txt_valor_total.Text)
     End Sub
 End Class
