@@ -281,12 +281,20 @@ Partial Public Class frm_cad_caixa
                 ' so repeating the close does not duplicate them.
                 Executar_Comando_Parametros(Conexao, "delete from comanda_temp where id_referencia = ?", txt_comanda.Text)
 
-                Executar_Comando_Parametros(Conexao, "delete from comanda_b where id_referencia = ? and pago = 'Nao'", txt_comanda.Text)
+                If txt_comanda1.Text = "" Then
+                    Executar_Comando_Parametros(Conexao, "delete from comanda_b where id_referencia = ? and pago = 'Nao'", txt_comanda.Text)
+                Else
+                    Executar_Comando_Parametros(Conexao, "delete from comanda_b where id_referencia = ? and id_mesa = ? and pago = 'Nao'", txt_comanda.Text, txt_comanda1.Text)
+                End If
 
                 TBComanda = New ADODB.Recordset
                 TBComanda.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , 2, 3)
+                If txt_comanda1.Text = "" Then
+                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , 2, 3)
+                Else
+                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and pago = 'Nao'", txt_comanda.Text, txt_comanda1.Text), , 2, 3)
+                End If
 
                 '' LANÇAR OS DADOS DA COMANDA NA TABELA COMANDA_B, SÒ DEPOIS IR PRO MOVIMENTO DE CAIXA E BAIXAR ESTOQUE
 

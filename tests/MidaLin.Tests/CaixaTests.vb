@@ -628,4 +628,52 @@ Public Class CaixaTests
         Abrir_Mesa(caixa, "0003")
         Assert.Equal("13,75", caixa.txt_valor_total.Text)
     End Sub
+    <Fact>
+    Public Sub Separar_a_conta_e_devolver_itens()
+        Env.Sql("update empresa set imprimir_cancelamento = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "3")
+        Abrir_Mesa(caixa, "0001")
+        Dim linha = 0, quantidade = "", botao = ""
+        Acoes("frm_cad_caixa_separar") = Sub(f)
+                                              Dim separar = DirectCast(f, frm_cad_caixa_separar)
+                                              separar.dbg_escolher_produtos.Rows(linha).Cells(0).Value = quantidade
+                                              If botao = "Devolver" Then separar.Button22.PerformClick() Else separar.Button20.PerformClick()
+                                          End Sub
+
+        ' Returning all of an item is not a return: it is refused.
+        linha = 0 : quantidade = "2" : botao = "Devolver"
+        caixa.Button19.PerformClick()
+        Assert.Equal("Operação não permitida quando a quantidade devolvida é igual a quantidade comprada. Para efetuar essa operação deve ser executada em EXCLUIR ITEM.", Dialogs.Shown.Last())
+
+        ' One of the three soft drinks returned: off the bill, kept as a returned item, a slip printed.
+        linha = 1 : quantidade = "1"
+        caixa.Button19.PerformClick()
+        Assert.Equal("2.00" & vbTab & "12.00", Env.Sql("select quantidade, valor_total from comanda_b_temp where descricao_produto = 'Refrigerante'"))
+        Assert.Equal("1" & vbTab & "Refrigerante" & vbTab & "E" & vbTab & "1",
+                     Env.Sql("select quantidade, descricao_produto, status, motivo_cancelamento like 'Devolu__o de produto' from itens_excluidos"))
+        Dim devolucao = Impresso("CX_Caixa").Single()
+        Assert.Contains("EXCLUSÃO DE PRODUTO", devolucao)
+        Assert.Contains("1 - Refrigerante", devolucao)
+        Assert.Equal("37,00", caixa.txt_valor_sub_total.Text)
+
+        ' One X-Burguer split off to a bill of its own (9999), paid apart; the rest stays on the table.
+        linha = 0 : quantidade = "1" : botao = "Separar"
+        caixa.Button19.PerformClick()
+        Assert.Equal("9999", caixa.txt_comanda1.Text)
+        Assert.Equal("12,50", caixa.txt_valor_sub_total.Text)
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("13.75", Env.Sql("select valor_total from caixa"))
+        Assert.Equal("Sim", Env.Sql("select mesa_aberta from mesa where id_mesa = '0001'"))
+        Assert.Equal("Sim" & vbTab & "X-Burguer" & vbTab & "1" & vbLf & "Nao" & vbTab & "Refrigerante" & vbTab & "2" & vbLf & "Nao" & vbTab & "X-Burguer" & vbTab & "1",
+                     Env.Sql("select pago, descricao_produto, sum(quantidade) from comanda_b group by pago, descricao_produto order by pago desc, descricao_produto"))
+        Abrir_Mesa(caixa, "0001")
+        Assert.Equal("24,50", caixa.txt_valor_sub_total.Text)
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("Refrigerante" & vbTab & "2" & vbLf & "X-Burguer" & vbTab & "2",
+                     Env.Sql("select descricao_produto, sum(quantidade) from comanda_b where pago = 'Sim' group by descricao_produto order by 1"))
+    End Sub
 End Class
