@@ -103,8 +103,8 @@ Partial Public Class frm_cad_caixa
 
             Else
 
-                Conexao.Execute("delete comanda_b where id_interno = '" & CInt(txt_id_cancelar_item.Text) & "'")
-                Conexao.Execute("delete comanda_b_temp where id_interno = '" & CInt(txt_id_cancelar_item.Text) & "'")
+                Conexao.Execute("delete from comanda_b where id_interno = '" & CInt(txt_id_cancelar_item.Text) & "'")
+                Conexao.Execute("delete from comanda_b_temp where id_interno = '" & CInt(txt_id_cancelar_item.Text) & "'")
 
                 ' The panel is hidden only after a delete. When no record is found it stays open
                 ' so another code can be typed.

@@ -565,6 +565,8 @@ Partial Public Class frm_cad_caixa
         ' The exclusion record is written only if the item exists, but the delete below runs in
         ' every case.
         If TB.RecordCount > 0 Then
+            ' The kitchen's printer of the item, named before its cancellation slip is printed there.
+            wPortaSaida = TB.Fields("porta_saida").Value
 
             ' Quantity and amounts swap the comma for a dot so MySQL reads them as numbers, for
             ' example "1,5" becomes "1.5". "E" is stored as the status.

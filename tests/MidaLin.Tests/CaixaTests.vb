@@ -166,6 +166,29 @@ Public Class CaixaTests
         Return saida.Trim()
     End Function
 
+    ' ---- the mail stand-in (stubs/Smtp), on the port the code sends to ----
+
+    Private Shared ReadOnly Emails As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "email-caixa")
+
+    ' Another run may hold the port a moment: it is tried again for a while.
+    Private Shared Function Servidor_De_Email() As Smtp.ServidorSmtp
+        If Directory.Exists(Emails) Then Directory.Delete(Emails, True)
+        Dim servidor As New Smtp.ServidorSmtp(587, Emails, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
+        Dim limite = Date.Now.AddSeconds(60)
+        Do
+            Try
+                servidor.Iniciar()
+                Return servidor
+            Catch ex As Net.Sockets.SocketException When Date.Now < limite
+                Threading.Thread.Sleep(500)
+            End Try
+        Loop
+    End Function
+
+    Private Shared Function Mensagens() As List(Of String)
+        Return Directory.GetFiles(Emails, "*.eml").OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f)).ToList()
+    End Function
+
     ' ---- the jobs ----
 
     <Fact>
@@ -675,5 +698,75 @@ Public Class CaixaTests
         caixa.bt_fechar_mesa.PerformClick()
         Assert.Equal("Refrigerante" & vbTab & "2" & vbLf & "X-Burguer" & vbTab & "2",
                      Env.Sql("select descricao_produto, sum(quantidade) from comanda_b where pago = 'Sim' group by descricao_produto order by 1"))
+    End Sub
+    <Fact>
+    Public Sub Cancelar_item_e_mesa_com_motivo_senha_via_da_cozinha_e_email_ao_dono()
+        Env.Sql("update empresa set solicita_senha_cancelamento_item = 'Sim', email_cancelamento_produto = 'Sim', " &
+                "pergunta_imprimir_cancelamento_cozinha = 'Sim', imprimir_cancelamento = 'Sim'")
+        Dim email = Servidor_De_Email()
+        Try
+            Dim caixa = Abrir_Caixa()
+            Lancar(caixa, "1", "1", "2")
+            Lancar(caixa, "1", "2", "1")
+            Lancar(caixa, "2", "2", "2")
+            Dim senha = ""
+            Acoes("frm_cad_caixa_senha_cancelamento") = Sub(f)
+                                                             Dim cancelar = DirectCast(f, frm_cad_caixa_senha_cancelamento)
+                                                             cancelar.txt_usuario.Text = "GERENTE"
+                                                             cancelar.txt_senha.Text = senha
+                                                             cancelar.bt_entrar.PerformClick()
+                                                         End Sub
+
+            ' Table 2 as a whole, with the reason and a manager's password. (Mono cannot make the password
+            ' screen an MDI child once it was shown as a dialog, so the table goes first.)
+            Abrir_Mesa(caixa, "0002")
+            Respostas.Enqueue("mesa foi embora")
+            caixa.Button18.PerformClick()
+            Dim cancelar_mesa = Forms.frm_cad_caixa_senha_cancelamento
+            Assert.True(cancelar_mesa.Visible)
+            cancelar_mesa.txt_usuario.Text = "GERENTE"
+            cancelar_mesa.txt_senha.Text = "999"
+            cancelar_mesa.bt_entrar.PerformClick()
+            Assert.Equal("0", Env.Sql("select count(*) from comanda_b_temp where id_referencia = '0002'"))
+            Assert.Equal("Nao", Env.Sql("select mesa_aberta from mesa where id_mesa = '0002'"))
+
+            ' Then the X-Burguers of table 1: the reason, then a manager's password; a wrong one is refused.
+            Abrir_Mesa(caixa, "0001")
+            Clique_Celula(caixa.dbg_itens, 1, 0)
+            senha = "111"
+            Respostas.Enqueue("cliente desistiu")
+            caixa.bt_cancelar_item.PerformClick()
+            Assert.Equal("Senha ou usuário inválidos.", Dialogs.Shown.Last())
+            Assert.Equal("2", Env.Sql("select count(*) from comanda_b_temp"))
+            Dialogs.Shown.Clear()
+            senha = "999"
+            Respostas.Enqueue("cliente desistiu")
+            caixa.bt_cancelar_item.PerformClick()
+            Assert.Equal({"Deseja excluir o item?", "Imprimir via de cancelamento na cozinha?"}, Dialogs.Shown)
+            Assert.Equal("0001" & vbTab & "Refrigerante", Env.Sql("select id_referencia, descricao_produto from comanda_b_temp where id_referencia = '0001'"))
+            Assert.Equal("6,00", caixa.txt_valor_total.Text)
+
+            Assert.Equal("0001" & vbTab & "2" & vbTab & "X-Burguer" & vbTab & "cliente desistiu" & vbLf &
+                         "0002" & vbTab & "2" & vbTab & "Refrigerante" & vbTab & "Cancelamento total da mesa",
+                         Env.Sql("select id_referencia, quantidade, descricao_produto, motivo_cancelamento from itens_excluidos order by id_referencia"))
+            ' The cashier's slips, the kitchen's cancellation on the product's printer, the owner's e-mails.
+            Dim slips = Impresso("CX_Caixa")
+            Assert.Contains("CANCELAMENTO DE MESA", slips(0))
+            Assert.Contains("2 Refrigerante", slips(0))
+            Assert.Contains("CANCELAMENTO DE PRODUTO DA MESA", slips(1))
+            Assert.Contains("2 - X-Burguer", slips(1))
+            Assert.Contains("cliente desistiu", slips(1))
+            Dim cozinha = Impresso("CX_Cozinha").Single()
+            Assert.Contains("Descrição X-Burguer", cozinha)
+            Dim correio = Mensagens()
+            Assert.Equal(2, correio.Count)
+            Assert.Contains("Subject: Cancelamento de Mesa/Delivery no caixa de numero:000000001", correio(0))
+            Assert.Contains("dono@restaurante.example", correio(0))
+            Assert.Contains("mesa foi embora", correio(0))
+            Assert.Contains("Subject: Cancelamento de produto no caixa de numero:000000001", correio(1))
+            Assert.Contains("pelo seguinte motivo cliente desistiu", correio(1))
+        Finally
+            email.Parar()
+        End Try
     End Sub
 End Class
