@@ -40,7 +40,7 @@ CREATE TABLE IF NOT EXISTS `caixa` (
   `debito_visa` decimal(12,2) DEFAULT 0,
   `hora_abertura` varchar(30) DEFAULT '',
   `hora_fechamento` varchar(10) DEFAULT '',
-  `id_caixa` varchar(20) DEFAULT '',
+  `id_caixa` int DEFAULT 0,
   `id_referencia` varchar(20) DEFAULT '',
   `id_usuario` varchar(20) DEFAULT '',
   `observacao` varchar(254) DEFAULT '',

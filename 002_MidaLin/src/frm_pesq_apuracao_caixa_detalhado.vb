@@ -98,9 +98,8 @@ Public Class frm_pesq_apuracao_caixa_detalhado
         Next
     End Sub
     Private Sub Bloqueando_Colunas()
-        ' A name lookup in the column collection ignores case, so "referencia" finds the
-        ' Referencia column.
-        dbg_grid_detalhado.Columns("referencia").ReadOnly = True
+        ' Mono looks a column up by its name with its letter case (Windows ignores it).
+        dbg_grid_detalhado.Columns("Referencia").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorTotal").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorDesconto").ReadOnly = True
         dbg_grid_detalhado.Columns("ValorDinheiro").ReadOnly = True

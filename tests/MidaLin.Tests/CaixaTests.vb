@@ -126,8 +126,10 @@ Public Class CaixaTests
         caixa.bt_salvar_item.PerformClick()
     End Sub
 
+    ' A bill opened by its table (or phone) number typed in and left.
     Private Shared Sub Abrir_Mesa(ByVal caixa As frm_cad_caixa, ByVal mesa As String)
-        Clicar(caixa.flow_mesas.Controls(mesa))
+        caixa.txt_comanda.Text = mesa
+        Sair(caixa.txt_comanda)
     End Sub
 
     ' ---- the printer stand-ins ----
@@ -145,13 +147,14 @@ Public Class CaixaTests
         Next
     End Sub
 
-    ' The pages the queue printed, as text, in print order.
-    Private Shared Function Impresso(ByVal fila As String) As List(Of String)
-        Dim limite = Date.Now.AddSeconds(60)
-        Do While Executar("lpstat", "-o " & fila) <> "" AndAlso Date.Now < limite
+    ' The pages the queue printed (as many as are expected), as text, in print order.
+    Private Shared Function Impresso(ByVal fila As String, Optional ByVal quantos As Integer = 1) As List(Of String)
+        Dim pasta = Path.Combine(Impressos, fila)
+        Dim limite = Date.Now.AddSeconds(30)
+        Do While (Directory.GetFiles(pasta, "*.pdf").Length < quantos OrElse Executar("lpstat", "-o " & fila) <> "") AndAlso Date.Now < limite
             Threading.Thread.Sleep(200)
         Loop
-        Return Directory.GetFiles(Path.Combine(Impressos, fila), "*.pdf").
+        Return Directory.GetFiles(pasta, "*.pdf").
             OrderBy(Function(f) CInt(Text.RegularExpressions.Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).
             Select(Function(f) Text.RegularExpressions.Regex.Replace(Executar("pdftotext", "-layout """ & f & """ -"), "[ \t]+", " ")).ToList()
     End Function
@@ -253,10 +256,10 @@ Public Class CaixaTests
 
         ' One tile per open table and per unpaid delivery; a tile opens its bill.
         Assert.Equal({"0001", "0002", "11999990000"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
-        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.flow_mesas.Controls("0001"))
         Assert.Equal("0001", caixa.txt_comanda.Text)
         Assert.Equal({"X-Burguer", "Refrigerante"}, caixa.dbg_itens.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
-        Abrir_Mesa(caixa, "0002")
+        Clicar(caixa.flow_mesas.Controls("0002"))
         Assert.Equal("18,00", caixa.txt_valor_total.Text)
 
         ' A delivery order is its phone: its items and its delivery fee; the customer by phone.
@@ -568,7 +571,7 @@ Public Class CaixaTests
         Assert.Equal("15.00", Env.Sql("select pagamento_parcial from mesa where id_mesa = '0001'"))
         Assert.Equal("PP" & vbTab & "10.00" & vbTab & "0.00" & vbLf & "PP" & vbTab & "0.00" & vbTab & "5.00",
                      Env.Sql("select status_pagamento, valor_dinheiro, valor_cartao_debito from caixa"))
-        Dim recibos = Impresso("CX_Caixa")
+        Dim recibos = Impresso("CX_Caixa", 2)
         Assert.Equal(2, recibos.Count)
         Assert.Contains("PAGAMENTO PARCIAL", recibos(0))
         Assert.Contains("Dinheiro 10,00", recibos(0))
@@ -750,7 +753,7 @@ Public Class CaixaTests
                          "0002" & vbTab & "2" & vbTab & "Refrigerante" & vbTab & "Cancelamento total da mesa",
                          Env.Sql("select id_referencia, quantidade, descricao_produto, motivo_cancelamento from itens_excluidos order by id_referencia"))
             ' The cashier's slips, the kitchen's cancellation on the product's printer, the owner's e-mails.
-            Dim slips = Impresso("CX_Caixa")
+            Dim slips = Impresso("CX_Caixa", 2)
             Assert.Contains("CANCELAMENTO DE MESA", slips(0))
             Assert.Contains("2 Refrigerante", slips(0))
             Assert.Contains("CANCELAMENTO DE PRODUTO DA MESA", slips(1))
@@ -768,5 +771,101 @@ Public Class CaixaTests
         Finally
             email.Parar()
         End Try
+    End Sub
+    <Fact>
+    Public Sub Entrada_de_dinheiro_e_saida_como_despesa()
+        Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Distribuidora')")
+        Dim caixa = Abrir_Caixa()
+
+        Acoes("frm_cad_caixa_entrada") = Sub(f)
+                                              Dim entrada = DirectCast(f, frm_cad_caixa_entrada)
+                                              entrada.txt_valor_sangria.Text = "20"
+                                              Sair(entrada.txt_valor_sangria)
+                                              entrada.txt_motivo_sangria.Text = "Reforco de troco"
+                                              entrada.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_entrada_avulsa.PerformClick()
+
+        ' A withdrawal as an expense of a kind added on the spot.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.cmb_motivo_sangria.Text = "Gas"
+                                              saida.bt_adicionar_tipo_despesa.PerformClick()
+                                              saida.cmb_motivo_sangria.Text = "Gas"
+                                              saida.txt_valor_sangria.Text = "30"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+        ' Paid to a supplier; the amount and the reason are asked for first.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                              saida.txt_valor_sangria.Text = "12,5"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                              saida.opt_fornecedor.Checked = True
+                                              saida.cmb_motivo_sangria.Text = "Distribuidora"
+                                              saida.txt_valor_sangria.Text = "12,5"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+        Assert.Equal({"Informe o valor para a sangria.", "Informe o motivo da sangria."}, Dialogs.Shown.Skip(1))
+
+        Assert.Equal("20.00" & vbTab & "0.00" & vbTab & "Reforco de troco" & vbLf & "0.00" & vbTab & "30.00" & vbTab & "Gas" & vbLf & "0.00" & vbTab & "12.50" & vbTab & "Distribuidora",
+                     Env.Sql("select valor_entrada, valor_sangria, observacao from caixa where id_caixa = '000000001'"))
+        Assert.Equal("Gas" & vbTab & "30.00" & vbTab & "de" & vbTab & "1" & vbLf & "Distribuidora" & vbTab & "12.50" & vbTab & "fo" & vbTab & "000001",
+                     Env.Sql("select desc_despesa, valor, tipo_despesa, id_despesa from movimento_despesa order by id_interno"))
+        Dim recibos = Impresso("CX_Caixa", 3)
+        Assert.Equal(3, recibos.Count)
+        Assert.Contains("Entrada de caixa", recibos(0))
+        Assert.Contains("Valor R$: 20,00", recibos(0))
+        Assert.Contains("Sangria de caixa", recibos(1))
+        Assert.Contains("Obs: Gas", recibos(1))
+    End Sub
+
+    <Fact>
+    Public Sub Conferir_o_caixa_e_os_recebimentos_no_meio_do_turno()
+        Dim caixa = Abrir_Caixa("100,00")
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "2", "2", "1")
+        Lancar(caixa, "3", "2", "2")
+        Abrir_Mesa(caixa, "0001")
+        caixa.txt_valor_dinheiro.Text = "30"
+        Sair(caixa.txt_valor_dinheiro)
+        caixa.bt_fechar_mesa.PerformClick()
+        Abrir_Mesa(caixa, "0002")
+        Clicar(caixa.Label9)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Dim valores As New Dictionary(Of String, String)
+        Acoes("frm_pesq_conferir_caixa") = Sub(f)
+                                                For Each c In Todos(f).Where(Function(x) x.Name.StartsWith("lbl"))
+                                                    valores(c.Name) = c.Text
+                                                Next
+                                                f.Close()
+                                            End Sub
+        caixa.bt_aferir.PerformClick()
+        Assert.Equal("100,00", valores("lbl_valor_abertura"))
+        Assert.Equal("27,50", valores("lbl_valor_dinheiro"))
+        Assert.Equal("6,00", valores("lbl_valor_cartao_debito"))
+        Assert.Equal("2,50", valores("lbl_valor_outras_entradas"))
+        Assert.Equal("33,50", valores("lbl_valor_total"))
+        Assert.Equal("2", valores("lblQuantidadeRecebimento"))
+        Assert.Equal("12,00", valores("lbl_valor_aberto"))
+        Assert.Equal("1", Env.Sql("select count(*) from log where movimento like 'Solicitado confer%ncia de valores do caixa.'"))
+
+        ' The receipts of this register, one line each, then a blank line and their totals.
+        Dim linhas As New List(Of String)
+        Acoes("frm_pesq_apuracao_caixa_detalhado") = Sub(f)
+                                                          Dim recebidos = DirectCast(f, frm_pesq_apuracao_caixa_detalhado)
+                                                          For Each r As DataGridViewRow In recebidos.dbg_grid_detalhado.Rows
+                                                              linhas.Add(CStr(r.Cells(0).Value) & " " & CStr(r.Cells(1).Value))
+                                                          Next
+                                                          f.Close()
+                                                      End Sub
+        caixa.Button4.PerformClick()
+        Assert.Equal({"0001 27,50", "0002 6,00", " ", " 33,50", " "}, linhas)
     End Sub
 End Class
