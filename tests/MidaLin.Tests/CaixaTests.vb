@@ -868,4 +868,132 @@ Public Class CaixaTests
         caixa.Button4.PerformClick()
         Assert.Equal({"0001 27,50", "0002 6,00", " ", " 33,50", " "}, linhas)
     End Sub
+    <Fact>
+    Public Sub Fechar_o_caixa_com_valores_contados_arquivo_impressora_e_email_ao_dono()
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL', imp_resumo_caixa = 'Sim', " &
+                "email_fechamento_de_caixa = 'Sim', solicitar_valor_fechamento_caixa = 'Sim', separar_cartao = 'Sim', imprimir_itens_cancelados = 'Sim'")
+        Dim email = Servidor_De_Email()
+        Try
+            ' With no register open there is nothing to close.
+            Dim menu = Menu_do_Master()
+            Dialogs.OnForm = AddressOf Responder
+            menu.bt_caixa.PerformClick()
+            Dim caixa = Forms.frm_cad_caixa
+            caixa.bt_fechar_caixa.PerformClick()
+            Assert.Equal("Operação não permitida quando o caixa não esta aberto.", Dialogs.Shown.Last())
+
+            caixa.cmb_turno.Text = "NOITE"
+            caixa.txt_usuario.Text = "ANA"
+            caixa.txt_senha.Text = "123"
+            Respostas.Enqueue("50,00")
+            caixa.bt_abrir.PerformClick()
+            Lancar(caixa, "1", "1", "2")
+            Lancar(caixa, "1", "2", "1")
+            Lancar(caixa, "2", "2", "1")
+            Abrir_Mesa(caixa, "0001")
+            caixa.txt_valor_dinheiro.Text = "40"
+            Sair(caixa.txt_valor_dinheiro)
+            caixa.bt_fechar_mesa.PerformClick()
+            Abrir_Mesa(caixa, "0002")
+            caixa.txt_valor_cartao_debito.Text = "6"
+            Sair(caixa.txt_valor_cartao_debito)
+            caixa.bt_elo.PerformClick()
+            caixa.bt_fechar_mesa.PerformClick()
+            Acoes("frm_cad_caixa_entrada") = Sub(f)
+                                                  Dim entrada = DirectCast(f, frm_cad_caixa_entrada)
+                                                  entrada.txt_valor_sangria.Text = "20"
+                                                  entrada.bt_salvar.PerformClick()
+                                              End Sub
+            caixa.bt_entrada_avulsa.PerformClick()
+            Env.Sql("insert into itens_excluidos(id_caixa, id_referencia, quantidade, descricao_produto, status) values ('000000001', '0003', 1, 'Suco', 'E')")
+
+            ' The cashier is asked what is in the drawer before the register closes.
+            caixa.bt_fechar_caixa.PerformClick()
+            Dim contado = Forms.frm_caixa_confirma_valor
+            Assert.True(contado.Visible)
+            contado.txt_valor_dinheiro.Text = "30"
+            Sair(contado.txt_valor_dinheiro)
+            contado.txt_valor_cartao_debito.Text = "6"
+            Sair(contado.txt_valor_cartao_debito)
+            contado.txt_valor_entrada.Text = "20"
+            Sair(contado.txt_valor_entrada)
+            contado.bt_fechar_caixa.PerformClick()
+
+            Assert.False(caixa.Visible)
+            Assert.Equal("Fechado" & vbTab & "39.50" & vbTab & "33.50" & vbTab & "6.00" & vbTab & "6.00" & vbTab & "20.00" & vbTab & "2.50",
+                         Env.Sql("select status, valor_total, valor_dinheiro, valor_cartao_debito, debito_elo, valor_entrada, valor_garcom from caixa_af"))
+            ' Saved to its file, copied to the cashier's printer, mailed to the owner.
+            Assert.Equal("1", Env.Sql("select caminho_arquivo like 'c:_MidaLin_Caixa_%FC.txt' from caixa_af"))
+            Dim arquivo = Env.Sql("select substring_index(caminho_arquivo, char(92), -1) from caixa_af")
+            Dim fechamento = File.ReadAllText("c:/MidaLin/Caixa/" & arquivo)
+            Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
+            Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
+            Assert.Contains("Valor de ABERTURA..........R$    50,00", fechamento)
+            Assert.Contains("Valor em Dinheiro..........R$    33,50", fechamento)
+            Assert.Contains("Valor em Cartao Debito.....R$     6,00", fechamento)
+            Assert.Contains("Valor em Entrada...........R$    20,00", fechamento)
+            Assert.Contains("Valor Total................R$    59,50", fechamento)
+            Assert.Contains("Valor de venda.............R$    39,50", fechamento)
+            Assert.Contains("Dif Dinheiro...............R$    -3,50", fechamento)
+            Assert.Contains("000003       1   E Suco", fechamento)
+            Dim correio = Mensagens().Single()
+            Assert.Contains("Subject: Fechamento do caixa n.000000001", correio)
+            Assert.Contains(arquivo, correio)
+            Assert.Equal("0", Env.Sql("select count(*) from comanda_b_temp"))
+        Finally
+            email.Parar()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub Fechar_o_caixa_na_impressora_termica_e_depois_na_tela()
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'TERMICA', imprimir_itens_cancelados = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "2", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Abrir_Mesa(caixa, "0002")
+        Clicar(caixa.Label10)
+        caixa.bt_fechar_mesa.PerformClick()
+        Env.Sql("insert into itens_excluidos(id_caixa, id_referencia, quantidade, descricao_produto, status) values ('000000001', '0003', 1, 'Suco', 'E')")
+
+        caixa.bt_fechar_caixa.PerformClick()
+
+        Assert.Equal("Deseja realmente fechar o caixa?", Dialogs.Shown.Last())
+        Assert.Equal("Fechado" & vbTab & "33.50" & vbTab & "27.50" & vbTab & "6.00", Env.Sql("select status, valor_total, valor_dinheiro, valor_cartao_credito from caixa_af"))
+        Dim termica = Impresso("CX_Caixa").Single()
+        Assert.Contains("FECHAMENTO DE CAIXA 000000001", termica)
+        Assert.Contains("Valor de ABERTURA..........R$ 50,00", termica)
+        Assert.Contains("Valor em Dinheiro..........R$ 27,50", termica)
+        Assert.Contains("Valor em Cartao Credito....R$ 6,00", termica)
+        Assert.Contains("Valor Total................R$ 33,50", termica)
+        Assert.Contains("Valor Total + Abertura.....R$ 83,50", termica)
+        Assert.Contains("Valor de Taxa Servico......R$ 2,50", termica)
+        Assert.Contains("000003 1 E Suco", termica)
+
+        ' The next register, closed on the screen.
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Nao'")
+        Dialogs.Shown.Clear()
+        Forms.frm_menu.bt_caixa.PerformClick()
+        caixa = Forms.frm_cad_caixa
+        caixa.cmb_turno.Text = "NOITE"
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        Respostas.Enqueue("30,00")
+        caixa.bt_abrir.PerformClick()
+        Assert.Equal("000000002", caixa.lbl_prox_caixa.Text)
+        Lancar(caixa, "3", "2", "2")
+        Abrir_Mesa(caixa, "0003")
+        Clicar(caixa.Label8)
+        caixa.bt_fechar_mesa.PerformClick()
+        caixa.bt_fechar_caixa.PerformClick()
+
+        Dim tela = Forms.frm_rel_fechamento_caixa
+        Assert.True(tela.Visible)
+        Dim linhas = tela.lst_fechamento_caixa.Items.Cast(Of ListViewItem).Select(Function(l) l.Text & "=" & If(l.SubItems.Count > 1, l.SubItems(1).Text, "")).ToList()
+        Assert.Contains("FECHAMENTO DE CAIXA=000000002", linhas)
+        Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
+        Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
+    End Sub
 End Class
