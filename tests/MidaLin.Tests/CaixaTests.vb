@@ -996,4 +996,35 @@ Public Class CaixaTests
         Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
         Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
     End Sub
+    <Fact>
+    Public Sub Reimprimir_um_fechamento_de_caixa()
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "2")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        caixa.bt_fechar_caixa.PerformClick()
+        Dim arquivo = Env.Sql("select substring_index(caminho_arquivo, char(92), -1) from caixa_af")
+        Dim fechamento = File.ReadAllText("c:/MidaLin/Caixa/" & arquivo)
+        File.Delete("c:/MidaLin/impressoras/caixa.txt")
+
+        ' Meu Negócio > Pesquisa Apuração Caixa: the saved closing is picked and goes to the printer again.
+        Dim escolhido = ""
+        Acoes("") = Sub(f)
+                        If escolhido <> "" Then
+                            Todos(f).OfType(Of ComboBox)().First(Function(c) c.Text = "Nome do arquivo").Text = escolhido
+                            Todos(f).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                        End If
+                    End Sub
+        Forms.frm_menu.ApuraçãoCaixaToolStripMenuItem.PerformClick()
+        Dim apuracao = Forms.frm_pesq_apuracao_caixa
+        apuracao.bt_reimprimir_caixa.PerformClick()
+        Assert.Equal("Não foi informado nenhum arquivo para reimpressão.", Dialogs.Shown.Last())
+        Assert.False(File.Exists("c:/MidaLin/impressoras/caixa.txt"))
+        escolhido = Path.GetFullPath("c:/MidaLin/Caixa/" & arquivo)
+        apuracao.bt_reimprimir_caixa.PerformClick()
+        Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
+        Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
+    End Sub
 End Class
