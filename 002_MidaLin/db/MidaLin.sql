@@ -11,6 +11,8 @@
 -- Loading twice is harmless: every object is created only if missing and the first-run rows are
 -- inserted only when absent.  Load with: mariadb -uroot -proot < MidaLin.sql
 
+-- The file is UTF-8, whatever character set the client would take from its locale.
+SET NAMES utf8mb4;
 CREATE DATABASE IF NOT EXISTS `MidaLin` DEFAULT CHARACTER SET utf8mb4;
 USE `MidaLin`;
 

@@ -1027,4 +1027,70 @@ Public Class CaixaTests
         Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
         Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
     End Sub
+    <Fact>
+    Public Sub Cupom_SAT_da_venda_no_caixa_e_cancelamento_da_ultima_venda()
+        Env.Sql("update empresa set impfiscal = 'SAT', impressora_sat = 'CX_SAT', imp_cupom_aut = 'Sim', fechar_conta_emissao_cupom = 'Sim', " &
+                "nome_fantasia = 'Restaurante', endereco = 'Rua A', numero_predio = '10', bairro = 'Centro', cidade = 'Sao Paulo', cep = '01001000', ie = '111111111111'")
+        Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim', ncm = '21069090' where id_produto = '000001'")
+        Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim' where id_produto = '000002'")
+        Dim pasta = Now.ToString("yyyyMM")
+        For Each f In Directory.GetFiles("c:/MidaLin/SAT", "*.xml", SearchOption.AllDirectories)
+            File.Delete(f)
+        Next
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Acoes("frm_cad_caixa_cupom_fiscal") = Sub(f)
+                                                   Dim cupom = DirectCast(f, frm_cad_caixa_cupom_fiscal)
+                                                   Assert.True(cupom.chk_imp_cupom_fiscal.Checked)
+                                                   Assert.True(cupom.chk_taxa_servico.Checked)
+                                                   cupom.txt_cpf.Text = "12345678909"
+                                                   cupom.Button11.PerformClick()
+                                               End Sub
+
+        ' A product with no NCM stops the coupon.
+        caixa.Button10.PerformClick()
+        Assert.Equal("Falta o NCM do produto de código 000002", Dialogs.Shown.Last())
+        Assert.Empty(Directory.GetFiles("c:/MidaLin/SAT/CaixadeEntrada/" & pasta))
+
+        ' The sale's CF-e goes to the SAT, is approved, kept, printed, and the bill is closed.
+        Env.Sql("update produto set ncm = '22021000' where id_produto = '000002'")
+        caixa.Button10.PerformClick()
+        Assert.True(File.Exists("c:/MidaLin/SAT/CaixadeEntrada/" & pasta & "/000001-CFe.xml"))
+        Dim aprovado = Directory.GetFiles("c:/MidaLin/SAT/aprovados/" & pasta, "CFe*.xml").Single()
+        Dim chave = Path.GetFileNameWithoutExtension(aprovado)
+        Dim cfe = File.ReadAllText(aprovado)
+        Assert.Contains("<xProd>X-Burguer</xProd>", cfe)
+        Assert.Contains("<xProd>Taxa de servico</xProd>", cfe)
+        Assert.Contains("<vCFe>33.50</vCFe>", cfe)
+        Assert.Equal(chave.Substring(34, 6) & vbTab & "12345678909" & vbTab & "33.50", Env.Sql("select codigo_cupom, cpf, valor from cupom_fiscal"))
+        Assert.Equal("2", Env.Sql("select prox_cupom from empresa"))
+        Assert.Equal("33.50", Env.Sql("select valor_total from caixa"))
+        Assert.Equal("Nao", Env.Sql("select mesa_aberta from mesa where id_mesa = '0001'"))
+        Dim extrato = Impresso("CX_SAT").Single()
+        Assert.Contains("CUPOM FISCAL ELETRONICO - SAT", extrato)
+        Assert.Contains("CPF/CNPJ do Consumidor : 12345678909", extrato)
+        Assert.Contains("003 999999 Taxa de servico", extrato)
+        Assert.Contains("Total 33.50", extrato)
+
+        ' The last sale cancelled from the same screen (opened with an amount, as no bill is open).
+        caixa.Button10.PerformClick()
+        Assert.Equal("Informe como será feito o recebimento do consumo. ", Dialogs.Shown.Last())
+        caixa.txt_valor_dinheiro.Text = "1"
+        Acoes("frm_cad_caixa_cupom_fiscal") = Sub(f)
+                                                   Dim cupom = DirectCast(f, frm_cad_caixa_cupom_fiscal)
+                                                   cupom.txt_cpf.Text = "12345678909"
+                                                   cupom.Button17.PerformClick()
+                                                   cupom.Button12.PerformClick()
+                                               End Sub
+        caixa.Button10.PerformClick()
+        Dim cancelamento = Directory.GetFiles("c:/MidaLin/SAT/aprovados/" & pasta, "*_CANCELAMENTO.xml").Single()
+        Assert.Contains("chCanc=""" & chave & """", File.ReadAllText(cancelamento))
+        Assert.Equal("0", Env.Sql("select count(*) from cupom_fiscal"))
+        Dim extratos = Impresso("CX_SAT", 2)
+        Assert.Contains("CANCELAMENTO", extratos(1))
+        Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 33.50", extratos(1))
+    End Sub
 End Class
