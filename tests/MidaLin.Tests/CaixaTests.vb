@@ -1093,4 +1093,30 @@ Public Class CaixaTests
         Assert.Contains("CANCELAMENTO", extratos(1))
         Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 33.50", extratos(1))
     End Sub
+    <Fact>
+    Public Sub Pedido_do_garcom_no_LorsaRio_aparece_na_mesa_do_caixa()
+        Env.Sql("insert into usuario(id_usuario, nome, funcionario_ativo, acesso_sistema) values ('000001', 'JOAO', 'Sim', 'Sim')")
+        Dim caixa = Abrir_Caixa()
+
+        ' The waiter's order for table 2 on the order-entry screen of 007_LorsaRio.
+        Dim pdv = LorsaRio.My.MyProject.Forms.frm_cad_pdv
+        pdv.Show()
+        pdv.txt_id_garcom.Text = "000001"
+        pdv.txt_id_comanda.Text = "0002"
+        For Each item In {({"1", "2,00"}), ({"2", "1,00"})}
+            pdv.txt_id_produto.Text = item(0)
+            pdv.Consultar_Produto_Geral()
+            pdv.txt_quantidade.Text = item(1)
+            pdv.bt_incluir.PerformClick()
+        Next
+        pdv.bt_lancar.PerformClick()
+
+        Abrir_Mesa(caixa, "2")
+        Assert.Equal({"X-Burguer", "Refrigerante"}, caixa.dbg_itens.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+        Assert.Equal("31,00", caixa.txt_valor_sub_total.Text)
+        Assert.Equal("33,50", caixa.txt_valor_total.Text)
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Assert.Equal("0002" & vbTab & "33.50", Env.Sql("select id_referencia, valor_total from caixa"))
+    End Sub
 End Class
