@@ -19,9 +19,11 @@ Public Class CaixaTests
     Public Sub New()
         Env.Prepare()
         Env.FreshDatabase()
-        ' The installed printer the cashier prints to without naming one (CUPS takes PRINTER).
-        Environment.SetEnvironmentVariable("PRINTER", "CX_Caixa")
         Preparar_Filas()
+        ' The installed printer the cashier prints to without naming one: CUPS takes PRINTER, Mono
+        ' reads it again when it lists the printers.
+        Environment.SetEnvironmentVariable("PRINTER", "CX_Caixa")
+        Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
         For Each f In Directory.GetFiles("c:/MidaLin/impressoras").Concat(Directory.GetFiles("c:/MidaLin/Caixa"))
             File.Delete(f)
         Next
@@ -38,6 +40,8 @@ Public Class CaixaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Fechar_Telas()
+        Environment.SetEnvironmentVariable("PRINTER", Nothing)
+        Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
     End Sub
 
     ' ---- how a user drives the screens ----
@@ -337,6 +341,17 @@ Public Class CaixaTests
         Sair(caixa.txt_quantidade)
         caixa.bt_salvar_item.PerformClick()
 
+        ' A code that is no product's opens the search by description.
+        caixa.txt_id_produto.Text = "Pa"
+        Sair(caixa.txt_id_produto)
+        Dim busca = Forms.frm_cad_caixa_produto
+        Assert.True(busca.Visible)
+        Duplo_Clique(busca.dbg_produto, 1, 0)
+        Assert.False(busca.Visible)
+        Sair(caixa.txt_id_produto)
+        Assert.Equal("Pao", caixa.lbl_nome_produto.Text)
+        caixa.bt_salvar_item.PerformClick()
+
         ' A product not for sale is refused.
         caixa.txt_id_produto.Text = "5"
         Sair(caixa.txt_id_produto)
@@ -344,9 +359,10 @@ Public Class CaixaTests
 
         ' The items wait, not printed, for the print manager, each with its printer.
         Assert.Equal("0001" & vbTab & "X-Burguer" & vbTab & "2.00" & vbTab & "15.50" & vbTab & "31.00" & vbTab & "   1-bacon/sem cebola" & vbTab & "Nao" & vbTab & "CX_Cozinha" & vbLf &
-                     "0001" & vbTab & "Refrigerante" & vbTab & "3.00" & vbTab & "6.00" & vbTab & "18.00" & vbTab & "" & vbTab & "Nao",
+                     "0001" & vbTab & "Refrigerante" & vbTab & "3.00" & vbTab & "6.00" & vbTab & "18.00" & vbTab & "" & vbTab & "Nao" & vbTab & "" & vbLf &
+                     "0001" & vbTab & "Pao" & vbTab & "1.00" & vbTab & "1.00" & vbTab & "1.00" & vbTab & "" & vbTab & "Nao",
                      Env.Sql("select id_referencia, descricao_produto, quantidade, valor_unitario, valor_total, replace(replace(observacao, char(13), ''), char(10), '/'), impresso, porta_saida from comanda_b_temp order by id_interno"))
-        Assert.Equal("2", Env.Sql("select count(*) from comanda_b where pago = 'Nao'"))
+        Assert.Equal("3", Env.Sql("select count(*) from comanda_b where pago = 'Nao'"))
 
         ' The table's note, kept on the table and shown when its bill is opened again.
         Acoes("frm_cad_caixa_observacao_mesa") =
@@ -384,6 +400,9 @@ Public Class CaixaTests
         Assert.Contains("CHAVE PIX: pix@restaurante.example", conta)
         Assert.Contains("2P = 16,75 3P = 11,17 4P = 8,38", conta)
         Assert.Contains("5P = 6,70 6P = 5,58 7P = 4,79", conta)
+        ' The Pix QR picture (c:\MidaLin\qrpix.jpg) is on the page.
+        Dim pdf = Directory.GetFiles(Path.Combine(Impressos, "CX_Caixa"), "*.pdf").Single()
+        Assert.Equal(3, Executar("pdfimages", "-list """ & pdf & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length)
         Assert.Equal("e", Env.Sql("select pedido_fechamento from mesa where id_mesa = '0001'"))
 
         ' An item launched elsewhere after the bill was opened: the screen must be brought up to date.
@@ -392,6 +411,22 @@ Public Class CaixaTests
         caixa.bt_imprimir_conta.PerformClick()
         Assert.Equal("Atualize a conta para a impressão.", Dialogs.Shown.Last())
         Assert.Single(Impresso("CX_Caixa"))
+    End Sub
+
+    <Fact>
+    Public Sub Taxa_de_servico_so_dos_produtos_com_taxa_e_nunca_na_mesa_isenta()
+        Env.Sql("update empresa set mesa_isenta = '0003', percentual_garcom = 12")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Lancar(caixa, "1", "2", "1")
+        Lancar(caixa, "3", "1", "1")
+
+        Abrir_Mesa(caixa, "1")
+        Assert.Equal("3,00", caixa.txt_valor_garcom.Text)
+        Assert.Equal("34,00", caixa.txt_valor_total.Text)
+        Abrir_Mesa(caixa, "3")
+        Assert.Equal("0,00", caixa.txt_valor_garcom.Text)
+        Assert.Equal("12,50", caixa.txt_valor_total.Text)
     End Sub
 
     <Fact>
