@@ -118,15 +118,14 @@ Public Class CaixaTests
         Return caixa
     End Function
 
-    ' A product launched on a table: its code, the quantity, a note, then "Lançar Produto".
-    Private Shared Sub Lancar(ByVal caixa As frm_cad_caixa, ByVal mesa As String, ByVal produto As String, ByVal quantidade As String, Optional ByVal observacao As String = "")
+    ' A product launched on a table: its code, the quantity, then "Lançar Produto".
+    Private Shared Sub Lancar(ByVal caixa As frm_cad_caixa, ByVal mesa As String, ByVal produto As String, ByVal quantidade As String)
         caixa.txt_comanda.Text = mesa
         Sair(caixa.txt_comanda)
         caixa.txt_id_produto.Text = produto
         Sair(caixa.txt_id_produto)
         caixa.txt_quantidade.Text = quantidade
         Sair(caixa.txt_quantidade)
-        caixa.txt_observacao_produto.Text = observacao
         caixa.bt_salvar_item.PerformClick()
     End Sub
 
