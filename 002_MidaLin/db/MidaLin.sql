@@ -42,7 +42,7 @@ CREATE TABLE IF NOT EXISTS `caixa` (
   `debito_visa` decimal(12,2) DEFAULT 0,
   `hora_abertura` varchar(30) DEFAULT '',
   `hora_fechamento` varchar(10) DEFAULT '',
-  `id_caixa` int DEFAULT 0,
+  `id_caixa` int(9) unsigned zerofill DEFAULT 0, -- the receipts screen looks a register up as a number (1), the cashier as 000000001
   `id_referencia` varchar(20) DEFAULT '',
   `id_usuario` varchar(20) DEFAULT '',
   `observacao` varchar(254) DEFAULT '',
