@@ -11,6 +11,8 @@
 -- Loading twice is harmless: every object is created only if missing and the first-run rows are
 -- inserted only when absent.  Load with: mariadb -uroot -proot < MidaLin.sql
 
+-- The file is UTF-8, whatever character set the client would take from its locale.
+SET NAMES utf8mb4;
 CREATE DATABASE IF NOT EXISTS `MidaLin` DEFAULT CHARACTER SET utf8mb4;
 USE `MidaLin`;
 
@@ -40,7 +42,7 @@ CREATE TABLE IF NOT EXISTS `caixa` (
   `debito_visa` decimal(12,2) DEFAULT 0,
   `hora_abertura` varchar(30) DEFAULT '',
   `hora_fechamento` varchar(10) DEFAULT '',
-  `id_caixa` varchar(20) DEFAULT '',
+  `id_caixa` int(9) unsigned zerofill DEFAULT 0, -- the receipts screen looks a register up as a number (1), the cashier as 000000001
   `id_referencia` varchar(20) DEFAULT '',
   `id_usuario` varchar(20) DEFAULT '',
   `observacao` varchar(254) DEFAULT '',
@@ -662,7 +664,7 @@ CREATE TABLE IF NOT EXISTS `mesa` (
   `hora_mesa_final` varchar(10) DEFAULT '',
   `hora_mesa_inicial` time,
   `hora_ultimo_pedido` time,
-  `id_comanda` varchar(20) DEFAULT '',
+  `id_comanda` varchar(20) NOT NULL DEFAULT '',
   `id_mesa` varchar(30) DEFAULT '',
   `mesa_aberta` varchar(10) DEFAULT '',
   `nome_cliente` varchar(100) DEFAULT '',
