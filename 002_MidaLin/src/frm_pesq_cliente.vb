@@ -94,6 +94,8 @@ Public Class frm_pesq_cliente
     ''' </summary>
     Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellContentDoubleClick
         If vOnde_Vou = "frm_cad_caixa" Then
+            ' The cashier's request is answered once; the customer form's own search comes back to it.
+            vOnde_Vou = ""
             vPesquisa_Cliente_Fiado = CStr(dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value)
             frm_cad_caixa.bt_fechar_mesa.Focus()
             Me.Close()

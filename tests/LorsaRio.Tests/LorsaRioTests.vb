@@ -30,11 +30,6 @@ Public Class LorsaRioTests
         Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
         Thread.CurrentThread.CurrentUICulture = New CultureInfo("pt-BR")
         Env.Prepare()
-        ' The table map's picture, as the start copies it into the run folder (the script links it).
-        If Not File.Exists("c:/MidaLin/mesa.jpg") Then
-            File.Copy(Path.Combine(Env.RepoRoot, "007_LorsaRio", "settings", "mesa.jpg"), "c:/MidaLin/mesa.jpg")
-            Process.Start("bash", """" & Path.Combine(Env.RepoRoot, "scripts", "runfolder") & """ .").WaitForExit()
-        End If
         Env.FreshDatabase()
         Env.Sql(Dados)
         Dialogs.Reset()

@@ -20,10 +20,7 @@ Public Class CaixaTests
         Env.Prepare()
         Env.FreshDatabase()
         Preparar_Filas()
-        ' The installed printer the cashier prints to without naming one: CUPS takes PRINTER, Mono
-        ' reads it again when it lists the printers.
-        Environment.SetEnvironmentVariable("PRINTER", "CX_Caixa")
-        Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
+        Usar_Impressora_Padrao()
         For Each f In Directory.GetFiles("c:/MidaLin/impressoras").Concat(Directory.GetFiles("c:/MidaLin/Caixa"))
             File.Delete(f)
         Next
@@ -40,8 +37,6 @@ Public Class CaixaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Fechar_Telas()
-        Environment.SetEnvironmentVariable("PRINTER", Nothing)
-        Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
     End Sub
 
     ' ---- how a user drives the screens ----
@@ -142,7 +137,7 @@ Public Class CaixaTests
 
     Private Shared Sub Preparar_Filas()
         If Not filasProntas Then
-            Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressos & """ CX_Caixa CX_SAT CX_Cozinha")
+            Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressos & """ " & Fila_Padrao & " CX_SAT CX_Cozinha")
             filasProntas = True
         End If
         For Each f In Directory.GetFiles(Impressos, "*.pdf", SearchOption.AllDirectories)
@@ -391,7 +386,7 @@ Public Class CaixaTests
         Abrir_Mesa(caixa, "0001")
         caixa.bt_imprimir_conta.PerformClick()
 
-        Dim conta = Impresso("CX_Caixa").Single()
+        Dim conta = Impresso(Fila_Padrao).Single()
         Assert.Contains("2 X-Burguer 12,50 25,00", conta)
         Assert.Contains("Subtotal.................................................... 31,00", conta)
         Assert.Contains("Taxa de servico (+)................................. 2,50", conta)
@@ -400,7 +395,7 @@ Public Class CaixaTests
         Assert.Contains("2P = 16,75 3P = 11,17 4P = 8,38", conta)
         Assert.Contains("5P = 6,70 6P = 5,58 7P = 4,79", conta)
         ' The Pix QR picture (c:\MidaLin\qrpix.jpg) is on the page.
-        Dim pdf = Directory.GetFiles(Path.Combine(Impressos, "CX_Caixa"), "*.pdf").Single()
+        Dim pdf = Directory.GetFiles(Path.Combine(Impressos, Fila_Padrao), "*.pdf").Single()
         Assert.Equal(3, Executar("pdfimages", "-list """ & pdf & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length)
         Assert.Equal("e", Env.Sql("select pedido_fechamento from mesa where id_mesa = '0001'"))
 
@@ -409,7 +404,7 @@ Public Class CaixaTests
         Env.Sql("insert into comanda_b_temp(id_referencia, descricao_produto, quantidade, valor_unitario, valor_total, pago) values ('0002', 'Refrigerante', 1, 6, 6, 'Nao')")
         caixa.bt_imprimir_conta.PerformClick()
         Assert.Equal("Atualize a conta para a impressão.", Dialogs.Shown.Last())
-        Assert.Single(Impresso("CX_Caixa"))
+        Assert.Single(Impresso(Fila_Padrao))
     End Sub
 
     <Fact>
@@ -469,7 +464,7 @@ Public Class CaixaTests
                      "000004" & vbTab & "C" & vbTab & "0.3" & vbTab & "10" & vbTab & "9.7",
                      Env.Sql("select id_produto, tipo_movimento, quantidade, estoque_anterior, estoque_atual from kardex order by id_produto"))
         ' The receipt of how it was paid.
-        Dim recibo = Impresso("CX_Caixa").Single()
+        Dim recibo = Impresso(Fila_Padrao).Single()
         Assert.Contains("Mesa:0001", recibo)
         Assert.Contains("Total da Conta 30,15", recibo)
         Assert.Contains("Dinheiro 50,00", recibo)
@@ -553,7 +548,7 @@ Public Class CaixaTests
         Assert.Equal("12.00", Env.Sql("select valor_fiado from caixa"))
         Assert.Equal("2", Env.Sql("select prox_ctrec from empresa"))
         ' The slip the customer signs, one copy.
-        Dim via = Impresso("CX_Caixa").Single()
+        Dim via = Impresso(Fila_Padrao).Single()
         Assert.Contains("CONTROLE A RECEBER N.: 000000001", via)
         Assert.Contains("Declaro dever o valor de R$ 12,00", via)
         Assert.Contains("Nome: Mario", via)
@@ -605,7 +600,7 @@ Public Class CaixaTests
         Assert.Equal("15.00", Env.Sql("select pagamento_parcial from mesa where id_mesa = '0001'"))
         Assert.Equal("PP" & vbTab & "10.00" & vbTab & "0.00" & vbLf & "PP" & vbTab & "0.00" & vbTab & "5.00",
                      Env.Sql("select status_pagamento, valor_dinheiro, valor_cartao_debito from caixa"))
-        Dim recibos = Impresso("CX_Caixa", 2)
+        Dim recibos = Impresso(Fila_Padrao, 2)
         Assert.Equal(2, recibos.Count)
         Assert.Contains("PAGAMENTO PARCIAL", recibos(0))
         Assert.Contains("Dinheiro 10,00", recibos(0))
@@ -713,7 +708,7 @@ Public Class CaixaTests
         Assert.Equal("2.00" & vbTab & "12.00", Env.Sql("select quantidade, valor_total from comanda_b_temp where descricao_produto = 'Refrigerante'"))
         Assert.Equal("1" & vbTab & "Refrigerante" & vbTab & "E" & vbTab & "1",
                      Env.Sql("select quantidade, descricao_produto, status, motivo_cancelamento like 'Devolu__o de produto' from itens_excluidos"))
-        Dim devolucao = Impresso("CX_Caixa").Single()
+        Dim devolucao = Impresso(Fila_Padrao).Single()
         Assert.Contains("EXCLUSÃO DE PRODUTO", devolucao)
         Assert.Contains("1 - Refrigerante", devolucao)
         Assert.Equal("37,00", caixa.txt_valor_sub_total.Text)
@@ -787,7 +782,7 @@ Public Class CaixaTests
                          "0002" & vbTab & "2" & vbTab & "Refrigerante" & vbTab & "Cancelamento total da mesa",
                          Env.Sql("select id_referencia, quantidade, descricao_produto, motivo_cancelamento from itens_excluidos order by id_referencia"))
             ' The cashier's slips, the kitchen's cancellation on the product's printer, the owner's e-mails.
-            Dim slips = Impresso("CX_Caixa", 2)
+            Dim slips = Impresso(Fila_Padrao, 2)
             Assert.Contains("CANCELAMENTO DE MESA", slips(0))
             Assert.Contains("2 Refrigerante", slips(0))
             Assert.Contains("CANCELAMENTO DE PRODUTO DA MESA", slips(1))
@@ -851,7 +846,7 @@ Public Class CaixaTests
                      Env.Sql("select valor_entrada, valor_sangria, observacao from caixa where id_caixa = '000000001'"))
         Assert.Equal("Gas" & vbTab & "30.00" & vbTab & "de" & vbTab & "1" & vbLf & "Distribuidora" & vbTab & "12.50" & vbTab & "fo" & vbTab & "000001",
                      Env.Sql("select desc_despesa, valor, tipo_despesa, id_despesa from movimento_despesa order by id_interno"))
-        Dim recibos = Impresso("CX_Caixa", 3)
+        Dim recibos = Impresso(Fila_Padrao, 3)
         Assert.Equal(3, recibos.Count)
         Assert.Contains("Entrada de caixa", recibos(0))
         Assert.Contains("Valor R$: 20,00", recibos(0))
@@ -996,7 +991,7 @@ Public Class CaixaTests
 
         Assert.Equal("Deseja realmente fechar o caixa?", Dialogs.Shown.Last())
         Assert.Equal("Fechado" & vbTab & "33.50" & vbTab & "27.50" & vbTab & "6.00", Env.Sql("select status, valor_total, valor_dinheiro, valor_cartao_credito from caixa_af"))
-        Dim termica = Impresso("CX_Caixa").Single()
+        Dim termica = Impresso(Fila_Padrao).Single()
         Assert.Contains("FECHAMENTO DE CAIXA 000000001", termica)
         Assert.Contains("Valor de ABERTURA..........R$ 50,00", termica)
         Assert.Contains("Valor em Dinheiro..........R$ 27,50", termica)

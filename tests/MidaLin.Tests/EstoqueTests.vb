@@ -14,14 +14,9 @@ Public Class EstoqueTests
     ' The restaurant's code on the online-ordering server: empresa.codigo_cliente_vali, 9 digits.
     Private Const Loja = "000000123"
 
-    ' The printer stand-in's queue the slips and reports of these jobs go to, as the Windows default
-    ' printer (CUPS reads PRINTER before Mono lists the printers, once a run), and its PDFs.
-    Private Const Impressora = "ES_ESTOQUE"
+    ' The program's default printer, where the slips and reports of these jobs go, and its PDFs.
+    Private Const Impressora = Fila_Padrao
     Private Shared ReadOnly Impressos As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
-
-    Shared Sub New()
-        Environment.SetEnvironmentVariable("PRINTER", Impressora)
-    End Sub
 
     Public Sub New()
         Env.Prepare()
@@ -525,6 +520,7 @@ Public Class EstoqueTests
     Private Sub Preparar_Impressora()
         If Not FilaPronta Then Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressos & """ " & Impressora)
         FilaPronta = True
+        Usar_Impressora_Padrao()
         For Each f In Directory.GetFiles(Path.Combine(Impressos, Impressora), "*.pdf")
             File.Delete(f)
         Next

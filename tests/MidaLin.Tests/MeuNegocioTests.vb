@@ -136,7 +136,7 @@ Public Class MeuNegocioTests
         consumos.bt_imprimir.PerformClick()
 
         Assert.Equal({"Escolha um tipo de relatório para gerar a impressão."}, Dialogs.Shown)
-        Dim paginas = Impressos()
+        Dim paginas = Impressos(2)
         Assert.Equal(2, paginas.Count)
         Assert.Contains("PIZZA", paginas(0))
         Assert.Contains("SEGUNDA VIA DE CONTA", paginas(1))

@@ -39,10 +39,25 @@ Friend Module Programa
         Return Forms.frm_menu
     End Function
 
-    ' Closes every form a test left open, so the next test starts from the login again.
+    ' The program's default printer in the tests: the printer stand-in's queue "Padrao", as the start
+    ' script makes it. Mono takes the default printer from PRINTER when it lists the printers, so each
+    ' test class that prints chooses it again.
+    Public Const Fila_Padrao As String = "Padrao"
+
+    Public Sub Usar_Impressora_Padrao()
+        Environment.SetEnvironmentVariable("PRINTER", Fila_Padrao)
+        Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
+    End Sub
+
+    ' Closes every form a test left open and drops the program's default form instances (a form the
+    ' code closed after showing it as a dialog stays hidden, and Mono refuses to make it an MDI child
+    ' afterwards), so the next test starts from the login again, as a new run of the program.
     Public Sub Fechar_Telas()
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
+        Next
+        For Each campo In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If GetType(Form).IsAssignableFrom(campo.FieldType) Then DirectCast(campo.GetValue(Forms), Form)?.Dispose()
         Next
     End Sub
 End Module

@@ -368,10 +368,9 @@ Public Class RelatoriosTests
     Public Sub Cartao_de_ponto_mostra_o_periodo_e_o_funcionario()
         Env.Sql("insert into usuario(id_usuario, nome, funcionario_ativo) values ('ANA', 'Ana', 'Sim'), ('BIA', 'Bia', 'Sim')")
         Dim menu = Menu_do_Master()
-        ' Nothing in the menu opens the time card (issue 13): it is opened here as the menu opens its forms.
+        menu.CadUsuarioToolStripMenuItem.PerformClick()
+        Forms.frm_cad_usuario.bt_cartao_ponto.PerformClick()
         Dim cartao = Forms.frm_cad_cartao_ponto
-        cartao.MdiParent = menu
-        cartao.Show()
         Assert.Equal({"Ana", "Bia"}, Itens(cartao.cmb_nome_usuario))
         ' Leaving the name box fills the id box from the name.
         cartao.cmb_nome_usuario.Focus()

@@ -9,7 +9,7 @@ Imports System.Text.RegularExpressions
 Public MustInherit Class TelaDeContas
     Implements IDisposable
 
-    Protected Const Impressora As String = "CT_Padrao"
+    Protected Const Impressora As String = Fila_Padrao
     Private Shared ReadOnly Impressoes As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
     Private Shared filaPronta As Boolean
 
@@ -53,17 +53,22 @@ Public MustInherit Class TelaDeContas
     Protected Shared Sub Impressora_Padrao()
         If Not filaPronta Then
             Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Printers", "printers") & """ """ & Impressoes & """ " & Impressora)
-            Environment.SetEnvironmentVariable("PRINTER", Impressora)
             filaPronta = True
         End If
+        Usar_Impressora_Padrao()
         EsperarFila()
         For Each f In Directory.GetFiles(Path.Combine(Impressoes, Impressora), "*.pdf")
             File.Delete(f)
         Next
     End Sub
 
-    ' The text of each page the default printer got, in job order, runs of blanks made one.
-    Protected Shared Function Impressos() As List(Of String)
+    ' The text of each page the default printer got, in job order, runs of blanks made one, once the
+    ' stand-in has written the pages expected.
+    Protected Shared Function Impressos(Optional ByVal quantos As Integer = 1) As List(Of String)
+        Dim limite = Date.Now.AddSeconds(60)
+        Do While Directory.GetFiles(Path.Combine(Impressoes, Impressora), "*.pdf").Length < quantos AndAlso Date.Now < limite
+            Threading.Thread.Sleep(200)
+        Loop
         EsperarFila()
         Return Directory.GetFiles(Path.Combine(Impressoes, Impressora), "*.pdf").
             OrderBy(Function(f) CInt(Regex.Match(Path.GetFileName(f), "job_(\d+)").Groups(1).Value)).

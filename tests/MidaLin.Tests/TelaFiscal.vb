@@ -109,8 +109,7 @@ Public MustInherit Class TelaFiscal
         Return nome
     End Function
 
-    ' The program's default printer, emptied. Mono takes it once per process from PRINTER, when it
-    ' first prints; when another test class of this run has already chosen it, its queue is used.
+    ' The program's default printer, emptied.
     Protected Shared Function Impressora_Padrao() As String
         Escolher_Padrao()
         Dim nome = New PrinterSettings().PrinterName
@@ -119,9 +118,8 @@ Public MustInherit Class TelaFiscal
     End Function
 
     Private Shared Sub Escolher_Padrao()
-        If Environment.GetEnvironmentVariable("PRINTER") <> "" Then Return
-        Fila("FI_Padrao")
-        Environment.SetEnvironmentVariable("PRINTER", "FI_Padrao")
+        Fila(Fila_Padrao)
+        Usar_Impressora_Padrao()
     End Sub
 
     Private Shared Sub Fila(nome As String)

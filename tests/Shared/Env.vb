@@ -22,11 +22,19 @@ Public Module Env
         If prepared Then Return
         prepared = True
         Dim run = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "run")
+        ' A fresh run folder each time; removed without the path mapping, which would take its c: folder.
+        Shell("env", "-u LD_PRELOAD rm -rf """ & run & """")
         Shell("bash", """" & Path.Combine(RepoRoot, "scripts", "runfolder") & """ """ & run & """")
         Environment.CurrentDirectory = run
         Dim port = Environment.GetEnvironmentVariable("MYSQL_TCP_PORT")
         If port = "" Then port = File.ReadAllText(Path.Combine(RepoRoot, "002_MidaLin", "settings", "port.txt"))
         File.WriteAllText("c:/MidaLin/port.txt", port)
+        ' Under Mono, a web-service call replaces the configuration system of the tests' application
+        ' domain with one that no longer reads the .config under test; the WebRequest prefixes (the FTP
+        ' stand-in's among them) are read once, so they are read here, before any such call.
+        Net.WebRequest.Create("ftp://localhost/")
+        ' Mono's file dialogs may open on the user's Desktop folder, which a Windows user always has.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
     End Sub
 
     ' Drops the database and loads the schema again (first-run state).
