@@ -51,13 +51,25 @@ Friend Module Programa
 
     ' Closes every form a test left open and drops the program's default form instances (a form the
     ' code closed after showing it as a dialog stays hidden, and Mono refuses to make it an MDI child
-    ' afterwards), so the next test starts from the login again, as a new run of the program.
+    ' afterwards), so the next test starts from the login again, as a new run of the program. The
+    ' program's timers are stopped too: the cashier's form does not dispose its own, which would go
+    ' on ticking in later message loops and replace the shared recordsets there.
     Public Sub Fechar_Telas()
+        Dim flags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        For Each campo In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each campo In Forms.GetType().GetFields(flags)
             If GetType(Form).IsAssignableFrom(campo.FieldType) Then DirectCast(campo.GetValue(Forms), Form)?.Dispose()
+        Next
+        Dim filas = DirectCast(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").
+            GetField("MessageQueues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Collections.Hashtable)
+        For Each fila In filas.Values
+            Dim timers = DirectCast(fila.GetType().GetField("timer_list", flags).GetValue(fila), Collections.ArrayList)
+            For Each t As Windows.Forms.Timer In timers.ToArray()
+                Dim tick = DirectCast(GetType(Windows.Forms.Timer).GetField("Tick", flags).GetValue(t), EventHandler)
+                If tick IsNot Nothing AndAlso tick.GetInvocationList().Any(Function(d) d.Method.DeclaringType.Assembly Is GetType(frm_menu).Assembly) Then t.Dispose()
+            Next
         Next
     End Sub
 End Module
