@@ -6,16 +6,9 @@ Imports MidaLin
 ' reservations, the greeting note; and today's launched items.
 Public Class BarraDeFerramentasTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         Env.Sql("update empresa set nome_fantasia = 'Cantina Teste'")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     <Fact>

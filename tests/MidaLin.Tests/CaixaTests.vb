@@ -8,7 +8,7 @@ Imports MidaLin
 ' own buttons, keys and dialogs, as the cashier uses them. Printed pages are read back from the
 ' printer stand-ins; the e-mail from the mail stand-in.
 Public Class CaixaTests
-    Implements IDisposable
+    Inherits TesteDoPrograma
 
     ' What the input boxes are answered, in order, and the program's own modal forms met so far;
     ' Acoes says what is done in a modal form of a given name (else it is closed).
@@ -17,8 +17,6 @@ Public Class CaixaTests
     Private ReadOnly Acoes As New Dictionary(Of String, Action(Of Form))
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         Preparar_Filas()
         Usar_Impressora_Padrao()
         For Each f In Directory.GetFiles("c:/MidaLin/impressoras").Concat(Directory.GetFiles("c:/MidaLin/Caixa"))
@@ -33,10 +31,6 @@ Public Class CaixaTests
                 "('000001', 'X-Burguer', 12.50, 'Sim', 'Sim', 'UN', 20, 'CX_Cozinha'), ('000002', 'Refrigerante', 6.00, 'Sim', 'Nao', 'UN', 30, ''), " &
                 "('000003', 'Pao', 1.00, 'Sim', 'Nao', 'UN', 100, ''), ('000004', 'Carne', 30.00, 'Sim', 'Nao', 'KG', 10, ''), " &
                 "('000005', 'Suco de caixa', 5.00, 'Nao', 'Nao', 'UN', 10, '')")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     ' ---- how a user drives the screens ----

@@ -9,20 +9,13 @@ Imports TelmeTo.TELVARIX_DIVERSOS
 ' last month's XMLs zipped and e-mailed to the accountant (stubs/Smtp).
 Public Class CupomSatTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     Private ReadOnly Equipamento As String = Path.Combine(Environment.CurrentDirectory, "sat-fi", Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         ' A device of its own for each test (the stand-in keeps its state in this folder).
         Environment.SetEnvironmentVariable("SAT_STANDIN_DIR", Equipamento)
         Env.Sql("update empresa set impfiscal = 'SAT', impressora_sat = 'FI_SAT', email_contador = 'contador@escritorio.example'")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     ' The tools screen, from the menu, with the activation code the cashier's Load puts in its combo

@@ -9,7 +9,7 @@ Imports Smtp
 ' price increase, group duplication, recipe from a group list, the tax import, NCM, manual stock
 ' adjustment with its ledger, slip and owner e-mail, the stock ledger and product movement.
 Public Class EstoqueTests
-    Implements IDisposable
+    Inherits TesteDoPrograma
 
     ' The restaurant's code on the online-ordering server: empresa.codigo_cliente_vali, 9 digits.
     Private Const Loja = "000000123"
@@ -17,15 +17,6 @@ Public Class EstoqueTests
     ' The program's default printer, where the slips and reports of these jobs go, and its PDFs.
     Private Const Impressora = Fila_Padrao
     Private Shared ReadOnly Impressos As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
-
-    Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
 
     ' A company that sells online: the menu opens the online-ordering server (ConexaoK) at its load.
     Private Function Menu_com_Venda_Online() As frm_menu

@@ -4,16 +4,7 @@ Imports MidaLin
 ' The start of MidaLin (issue 8): the login form the program starts with (My.Forms.frm_cad_acesso),
 ' the first-run company setup, the menu and what each user's permissions let them open.
 Public Class LoginTests
-    Implements IDisposable
-
-    Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
+    Inherits TesteDoPrograma
 
     <Fact>
     Public Sub Master_no_banco_novo_abre_o_cadastro_da_empresa_e_grava_a_empresa()

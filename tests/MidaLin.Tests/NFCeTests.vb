@@ -8,7 +8,6 @@ Imports MidaLin
 ' the accountant; against the tax authority's replacement (stubs/Sefaz) with the test certificate.
 Public Class NFCeTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     Private Const CNPJ As String = "11222333000181"
     ' The send uses the folder 201911 of caixadeentrada, assinado and Aprovados (the code's own values).
@@ -17,8 +16,6 @@ Public Class NFCeTests
     Private Shared numero As Integer = CInt(Now.ToString("HHmmss"))
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         If servidor Is Nothing Then
             Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Sefaz", "certificado") & """")
             servidor = New Sefaz.ServidorSefaz(New Uri(Configuration.ConfigurationManager.AppSettings("UrlSefaz")).Port)
@@ -31,10 +28,6 @@ Public Class NFCeTests
         ' The DANFE goes to vImpressoraSAT, which the cashier and the SAT tools set when opened; in a
         ' session that opened neither (a test before may have), it is the default printer.
         GetType(frm_menu).Assembly.GetType("MidaLin.mod_variavel").GetField("vImpressoraSAT").SetValue(Nothing, Nothing)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     ' An NFC-e of the company (model 65, series 1, MS, homologation) with the next number, signed with

@@ -5,19 +5,12 @@ Imports MidaLin
 ' last cost and opens the payables; deleting one; the search with its items.
 Public Class NotaEntradaTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Distribuidora Alfa'), ('000002', 'Bebidas Beta')")
         Env.Sql("insert into produto(id_produto, descricao, um, codigo_barras, valor_base, quantidade_estoque) values " &
                 "('000001', 'ARROZ 5KG', 'UN', '7890001', 2.50, 10), ('000002', 'FEIJAO 1KG', 'UN', '7890002', 4.00, 0)")
         Env.Sql("insert into cfop(id_cfop, descricao_cfop) values ('1102', 'Compra para comercialização')")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     ' Lança um item como o usuário: código do produto, descrição, quantidade e valor, e "Gravar item".

@@ -6,11 +6,8 @@ Imports MidaLin
 ' the products fill the items and totals. Its "Emitir" button is empty in the code.
 Public Class NotaFiscalEletronicaTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         Env.Sql("insert into cliente(id_cliente, razao_social, endereco, numero, bairro, cidade, uf, cep, telefone_1, cnpj_cpf, ie_rg, email, consumidor_final) values " &
                 "('000001', 'Mercado Sol', 'Rua B', '10', 'Centro', 'Campo Grande', 'MS', '79000000', '6733330000', '11222333000181', '123', 'sol@mercado.example', 'Sim'), " &
                 "('000002', 'Padaria Lua', 'Rua C', '20', 'Centro', 'Campo Grande', 'MS', '79000000', '6733330001', '11444777000161', '456', '', 'Nao')")
@@ -19,10 +16,6 @@ Public Class NotaFiscalEletronicaTests
         Env.Sql("insert into cfop(id_cfop, descricao_cfop) values ('5102', 'Venda')")
         Env.Sql("insert into produto(id_produto, descricao, um, ncm, valor_venda, produto_ativo) values " &
                 "('000001', 'PIZZA GRANDE', 'UN', '19059090', 50, 'Sim'), ('000002', 'REFRIGERANTE', 'UN', '22021000', 8.5, 'Sim'), ('000003', 'BRINDE', 'UN', '', 1, 'Sim')")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     Private Shared Sub Lancar_Produto(nfe As Frm_cad_nfe, descricao As String, quantidade As String)

@@ -7,16 +7,7 @@ Imports MidaLin
 ' link and billing upload (their server refuses), users and permissions, tables and tabs,
 ' neighbourhoods and delivery fees, exit; and the first-run database location the login opens.
 Public Class ParametrosTests
-    Implements IDisposable
-
-    Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
+    Inherits TesteDoPrograma
 
     <Fact>
     Public Sub Cadastro_da_empresa_grava_as_abas_as_impressoras_e_os_arquivos_do_fiscal()

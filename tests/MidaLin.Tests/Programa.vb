@@ -73,3 +73,17 @@ Friend Module Programa
         Next
     End Sub
 End Module
+
+' Each job test starts from a fresh database in the run folder and ends with every screen closed.
+Public MustInherit Class TesteDoPrograma
+    Implements IDisposable
+
+    Protected Sub New()
+        Env.Prepare()
+        Env.FreshDatabase()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fechar_Telas()
+    End Sub
+End Class

@@ -5,19 +5,10 @@ Imports MidaLin
 ' formula from what was typed, and its viewer (the Crystal Reports stand-in) shows the report's name
 ' and that selection.
 Public Class RelatoriosTests
-    Implements IDisposable
+    Inherits TesteDoPrograma
 
     Private ReadOnly Inicio As New Date(2024, 3, 1)
     Private ReadOnly Fim As New Date(2024, 3, 31)
-
-    Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
 
     ' What the viewer of an open report screen shows.
     Private Shared Function Visualizador(tela As Form) As String

@@ -10,16 +10,6 @@ Imports MidaLin
 ' programs and web pages.
 Public Class SobreTests
     Inherits TelaFiscal
-    Implements IDisposable
-
-    Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
 
     <Fact>
     Public Sub Contrato_aparece_na_entrada_ate_ser_aceito_e_depois_mostra_quem_aceitou()

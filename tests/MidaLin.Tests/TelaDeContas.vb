@@ -7,20 +7,11 @@ Imports System.Text.RegularExpressions
 ' field, so the code's LostFocus runs), clicks on grid cells, and the default printer, a queue of the
 ' printer stand-in (stubs/Printers) whose pages are read back as text.
 Public MustInherit Class TelaDeContas
-    Implements IDisposable
+    Inherits TesteDoPrograma
 
     Protected Const Impressora As String = Fila_Padrao
     Private Shared ReadOnly Impressoes As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
     Private Shared filaPronta As Boolean
-
-    Protected Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
-    End Sub
 
     ' Types the text into the field and leaves it, as the Tab key does.
     Protected Shared Sub Digitar(ByVal campo As Control, ByVal texto As String)

@@ -6,6 +6,8 @@ Imports System.Text.RegularExpressions
 ' What the fiscal, toolbar and Sobre tests share (issue 15): a user's typing and clicks, and the printers,
 ' queues of the printer stand-in (stubs/Printers) whose pages are read back as text.
 Public MustInherit Class TelaFiscal
+    Inherits TesteDoPrograma
+
     Private Shared ReadOnly Saida As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "printed")
 
     ' Types into a field and leaves it (its LostFocus runs), or only leaves it: as the Tab key does, or,

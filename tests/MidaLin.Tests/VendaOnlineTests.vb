@@ -7,22 +7,15 @@ Imports MidaLin
 ' replacement (stubs/OnlineOrdering) that the menu opens as ConexaoK.
 Public Class VendaOnlineTests
     Inherits TelaFiscal
-    Implements IDisposable
 
     ' codigo_cliente_vali padded to 9 digits is the restaurant's id on the platform (vCodigoEmpresa).
     Private Const Loja As String = "000000042"
 
     Public Sub New()
-        Env.Prepare()
-        Env.FreshDatabase()
         Dim p = Process.Start(New ProcessStartInfo("bash", "-c ""mariadb -uroot -proot -e 'DROP DATABASE IF EXISTS evrevo_evrevo; DROP DATABASE IF EXISTS welriza_welriza' && mariadb -uroot -proot < '" &
                               Path.Combine(Env.RepoRoot, "stubs", "OnlineOrdering", "OnlineOrdering.sql") & "'""") With {.UseShellExecute = False})
         p.WaitForExit()
         Env.Sql("update empresa set usa_welriza = 'Sim', welriza_habilitado = '1', codigo_cliente_vali = '42', adicionar_taxa_preco = '0'")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Fechar_Telas()
     End Sub
 
     Private Shared Sub Pedido(data As String, cliente As String, origem As String, statusPedido As String, pagamento As String, subtotal As String, taxa As String, Optional nota As String = "", Optional loja As String = Loja)
