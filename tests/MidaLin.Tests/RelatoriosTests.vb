@@ -211,18 +211,23 @@ Public Class RelatoriosTests
         Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Atacado Norte'), ('000002', 'Bebidas Sul')")
     End Sub
 
+    ' The payables filter, from the first supplier to the last, the status, and due from Inicio to ate.
+    Private Sub Pesquisar_Contas_a_Pagar(inicial As String, final As String, status As String, ate As Date)
+        Dim filtro = Forms.frm_rel_contas_pagar_1
+        filtro.cmb_fornecedor_inicial.Text = inicial
+        filtro.cmb_fornecedor_final.Text = final
+        filtro.cmb_status.Text = status
+        filtro.dt_data_inicial.Value = Inicio
+        filtro.dt_data_final.Value = ate
+        filtro.bt_pesquisar.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Contas_a_pagar_em_aberto_e_todas_mostram_o_vencimento()
         Fornecedores()
         Dim menu = Menu_do_Master()
         menu.RelTítulosÀVencerEVencidosToolStripMenuItem.PerformClick()
-        Dim filtro = Forms.frm_rel_contas_pagar_1
-        filtro.cmb_fornecedor_inicial.Text = "Atacado Norte"
-        filtro.cmb_fornecedor_final.Text = "Bebidas Sul"
-        filtro.cmb_status.Text = "Aberto"
-        filtro.dt_data_inicial.Value = Inicio
-        filtro.dt_data_final.Value = Fim
-        filtro.bt_pesquisar.PerformClick()
+        Pesquisar_Contas_a_Pagar("Atacado Norte", "Bebidas Sul", "Aberto", Fim)
 
         Dim tela = Forms.frm_rel_contas_pagar_1_mostra
         Assert.Equal(Relatorio("rpt_contas_pagar_1.rpt", "{contas_pagar1.razao_social} >= 'Atacado Norte' and {contas_pagar1.razao_social} <= 'Bebidas Sul' and {contas_pagar1.status} = 'Aberto' and {contas_pagar1.data_vencimento} >= date(2024,03,01) and {contas_pagar1.data_vencimento} <= date(2024,03,31)"),
@@ -230,13 +235,7 @@ Public Class RelatoriosTests
 
         ' Sair goes back to the filter form; "Todos" leaves the status out.
         tela.Button1.PerformClick()
-        filtro = Forms.frm_rel_contas_pagar_1
-        filtro.cmb_fornecedor_inicial.Text = "Bebidas Sul"
-        filtro.cmb_fornecedor_final.Text = "Bebidas Sul"
-        filtro.cmb_status.Text = "Todos"
-        filtro.dt_data_inicial.Value = Inicio
-        filtro.dt_data_final.Value = Inicio
-        filtro.bt_pesquisar.PerformClick()
+        Pesquisar_Contas_a_Pagar("Bebidas Sul", "Bebidas Sul", "Todos", Inicio)
 
         Assert.Equal(Relatorio("rpt_contas_pagar_1.rpt", "{contas_pagar1.razao_social} >= 'Bebidas Sul' and {contas_pagar1.razao_social} <= 'Bebidas Sul' and {contas_pagar1.data_vencimento} >= date(2024,03,01) and {contas_pagar1.data_vencimento} <= date(2024,03,01)"),
                      Visualizador(Forms.frm_rel_contas_pagar_1_mostra))
@@ -247,13 +246,7 @@ Public Class RelatoriosTests
         Fornecedores()
         Dim menu = Menu_do_Master()
         menu.RelTítulosÀVencerEVencidosToolStripMenuItem.PerformClick()
-        Dim filtro = Forms.frm_rel_contas_pagar_1
-        filtro.cmb_fornecedor_inicial.Text = "Atacado Norte"
-        filtro.cmb_fornecedor_final.Text = "Bebidas Sul"
-        filtro.cmb_status.Text = "Pago"
-        filtro.dt_data_inicial.Value = Inicio
-        filtro.dt_data_final.Value = Fim
-        filtro.bt_pesquisar.PerformClick()
+        Pesquisar_Contas_a_Pagar("Atacado Norte", "Bebidas Sul", "Pago", Fim)
 
         Assert.Equal(Relatorio("rpt_contas_pagar_titulos_pagos.rpt", "{contas_pagar1.razao_social} >= 'Atacado Norte' and {contas_pagar1.razao_social} <= 'Bebidas Sul' and {contas_pagar1.status} = 'Pago' and {contas_pagar1.data_pagamento} >= date(2024,03,01) and {contas_pagar1.data_pagamento} <= date(2024,03,31)"),
                      Visualizador(Forms.frm_rel_contas_pagar_1_mostra_pagos))
