@@ -165,20 +165,6 @@ Public Class CaixaTests
 
     Private Shared ReadOnly Emails As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "email-caixa")
 
-    ' Another run may hold the port a moment: it is tried again for a while.
-    Private Shared Function Servidor_De_Email() As Smtp.ServidorSmtp
-        If Directory.Exists(Emails) Then Directory.Delete(Emails, True)
-        Dim servidor As New Smtp.ServidorSmtp(587, Emails, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
-        Dim limite = Date.Now.AddSeconds(60)
-        Do
-            Try
-                servidor.Iniciar()
-                Return servidor
-            Catch ex As Net.Sockets.SocketException When Date.Now < limite
-                Threading.Thread.Sleep(500)
-            End Try
-        Loop
-    End Function
 
     Private Shared Function Mensagens() As List(Of String)
         Return Directory.GetFiles(Emails, "*.eml").OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f)).ToList()
@@ -729,7 +715,7 @@ Public Class CaixaTests
     Public Sub Cancelar_item_e_mesa_com_motivo_senha_via_da_cozinha_e_email_ao_dono()
         Env.Sql("update empresa set solicita_senha_cancelamento_item = 'Sim', email_cancelamento_produto = 'Sim', " &
                 "pergunta_imprimir_cancelamento_cozinha = 'Sim', imprimir_cancelamento = 'Sim'")
-        Dim email = Servidor_De_Email()
+        Dim email = Servidor_de_Email(Emails)
         Try
             Dim caixa = Abrir_Caixa()
             Lancar(caixa, "1", "1", "2")
@@ -895,7 +881,7 @@ Public Class CaixaTests
     Public Sub Fechar_o_caixa_com_valores_contados_arquivo_impressora_e_email_ao_dono()
         Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL', imp_resumo_caixa = 'Sim', " &
                 "email_fechamento_de_caixa = 'Sim', solicitar_valor_fechamento_caixa = 'Sim', separar_cartao = 'Sim', imprimir_itens_cancelados = 'Sim'")
-        Dim email = Servidor_De_Email()
+        Dim email = Servidor_de_Email(Emails)
         Try
             ' With no register open there is nothing to close.
             Dim menu = Menu_do_Master()

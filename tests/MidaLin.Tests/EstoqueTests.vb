@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 Imports Xunit
 Imports MidaLin
-Imports Smtp
 
 ' The Estoque menu (issue 12) and the online-ordering mirroring of its saves (issue 9): groups,
 ' products with prices, stock limits, fiscal data, recipe and photo, option groups and add-ons, the
@@ -371,9 +370,9 @@ Public Class EstoqueTests
         Produtos_em_Estoque()
         Env.Sql("update empresa set email_baixa_manual_estoque = 'Sim', email_proprietario = 'dono@restaurante.example'")
         Dim emails = Path.GetFullPath("email-estoque")
-        If Directory.Exists(emails) Then Directory.Delete(emails, True)
         Preparar_Impressora()
-        Using smtp = Servidor_de_Email(emails)
+        Dim smtp = Servidor_de_Email(emails)
+        Try
             Menu_do_Master().CadAvulsoEstoqueToolStripMenuItem.PerformClick()
             Dim estoque = Forms.frm_cad_estoque
             estoque.bt_salvar.PerformClick()
@@ -400,7 +399,9 @@ Public Class EstoqueTests
             estoque.txt_observacao.Text = "Garrafas quebradas"
             estoque.bt_excluir.PerformClick()
             Assert.Equal("Deseja realmente diminuir o estoque?", Dialogs.Shown.Last())
-        End Using
+        Finally
+            smtp.Parar()
+        End Try
 
         Assert.Equal("30" & vbLf & "12", Env.Sql("select quantidade_estoque from produto order by id_produto"))
         Assert.Equal("000001	E	24	3.50	84.00	10	34	DISTRIBUIDORA	LCTO.ENTRADA	" & vbLf &
@@ -478,33 +479,6 @@ Public Class EstoqueTests
         Assert.Matches("24,00\s+CERVEJA", relatorio)
         Assert.Matches("3,00\s+REFRIGERANTE", relatorio)
     End Sub
-
-    ' The mail server stand-in (stubs/Smtp) on the port the code sends to, keeping each message in
-    ' the folder; another test run may hold the port for a moment.
-    Private Function Servidor_de_Email(ByVal pasta As String) As IDisposable
-        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Smtp", "preparar") & """")
-        Dim servidor As New ServidorSmtp(587, pasta, ServidorSmtp.CarregarCertificado(ServidorSmtp.CertificadoPadrao))
-        Dim limite = Date.Now.AddSeconds(60)
-        Do
-            Try
-                servidor.Iniciar()
-                Return New Parada(AddressOf servidor.Parar)
-            Catch ex As Net.Sockets.SocketException When Date.Now < limite
-                Threading.Thread.Sleep(500)
-            End Try
-        Loop
-    End Function
-
-    Private Class Parada
-        Implements IDisposable
-        Private ReadOnly Acao As Action
-        Public Sub New(ByVal acao As Action)
-            Me.Acao = acao
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Acao()
-        End Sub
-    End Class
 
     ' The default printer's queue on the printer stand-in (made once a run), emptied.
     Private Shared FilaPronta As Boolean

@@ -49,6 +49,23 @@ Friend Module Programa
         Dim impressoras = Drawing.Printing.PrinterSettings.InstalledPrinters
     End Sub
 
+    ' The mail server stand-in (stubs/Smtp; scripts/setup prepares its host name and certificate) on the
+    ' port the code sends to, keeping each message in the folder, emptied first; another test run may
+    ' hold the port for a moment.
+    Public Function Servidor_de_Email(ByVal pasta As String) As Smtp.ServidorSmtp
+        If IO.Directory.Exists(pasta) Then IO.Directory.Delete(pasta, True)
+        Dim servidor As New Smtp.ServidorSmtp(587, pasta, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
+        Dim limite = Date.Now.AddSeconds(60)
+        Do
+            Try
+                servidor.Iniciar()
+                Return servidor
+            Catch ex As Net.Sockets.SocketException When Date.Now < limite
+                Threading.Thread.Sleep(500)
+            End Try
+        Loop
+    End Function
+
     ' Closes every form a test left open and drops the program's default form instances (a form the
     ' code closed after showing it as a dialog stays hidden, and Mono refuses to make it an MDI child
     ' afterwards), so the next test starts from the login again, as a new run of the program. The

@@ -82,22 +82,6 @@ Public MustInherit Class TelaFiscal
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
-    ' The mail server stand-in (stubs/Smtp) on the port the code sends to, keeping each message in the
-    ' folder; another test run may hold the port for a moment.
-    Protected Shared Function Servidor_de_Email(pasta As String) As Smtp.ServidorSmtp
-        Executar("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Smtp", "preparar") & """")
-        Dim servidor As New Smtp.ServidorSmtp(587, pasta, Smtp.ServidorSmtp.CarregarCertificado(Smtp.ServidorSmtp.CertificadoPadrao))
-        Dim limite = Date.Now.AddSeconds(60)
-        Do
-            Try
-                servidor.Iniciar()
-                Return servidor
-            Catch ex As Net.Sockets.SocketException When Date.Now < limite
-                Threading.Thread.Sleep(500)
-            End Try
-        Loop
-    End Function
-
     ' The text of one column of a grid, one item a row.
     Protected Shared Function Coluna(grade As DataGridView, indice As Integer) As String()
         Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(indice).Value)).ToArray()
@@ -105,8 +89,8 @@ Public MustInherit Class TelaFiscal
 
     ' Makes the queue of an installed printer (its pages emptied first) and gives back its name.
     Protected Shared Function Impressora(nome As String) As String
-        Escolher_Padrao()
         Fila(nome)
+        Escolher_Padrao()
         Esvaziar(nome)
         Return nome
     End Function
