@@ -91,10 +91,10 @@ Public Class frm_cad_excluir_nf_entrada
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
                     sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, descricao_movimento,valor) values (?,?,?,?, ?,?, ?,?,'EXNFENTR','Exclusão NF entrada',?)"
-                    ' Previous stock is estoque_a + estoque_b and current stock is that minus the
-                    ' line quantity; e.g. 10 + 5 with quantity 3 records 15 and 12. Commas become
-                    ' dots so MySQL reads the decimal separator.
-                    Comando(sql, TB.Fields("id_produto").Value, TB.Fields("descricao_produto").Value, TB.Fields("unidade_medida").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace(TBPESQ.Fields("estoque_a").Value + TBPESQ.Fields("estoque_b").Value, ",", "."), Replace(TBPESQ.Fields("estoque_a").Value + TBPESQ.Fields("estoque_b").Value - CDbl(TB.Fields("quantidade").Value), ",", "."), Format(Now, "yyyy/MM/dd"), TB.Fields("numero_nf").Value, Replace(TB.Fields("valor_unitario").Value, ",", ".")).Execute(afetados)
+                    ' Current stock is quantidade_estoque after the update above and previous stock
+                    ' that plus the line quantity; e.g. 12 with quantity 3 records 15 and 12. Commas
+                    ' become dots so MySQL reads the decimal separator.
+                    Comando(sql, TB.Fields("id_produto").Value, TB.Fields("descricao_produto").Value, TB.Fields("unidade_medida").Value, Replace(TB.Fields("quantidade").Value, ",", "."), Replace(TBPESQ.Fields("quantidade_estoque").Value + CDbl(TB.Fields("quantidade").Value), ",", "."), Replace(TBPESQ.Fields("quantidade_estoque").Value, ",", "."), Format(Now, "yyyy/MM/dd"), TB.Fields("numero_nf").Value, Replace(TB.Fields("valor_unitario").Value, ",", ".")).Execute(afetados)
                 End If
                 TBPESQ.Close()
 

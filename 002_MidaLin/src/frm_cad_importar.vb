@@ -12,8 +12,8 @@ Public Class frm_cad_importar
     Dim rd As System.Data.OleDb.OleDbDataReader
     Dim adp As System.Data.OleDb.OleDbDataAdapter
     ''' <summary>
-    ''' One table for the life of the form. Each Carregar_ routine adds its columns to it, so only
-    ''' one load works per open form; adding a column name that already exists throws.
+    ''' The table of the last load: each Carregar starts a fresh one and its Carregar_ routine adds
+    ''' its columns to it. The Gravar_ routines save its rows, not the grid's new-row line.
     ''' </summary>
     Dim dt As New DataTable
     Dim row As DataRow
@@ -40,6 +40,7 @@ Public Class frm_cad_importar
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
+        dt = New DataTable
         ' The table is chosen by the combo text, so a value typed by hand that is not one of the
         ' five names does nothing.
         If cmb_tabela.Text = "Bairros" Then
@@ -222,7 +223,7 @@ Public Class frm_cad_importar
     Private Sub Gravar_Produto_ObraTo()
 
         Dim cod_barra As String = "000001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             If dbg_dados.Rows(i).Cells(1).Value <> "" Then
                 Dim valor As String = Replace(dbg_dados.Rows(i).Cells(3).Value, "R$", "")
                 ' cod_barra is used as both id_produto and codigo_barras. Column 2 goes to
@@ -305,7 +306,7 @@ Public Class frm_cad_importar
         ' New family ids start at 000001 whatever ids already exist in familia. The counter only
         ' moves when a family is actually inserted.
         Dim cod_barra As String = "000001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             If dbg_dados.Rows(i).Cells(6).Value <> "" Then
                 TB = New Recordset
                 TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -325,9 +326,8 @@ Public Class frm_cad_importar
 
         Dim gd As String = "000001"
 
-        For i As Integer = 0 To dbg_dados.RowCount - 1
-            ' The empty check on the name skips blank lines. It also skips the grid's trailing
-            ' new-row line, whose cells hold Nothing, which compares equal to "".
+        For i As Integer = 0 To dt.Rows.Count - 1
+            ' The empty check on the name skips blank lines.
             If dbg_dados.Rows(i).Cells(1).Value <> "" Then
                 ' Only column 3 has "R$" removed. The comma is turned into a dot so the database
                 ' reads "12,50" as 12.50.
@@ -380,7 +380,7 @@ Public Class frm_cad_importar
 
     Private Sub Gravar_Impostos()
 
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             ' Matches on descricao. Imported descriptions were cut to 50 characters, so a longer
             ' name in this file finds no product. Every product with the same description is
             ' updated.
@@ -394,7 +394,7 @@ Public Class frm_cad_importar
     Private Sub Gravar_Grupos()
 
 
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             ' Any row that fails, such as a duplicate id, is skipped and the loop goes on.
             On Error Resume Next
             ' The id is padded to six digits ("7" becomes "000007") and the name is cut to 30
@@ -412,7 +412,7 @@ Public Class frm_cad_importar
         ' Four-digit counter. It advances even when an insert fails, so a failed row leaves a gap
         ' in the ids.
         Dim cod As String = "0001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             On Error Resume Next
             ' Column 1 is the delivery fee, with the comma turned into a dot.
             Conexao.Execute("insert into bairro (id_bairro,nome_bairro,taxa_entrega) values ('" & cod & "','" & Texto_Sql(Mid(dbg_dados.Rows(i).Cells(0).Value, 1, 30)) & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(1).Value, ",", ".")) & "')")
@@ -428,7 +428,7 @@ Public Class frm_cad_importar
     Private Sub Gravar_Produtos()
 
         Dim codigo_barra As String = "000001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             ' Columns 7, 8 and 9 are read as base value, margin and sale value.
             Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_base,margem_venda,valor_venda) values ('" & Texto_Sql(dbg_dados.Rows(i).Cells(0).Value.ToString.PadLeft(6, "0")) & "', '" & Texto_Sql(dbg_dados.Rows(i).Cells(1).Value) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(2).Value) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(3).Value) & "','" & "0" & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(7).Value, ",", ".")) & "', " & "'" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(8).Value, ",", ".")) & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(9).Value, ",", ".")) & "')")
             codigo_barra = CInt(codigo_barra) + 1
@@ -444,7 +444,7 @@ Public Class frm_cad_importar
     Private Sub Gravar_Produtos_1()
 
         Dim cod_barra As String = "000001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             On Error Resume Next
             ' Column 4 goes into caminho_imagem, which is matched later against family names.
             Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_custo,margem_venda,valor_venda,ncm,produto_ativo,caminho_imagem,taxa_servico,id_cfop,descricao_cfop,imprimir_no_cupom_fiscal) values ('" & cod_barra.PadLeft(6, "0") & "', '" & _
@@ -476,7 +476,7 @@ Public Class frm_cad_importar
     Private Sub Gravar_Cliente()
 
         Dim cod As String = "000001"
-        For i As Integer = 0 To dbg_dados.RowCount - 1
+        For i As Integer = 0 To dt.Rows.Count - 1
             On Error Resume Next
 
             ' Parentheses, slashes and hyphens are stripped from column 3 before it is stored as

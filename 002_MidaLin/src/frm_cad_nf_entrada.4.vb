@@ -142,13 +142,13 @@ Partial Public Class frm_cad_nf_entrada
                     TBPESQ.Open("Select * from produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
-                        ' Previous stock is estoque_a + estoque_b from the item row, and current
-                        ' adds that row's quantidade. For example, 4 + 6 = 10 before and 10 + 5 =
-                        ' 15 after. The movement date is today's date, not the emission date.
+                        ' Description and stock come from the product just updated: 15 after and
+                        ' 15 - 5 = 10 before; the value is the line's unit cost. The movement date
+                        ' is today's date, not the emission date.
                         sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento," &
-                              " descricao_movimento,valor) values ('" & Sql_Texto(TB.Fields("id_produto").Value) & "','" & Sql_Texto(TB.Fields("descricao").Value) & "','" & Sql_Texto(TB.Fields("unidade_medida").Value) & "','" & Sql_Texto(Replace(TB.Fields("quantidade").Value, ",", ".")) & "', " &
-                              "'" & Sql_Texto(Replace(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value, ",", ".")) & "','" & Sql_Texto(Replace(TB.Fields("estoque_a").Value + TB.Fields("estoque_b").Value + CDbl(TB.Fields("quantidade").Value), ",", ".")) & "', " &
-                              "'" & Format(Now, "yyyy/MM/dd") & "','" & Sql_Texto(txt_n_nota_fiscal.Text) & "','" & "NFENTR" & "','" & "NF entrada" & "','" & Sql_Texto(Replace(TB.Fields("valor_custo").Value, ",", ".")) & "')"
+                              " descricao_movimento,valor) values ('" & Sql_Texto(TB.Fields("id_produto").Value) & "','" & Sql_Texto(TBPESQ.Fields("descricao").Value) & "','" & Sql_Texto(TB.Fields("unidade_medida").Value) & "','" & Sql_Texto(Replace(TB.Fields("quantidade").Value, ",", ".")) & "', " &
+                              "'" & Sql_Texto(Replace(TBPESQ.Fields("quantidade_estoque").Value - CDbl(TB.Fields("quantidade").Value), ",", ".")) & "','" & Sql_Texto(Replace(TBPESQ.Fields("quantidade_estoque").Value, ",", ".")) & "', " &
+                              "'" & Format(Now, "yyyy/MM/dd") & "','" & Sql_Texto(txt_n_nota_fiscal.Text) & "','" & "NFENTR" & "','" & "NF entrada" & "','" & Sql_Texto(Replace(TB.Fields("valor_unitario").Value, ",", ".")) & "')"
                         Conexao.Execute(sql)
                     End If
                     TBPESQ.Close()

@@ -121,6 +121,8 @@ Public Class NotaEntradaTests
         Assert.Equal({"Registro não encontrado."}, Dialogs.Shown)
     End Sub
 
+    ' The ledger gets a row per item on saving and on deleting: the product's description, its stock
+    ' before and after, the quantity and the item's unit cost.
     <Fact>
     Public Sub Excluir_nota_de_entrada_apaga_a_nota_suas_contas_e_devolve_o_estoque()
         Lancar_Nota().bt_salvar.PerformClick()
@@ -137,7 +139,9 @@ Public Class NotaEntradaTests
 
         Assert.Equal("0" & vbTab & "0" & vbTab & "0", Env.Sql("select (select count(*) from nf_compra_a), (select count(*) from nf_compra_b), (select count(*) from contas_pagar)"))
         Assert.Equal("000001" & vbTab & "10" & vbLf & "000002" & vbTab & "0", Env.Sql("select id_produto, quantidade_estoque from produto order by id_produto"))
-        Assert.Equal("2", Env.Sql("select count(*) from kardex where tipo_movimento = 'EXNFENTR'"))
+        Assert.Equal("NFENTR	000001	ARROZ 5KG	10	10	20	2.50" & vbLf & "NFENTR	000002	FEIJAO 1KG	0	5	5	4.20" & vbLf &
+                     "EXNFENTR	000001	ARROZ 5KG	20	10	10	2.50" & vbLf & "EXNFENTR	000002	FEIJAO 1KG	5	5	0	4.20",
+                     Env.Sql("select tipo_movimento, id_produto, descricao, estoque_anterior, quantidade, estoque_atual, valor from kardex order by tipo_movimento desc, id_produto"))
     End Sub
 
     <Fact>

@@ -194,33 +194,34 @@ Public Class ParametrosTests
     End Sub
 
     ' The import of a new installation (F4 on the company form): one table of ';' lines a time,
-    ' loaded into the grid and saved; products bring their groups by name, numbered from 000001.
+    ' loaded into the grid and saved, one after another in the same window; only the file's lines
+    ' are saved; products bring their groups by name, numbered from 000001.
     <Fact>
     Public Sub Importacao_de_bairros_grupos_produtos_impostos_e_clientes()
-        File.WriteAllText("bairros.txt", "Centro;4,50" & vbLf & "Vila Nova;7,00" & vbLf)
+        File.WriteAllText("bairros.txt", "Centro;4,50" & vbLf & "Vila Nova;7,00" & vbLf & "Jardim;5,00" & vbLf)
         File.WriteAllText("grupos.txt", "4;PORCOES" & vbLf & "5;SOBREMESAS" & vbLf)
         File.WriteAllText("produtos.txt", "789100;X-BURGUER;;R$ 10,00;12,00;16025000;LANCHES" & vbLf & "789200;SUCO;;R$ 4,00;6,00;20098990;BEBIDAS" & vbLf & "789300;PUDIM;;R$ 5,00;7,00;19019090;DOCES" & vbLf)
         File.WriteAllText("impostos.txt", "2;SUCO;22021000;5405" & vbLf & "3;PUDIM;21069090;5102" & vbLf)
         File.WriteAllText("clientes.txt", "1;Ana;x;(11) 5555-0100" & vbLf & "2;Bruno;x;(11) 5555-0200" & vbLf)
         Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
+        Tecla(Forms.frm_cad_empresa, Keys.F4)
+        Dim importar = Forms.frm_cad_importar
         For Each tabela In {"Bairros|bairros.txt", "Produtos|produtos.txt", "Grupos|grupos.txt", "Impostos|impostos.txt", "Clientes|clientes.txt"}
-            Tecla(Forms.frm_cad_empresa, Keys.F4)
-            Dim importar = Forms.frm_cad_importar
             importar.cmb_tabela.Text = tabela.Split("|"c)(0)
             importar.txt_arquivo.Text = tabela.Split("|"c)(1)
             importar.Button2.PerformClick()
             importar.Button3.PerformClick()
-            importar.Close()
         Next
+        importar.Close()
 
         Assert.Equal({"Termino de processo!", "Termino de processo!"}, Dialogs.Shown.Skip(1))
-        Assert.Equal("0001	Centro	4.50" & vbLf & "0002	Vila Nova	7.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro where nome_bairro <> '' order by id_bairro"))
+        Assert.Equal("0001	Centro	4.50" & vbLf & "0002	Vila Nova	7.00" & vbLf & "0003	Jardim	5.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
         Assert.Equal("000001	LANCHES" & vbLf & "000002	BEBIDAS" & vbLf & "000003	DOCES" & vbLf & "000004	PORCOES" & vbLf & "000005	SOBREMESAS", Env.Sql("select id_familia, descricao_familia from familia order by id_familia"))
         Assert.Equal("000001	789100	X-BURGUER	000001	12.00	10.00	16025000	5102" & vbLf &
                      "000002	789200	SUCO	000002	6.00	4.00	22021000	5405" & vbLf &
                      "000003	789300	PUDIM	000003	7.00	5.00	21069090	5102",
                      Env.Sql("select id_produto, codigo_barras, descricao, id_familia, valor_venda, valor_base, ncm, id_cfop from produto order by id_produto"))
-        Assert.Equal("000001	Ana	11 55550100" & vbLf & "000002	Bruno	11 55550200", Env.Sql("select id_cliente, razao_social, telefone_1 from cliente where razao_social <> '' order by id_cliente"))
+        Assert.Equal("000001	Ana	11 55550100" & vbLf & "000002	Bruno	11 55550200", Env.Sql("select id_cliente, razao_social, telefone_1 from cliente order by id_cliente"))
     End Sub
 
     ' Without c:\MidaLin\empresa.txt the login asks where the database is and writes the file.
