@@ -232,9 +232,11 @@ Public Class frm_cad_pdv
 
     ''' <summary>
     ''' Writes every item of the order for the tab into comanda_b and comanda_b_temp, as the cashier
-    ''' of MidaLin does. A launched order (no txt_id_ncomanda yet) is unpaid and waits for the print
-    ''' manager (impresso 'Nao'); a sale being paid here already has its comanda number, goes into
-    ''' the open cashier as paid and is printed by Imprimir_Comanda.
+    ''' of MidaLin does. Every item, paid or not, waits for the print manager (impresso 'Nao') to
+    ''' go to the kitchen or bar. A launched order (no txt_id_ncomanda yet) is unpaid; a sale being
+    ''' paid here already has its comanda number, goes into the open cashier as paid, opens its
+    ''' table if closed, as Lançar does (the print manager prints only open tables' items), and its
+    ''' receipt is printed by Imprimir_Comanda.
     ''' </summary>
     Public Sub Salvando_Produtos_TB()
         Dim wPago As String = "Nao"
@@ -244,10 +246,11 @@ Public Class frm_cad_pdv
             wPago = "Sim"
             wCaixa = vCodigoCaixa
             wTurno = vTurno
+            Comando("update mesa set pagamento_parcial = '0.00', mesa_aberta = 'Sim', hora_mesa_inicial = ?, garcom_abriu = ?, data_abertura = ?, retira = 'Nao' where id_mesa = ? and mesa_aberta <> 'Sim'", txt_hora.Text, txt_id_garcom.Text, Format(dt_data_emissao.Value, "yyyy/MM/dd"), txt_id_comanda.Text).Execute()
         End If
 
         For Each Row As DataGridViewRow In dbg_itens.Rows
-            Dim wValores() As String = {txt_id_comanda.Text, txt_id_garcom.Text, Replace(Row.Cells(0).Value, ",", "."), Row.Cells(1).Value, Row.Cells(5).Value & "", Format(dt_data_emissao.Value, "yyyy/MM/dd"), wPago, wPago, Replace(Row.Cells(3).Value, ",", "."), Replace(Row.Cells(4).Value, ",", "."), Row.Cells(8).Value & "", wCaixa, Row.Cells(2).Value, txt_id_ncomanda.Text, Row.Cells(7).Value & "", txt_solicitar_mesa.Text, txt_hora.Text, Row.Cells(6).Value & "", wTurno, Row.Cells(9).Value & ""}
+            Dim wValores() As String = {txt_id_comanda.Text, txt_id_garcom.Text, Replace(Row.Cells(0).Value, ",", "."), Row.Cells(1).Value, Row.Cells(5).Value & "", Format(dt_data_emissao.Value, "yyyy/MM/dd"), wPago, "Nao", Replace(Row.Cells(3).Value, ",", "."), Replace(Row.Cells(4).Value, ",", "."), Row.Cells(8).Value & "", wCaixa, Row.Cells(2).Value, txt_id_ncomanda.Text, Row.Cells(7).Value & "", txt_solicitar_mesa.Text, txt_hora.Text, Row.Cells(6).Value & "", wTurno, Row.Cells(9).Value & ""}
 
             Comando("insert into comanda_b(id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque,um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,status_compl,id_fornecedor,razao_social,taxa_servico,pra_ja) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 'Nao', ?, ?, ?, ?, '', ?, 'N', ?, ?, 'Nao', ?, ?, '', '', '', '', ?, '0')", wValores).Execute()
 
@@ -391,18 +394,13 @@ Public Class frm_cad_pdv
     End Sub
 
     ''' <summary>
-    ''' Prints the paid order on the printer named first in c:\MidaLin\caixa.txt; a printer that is
-    ''' not installed prints nothing.
+    ''' Prints the paid order on the default printer, as the cashier of MidaLin prints its receipts
+    ''' (c:\MidaLin\caixa.txt names the paths its plain texts are copied to, not printers).
     ''' </summary>
     Public Sub Imprimir_Comanda()
         On Error Resume Next
-        vIMPCMD = ""
-        vIMPCMD = class_ler_impcmd.lerIMPCMD("c:\MidaLin\caixa.txt", ",")(0)
         ImpComanda = New PrintDocument
-        ImpComanda.PrinterSettings.PrinterName = Trim(vIMPCMD)
-        If vIMPCMD <> "" And ImpComanda.PrinterSettings.IsValid Then
-            ImpComanda.Print()
-        End If
+        ImpComanda.Print()
     End Sub
 
     Private Sub ImpComanda_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles ImpComanda.PrintPage

@@ -33,6 +33,11 @@ Public Class LorsaRioTests
         Env.FreshDatabase()
         Env.Sql(Dados)
         Dialogs.Reset()
+        ' The printers, before anything prints (Mono keeps the list it first reads): the default "Padrao",
+        ' as the start makes it, and the print manager's kitchen and bar.
+        Impressoras.Preparar("Padrao", "COZINHA", "BAR")
+        Environment.SetEnvironmentVariable("PRINTER", "Padrao")
+        Dim filas = Drawing.Printing.PrinterSettings.InstalledPrinters
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -263,6 +268,46 @@ Public Class LorsaRioTests
         Assert.Equal("2", Env.Sql("select proxima_comanda from empresa"))
         Assert.Equal(0, pdv.dbg_itens.RowCount)
         Assert.Equal("0,00", pdv.txt_soma_total.Text)
+    End Sub
+
+    ' The receipt goes to the default printer; the items go, as a launched tab's do, to the kitchen and
+    ' the bar at the print manager's next tick.
+    <Fact>
+    Public Sub PaidSalePrintsItsReceiptAndItsKitchenAndBarTickets()
+        Env.Sql("insert into impressora (porta_saida) values ('COZINHA'), ('BAR')")
+        Abrir_Pdv()
+        Pedido("000002", "0002")
+        Produto("2")
+        Produto("1", "1,00", "sem cebola")
+        Na_Tela(Of frm_cad_recebimento)(
+            Sub(f)
+                f.txt_dinheiro.Text = "20"
+                Chamar(f, "txt_dinheiro_LostFocus", f.txt_dinheiro, EventArgs.Empty)
+                f.txt_debito.Text = "15"
+                Chamar(f, "txt_debito_LostFocus", f.txt_debito, EventArgs.Empty)
+                f.Button1.PerformClick()
+            End Sub)
+        Clicar(pdv.bt_receber)
+        Dim gerenciador As New IxnoTor.frm_gerenciado_impressao()
+        gerenciador.Show()
+        Chamar(gerenciador, "Timer1_Tick", gerenciador, EventArgs.Empty)
+
+        ' A queue may be empty a moment before cups-pdf has written the page.
+        Dim limite = Date.Now.AddSeconds(30)
+        Do While {"Padrao", "COZINHA", "BAR"}.Any(Function(fila) Directory.GetFiles(Path.Combine(Impressoras.Pasta, fila), "*.pdf").Length = 0) AndAlso Date.Now < limite
+            Thread.Sleep(200)
+        Loop
+        Dim recibo = Impressoras.Impressos("Padrao").Single()
+        For Each linha In {"RESTAURANTE TESTE", "COMANDA N.: 000000001", "GARÇOM: 000002", "1,00 - REFRIGERANTE 6,00", "1,00 - X-BURGUER 18,50", "sem cebola", "TOTAL: 24,50"}
+            Assert.Contains(linha, recibo)
+        Next
+        Dim cozinha = Impressoras.Impressos("COZINHA").Single(), bar = Impressoras.Impressos("BAR").Single()
+        For Each linha In {"-0002", "COD.GARCOM: 000002 - MARIA", "1 - X-BURGUER", "sem cebola"}
+            Assert.Contains(linha, cozinha)
+        Next
+        Assert.Contains("1 - REFRIGERANTE", bar)
+        Assert.DoesNotContain("X-BURGUER", bar)
+        Assert.Equal("Sim Sim", Env.Sql("select group_concat(impresso separator ' ') from comanda_b_temp where pago = 'Sim'"))
     End Sub
 
     <Fact>
