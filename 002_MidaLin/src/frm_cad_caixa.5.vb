@@ -597,8 +597,8 @@ Partial Public Class frm_cad_caixa
 
                 CancelamentoNacozinha = New System.Drawing.Printing.PrintDocument()
                 ' wPortaSaida names the kitchen printer. IsValid prevents printing to a printer
-                ' that is not installed.
-                CancelamentoNacozinha.PrinterSettings.PrinterName = wPortaSaida
+                ' that is not installed; such a name is given as "", as Mono's setter throws for it.
+                CancelamentoNacozinha.PrinterSettings.PrinterName = If(System.Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String)().Contains(wPortaSaida), wPortaSaida, "")
                 If CancelamentoNacozinha.PrinterSettings.IsValid Then
                     CancelamentoNacozinha.Print()
                 Else

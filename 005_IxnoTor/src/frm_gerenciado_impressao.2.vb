@@ -18,6 +18,18 @@ Partial Public Class frm_gerenciado_impressao
 
     End Function
 
+    Private Function Impressora_Instalada(ByVal nome As String) As String
+
+        ' Mono's PrinterName setter throws for a name with no print queue, where Windows takes it
+        ' and IsValid answers False. Such a name comes back as "", for which IsValid is False, so
+        ' the caller's error path runs.
+        For Each instalada As String In PrinterSettings.InstalledPrinters
+            If instalada = nome Then Return nome
+        Next
+        Return ""
+
+    End Function
+
     Private Sub Imprimir_Unificada()
 
         ' Print takes no arguments, so the line spacing is kept in a field. It must be set before

@@ -327,7 +327,7 @@ Partial Public Class frm_gerenciado_impressao
                     ' loop goes on to the next item.
                     ImpProduto1 = New PrintDocument()
 
-                    ImpProduto1.PrinterSettings.PrinterName = TB2!impressora_produto_imprimir_1
+                    ImpProduto1.PrinterSettings.PrinterName = Impressora_Instalada(TB2!impressora_produto_imprimir_1)
 
                     If ImpProduto1.PrinterSettings.IsValid Then
                         VNOME_PRODUTO = TB2!produto_imprimir_1

@@ -294,7 +294,7 @@ Partial Class frm_gerenciado_impressao
 				' produto_imprimir_1.
 				If TB2.Fields("produto_imprimir_1").Value <> "" Then
 					ImpProduto1 = New System.Drawing.Printing.PrintDocument
-					ImpProduto1.PrinterSettings.PrinterName = TB2.Fields("impressora_produto_imprimir_1").Value
+					ImpProduto1.PrinterSettings.PrinterName = Impressora_Instalada(TB2.Fields("impressora_produto_imprimir_1").Value)
 					' When the product's printer name is not valid, only the error routine runs.
 					' The loop goes on to the next item, and that item stays marked printed.
 					If ImpProduto1.PrinterSettings.IsValid Then

@@ -342,7 +342,7 @@ Partial Public Class frm_gerenciado_impressao
                 If TB2.Fields("produto_imprimir_1").Value <> "" Then
 
                     ImpProduto1 = New Printing.PrintDocument
-                    ImpProduto1.PrinterSettings.PrinterName = TB2.Fields("impressora_produto_imprimir_1").Value
+                    ImpProduto1.PrinterSettings.PrinterName = Impressora_Instalada(TB2.Fields("impressora_produto_imprimir_1").Value)
 
 
                     ' IsValid is false when no installed printer has that name. In that case

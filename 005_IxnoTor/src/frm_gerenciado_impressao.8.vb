@@ -231,7 +231,7 @@ Partial Public Class frm_gerenciado_impressao
                 ' the printer named in impressora_produto_imprimir_1.
                 If TB2.Fields("produto_imprimir_1").Value <> "" Then
                     ImpProduto1 = New PrintDocument
-                    ImpProduto1.PrinterSettings.PrinterName = TB2.Fields("impressora_produto_imprimir_1").Value
+                    ImpProduto1.PrinterSettings.PrinterName = Impressora_Instalada(TB2.Fields("impressora_produto_imprimir_1").Value)
                     If ImpProduto1.PrinterSettings.IsValid = True Then
                         ' VNOME_PRODUTO is set before Print() is called.
                         VNOME_PRODUTO = TB2.Fields("produto_imprimir_1").Value

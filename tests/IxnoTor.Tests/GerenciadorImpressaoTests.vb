@@ -159,6 +159,24 @@ Public Class GerenciadorImpressaoTests
         Assert.Contains("bem passado", bar(0))
     End Sub
 
+    <Theory>
+    <InlineData("0", "80mm")>
+    <InlineData("0", "58mm")>
+    <InlineData("1", "80mm")>
+    <InlineData("1", "58mm")>
+    Public Sub ProductSlipForAPrinterWithNoQueueIsListedAndTheTicketStillPrints(ByVal juntar As String, ByVal bobina As String)
+        Env.Sql("update empresa set juntar_itens = '" & juntar & "', tamanho_bobina = '" & bobina & "'")
+        Env.Sql("update produto set produto_imprimir_1 = 'FILE (CHAPA)', impressora_produto_imprimir_1 = 'SEM FILA9' where id_produto = 1")
+        Item("COZINHA", 1, 1, "File a parmegiana")
+        Item("COZINHA", 1, 3, "Suco de laranja")
+        Abrir()
+        Tick()
+        Dim cozinha = Impressoras.Impressos("COZINHA").Single()
+        Assert.Contains("File a parmegiana", cozinha)
+        Assert.Contains("Suco de laranja", cozinha)
+        Assert.Equal(1, Form.DbgErro.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+    End Sub
+
     <Fact>
     Public Sub CookControlSlipFollowsEachItemWhenEmpresaAsks()
         Env.Sql("update empresa set imprimir_controle_cozinheiro = 'Sim'")
