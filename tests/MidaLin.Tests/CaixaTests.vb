@@ -84,8 +84,7 @@ Public Class CaixaTests
     End Sub
 
     Private Shared Sub Duplo_Clique(ByVal grade As DataGridView, ByVal coluna As Integer, ByVal linha As Integer)
-        grade.CurrentCell = grade.Rows(linha).Cells(coluna)
-        Evento(grade, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(coluna, linha))
+        Clique_Duplo(grade, coluna, linha)
     End Sub
 
     Private Shared Sub Clique_Celula(ByVal grade As DataGridView, ByVal coluna As Integer, ByVal linha As Integer)

@@ -52,6 +52,22 @@ Public Class ContasReceberTests
         Assert.Equal("000002", Env.Sql("select id_cliente from cliente"))
     End Sub
 
+    ' A real double click on the search's row, as Mono delivers it, brings the customer back (issue 19).
+    <Fact>
+    Public Sub Duplo_clique_do_mouse_na_pesquisa_de_cliente_traz_o_cliente_ao_cadastro()
+        Cliente("000001", "MARIA SILVA", "11999990001")
+        Cliente("000002", "JOAO SOUZA", "11999990002")
+        Menu_do_Master().CadClienteToolStripMenuItem.PerformClick()
+        Dim cad = Forms.frm_cad_cliente
+        Tecla(cad, Keys.F4)
+        Dim pesquisa = Forms.frm_pesq_cliente
+        Digitar(pesquisa.txt_pesquisa, "MA")
+        Assert.Equal({"MARIA SILVA"}, Coluna(pesquisa.dbg_pesquisa, 1))
+        Clique_Duplo(pesquisa.dbg_pesquisa, 1, 0)
+        Assert.Equal("MARIA SILVA", cad.txt_razao_social.Text)
+        Assert.False(pesquisa.Visible)
+    End Sub
+
     <Fact>
     Public Sub Ajuda_do_cadastro_de_cliente_lista_os_titulos_abertos_sem_comanda()
         Cliente("000001", "MARIA SILVA", "11999990001")

@@ -295,10 +295,8 @@ Friend Module Gestos
             Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
     End Sub
 
-    ' A double click on a row of a grid.
+    ' A double click of the mouse on a row of a grid.
     Public Sub Duplo_Clique(ByVal grade As DataGridView, ByVal linha As Integer)
-        grade.CurrentCell = grade.Rows(linha).Cells(0)
-        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(grade, {New DataGridViewCellEventArgs(0, linha)})
+        Clique_Duplo(grade, 0, linha)
     End Sub
 End Module

@@ -21,11 +21,15 @@ Public MustInherit Class TelaDeContas
         Application.DoEvents()
     End Sub
 
-    ' A click (or double click) on the content of a grid cell, which also makes it the current cell.
+    ' A click on the content of a grid cell (or a double click of the mouse on it), which also makes it
+    ' the current cell.
     Protected Shared Sub Clicar(ByVal grade As DataGridView, ByVal coluna As Integer, ByVal linha As Integer, Optional ByVal duasVezes As Boolean = False)
+        If duasVezes Then
+            Clique_Duplo(grade, coluna, linha)
+            Return
+        End If
         grade.CurrentCell = grade(coluna, linha)
-        Dim evento = If(duasVezes, "OnCellContentDoubleClick", "OnCellContentClick")
-        GetType(DataGridView).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
         Application.DoEvents()
     End Sub
 

@@ -27,11 +27,9 @@ Public MustInherit Class TelaFiscal
         GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
     End Sub
 
-    ' A double click on the content of a grid cell, which also makes it the current cell.
+    ' A double click of the mouse on a grid cell, which also makes it the current cell.
     Protected Shared Sub Clicar_Duas_Vezes(grade As DataGridView, coluna As Integer, linha As Integer)
-        grade.CurrentCell = grade(coluna, linha)
-        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(grade, {New DataGridViewCellEventArgs(coluna, linha)})
+        Clique_Duplo(grade, coluna, linha)
     End Sub
 
     ' Opens a modal screen and works in it as the user does, then closes it; what fails in it fails here.
