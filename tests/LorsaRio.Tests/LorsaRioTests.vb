@@ -408,7 +408,7 @@ Public Class LorsaRioTests
                     If r.Cells(1).Value IsNot Nothing Then achados.Add(r.Cells(1).Value)
                 Next
                 f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa.Rows(0).Cells(0)
-                Chamar(f, "dbg_pesquisa_CellDoubleClick", f.dbg_pesquisa, New DataGridViewCellEventArgs(0, 0))
+                Clique_Duplo(f.dbg_pesquisa, 0, 0)
             End Sub)
         Clicar(pdv.bt_pesq_cliente)
         Assert.Equal({"ANA SILVA", "BRUNO SILVA"}, achados)
@@ -421,7 +421,7 @@ Public Class LorsaRioTests
                 f.txt_pesquisa.Text = "BRUNO"
                 f.Button1.PerformClick()
                 f.dbg_pesquisa.CurrentCell = f.dbg_pesquisa.Rows(0).Cells(0)
-                Chamar(f, "dbg_pesquisa_CellDoubleClick", f.dbg_pesquisa, New DataGridViewCellEventArgs(0, 0))
+                Clique_Duplo(f.dbg_pesquisa, 0, 0)
             End Sub)
         Clicar(pdv.bt_pesq_cliente)
         Assert.Equal("0011", pdv.txt_id_comanda.Text)
