@@ -860,6 +860,11 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
         Process.Start("c:\MidaLin\suporte.exe")
     End Sub
 
+    Private Sub AbrirGerenciadoDeImpressãoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AbrirGerenciadoDeImpressãoToolStripMenuItem.Click
+        On Error Resume Next
+        Process.Start("c:\MidaLin\IxnoTor.exe")
+    End Sub
+
     Private Sub PesquisaComparaçãoDePeríodoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PesquisaComparaçãoDePeríodoToolStripMenuItem.Click
         frm_pesq_compara_periodo.MdiParent = Me
         frm_pesq_compara_periodo.Show()

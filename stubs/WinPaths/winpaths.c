@@ -74,7 +74,8 @@ static const char *map(const char *path, char *buf) {
     return buf;
 }
 
-/* The path of a program to start (Mono checks it with stat and access, then runs it): mapped as above,
+/* The path of a program to start (Mono checks it with stat and access, opens it to see whether it is a
+ * .NET program, then runs it): mapped as above,
  * or, for "/Folder/x" when the root has no Folder, the file "c:/Folder/x" of the current folder when
  * there is one. */
 static const char *map_program(const char *path, char *buf) {
@@ -95,11 +96,11 @@ static const char *map_program(const char *path, char *buf) {
 
 int open(const char *path, int flags, ...) {
     char b[PATH_MAX]; va_list a; va_start(a, flags); mode_t m = va_arg(a, int); va_end(a);
-    REAL(open); return real_open(map(path, b), flags, m);
+    REAL(open); return real_open(map_program(path, b), flags, m);
 }
 int open64(const char *path, int flags, ...) {
     char b[PATH_MAX]; va_list a; va_start(a, flags); mode_t m = va_arg(a, int); va_end(a);
-    REAL(open64); return real_open64(map(path, b), flags, m);
+    REAL(open64); return real_open64(map_program(path, b), flags, m);
 }
 int openat(int fd, const char *path, int flags, ...) {
     char b[PATH_MAX]; va_list a; va_start(a, flags); mode_t m = va_arg(a, int); va_end(a);
@@ -129,8 +130,17 @@ int rename(const char *from, const char *to) {
 int link(const char *from, const char *to) {
     char b1[PATH_MAX], b2[PATH_MAX]; REAL(link); return real_link(map(from, b1), map(to, b2));
 }
+/* A .NET program that Mono starts runs as "mono <program>": the program's path in that argument is
+ * mapped too, so that its folder (where its assemblies and .config lie) is its application folder,
+ * as on Windows, and not the current folder. */
 int execve(const char *p, char *const argv[], char *const envp[]) {
-    char b[PATH_MAX]; REAL(execve); return real_execve(map_program(p, b), argv, envp);
+    char b[PATH_MAX], b1[PATH_MAX]; REAL(execve);
+    int n = 0;
+    while (argv[n]) n++;
+    char *v[n + 1];
+    memcpy(v, argv, sizeof v);
+    if (n > 1 && strstr(p, "mono")) v[1] = (char *)map(argv[1], b1);
+    return real_execve(map_program(p, b), v, envp);
 }
 int __xstat(int v, const char *p, struct stat *s) { char b[PATH_MAX]; REAL(__xstat); return real___xstat(v, map(p, b), s); }
 int __lxstat(int v, const char *p, struct stat *s) { char b[PATH_MAX]; REAL(__lxstat); return real___lxstat(v, map(p, b), s); }

@@ -7,7 +7,7 @@ Imports MidaLin
 
 ' The Sobre menu (issue 15): about, the licence contract's acceptance, the database backup (MySQL's
 ' mysqldump by its install path, which the run folder leads to MariaDB's), and the launches of outside
-' programs and web pages.
+' programs and web pages, the print manager among them.
 Public Class SobreTests
     Inherits TelaFiscal
 
@@ -104,6 +104,9 @@ Public Class SobreTests
             File.WriteAllText(nome, "#!/bin/sh" & vbLf & "echo '" & nome & "' >> '" & registro & "'" & vbLf)
             Executar("chmod", "+x """ & nome & """")
         Next
+        ' The print manager is the real one the run folder holds (c:\MidaLin\IxnoTor.exe): each tick of
+        ' its timer first gives the queued items with no "viagem" its default, "Nao".
+        Env.Sql("insert into comanda_b_temp (id_referencia, descricao_produto, impresso, viagem) values ('0012', 'SUCO', 'Sim', null)")
         Try
             Dim menu = Menu_do_Master()
             menu.AcessoRemotoToolStripMenuItem.PerformClick()
@@ -111,17 +114,38 @@ Public Class SobreTests
             menu.AtualizarSistemaToolStripMenuItem.PerformClick()
             menu.IbossToolStripMenuItem.PerformClick()
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.frm_informacao.Label2, {EventArgs.Empty})
+            menu.AbrirGerenciadoDeImpressãoToolStripMenuItem.PerformClick()
 
-            Dim limite = Date.Now.AddSeconds(20)
-            Do Until (File.Exists(registro) AndAlso File.ReadAllLines(registro).Length = 4) OrElse Date.Now > limite
+            Dim limite = Date.Now.AddSeconds(60)
+            Do Until (File.Exists(registro) AndAlso File.ReadAllLines(registro).Length = 4 AndAlso Env.Sql("select viagem from comanda_b_temp") = "Nao") OrElse Date.Now > limite
                 Thread.Sleep(100)
             Loop
             ' Each program starts on its own, so they may write in any order.
             Assert.Equal(nomeados.OrderBy(Function(n) n), File.ReadAllLines(registro).OrderBy(Function(n) n))
+            Assert.Single(Iniciados("IxnoTor.exe"))
+            Assert.Equal("Nao", Env.Sql("select viagem from comanda_b_temp"))
         Finally
             For Each nome In nomeados
                 File.Delete(nome)
             Next
+            For Each gerenciador In Iniciados("IxnoTor.exe")
+                gerenciador.Kill()
+                gerenciador.WaitForExit()
+            Next
         End Try
     End Sub
+
+    ' The processes this test process started that run the named program (read from /proc).
+    Private Shared Function Iniciados(ByVal programa As String) As List(Of Process)
+        Dim eu = Process.GetCurrentProcess().Id.ToString()
+        Return Directory.GetDirectories("/proc").Where(
+            Function(d)
+                Try
+                    Return IsNumeric(Path.GetFileName(d)) AndAlso File.ReadAllText(d & "/stat").Split(")"c).Last().Split(" "c)(2) = eu AndAlso
+                           File.ReadAllText(d & "/cmdline").Contains(programa)
+                Catch ex As IOException
+                    Return False
+                End Try
+            End Function).Select(Function(d) Process.GetProcessById(CInt(Path.GetFileName(d)))).ToList()
+    End Function
 End Class
