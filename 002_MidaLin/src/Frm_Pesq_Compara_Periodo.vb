@@ -48,9 +48,9 @@ Public Class frm_pesq_compara_periodo
         ' The start picker doubles as the day cursor for the loop below, so its shown date is
         ' saved here and put back after the loop.
         vData_Agora = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy").ToString
-        ' Both ends are inclusive; if the start is after the end, the loop never runs and the
-        ' total stays 0.
-        While dt_data_inicial_p1.Value <= dt_data_final_p1.Value
+        ' Both ends are inclusive (their dates are compared, not the pickers' times); if the start
+        ' is after the end, the loop never runs and the total stays 0.
+        While dt_data_inicial_p1.Value.Date <= dt_data_final_p1.Value.Date
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from caixa_af where data_abertura = '" & Format$(dt_data_inicial_p1.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -88,7 +88,7 @@ Public Class frm_pesq_compara_periodo
         dbg_p2.Rows.Clear()
         vSOMA_TOTAL = 0
         vData_Agora = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
-        While dt_data_inicial_p2.Value <= dt_data_final_p2.Value
+        While dt_data_inicial_p2.Value.Date <= dt_data_final_p2.Value.Date
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from caixa_af where data_abertura = '" & Format$(dt_data_inicial_p2.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

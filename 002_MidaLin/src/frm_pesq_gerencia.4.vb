@@ -120,6 +120,54 @@ Partial Public Class frm_pesq_gerencia
 
     End Sub
 
+    ''' <summary>
+    ''' A página impressa pelo Button1: o período e os valores que a tela mostra (totais, mesas e delivery
+    ''' com suas quantidades e ticket médio, formas de pagamento).
+    ''' </summary>
+    Private Sub ImpRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
+        Dim Fonte As New Font("Arial", 12, FontStyle.Bold)
+        Dim Fonte1 As New Font("Courier New", 9, FontStyle.Regular)
+        Dim vLinha As Single = 25
+        Dim Linha = Sub(vRotulo As String, vValor As String)
+                        e.Graphics.DrawString(vRotulo & vValor.PadLeft(12, " "), Fonte1, Brushes.Black, 0, vLinha, New StringFormat())
+                        vLinha += 16
+                    End Sub
+
+        e.Graphics.DrawString("PESQUISA GERENCIAL", Fonte, Brushes.Black, 0, 0, New StringFormat())
+        Linha("Período: " & Format(dt_data_inicial.Value, "dd/MM/yyyy") & " a " & Format(dt_data_final.Value, "dd/MM/yyyy"), "")
+        Linha("---------------------------------------------", "")
+        Linha("Valor FATURADO..................R$", lbl_valor_faturado.Text)
+        Linha("Valor RECEBIDO..................R$", lbl_valor_recebido.Text)
+        Linha("Valor das DESPESAS..............R$", lbl_valor_despesas.Text)
+        Linha("Valor REALIZADO.................R$", lbl_valor_realizado.Text)
+        Linha("Contas a RECEBER................R$", lbl_valor_receber.Text)
+        Linha("Total do contas a pagar.........R$", lbl_valor_pagar.Text)
+        Linha("---------------------------------------------", "")
+        Linha("Atendimentos em mesa...............", vQuantidade_Mesa)
+        Linha("Valor em mesa...................R$", Format(vValor_Mesa, "#0.00"))
+        Linha("Ticket médio mesa...............R$", lbl_ticket_mesa.Text)
+        Linha("Atendimentos em delivery...........", vQuantidade_Delivery)
+        Linha("Valor em delivery...............R$", Format(vValor_Delivery, "#0.00"))
+        Linha("Ticket médio delivery...........R$", lbl_ticket_delivery.Text)
+        Linha("Quantidade de recebimentos.........", lbl_quantidade_atendimento.Text)
+        Linha("Quantidade pessoas atendidas.......", lbl_quantidade_pessoas.Text)
+        Linha("Quantidade de produtos vendidos....", lbl_quantidade_produtos_vendidos.Text)
+        Linha("---------------------------------------------", "")
+        Linha("FORMA DE PAGAMENTO", "")
+        Linha("Dinheiro........................R$", lbl_valor_dinheiro.Text)
+        Linha("PIX.............................R$", lbl_valor_cheque.Text)
+        Linha("Débito..........................R$", lbl_valor_debito.Text)
+        Linha("Crédito.........................R$", lbl_valor_credito.Text)
+        Linha("Ticket..........................R$", lbl_valor_ticket.Text)
+        Linha("Fiado...........................R$", lbl_valor_fiado.Text)
+        Linha("APP Delivery....................R$", lbl_valor_appd.Text)
+        Linha("Sangria.........................R$", lbl_valor_sangria.Text)
+        Linha("Entrada.........................R$", lbl_valor_entrada.Text)
+        Linha("Tx. Serviço.....................R$", lbl_valor_servicos.Text)
+        Linha("Total...........................R$", lbl_total.Text)
+        e.HasMorePages = False
+    End Sub
+
     Private Sub frm_pesq_gerencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dt_data_inicial.Value = Now()
         dt_data_final.Value = Now()

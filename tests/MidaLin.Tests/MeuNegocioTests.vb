@@ -51,6 +51,7 @@ Public Class MeuNegocioTests
             "insert into contas_pagar (id_titulo,id_parcela,id_fornecedor,razao_social,valor_principal,valor_total,data_vencimento,status) values ('000000010','001','000001','DISTRIBUIDORA','120.00','120.00','2025-03-11','Aberto');" &
             "insert into movimento_despesa (data_lancamento,valor,desc_despesa,cod_usuario) values ('2025/03/10','20.00','GELO','ANA')")
 
+        Impressora_Padrao()
         Menu_do_Master()
         Dim painel = Forms.frm_pesq_gerencia
         Assert.True(painel.Visible)
@@ -73,6 +74,18 @@ Public Class MeuNegocioTests
         painel.TabControl1.SelectedTab = painel.TabPage7
         painel.bt_pesquisar_horario.PerformClick()
         Assert.Equal("20: 1", Pontos(painel.cht_por_hora)(20))
+
+        ' The print button prints what the screen shows.
+        painel.Button1.PerformClick()
+        Dim pagina = Assert.Single(Impressos())
+        For Each linha In {"PESQUISA GERENCIAL", "Período: 10/03/2025 a 11/03/2025", "Valor FATURADO..................R$ 127,00",
+                           "Valor REALIZADO.................R$ 107,00", "Total do contas a pagar.........R$ 120,00",
+                           "Atendimentos em mesa............... 2", "Ticket médio mesa...............R$ 42,50",
+                           "Atendimentos em delivery........... 1", "Ticket médio delivery...........R$ 42,00",
+                           "Quantidade pessoas atendidas....... 5", "Dinheiro........................R$ 85,00",
+                           "Crédito.........................R$ 42,00", "Total...........................R$ 127,00"}
+            Assert.Contains(linha, pagina)
+        Next
 
         painel.bt_sair.PerformClick()
         Assert.False(painel.Visible)
@@ -262,9 +275,15 @@ Public Class MeuNegocioTests
     <Fact>
     Public Sub Comparacao_de_periodos_soma_cada_dia_com_caixa_e_da_a_diferenca_em_percentual()
         Dois_Dias_de_Vendas()
-        Env.Sql("insert into caixa_AF (id_caixa,id_usuario,data_abertura,status,valor_total) values ('000000009','ANA','2025/03/11','Fechado','20.00')")
+        Env.Sql("insert into caixa_AF (id_caixa,id_usuario,data_abertura,status,valor_total) values ('000000009','ANA','2025/03/11','Fechado','20.00'),('000000010','ANA','" & Format(Today, "yyyy/MM/dd") & "','Fechado','116.00')")
         Menu_do_Master().PesquisaComparaçãoDePeríodoToolStripMenuItem.PerformClick()
         Dim compara = Forms.frm_pesq_compara_periodo
+
+        ' As the screen opens, both periods are today (the pickers hold the time they were made too).
+        compara.bt_pesquisar.PerformClick()
+        Assert.Equal({Format(Today, "dd/MM/yyyy")}, Coluna(compara.dbg_p1, 0))
+        Assert.Equal({Format(Today, "dd/MM/yyyy")}, Coluna(compara.dbg_p2, 0))
+        Assert.Equal({"116,00", "116,00", "0,00"}, {compara.txt_total_p1.Text, compara.txt_total_p2.Text, compara.lbl_diferença.Text})
 
         compara.dt_data_inicial_p1.Value = New Date(2025, 3, 9)
         compara.dt_data_final_p1.Value = New Date(2025, 3, 10)
