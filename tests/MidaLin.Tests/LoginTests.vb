@@ -43,6 +43,21 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub Sem_local_de_backup_o_menu_avisa_onde_informar_o_local()
+        Empresa_Cadastrada()
+        Env.Sql("update empresa set local_backup = ''")
+
+        Entrar("MASTER10", "MASTER11")
+
+        Dim aviso = Forms.frm_x_aviso_backup
+        Assert.True(aviso.Visible)
+        Assert.Contains("O local para o backup do banco de dados não foi informado.", aviso.Label1.Text)
+        Assert.Contains("Parâmetros > Cadastro da Empresa, aba Equipamentos, campo ""Caminho para backup""", aviso.Label1.Text)
+        aviso.bt_sair.PerformClick()
+        Assert.False(aviso.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Usuario_criado_no_cadastro_ve_no_menu_so_o_que_suas_permissoes_liberam()
         Empresa_Cadastrada()
         Entrar("MASTER10", "MASTER11")
