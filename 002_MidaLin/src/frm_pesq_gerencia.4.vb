@@ -121,8 +121,8 @@ Partial Public Class frm_pesq_gerencia
     End Sub
 
     ''' <summary>
-    ''' A página impressa pelo Button1: o período e os valores que a tela mostra (totais, mesas e delivery
-    ''' com suas quantidades e ticket médio, formas de pagamento).
+    ''' The page Button1 prints: the period and the figures the screen shows (totals, tables and
+    ''' deliveries with their counts and average ticket, payment types).
     ''' </summary>
     Private Sub ImpRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
         Dim Fonte As New Font("Arial", 12, FontStyle.Bold)
