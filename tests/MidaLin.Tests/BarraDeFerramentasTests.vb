@@ -52,6 +52,22 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("67999990002 Bia Reis", pagina)
     End Sub
 
+    ' A delivery not yet picked up (data_retirada left at the schema's default, issue 21) is listed when
+    ' the dispatch screen's date field is left, with its order time and date.
+    <Fact>
+    Public Sub Entrega_lista_pela_data_o_pedido_ainda_nao_retirado()
+        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega, horario_pedido) values " &
+                "('0103', '67999990003', 'Caio Souza', 20, 'Nao', 'Aberto', curdate(), '09:30')")
+        Menu_do_Master().bt_entrega.PerformClick()
+        Dim entrega = Forms.frm_cad_controle_entrega
+        entrega.dt_data_entrega.Value = Today
+        Sair(entrega.dt_data_entrega)
+
+        Assert.Equal({"Caio Souza"}, Coluna(entrega.dbg_pesquisa, 1))
+        Assert.Equal({"09:30"}, Coluna(entrega.dbg_pesquisa, 5))
+        Assert.Equal({Today.ToString("dd/MM/yyyy")}, Coluna(entrega.dbg_pesquisa, 14))
+    End Sub
+
     <Fact>
     Public Sub Pesquisa_comanda_por_nome_acha_mesas_e_clientes_e_vincular_liga_a_comanda_ao_nome()
         Env.Sql("insert into mesa(id_mesa, nome_cliente) values ('0005', 'Joao'), ('0006', 'Maria'), ('0007', '')")

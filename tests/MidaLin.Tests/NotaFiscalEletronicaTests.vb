@@ -12,7 +12,6 @@ Public Class NotaFiscalEletronicaTests
                 "('000001', 'Mercado Sol', 'Rua B', '10', 'Centro', 'Campo Grande', 'MS', '79000000', '6733330000', '11222333000181', '123', 'sol@mercado.example', 'Sim'), " &
                 "('000002', 'Padaria Lua', 'Rua C', '20', 'Centro', 'Campo Grande', 'MS', '79000000', '6733330001', '11444777000161', '456', '', 'Nao')")
         Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Distribuidora Alfa')")
-        Env.Sql("insert into bacen(codigo, municipio, uf) values ('5002704', 'Campo Grande', 'MS')")
         Env.Sql("insert into cfop(id_cfop, descricao_cfop) values ('5102', 'Venda')")
         Env.Sql("insert into produto(id_produto, descricao, um, ncm, valor_venda, produto_ativo) values " &
                 "('000001', 'PIZZA GRANDE', 'UN', '19059090', 50, 'Sim'), ('000002', 'REFRIGERANTE', 'UN', '22021000', 8.5, 'Sim'), ('000003', 'BRINDE', 'UN', '', 1, 'Sim')")
