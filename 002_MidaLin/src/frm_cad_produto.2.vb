@@ -12,8 +12,9 @@ Partial Public Class frm_cad_produto
             frm_pesq_produto.Show()
         End If
         If e.KeyCode = Keys.F5 Then Call Rotina_Limpar_Produto()
-        ' The tax import is modal, so this form waits until it closes.
-        If e.KeyCode = Keys.F12 Then frm_cad_produto_import_imposto.ShowDialog()
+        ' The tax import is modal, so this form waits until it closes; then it is disposed, as Compor
+        ' em lote is (Button14_Click).
+        If e.KeyCode = Keys.F12 Then frm_cad_produto_import_imposto.ShowDialog() : frm_cad_produto_import_imposto.Dispose()
 
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub

@@ -166,10 +166,11 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
-        ' My.Forms keeps one default instance, and closing a dialog shown with ShowDialog hides it
-        ' without disposing it. Values left from an earlier opening remain unless that form resets
-        ' them.
+        ' Closing a dialog shown with ShowDialog only hides it, so it is disposed here, while the form
+        ' that owns it is open: left to Mono's finalizer, its Dispose lays out an owner whose font is
+        ' gone and the program dies. The next opening gets a new default instance.
         My.Forms.frm_cad_produto_comp_lote.ShowDialog()
+        My.Forms.frm_cad_produto_comp_lote.Dispose()
     End Sub
 
     Private Sub cmb_familia_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_familia.SelectedIndexChanged

@@ -297,6 +297,36 @@ Public Class EstoqueTests
         Assert.Equal("5,00", produto.lbl_total.Text)
     End Sub
 
+    ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open
+    ' (issue 21): left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
+    ' and the program died. It goes on through a collection of its garbage and opens them again.
+    <Fact>
+    Public Sub Dialogos_do_produto_descartados_ao_fechar_e_o_programa_segue_apos_a_coleta()
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        Dim dialogos As New List(Of Form)
+        Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
+                             dialogos.Add(importar)
+                             importar.Close()
+                         End Sub)
+        Tecla(produto, Keys.F12)
+        Ao_Abrir(Of frm_cad_produto_comp_lote)(Sub(lote)
+                             dialogos.Add(lote)
+                             lote.bt_sair.PerformClick()
+                         End Sub)
+        produto.TabControl1.SelectedTab = produto.TabPage4
+        produto.Button14.PerformClick()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+
+        Assert.Null(Falha)
+        Assert.Equal(2, dialogos.Count)
+        Assert.All(dialogos, Sub(f) Assert.True(f.IsDisposed))
+        produto.Button14.PerformClick()
+        Assert.Equal(3, dialogos.Count)
+        Assert.NotSame(dialogos(1), dialogos(2))
+    End Sub
+
     ' F12 on the product form reads a ';' file (code;description;NCM;CFOP) and sets each product's
     ' NCM, CFOP and the tax situations that go with the CFOP.
     <Fact>
