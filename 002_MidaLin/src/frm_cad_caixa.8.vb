@@ -15,10 +15,12 @@ Partial Public Class frm_cad_caixa
             txt_valor_cartao_debito.Text = CStr("0,00")
         End If
 
-        ' The card panel is only shown here, never hidden; Fechar_Mesa hides it after closing.
+        ' The card panel is only shown here, never hidden; Fechar_Mesa hides it after closing. It is
+        ' brought in front of the grids and panels of pnl_controle it is added after, so a brand can be clicked.
         If CDbl(txt_valor_cartao_debito.Text) > 0 Then
             If vSeparar_Cartao = "Sim" Then
                 pnl_cartao.Visible = True
+                pnl_cartao.BringToFront()
                 lbl_tipo_cartao.Text = "DÉBITO"
             End If
         End If
@@ -54,6 +56,7 @@ Partial Public Class frm_cad_caixa
         If CDbl(txt_valor_cartao_credito.Text) > 0 Then
             If vSeparar_Cartao = "Sim" Then
                 pnl_cartao.Visible = True
+                pnl_cartao.BringToFront()
                 lbl_tipo_cartao.Text = "CRÉDITO"
             End If
         End If

@@ -79,6 +79,19 @@ Public Class CaixaTests
         Evento(c, "OnClick", EventArgs.Empty)
     End Sub
 
+    ' A click where the user sees the control: the visible control in front at that point of the screen
+    ' gets it, whichever control that is.
+    Private Shared Sub Clicar_Na_Tela(ByVal alvo As Control)
+        Dim ponto = alvo.PointToScreen(New Drawing.Point(alvo.Width \ 2, alvo.Height \ 2))
+        Dim c As Control = alvo.FindForm()
+        Do
+            Dim filho = c.GetChildAtPoint(c.PointToClient(ponto), GetChildAtPointSkip.Invisible)
+            If filho Is Nothing Then Exit Do
+            c = filho
+        Loop
+        Clicar(c)
+    End Sub
+
     Private Shared Sub Tecla(ByVal f As Form, ByVal k As Keys)
         Evento(f, "OnKeyDown", New KeyEventArgs(k))
     End Sub
@@ -510,6 +523,23 @@ Public Class CaixaTests
         Assert.Equal("5.00", Env.Sql("select valor_entrega from caixa where id_referencia = '11999990000'"))
         Assert.Equal("Sim" & vbTab & "11.00", Env.Sql("select pago, valor from delivery"))
         Assert.Equal("0", Env.Sql("select count(*) from mesa where mesa_aberta = 'Sim'"))
+    End Sub
+
+    ' A bill closed by card: the brand panel comes in front of the bill's grids and panels (issue 21), so
+    ' the brand the cashier clicks on the screen is recorded with the sale.
+    <Fact>
+    Public Sub Venda_no_cartao_grava_a_bandeira_clicada_na_tela()
+        Env.Sql("update empresa set separar_cartao = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "2", "2", "1")
+        Abrir_Mesa(caixa, "0002")
+        caixa.txt_valor_cartao_credito.Text = "6"
+        Sair(caixa.txt_valor_cartao_credito)
+        Clicar_Na_Tela(caixa.bt_elo)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.False(caixa.pnl_cartao.Visible)
+        Assert.Equal("6.00" & vbTab & "6.00" & vbTab & "0.00", Env.Sql("select valor_cartao_credito, credito_elo, credito_visa from caixa where id_referencia = '0002'"))
     End Sub
 
     <Fact>
