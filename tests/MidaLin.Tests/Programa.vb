@@ -88,6 +88,10 @@ Friend Module Programa
                 If tick IsNot Nothing AndAlso tick.GetInvocationList().Any(Function(d) d.Method.DeclaringType.Assembly Is GetType(frm_menu).Assembly) Then t.Dispose()
             Next
         Next
+        ' The fonts and drawings the screens left are released here, while no screen draws: libgdiplus'
+        ' font release in the finalizer thread can corrupt memory when it meets a screen's drawing.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Module
 
