@@ -1,11 +1,14 @@
 -- Stand-in for the online-ordering server (Evrevo / Welriza): the code reaches it through ConexaoK.
 -- frm_menu opens database evrevo_evrevo on host www.evrevo.example (user USUARIO_AQUI) when
 -- empresa.usa_welriza is 'Sim'; the cashier (frm_cad_caixa.10 Conectar_ao_Welriza) reopens ConexaoK
--- on database welriza_welriza at host www.portal-remoto.example (user usuario_banco). Both
--- databases hold the same tables, with exactly the columns the code reads and writes there, on the
--- local MariaDB; the ADODB replacement's appSettings "ADODB.Host.<name>" points each host name here.
+-- on database welriza_welriza at host www.portal-remoto.example (user usuario_banco). Both names
+-- reach one platform: evrevo_evrevo holds its tables, with exactly the columns the code reads and
+-- writes there, on the local MariaDB, and welriza_welriza holds only updatable views of them, so the
+-- order the cashier closes is the one the online screens read. The ADODB replacement's appSettings
+-- "ADODB.Host.<name>" points each host name here.
 -- The accounts below are the ones the code logs in with, limited to these two databases.
--- Loading twice is harmless.  Load with: mariadb -uroot -proot < OnlineOrdering.sql
+-- Loading twice is harmless (welriza_welriza, views only, is made anew).
+-- Load with: mariadb -uroot -proot < OnlineOrdering.sql
 
 CREATE DATABASE IF NOT EXISTS `evrevo_evrevo` DEFAULT CHARACTER SET utf8mb4;
 USE `evrevo_evrevo`;
@@ -110,18 +113,19 @@ GRANT ALL PRIVILEGES ON `evrevo_evrevo`.* TO 'USUARIO_AQUI'@'localhost';
 CREATE USER IF NOT EXISTS 'USUARIO_AQUI'@'127.0.0.1' IDENTIFIED BY 'SENHA_AQUI';
 GRANT ALL PRIVILEGES ON `evrevo_evrevo`.* TO 'USUARIO_AQUI'@'127.0.0.1';
 
-CREATE DATABASE IF NOT EXISTS `welriza_welriza` DEFAULT CHARACTER SET utf8mb4;
+DROP DATABASE IF EXISTS `welriza_welriza`;
+CREATE DATABASE `welriza_welriza` DEFAULT CHARACTER SET utf8mb4;
 USE `welriza_welriza`;
 
-CREATE TABLE IF NOT EXISTS `categoria_opcao` LIKE `evrevo_evrevo`.`categoria_opcao`;
-CREATE TABLE IF NOT EXISTS `categoria_opcao_produto` LIKE `evrevo_evrevo`.`categoria_opcao_produto`;
-CREATE TABLE IF NOT EXISTS `cliente` LIKE `evrevo_evrevo`.`cliente`;
-CREATE TABLE IF NOT EXISTS `delivery_a` LIKE `evrevo_evrevo`.`delivery_a`;
-CREATE TABLE IF NOT EXISTS `familia` LIKE `evrevo_evrevo`.`familia`;
-CREATE TABLE IF NOT EXISTS `log_comercio` LIKE `evrevo_evrevo`.`log_comercio`;
-CREATE TABLE IF NOT EXISTS `produto` LIKE `evrevo_evrevo`.`produto`;
-CREATE TABLE IF NOT EXISTS `produto_adicional` LIKE `evrevo_evrevo`.`produto_adicional`;
-CREATE TABLE IF NOT EXISTS `tp_cartao` LIKE `evrevo_evrevo`.`tp_cartao`;
+CREATE VIEW `categoria_opcao` AS SELECT * FROM `evrevo_evrevo`.`categoria_opcao`;
+CREATE VIEW `categoria_opcao_produto` AS SELECT * FROM `evrevo_evrevo`.`categoria_opcao_produto`;
+CREATE VIEW `cliente` AS SELECT * FROM `evrevo_evrevo`.`cliente`;
+CREATE VIEW `delivery_a` AS SELECT * FROM `evrevo_evrevo`.`delivery_a`;
+CREATE VIEW `familia` AS SELECT * FROM `evrevo_evrevo`.`familia`;
+CREATE VIEW `log_comercio` AS SELECT * FROM `evrevo_evrevo`.`log_comercio`;
+CREATE VIEW `produto` AS SELECT * FROM `evrevo_evrevo`.`produto`;
+CREATE VIEW `produto_adicional` AS SELECT * FROM `evrevo_evrevo`.`produto_adicional`;
+CREATE VIEW `tp_cartao` AS SELECT * FROM `evrevo_evrevo`.`tp_cartao`;
 
 CREATE USER IF NOT EXISTS 'usuario_banco'@'localhost' IDENTIFIED BY 'SENHA_PLACEHOLDER';
 GRANT ALL PRIVILEGES ON `welriza_welriza`.* TO 'usuario_banco'@'localhost';

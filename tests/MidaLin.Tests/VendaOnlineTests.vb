@@ -107,6 +107,40 @@ Public Class VendaOnlineTests
         Assert.Equal({"2", "1", "0", "3"}, {avaliacao.lbl_cinco.Text, avaliacao.lbl_quatro.Text, avaliacao.lbl_uma.Text, avaliacao.lbl_total.Text})
     End Sub
 
+    ' The cashier closes an online order on the platform under its other name (welriza_welriza, issue 28):
+    ' the ratings list it as delivered, and Pesquisa Venda, reached through that name now, still lists both.
+    <Fact>
+    Public Sub Pedido_online_fechado_no_caixa_aparece_nas_avaliacoes_e_nas_vendas()
+        Pedido("curdate()", "Ana", "welriza", "4", "0", "116.40", "5", "5")
+        Pedido("curdate()", "Bruno", "welriza", "5", "0", "13.50", "0", "4")
+        Env.Sql("insert into delivery(telefone, nome_cliente, pago, valor_taxa, chave_unica) select '11999990000', 'Ana', 'Nao', 5, chave_unica from evrevo_evrevo.delivery_a where nome_cliente = 'Ana'")
+        Env.Sql("insert into produto(id_produto, descricao, valor_venda, um, quantidade_estoque) values ('000001', 'Pizza', 116.40, 'UN', 10)")
+        Env.Sql("insert into comanda_b_temp(id_referencia, pago, baixa_estoque, quantidade, id_produto, descricao_produto, valor_unitario, valor_total) values ('11999990000', 'Nao', 'Nao', 1, '000001', 'Pizza', 116.40, 116.40)")
+        Env.Sql("insert into usuario(id_usuario, nome, senha, acesso_sistema) values ('ANA', 'Ana', '123', 'Sim')")
+        Env.Sql("insert into permissao(id_usuario, abre_caixa) values ('ANA', '1')")
+
+        Dim menu = Menu_do_Master()
+        Dialogs.OnForm = Sub(f) If TypeOf f Is frm_x_codigo_liberacao Then f.Close() Else Responder(f, "50,00")
+        menu.bt_caixa.PerformClick()
+        Dim caixa = Forms.frm_cad_caixa
+        caixa.cmb_turno.Text = "NOITE"
+        caixa.txt_usuario.Text = "ANA"
+        caixa.txt_senha.Text = "123"
+        caixa.bt_abrir.PerformClick()
+        Digitar(caixa.txt_comanda, "11999990000")
+        Digitar(caixa.txt_valor_dinheiro, "121,40")
+        caixa.bt_fechar_mesa.PerformClick()
+
+        menu.submenu_pesq_avaliacao_welriza.PerformClick()
+        Forms.frm_pesq_avaliacao.bt_pesquisar.PerformClick()
+        Assert.Equal({"1", "1", "2"}, {Forms.frm_pesq_avaliacao.lbl_cinco.Text, Forms.frm_pesq_avaliacao.lbl_quatro.Text, Forms.frm_pesq_avaliacao.lbl_total.Text})
+        menu.PesqVendaWelriza.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_venda_welriza
+        pesquisa.cmb_origem_venda.Text = "welriza"
+        pesquisa.bt_pesquisar.PerformClick()
+        Assert.Equal({"Ana", "Bruno"}, Coluna(pesquisa.dbg_pesquisa, 1).OrderBy(Function(n) n))
+    End Sub
+
     <Fact>
     Public Sub Produtos_na_plataforma_lista_os_do_restaurante_a_partir_do_nome_digitado()
         Env.Sql("insert into evrevo_evrevo.produto(id_restaurante, id_produto, nome_produto, valor_produto, valor_produto_link, venda_pausada_produto) values " &
