@@ -90,7 +90,7 @@ Public Class frm_cad_excluir_nf_entrada
                 TBPESQ.Open(Comando("Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
-                    sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento, descricao_movimento,valor) values (?,?,?,?, ?,?, ?,?,'EXNFENTR','Exclusão NF entrada',?)"
+                    sql = "insert into kardex (id_produto,descricao_produto,um,quantidade,estoque_anterior,estoque_atual,data,id_documento,tipo_movimento, descricao_movimento,valor_unitario) values (?,?,?,?, ?,?, ?,?,'EXNFENTR','Exclusão NF entrada',?)"
                     ' Current stock is quantidade_estoque after the update above and previous stock
                     ' that plus the line quantity; e.g. 12 with quantity 3 records 15 and 12. Commas
                     ' become dots so MySQL reads the decimal separator.

@@ -145,8 +145,8 @@ Partial Public Class frm_cad_nf_entrada
                         ' Description and stock come from the product just updated: 15 after and
                         ' 15 - 5 = 10 before; the value is the line's unit cost. The movement date
                         ' is today's date, not the emission date.
-                        sql = "insert into kardex (id_produto,descricao,unidade_medida,quantidade,estoque_anterior,estoque_atual,data_movimento,id_documento,tipo_movimento," &
-                              " descricao_movimento,valor) values ('" & Sql_Texto(TB.Fields("id_produto").Value) & "','" & Sql_Texto(TBPESQ.Fields("descricao").Value) & "','" & Sql_Texto(TB.Fields("unidade_medida").Value) & "','" & Sql_Texto(Replace(TB.Fields("quantidade").Value, ",", ".")) & "', " &
+                        sql = "insert into kardex (id_produto,descricao_produto,um,quantidade,estoque_anterior,estoque_atual,data,id_documento,tipo_movimento," &
+                              " descricao_movimento,valor_unitario) values ('" & Sql_Texto(TB.Fields("id_produto").Value) & "','" & Sql_Texto(TBPESQ.Fields("descricao").Value) & "','" & Sql_Texto(TB.Fields("unidade_medida").Value) & "','" & Sql_Texto(Replace(TB.Fields("quantidade").Value, ",", ".")) & "', " &
                               "'" & Sql_Texto(Replace(TBPESQ.Fields("quantidade_estoque").Value - CDbl(TB.Fields("quantidade").Value), ",", ".")) & "','" & Sql_Texto(Replace(TBPESQ.Fields("quantidade_estoque").Value, ",", ".")) & "', " &
                               "'" & Format(Now, "yyyy/MM/dd") & "','" & Sql_Texto(txt_n_nota_fiscal.Text) & "','" & "NFENTR" & "','" & "NF entrada" & "','" & Sql_Texto(Replace(TB.Fields("valor_unitario").Value, ",", ".")) & "')"
                         Conexao.Execute(sql)

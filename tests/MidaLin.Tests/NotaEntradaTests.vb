@@ -141,7 +141,20 @@ Public Class NotaEntradaTests
         Assert.Equal("000001" & vbTab & "10" & vbLf & "000002" & vbTab & "0", Env.Sql("select id_produto, quantidade_estoque from produto order by id_produto"))
         Assert.Equal("NFENTR	000001	ARROZ 5KG	10	10	20	2.50" & vbLf & "NFENTR	000002	FEIJAO 1KG	0	5	5	4.20" & vbLf &
                      "EXNFENTR	000001	ARROZ 5KG	20	10	10	2.50" & vbLf & "EXNFENTR	000002	FEIJAO 1KG	5	5	0	4.20",
-                     Env.Sql("select tipo_movimento, id_produto, descricao, estoque_anterior, quantidade, estoque_atual, valor from kardex order by tipo_movimento desc, id_produto"))
+                     Env.Sql("select tipo_movimento, id_produto, descricao_produto, estoque_anterior, quantidade, estoque_atual, valor_unitario from kardex order by tipo_movimento desc, id_produto"))
+    End Sub
+
+    ' Estoque > Pesquisa Kardex lists the invoice's items on the day it was saved, with their unit cost.
+    <Fact>
+    Public Sub Pesquisa_kardex_lista_os_itens_da_nota_de_entrada()
+        Lancar_Nota().bt_salvar.PerformClick()
+        Forms.frm_menu.PesquisaKardexToolStripMenuItem.PerformClick()
+        Dim kardex = Forms.frm_pesq_kardex
+        kardex.cmb_status.Text = "Todos"
+        kardex.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"ARROZ 5KG", "FEIJAO 1KG"}, Coluna(kardex.dbg_kardex, 1))
+        Assert.Equal({"2,50", "4,20"}, Coluna(kardex.dbg_kardex, 5))
     End Sub
 
     <Fact>
