@@ -191,10 +191,9 @@ Public Class frm_cad_excluir_venda_finalizada
                     TB = New ADODB.Recordset
                     TB.CursorLocation = CursorLocationEnum.adUseClient
                     ' These are the sale rows still left in the same register. If none remain,
-                    ' caixa_af is not updated and keeps its earlier totals.
+                    ' caixa_af is written with zero totals.
                     TB.Open("Select * from caixa where id_caixa = '" & Texto_Sql(vIdCaixa) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                    If TB.RecordCount > 0 Then
-                        TB.MoveFirst()
+                    If TB.RecordCount > 0 Then TB.MoveFirst()
                         vContagem = 0
                         vVALOR_TOTAL = 0
                         vValor_Desconto = 0
@@ -264,7 +263,6 @@ Public Class frm_cad_excluir_venda_finalizada
                         ' swapped for a dot before MySQL sees it. For example, 12,5 becomes 12.5.
                         ' The register is written back with status 'Fechado'.
                         Conexao.Execute("update caixa_af set valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', valor_dinheiro = '" & Replace(VVALOR_DINHEIRO, ",", ".") & "', valor_cheque = '" & Replace(vVALOR_CHEQUE, ",", ".") & "', valor_cartao_debito = '" & Replace(vVALOR_CARTAO_DEBITO, ",", ".") & "', valor_cartao_credito = '" & Replace(vVALOR_CARTAO_CREDITO, ",", ".") & "', valor_ticket = '" & Replace(vVALOR_TICKET, ",", ".") & "', valor_sangria = '" & Replace(vVALOR_SANGRIA, ",", ".") & "', valor_entrada = '" & Replace(vVALOR_ENTRADA, ",", ".") & "', valor_garcom = '" & Replace(vVALOR_GARCOM, ",", ".") & "', valor_entrega = '" & Replace(vVALOR_ENTREGA, ",", ".") & "', valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', valor_troco = '" & Replace(vVALOR_TROCO, ",", ".") & "', valor_fiado = '" & Replace(vVALOR_FIADO, ",", ".") & "', valor_desconto = '" & Replace(vValor_Desconto, ",", ".") & "', valor_app_delivery = '" & Replace(vVALOR_APP_DELIVERY, ",", ".") & "', valor_pagamento_parcial = '" & Replace(vVALOR_PAGAMENTO_PARCIAL, ",", ".") & "', debito_mastercard = '" & Replace(vValor_Total_Debito_Mastercard, ",", ".") & "', debito_visa = '" & Replace(vValor_Total_Debito_Visa, ",", ".") & "', debito_elo = '" & Replace(vValor_Total_Debito_Elo, ",", ".") & "', debito_outros = '" & Replace(vValor_Total_Debito_Outros, ",", ".") & "', credito_mastercard = '" & Replace(vValor_Total_Credito_Mastercard, ",", ".") & "', credito_visa = '" & Replace(vValor_Total_Credito_Visa, ",", ".") & "', credito_elo = '" & Replace(vValor_Total_Credito_Elo, ",", ".") & "', credito_outros = '" & Replace(vValor_Total_Credito_Outros, ",", ".") & "', qtde_pessoa = '" & Replace(vSoma_Qtde_Pessoas_Na_Mesa, ",", ".") & "', status = 'Fechado' where id_caixa = '" & Texto_Sql(vIdCaixa) & "'")
-                    End If
 
                     TB = New ADODB.Recordset
                     TB.CursorLocation = CursorLocationEnum.adUseClient

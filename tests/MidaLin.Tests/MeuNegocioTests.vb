@@ -421,6 +421,23 @@ Public Class MeuNegocioTests
         Assert.Equal("0" & vbTab & "0" & vbTab & "0", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000102'), (select count(*) from comanda_b where id_comanda = '000000102'), (select count(*) from delivery)"))
     End Sub
 
+    ' Register 9 held only the customer's 29,00 delivery: deleting it leaves the register at zero.
+    <Fact>
+    Public Sub Excluir_a_unica_venda_do_caixa_zera_o_total_do_caixa()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into caixa_AF (id_caixa,id_usuario,data_abertura,status,valor_total,valor_dinheiro) values ('000000009','ANA','2025/03/12','Fechado','29.00','29.00')")
+        Venda("11999990001", "000000104", "000000009", "2025-03-12", "29.00", "29.00", "0", "N", {"1|000001|PIZZA|29.00|000001"})
+        Menu_do_Master().CancelarVendaEfetuadaToolStripMenuItem.PerformClick()
+        Dim excluir = Forms.frm_cad_excluir_venda_finalizada
+
+        Digitar(excluir.txt_telefone, "11999990001")
+        Clicar(excluir.dbg_pedidos, 0, Array.IndexOf(Coluna(excluir.dbg_pedidos, 2), "000000104"), duasVezes:=True)
+        excluir.opt_1.Checked = True
+        excluir.bt_excluir.PerformClick()
+
+        Assert.Equal("0.00" & vbTab & "0.00", Env.Sql("select valor_total, valor_dinheiro from caixa_af where id_caixa = '000000009'"))
+    End Sub
+
     ' The points a chart shows, "name: value".
     Private Shared Function Pontos(ByVal grafico As Chart) As String()
         Return grafico.Series(0).Points.Select(Function(p) p.AxisLabel & ": " & p.YValues(0)).ToArray()
