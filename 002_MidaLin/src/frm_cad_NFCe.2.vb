@@ -90,6 +90,7 @@ Partial Public Class frm_cad_NFCe
                 ' ahead of the call.
                 vCaminhoCupom = "c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & xRecepcao.Retorno.chNFe & "-nfe.xml"
                 Call Salvar_Cupom_Fiscal()
+                frm_cad_caixa.lbl_cupom_fiscal_emitido.Text = "S"
 
             Else
                 ' Each code has its own If rather than ElseIf. cStat does not change inside this

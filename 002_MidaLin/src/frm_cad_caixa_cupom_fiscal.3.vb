@@ -268,6 +268,7 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
             vCodigoCupom = Mid(vResposta, 35, 6)
             vCaminhoCupom = vArquivoDeEntrada
             Salvar_Cupom_Fiscal()
+            frm_cad_caixa.lbl_cupom_fiscal_emitido.Text = "S"
             ' The table is closed only on success and only when the flag is "Sim".
             If frm_cad_caixa.vFechar_Conta_Emissao_Cupom = "Sim" Then
                 frm_cad_caixa.Fechar_Mesa()

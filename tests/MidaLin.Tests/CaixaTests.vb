@@ -1065,11 +1065,16 @@ Public Class CaixaTests
         Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
         Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
     End Sub
-    <Fact>
-    Public Sub Cupom_SAT_da_venda_no_caixa_e_cancelamento_da_ultima_venda()
+    ' The company issues SAT coupons (printed on CX_SAT) and closes the bill with them; the X-Burguer
+    ' goes on the coupon.
+    Private Shared Sub Empresa_com_SAT()
         Env.Sql("update empresa set impfiscal = 'SAT', impressora_sat = 'CX_SAT', imp_cupom_aut = 'Sim', fechar_conta_emissao_cupom = 'Sim', " &
                 "nome_fantasia = 'Restaurante', endereco = 'Rua A', numero_predio = '10', bairro = 'Centro', cidade = 'Sao Paulo', cep = '01001000', ie = '111111111111'")
         Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim', ncm = '21069090' where id_produto = '000001'")
+    End Sub
+    <Fact>
+    Public Sub Cupom_SAT_da_venda_no_caixa_e_cancelamento_da_ultima_venda()
+        Empresa_com_SAT()
         Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim' where id_produto = '000002'")
         Dim pasta = Now.ToString("yyyyMM")
         For Each f In Directory.GetFiles("c:/MidaLin/SAT", "*.xml", SearchOption.AllDirectories)
@@ -1130,6 +1135,25 @@ Public Class CaixaTests
         Dim extratos = Impresso("CX_SAT", 2)
         Assert.Contains("CANCELAMENTO", extratos(1))
         Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 33.50", extratos(1))
+    End Sub
+    ' A bill closed with its SAT coupon approved counts on the dashboard (Meu Negócio) as issued.
+    <Fact>
+    Public Sub Conta_com_cupom_SAT_conta_como_emitida_no_painel_gerencial()
+        Empresa_com_SAT()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Acoes("frm_cad_caixa_cupom_fiscal") = Sub(f)
+                                                   Dim cupom = DirectCast(f, frm_cad_caixa_cupom_fiscal)
+                                                   cupom.chk_imp_cupom_fiscal.Checked = False
+                                                   cupom.Button11.PerformClick()
+                                               End Sub
+        caixa.Button10.PerformClick()
+
+        Forms.frm_menu.PesqGerencialToolStripMenuItem.PerformClick()
+        Forms.frm_pesq_gerencia.bt_pesquisar.PerformClick()
+        Assert.Equal({28.0, 0.0}, Forms.frm_pesq_gerencia.cht_cupom.Series(0).Points.Select(Function(p) p.YValues(0)))
     End Sub
     <Fact>
     Public Sub Pedido_do_garcom_no_LorsaRio_aparece_na_mesa_do_caixa()
