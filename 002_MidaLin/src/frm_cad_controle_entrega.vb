@@ -344,7 +344,7 @@ Public Class frm_cad_controle_entrega
             ' Marks the row paid and delivered and sets status_retirada to 'F' in the same
             ' statement.
             Criar_Comando("update delivery set pago = 'Sim', status_acompanhamento = 'Entregue', status_retirada = 'F' where id_interno = ?", vPesquisa).Execute()
-            Montar_Grid()
+            Filtrar_Por_Status()
         End If
     End Sub
 

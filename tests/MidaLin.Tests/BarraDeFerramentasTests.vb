@@ -52,6 +52,22 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("67999990002 Bia Reis", pagina)
     End Sub
 
+    ' With "Baixar Delivery" checked, a double-click marks the delivery delivered and the list of the
+    ' status chosen is shown again without it.
+    <Fact>
+    Public Sub Entrega_baixada_sai_da_lista_e_do_total()
+        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento) values " &
+                "('0101', '67999990001', 'Ana Lima', 30, 'Nao', 'Aberto'), ('0102', '67999990002', 'Bia Reis', 12.5, 'Nao', 'Aberto')")
+        Menu_do_Master().bt_entrega.PerformClick()
+        Dim entrega = Forms.frm_cad_controle_entrega
+        Digitar(entrega.cmb_status, "Aberto")
+        entrega.chk_baixar_delivery.Checked = True
+        Clicar_Duas_Vezes(entrega.dbg_pesquisa, 1, 1)
+
+        Assert.Equal({"Ana Lima"}, Coluna(entrega.dbg_pesquisa, 1))
+        Assert.Equal(30.0, CDbl(entrega.LBL_TOTAL.Text))
+    End Sub
+
     ' A delivery not yet picked up (data_retirada left at the schema's default, issue 21) is listed when
     ' the dispatch screen's date field is left, with its order time and date.
     <Fact>
