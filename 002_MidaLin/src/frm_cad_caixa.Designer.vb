@@ -1697,6 +1697,7 @@ Partial Class frm_cad_caixa
         Me.dbg_mesas.DefaultCellStyle = DataGridViewCellStyle11
         Me.dbg_mesas.Location = New System.Drawing.Point(865, 20)
         Me.dbg_mesas.Name = "dbg_mesas"
+        Me.dbg_mesas.ReadOnly = True
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle12.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1900,6 +1901,7 @@ Partial Class frm_cad_caixa
         Me.dbg_caixa_af.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NCaixa, Me.DataCaixa, Me.CaminhoArquivo})
         Me.dbg_caixa_af.Location = New System.Drawing.Point(13, 49)
         Me.dbg_caixa_af.Name = "dbg_caixa_af"
+        Me.dbg_caixa_af.ReadOnly = True
         Me.dbg_caixa_af.RowHeadersVisible = False
         Me.dbg_caixa_af.Size = New System.Drawing.Size(525, 390)
         Me.dbg_caixa_af.TabIndex = 1

@@ -41,6 +41,7 @@ Partial Class frm_cad_caixa_produto
         Me.dbg_produto.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CódigoProduto, Me.DescricaoFamilia, Me.Preço})
         Me.dbg_produto.Location = New System.Drawing.Point(12, 50)
         Me.dbg_produto.Name = "dbg_produto"
+        Me.dbg_produto.ReadOnly = True
         Me.dbg_produto.Size = New System.Drawing.Size(761, 488)
         Me.dbg_produto.TabIndex = 3
         '

@@ -81,6 +81,7 @@ Partial Class frm_cad_controle_entrega
         Me.dbg_pesquisa.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Telefone, Me.NomeCliente, Me.Valor, Me.Pago, Me.Atendente, Me.HorarioPedido, Me.StatusAcompanhamento, Me.StatusMotoboy, Me.ValorTaxa, Me.HorarioEntrega, Me.IdComanda, Me.IdEntrega, Me.MaquinaCartao, Me.TrocoPara, Me.DataEntrega, Me.Observacao, Me.IdInterno, Me.Motoboy, Me.DtRetira, Me.SR})
         Me.dbg_pesquisa.Location = New System.Drawing.Point(5, 54)
         Me.dbg_pesquisa.Name = "dbg_pesquisa"
+        Me.dbg_pesquisa.ReadOnly = True
         Me.dbg_pesquisa.RowHeadersVisible = False
         Me.dbg_pesquisa.Size = New System.Drawing.Size(1173, 461)
         Me.dbg_pesquisa.TabIndex = 0

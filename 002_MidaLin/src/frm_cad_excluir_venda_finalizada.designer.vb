@@ -59,6 +59,7 @@ Partial Class frm_cad_excluir_venda_finalizada
         Me.dbg_pedidos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.mesa, Me.Bloqueada, Me.IdVenda, Me.IdCaixa})
         Me.dbg_pedidos.Location = New System.Drawing.Point(16, 40)
         Me.dbg_pedidos.Name = "dbg_pedidos"
+        Me.dbg_pedidos.ReadOnly = True
         Me.dbg_pedidos.RowHeadersVisible = False
         Me.dbg_pedidos.Size = New System.Drawing.Size(259, 396)
         Me.dbg_pedidos.TabIndex = 33

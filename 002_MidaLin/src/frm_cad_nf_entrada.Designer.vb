@@ -690,6 +690,7 @@ Partial Class frm_cad_nf_entrada
         Me.dbg_produtos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.id_produto, Me.descricao_produto, Me.unidade_medida, Me.quantidade, Me.valor_unitario, Me.valor_total, Me.excluir, Me.id_interno})
         Me.dbg_produtos.Location = New System.Drawing.Point(15, 111)
         Me.dbg_produtos.Name = "dbg_produtos"
+        Me.dbg_produtos.ReadOnly = True
         Me.dbg_produtos.Size = New System.Drawing.Size(902, 237)
         Me.dbg_produtos.TabIndex = 37
         '

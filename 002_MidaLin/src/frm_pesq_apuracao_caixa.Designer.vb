@@ -429,6 +429,7 @@ Partial Class frm_pesq_apuracao_caixa
         Me.dbg_apura_caixa.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_apura_caixa.Location = New System.Drawing.Point(6, 4)
         Me.dbg_apura_caixa.Name = "dbg_apura_caixa"
+        Me.dbg_apura_caixa.ReadOnly = True
         Me.dbg_apura_caixa.RowHeadersVisible = False
         Me.dbg_apura_caixa.Size = New System.Drawing.Size(1242, 452)
         Me.dbg_apura_caixa.TabIndex = 1

@@ -197,6 +197,7 @@ Partial Class frm_pesq_atend_garcom
         Me.dbg_resultado.DefaultCellStyle = DataGridViewCellStyle8
         Me.dbg_resultado.Location = New System.Drawing.Point(17, 41)
         Me.dbg_resultado.Name = "dbg_resultado"
+        Me.dbg_resultado.ReadOnly = True
         Me.dbg_resultado.RowHeadersVisible = False
         Me.dbg_resultado.Size = New System.Drawing.Size(825, 418)
         Me.dbg_resultado.TabIndex = 8

@@ -54,6 +54,7 @@ Partial Class frm_pesq_bairro
         Me.dbg_pesquisa_bairro.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesquisa_bairro.Location = New System.Drawing.Point(16, 42)
         Me.dbg_pesquisa_bairro.Name = "dbg_pesquisa_bairro"
+        Me.dbg_pesquisa_bairro.ReadOnly = True
         Me.dbg_pesquisa_bairro.RowHeadersVisible = False
         Me.dbg_pesquisa_bairro.Size = New System.Drawing.Size(484, 366)
         Me.dbg_pesquisa_bairro.TabIndex = 0

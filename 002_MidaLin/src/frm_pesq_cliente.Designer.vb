@@ -63,6 +63,7 @@ Partial Class frm_pesq_cliente
         Me.dbg_pesquisa.DefaultCellStyle = DataGridViewCellStyle9
         Me.dbg_pesquisa.Location = New System.Drawing.Point(14, 43)
         Me.dbg_pesquisa.Name = "dbg_pesquisa"
+        Me.dbg_pesquisa.ReadOnly = True
         Me.dbg_pesquisa.RowHeadersVisible = False
         Me.dbg_pesquisa.Size = New System.Drawing.Size(1032, 473)
         Me.dbg_pesquisa.TabIndex = 0

@@ -60,6 +60,7 @@ Partial Class frm_pesq_comanda_por_nome
         Me.dbg_pesquisa.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.comanda, Me.Nome})
         Me.dbg_pesquisa.Location = New System.Drawing.Point(10, 87)
         Me.dbg_pesquisa.Name = "dbg_pesquisa"
+        Me.dbg_pesquisa.ReadOnly = True
         Me.dbg_pesquisa.RowHeadersVisible = False
         Me.dbg_pesquisa.Size = New System.Drawing.Size(704, 314)
         Me.dbg_pesquisa.TabIndex = 2

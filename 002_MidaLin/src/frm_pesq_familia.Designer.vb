@@ -56,6 +56,7 @@ Partial Class frm_pesq_familia
         Me.dbg_pesquisa_familia.DefaultCellStyle = DataGridViewCellStyle7
         Me.dbg_pesquisa_familia.Location = New System.Drawing.Point(13, 12)
         Me.dbg_pesquisa_familia.Name = "dbg_pesquisa_familia"
+        Me.dbg_pesquisa_familia.ReadOnly = True
         Me.dbg_pesquisa_familia.RowHeadersVisible = False
         Me.dbg_pesquisa_familia.Size = New System.Drawing.Size(470, 371)
         Me.dbg_pesquisa_familia.TabIndex = 0

@@ -66,6 +66,7 @@ Partial Class frm_pesq_fornecedor
         Me.dbg_pesq_fornecedor.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesq_fornecedor.Location = New System.Drawing.Point(9, 44)
         Me.dbg_pesq_fornecedor.Name = "dbg_pesq_fornecedor"
+        Me.dbg_pesq_fornecedor.ReadOnly = True
         Me.dbg_pesq_fornecedor.RowHeadersVisible = False
         Me.dbg_pesq_fornecedor.Size = New System.Drawing.Size(655, 393)
         Me.dbg_pesq_fornecedor.TabIndex = 1

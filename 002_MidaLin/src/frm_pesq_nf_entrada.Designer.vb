@@ -274,6 +274,7 @@ Partial Class frm_pesq_nf_entrada
         Me.dbg_pesquisa.DefaultCellStyle = DataGridViewCellStyle3
         Me.dbg_pesquisa.Location = New System.Drawing.Point(13, 13)
         Me.dbg_pesquisa.Name = "dbg_pesquisa"
+        Me.dbg_pesquisa.ReadOnly = True
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Arial Rounded MT Bold", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -106,6 +106,7 @@ Partial Class frm_pesq_prod_adicional
         Me.dbg_pesq_produto.DefaultCellStyle = DataGridViewCellStyle2
         Me.dbg_pesq_produto.Location = New System.Drawing.Point(14, 40)
         Me.dbg_pesq_produto.Name = "dbg_pesq_produto"
+        Me.dbg_pesq_produto.ReadOnly = True
         Me.dbg_pesq_produto.RowHeadersVisible = False
         Me.dbg_pesq_produto.Size = New System.Drawing.Size(867, 393)
         Me.dbg_pesq_produto.TabIndex = 22

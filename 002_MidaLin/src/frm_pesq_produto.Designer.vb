@@ -73,6 +73,7 @@ Partial Class frm_pesq_produto
         Me.dbg_pesq_produto.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesq_produto.Location = New System.Drawing.Point(14, 81)
         Me.dbg_pesq_produto.Name = "dbg_pesq_produto"
+        Me.dbg_pesq_produto.ReadOnly = True
         Me.dbg_pesq_produto.RowHeadersVisible = False
         Me.dbg_pesq_produto.Size = New System.Drawing.Size(845, 440)
         Me.dbg_pesq_produto.TabIndex = 3

@@ -166,6 +166,7 @@ Partial Class frm_pesq_relacao_comandas
         Me.dbg_comandas.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_comandas.Location = New System.Drawing.Point(10, 41)
         Me.dbg_comandas.Name = "dbg_comandas"
+        Me.dbg_comandas.ReadOnly = True
         Me.dbg_comandas.RowHeadersVisible = False
         Me.dbg_comandas.Size = New System.Drawing.Size(531, 480)
         Me.dbg_comandas.TabIndex = 11

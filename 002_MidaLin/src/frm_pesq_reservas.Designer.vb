@@ -81,6 +81,7 @@ Partial Class frm_pesq_reservas
         Me.dbg_pesquisa_bairro.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesquisa_bairro.Location = New System.Drawing.Point(159, 46)
         Me.dbg_pesquisa_bairro.Name = "dbg_pesquisa_bairro"
+        Me.dbg_pesquisa_bairro.ReadOnly = True
         Me.dbg_pesquisa_bairro.RowHeadersVisible = False
         Me.dbg_pesquisa_bairro.Size = New System.Drawing.Size(656, 366)
         Me.dbg_pesquisa_bairro.TabIndex = 28

@@ -81,6 +81,7 @@ Partial Class frm_pesq_tp_cartao
         Me.dbg_pesquisa_familia.DefaultCellStyle = DataGridViewCellStyle2
         Me.dbg_pesquisa_familia.Location = New System.Drawing.Point(176, 7)
         Me.dbg_pesquisa_familia.Name = "dbg_pesquisa_familia"
+        Me.dbg_pesquisa_familia.ReadOnly = True
         Me.dbg_pesquisa_familia.RowHeadersVisible = False
         Me.dbg_pesquisa_familia.Size = New System.Drawing.Size(457, 260)
         Me.dbg_pesquisa_familia.TabIndex = 31

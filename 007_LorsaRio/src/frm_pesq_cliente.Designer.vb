@@ -76,6 +76,7 @@ Partial Class frm_pesq_cliente
         Me.dbg_pesquisa.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesquisa.Location = New System.Drawing.Point(12, 43)
         Me.dbg_pesquisa.Name = "dbg_pesquisa"
+        Me.dbg_pesquisa.ReadOnly = True
         Me.dbg_pesquisa.RowHeadersVisible = False
         Me.dbg_pesquisa.Size = New System.Drawing.Size(836, 562)
         Me.dbg_pesquisa.TabIndex = 28

@@ -194,6 +194,8 @@ Public Class ParametrosTests
         Assert.Equal(2, pesquisa.dbg_pesquisa_bairro.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         pesquisa.txt_pesquisa_bairro.Text = "Cen"
         Assert.Equal("4,50", pesquisa.dbg_pesquisa_bairro.Rows(0).Cells(2).Value)
+        ' The highlighted first row is picked too (the grid puts no edit box on it under the pointer).
+        Assert.Equal(0, pesquisa.dbg_pesquisa_bairro.CurrentCell.RowIndex)
         Duplo_Clique(pesquisa.dbg_pesquisa_bairro, 0)
         Sair(bairro.txt_id_bairro)
         Assert.Equal("Centro", bairro.txt_nome.Text)
