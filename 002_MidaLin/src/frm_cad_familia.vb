@@ -7,6 +7,7 @@ Public Class frm_cad_familia
         ElseIf e.KeyCode = Keys.F3 Then
             Call Rotina_Excluir_Familia()
         ElseIf e.KeyCode = Keys.F4 Then
+            vOnde_Vou = ""
             frm_pesq_familia.MdiParent = frm_menu
             Call frm_pesq_familia.Show()
         ElseIf e.KeyCode = Keys.F5 Then
@@ -149,6 +150,7 @@ Public Class frm_cad_familia
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
+        vOnde_Vou = ""
         frm_pesq_familia.MdiParent = frm_menu
         Call frm_pesq_familia.Show()
         frm_pesq_familia.Location = New Point(100, 100)

@@ -102,8 +102,14 @@ Public Class frm_pesq_familia
     Private Sub dbg_pesquisa_familia_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellDoubleClick
         ' The code is always read from column 0, whichever cell was double-clicked.
         vPesquisa = dbg_pesquisa_familia.Item(0, dbg_pesquisa_familia.CurrentRow.Index).Value
-        frm_cad_familia.txt_id_familia.Text = vPesquisa
-        frm_cad_familia.txt_id_familia.Focus()
+        If vOnde_Vou Like "frm_rel_*" Then
+            ' A report's "…" set vOnde_Vou to its "form.box"; the code goes back to that box.
+            Application.OpenForms(Split(vOnde_Vou, ".")(0)).Controls.Find(Split(vOnde_Vou, ".")(1), True)(0).Text = vPesquisa
+            vOnde_Vou = ""
+        Else
+            frm_cad_familia.txt_id_familia.Text = vPesquisa
+            frm_cad_familia.txt_id_familia.Focus()
+        End If
         Me.Close()
 
     End Sub

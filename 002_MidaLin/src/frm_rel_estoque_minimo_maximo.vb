@@ -221,14 +221,16 @@ Public Class frm_rel_estoque_minimo_maximo
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        vOnde_Vou = "frm_rel_estoque_minimo_maximo.txt_familia_inicial"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
     End Sub
 
     ''' <summary>
-    ''' Both buttons open the same family search form.
+    ''' Both buttons open the family search, each naming in vOnde_Vou the box the pick goes to.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vOnde_Vou = "frm_rel_estoque_minimo_maximo.txt_familia_final"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
     End Sub

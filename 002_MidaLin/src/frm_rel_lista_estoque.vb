@@ -213,11 +213,13 @@ Public Class frm_rel_lista_estoque
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        vOnde_Vou = "frm_rel_lista_estoque.txt_familia_inicial"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vOnde_Vou = "frm_rel_lista_estoque.txt_familia_final"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
     End Sub

@@ -320,15 +320,17 @@ Public Class frm_rel_lista_preco
     End Sub
 
     ''' <summary>
-    ''' Both buttons open the same family search form.
+    ''' Both buttons open the family search, each naming in vOnde_Vou the box the pick goes to.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        vOnde_Vou = "frm_rel_lista_preco.txt_familia_inicial"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
 
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        vOnde_Vou = "frm_rel_lista_preco.txt_familia_final"
         frm_pesq_familia.MdiParent = frm_menu
         frm_pesq_familia.Show()
 

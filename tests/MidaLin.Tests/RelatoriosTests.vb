@@ -160,6 +160,20 @@ Public Class RelatoriosTests
                      Visualizador(Forms.frm_rel_lista_estoque_mostra))
     End Sub
 
+    ' The "…" beside Família Final opens the group search; the group picked fills that box.
+    <Fact>
+    Public Sub Familia_escolhida_na_pesquisa_do_relatorio_vai_para_a_caixa_do_botao()
+        Env.Sql("insert into familia(id_familia, descricao_familia) values ('000001', 'LANCHES'), ('000002', 'BEBIDAS')")
+        Menu_do_Master().RelEstoqueToolStripMenuItem.PerformClick()
+        Dim filtro = Forms.frm_rel_lista_estoque
+        filtro.Button2.PerformClick()
+        Clique_Duplo(Forms.frm_pesq_familia.dbg_pesquisa_familia, 1, 1)
+
+        Assert.Equal("000002", filtro.txt_familia_final.Text)
+        Assert.Equal("", filtro.txt_familia_inicial.Text)
+        Assert.False(Aberta(Of frm_pesq_familia)())
+    End Sub
+
     <Fact>
     Public Sub Ficha_tecnica_pede_os_produtos_e_mostra_a_faixa()
         Produtos()
