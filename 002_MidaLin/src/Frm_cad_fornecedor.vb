@@ -80,6 +80,7 @@ Public Class frm_cad_fornecedor
         ' Loads the cities of the chosen UF from the bacen table into cmb_cidade.
         If cmb_uf.Text <> "" Then
 
+            cmb_cidade.Items.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Novo_Comando("Select * from bacen where UF = ?", cmb_uf.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

@@ -86,6 +86,7 @@ Partial Public Class frm_cad_empresa
             End If
 
 
+            cmb_cidade.Items.Clear()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 

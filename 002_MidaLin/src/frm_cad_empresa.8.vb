@@ -20,7 +20,7 @@ Partial Public Class frm_cad_empresa
         If cmb_cidade.Text <> "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open(CriarComando(Conexao, "Select * from bacen where municipio = ?", cmb_cidade.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            TB.Open(CriarComando(Conexao, "Select * from bacen where municipio = ? and uf = ?", cmb_cidade.Text, cmb_uf.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 lbl_codigo_municipio.Text = TB.Fields!codigo.Value

@@ -59,25 +59,28 @@ Public Class ParametrosTests
         Assert.Equal(2, Forms.frm_cad_empresa.dbg_impressora.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
     End Sub
 
-    ' The company's state lists its municipalities (table bacen, shipped with the schema, issue 21); the
-    ' city chosen gets its IBGE code, which the company keeps for the SAT coupon and the NFC-e.
+    ' The company's state lists its municipalities (table bacen, shipped with the schema, issue 21), in
+    ' place of another state's chosen before; the city chosen gets its IBGE code in that state (Bom
+    ' Jesus is in PI too), which the company keeps for the SAT coupon and the NFC-e.
     <Fact>
     Public Sub Cidade_da_empresa_escolhida_na_lista_do_estado_recebe_o_codigo_do_municipio()
         Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
         Dim empresa = Forms.frm_cad_empresa
         empresa.cmb_uf.Text = "MS"
         Sair(empresa.cmb_uf)
-        Assert.Equal(79, empresa.cmb_cidade.Items.Count)
-        empresa.cmb_cidade.SelectedItem = "Dourados"
+        empresa.cmb_uf.Text = "SC"
+        Sair(empresa.cmb_uf)
+        Assert.Equal(295, empresa.cmb_cidade.Items.Count)
+        empresa.cmb_cidade.SelectedItem = "Bom Jesus"
         Sair(empresa.cmb_cidade)
-        Assert.Equal("5003702", empresa.lbl_codigo_municipio.Text)
+        Assert.Equal("4202537", empresa.lbl_codigo_municipio.Text)
         empresa.txt_telefone_1.Text = "6733330100"
         empresa.txt_email.Text = "contato@restaurante.example"
         empresa.txt_endereco.Text = "Rua A"
         empresa.txt_bairro.Text = "Centro"
         empresa.bt_salvar.PerformClick()
 
-        Assert.Equal("MS" & vbTab & "50" & vbTab & "Dourados" & vbTab & "5003702", Env.Sql("select uf, codigo_uf, cidade, codigo_municipio from empresa"))
+        Assert.Equal("SC" & vbTab & "42" & vbTab & "Bom Jesus" & vbTab & "4202537", Env.Sql("select uf, codigo_uf, cidade, codigo_municipio from empresa"))
     End Sub
 
     <Fact>
