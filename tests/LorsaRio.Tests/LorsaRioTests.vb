@@ -54,9 +54,26 @@ Public Class LorsaRioTests
         Return pdv
     End Function
 
-    ' Runs a handler or routine of a screen as its event would.
-    Private Shared Sub Chamar(ByVal alvo As Object, ByVal metodo As String, ParamArray args() As Object)
-        alvo.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(alvo, args)
+    ' Types into a field and leaves it for the next one, as the Tab key does (its LostFocus runs).
+    Private Shared Sub Digitar(ByVal campo As Control, ByVal texto As String)
+        campo.Focus()
+        campo.Text = texto
+        campo.FindForm().SelectNextControl(campo, True, True, True, True)
+    End Sub
+
+    ' A key pressed on a screen (the field with the focus gets it, the form first where its KeyPreview is
+    ' on) and a left click in the middle of a control (a tile), through their own message handling.
+    Private Shared ReadOnly WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+    Private Shared Sub Tecla(ByVal tela As Form, ByVal tecla As Keys)
+        Dim alvo As Control = If(tela.ActiveControl, tela)
+        WndProc.Invoke(alvo, {Message.Create(alvo.Handle, &H100, New IntPtr(tecla), IntPtr.Zero)})
+    End Sub
+
+    Private Shared Sub Clique(ByVal c As Control)
+        For Each m In {&H201, &H202}
+            WndProc.Invoke(c, {Message.Create(c.Handle, m, New IntPtr(1), New IntPtr(c.Height \ 2 << 16 Or c.Width \ 2))})
+        Next
     End Sub
 
     ' The next modal screen of the given type is handed to acao (a message box is answered by Dialogs);
@@ -103,7 +120,7 @@ Public Class LorsaRioTests
         Na_Tela(Of frm_pesq_escolhe_usuario)(
             Sub(f)
                 nomes.AddRange(f.flw_usuario.Controls.Cast(Of Control).Select(Function(c) c.Text))
-                Chamar(f.flw_usuario.Controls.Cast(Of Control).First(Function(c) c.Text = "MARIA"), "OnClick", EventArgs.Empty)
+                Clique(f.flw_usuario.Controls.Cast(Of Control).First(Function(c) c.Text = "MARIA"))
             End Sub)
         Clicar(pdv.bt_garcom)
 
@@ -125,7 +142,7 @@ Public Class LorsaRioTests
         ' The burger from the family tiles, without its bread.
         Na_Tela(Of frm_pesq_escolhe_produto)(
             Sub(f)
-                Chamar(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "LANCHES"), "OnClick", EventArgs.Empty)
+                Clique(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "LANCHES"))
                 Assert.Equal(2, f.flw_produto.Controls.Count)
                 DirectCast(f.flw_produto.Controls.Cast(Of Control).First(Function(c) c.Text = "X-BURGUER"), Button).PerformClick()
             End Sub)
@@ -219,10 +236,9 @@ Public Class LorsaRioTests
         Abrir_Pdv()
         Na_Tela(Of frm_abrir_comanda)(
             Sub(f)
-                f.txt_id_mesa.Text = "3"
-                Chamar(f, "txt_id_mesa_LostFocus", f.txt_id_mesa, EventArgs.Empty)
+                Digitar(f.txt_id_mesa, "3")
                 f.txt_nome.Text = "JOSE"
-                Chamar(f, "frm_abrir_comanda_KeyDown", f, New KeyEventArgs(Keys.F2))
+                Tecla(f, Keys.F2)
             End Sub)
         Clicar(pdv.bt_abrir_comanda)
         Assert.Equal("0003", pdv.txt_id_comanda.Text)
@@ -233,9 +249,8 @@ Public Class LorsaRioTests
         Na_Tela(Of frm_abrir_comanda)(
             Sub(f)
                 f.txt_id_mesa.Text = "0003"
-                Chamar(f, "frm_abrir_comanda_KeyDown", f, New KeyEventArgs(Keys.F2))
-                f.txt_id_mesa.Text = "4"
-                Chamar(f, "txt_id_mesa_LostFocus", f.txt_id_mesa, EventArgs.Empty)
+                Tecla(f, Keys.F2)
+                Digitar(f.txt_id_mesa, "4")
                 bloqueada = LorsaRio.My.MyProject.Forms.frm_mensagem.lbl_mensagem.Text
                 f.Close()
             End Sub)
@@ -253,8 +268,7 @@ Public Class LorsaRioTests
         Na_Tela(Of frm_cad_recebimento)(
             Sub(f)
                 Assert.Equal("20,00", f.txt_total.Text)
-                f.txt_dinheiro.Text = "50"
-                Chamar(f, "txt_dinheiro_LostFocus", f.txt_dinheiro, EventArgs.Empty)
+                Digitar(f.txt_dinheiro, "50")
                 f.Button1.PerformClick()
             End Sub)
         Clicar(pdv.bt_receber)
@@ -281,20 +295,18 @@ Public Class LorsaRioTests
         Produto("1", "1,00", "sem cebola")
         Na_Tela(Of frm_cad_recebimento)(
             Sub(f)
-                f.txt_dinheiro.Text = "20"
-                Chamar(f, "txt_dinheiro_LostFocus", f.txt_dinheiro, EventArgs.Empty)
-                f.txt_debito.Text = "15"
-                Chamar(f, "txt_debito_LostFocus", f.txt_debito, EventArgs.Empty)
+                Digitar(f.txt_dinheiro, "20")
+                Digitar(f.txt_debito, "15")
                 f.Button1.PerformClick()
             End Sub)
         Clicar(pdv.bt_receber)
         Dim gerenciador As New IxnoTor.frm_gerenciado_impressao()
         gerenciador.Show()
-        Chamar(gerenciador, "Timer1_Tick", gerenciador, EventArgs.Empty)
 
-        ' A queue may be empty a moment before cups-pdf has written the page.
+        ' Its timer prints at its next tick; a queue may be empty a moment before cups-pdf has written the page.
         Dim limite = Date.Now.AddSeconds(30)
         Do While {"Padrao", "COZINHA", "BAR"}.Any(Function(fila) Directory.GetFiles(Path.Combine(Impressoras.Pasta, fila), "*.pdf").Length = 0) AndAlso Date.Now < limite
+            Application.DoEvents()
             Thread.Sleep(200)
         Loop
         Dim recibo = Impressoras.Impressos("Padrao").Single()
@@ -318,8 +330,7 @@ Public Class LorsaRioTests
             Produto("3", quantidade)
             Na_Tela(Of frm_cad_recebimento)(
                 Sub(f)
-                    f.txt_dinheiro.Text = f.txt_total.Text
-                    Chamar(f, "txt_dinheiro_LostFocus", f.txt_dinheiro, EventArgs.Empty)
+                    Digitar(f.txt_dinheiro, f.txt_total.Text)
                     f.Button1.PerformClick()
                 End Sub)
             Clicar(pdv.bt_receber)
@@ -339,13 +350,11 @@ Public Class LorsaRioTests
             Sub(f)
                 ' Every way of paying counts against the total: 98,00 - 30 - 20 - 10,5 - 12,5.
                 For Each campo In {f.txt_dinheiro, f.txt_cheque, f.txt_debito, f.txt_credito}
-                    campo.Text = {"30", "20", "10,5", "12,5"}(estados.Count)
-                    Chamar(f, campo.Name & "_LostFocus", campo, EventArgs.Empty)
+                    Digitar(campo, {"30", "20", "10,5", "12,5"}(estados.Count))
                     estados.Add(f.Label7.Text & " " & f.txt_falta.Text)
                 Next
                 f.Button1.PerformClick()
-                f.txt_dinheiro.Text = "55,00"
-                Chamar(f, "txt_dinheiro_LostFocus", f.txt_dinheiro, EventArgs.Empty)
+                Digitar(f.txt_dinheiro, "55,00")
                 estados.Add(f.Label7.Text & " " & f.txt_falta.Text)
                 f.Close()
             End Sub)
@@ -377,11 +386,9 @@ Public Class LorsaRioTests
         Na_Tela(Of frm_cad_caixa_informar_cliente)(
             Sub(f)
                 ' Too little credit first, then enough.
-                f.txt_id_cliente.Text = "11"
-                Chamar(f, "txt_id_cliente_LostFocus", f.txt_id_cliente, EventArgs.Empty)
+                Digitar(f.txt_id_cliente, "11")
                 f.bt_salvar.PerformClick()
-                f.txt_id_cliente.Text = "10"
-                Chamar(f, "txt_id_cliente_LostFocus", f.txt_id_cliente, EventArgs.Empty)
+                Digitar(f.txt_id_cliente, "10")
                 nome = f.lbl_nome_cliente.Text
                 f.bt_salvar.PerformClick()
             End Sub)
