@@ -43,12 +43,14 @@ Public Class GerenciadorImpressaoTests
         Form.Show()
     End Sub
 
-    Private Sub Invocar(ByVal nome As String)
-        GetType(frm_gerenciado_impressao).GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, {Form, EventArgs.Empty})
+    ' Raises a component's event as it raises it itself (its On... method), so the form's handler runs
+    ' only through its Handles clause.
+    Private Shared Sub Disparar(ByVal componente As Object, ByVal evento As String)
+        componente.GetType().GetMethod("On" & evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(componente, {EventArgs.Empty})
     End Sub
 
     Private Sub Tick()
-        Invocar("Timer1_Tick")
+        Disparar(Form.Timer1, "Tick")
     End Sub
 
     <Fact>
@@ -212,7 +214,7 @@ Public Class GerenciadorImpressaoTests
     Public Sub TrayIconShowsTheWindowAndSairClosesItOnlyWhenConfirmed()
         Abrir()
         Assert.True(Form.NotifyIcon1.Visible)
-        Invocar("NotifyIcon1_Click")
+        Disparar(Form.NotifyIcon1, "Click")
         Assert.True(Form.Visible)
         Assert.False(Form.NotifyIcon1.Visible)
         Dialogs.Answers.Enqueue(DialogResult.No)
