@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports IxnoTor
 Imports Xunit
 
@@ -43,14 +42,8 @@ Public Class GerenciadorImpressaoTests
         Form.Show()
     End Sub
 
-    ' Raises a component's event as it raises it itself (its On... method), so the form's handler runs
-    ' only through its Handles clause.
-    Private Shared Sub Disparar(ByVal componente As Object, ByVal evento As String)
-        componente.GetType().GetMethod("On" & evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(componente, {EventArgs.Empty})
-    End Sub
-
     Private Sub Tick()
-        Disparar(Form.Timer1, "Tick")
+        Evento(Form.Timer1, "OnTick", EventArgs.Empty)
     End Sub
 
     <Fact>
@@ -214,7 +207,7 @@ Public Class GerenciadorImpressaoTests
     Public Sub TrayIconShowsTheWindowAndSairClosesItOnlyWhenConfirmed()
         Abrir()
         Assert.True(Form.NotifyIcon1.Visible)
-        Disparar(Form.NotifyIcon1, "Click")
+        Evento(Form.NotifyIcon1, "OnClick", EventArgs.Empty)
         Assert.True(Form.Visible)
         Assert.False(Form.NotifyIcon1.Visible)
         Dialogs.Answers.Enqueue(DialogResult.No)

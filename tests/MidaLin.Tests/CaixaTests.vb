@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 Imports MidaLin
 
@@ -61,11 +60,6 @@ Public Class CaixaTests
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
-
-    ' Raises a control's own event, as leaving the field, clicking it or pressing a key does.
-    Private Shared Sub Evento(ByVal c As Control, ByVal metodo As String, ByVal args As EventArgs)
-        c.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
-    End Sub
 
     ' Leaving a field: the cursor goes into it (the field left before loses the focus) and on with Tab.
     Private Shared Sub Sair(ByVal c As Control)
