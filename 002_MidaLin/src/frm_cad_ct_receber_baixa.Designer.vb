@@ -173,6 +173,7 @@ Partial Class frm_cad_ct_receber_baixa
     Me.Titulo.DefaultCellStyle = DataGridViewCellStyle9
     Me.Titulo.HeaderText = "Titulo"
     Me.Titulo.Name = "Titulo"
+    Me.Titulo.ReadOnly = True
     Me.Titulo.Width = 80
     '
     'parcela
@@ -182,6 +183,7 @@ Partial Class frm_cad_ct_receber_baixa
     Me.parcela.DefaultCellStyle = DataGridViewCellStyle10
     Me.parcela.HeaderText = "Parc"
     Me.parcela.Name = "parcela"
+    Me.parcela.ReadOnly = True
     Me.parcela.Width = 50
     '
     'Data
@@ -191,6 +193,7 @@ Partial Class frm_cad_ct_receber_baixa
     Me.Data.DefaultCellStyle = DataGridViewCellStyle11
     Me.Data.HeaderText = "Data"
     Me.Data.Name = "Data"
+    Me.Data.ReadOnly = True
     Me.Data.Width = 60
     '
     'Valor
@@ -201,6 +204,7 @@ Partial Class frm_cad_ct_receber_baixa
     Me.Valor.DefaultCellStyle = DataGridViewCellStyle12
     Me.Valor.HeaderText = "Valor"
     Me.Valor.Name = "Valor"
+    Me.Valor.ReadOnly = True
     Me.Valor.Width = 75
     '
     'Baixa

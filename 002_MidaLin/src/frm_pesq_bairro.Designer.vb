@@ -54,7 +54,6 @@ Partial Class frm_pesq_bairro
         Me.dbg_pesquisa_bairro.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesquisa_bairro.Location = New System.Drawing.Point(16, 42)
         Me.dbg_pesquisa_bairro.Name = "dbg_pesquisa_bairro"
-        Me.dbg_pesquisa_bairro.ReadOnly = True
         Me.dbg_pesquisa_bairro.RowHeadersVisible = False
         Me.dbg_pesquisa_bairro.Size = New System.Drawing.Size(484, 366)
         Me.dbg_pesquisa_bairro.TabIndex = 0
@@ -65,6 +64,7 @@ Partial Class frm_pesq_bairro
         Me.codigo.DefaultCellStyle = DataGridViewCellStyle2
         Me.codigo.HeaderText = "Código"
         Me.codigo.Name = "codigo"
+        Me.codigo.ReadOnly = True
         '
         'nome
         '
@@ -72,6 +72,7 @@ Partial Class frm_pesq_bairro
         Me.nome.DefaultCellStyle = DataGridViewCellStyle3
         Me.nome.HeaderText = "Nome"
         Me.nome.Name = "nome"
+        Me.nome.ReadOnly = True
         Me.nome.Width = 265
         '
         'valor

@@ -103,8 +103,10 @@ Public Class frm_pesq_familia
         ' The code is always read from column 0, whichever cell was double-clicked.
         vPesquisa = dbg_pesquisa_familia.Item(0, dbg_pesquisa_familia.CurrentRow.Index).Value
         If vOnde_Vou Like "frm_rel_*" Then
-            ' A report's "…" set vOnde_Vou to its "form.box"; the code goes back to that box.
-            Application.OpenForms(Split(vOnde_Vou, ".")(0)).Controls.Find(Split(vOnde_Vou, ".")(1), True)(0).Text = vPesquisa
+            ' A report's "…" set vOnde_Vou to its "form.box"; the code goes back to that box, unless
+            ' the report has been closed since.
+            Dim relatorio = Application.OpenForms(Split(vOnde_Vou, ".")(0))
+            If relatorio IsNot Nothing Then relatorio.Controls.Find(Split(vOnde_Vou, ".")(1), True)(0).Text = vPesquisa
             vOnde_Vou = ""
         Else
             frm_cad_familia.txt_id_familia.Text = vPesquisa

@@ -73,7 +73,6 @@ Partial Class frm_pesq_produto
         Me.dbg_pesq_produto.DefaultCellStyle = DataGridViewCellStyle1
         Me.dbg_pesq_produto.Location = New System.Drawing.Point(14, 81)
         Me.dbg_pesq_produto.Name = "dbg_pesq_produto"
-        Me.dbg_pesq_produto.ReadOnly = True
         Me.dbg_pesq_produto.RowHeadersVisible = False
         Me.dbg_pesq_produto.Size = New System.Drawing.Size(845, 440)
         Me.dbg_pesq_produto.TabIndex = 3
@@ -84,6 +83,7 @@ Partial Class frm_pesq_produto
         Me.Codigo.DefaultCellStyle = DataGridViewCellStyle2
         Me.Codigo.HeaderText = "Codigo"
         Me.Codigo.Name = "Codigo"
+        Me.Codigo.ReadOnly = True
         Me.Codigo.Width = 75
         '
         'Descricao
@@ -92,6 +92,7 @@ Partial Class frm_pesq_produto
         Me.Descricao.DefaultCellStyle = DataGridViewCellStyle3
         Me.Descricao.HeaderText = "Descrição"
         Me.Descricao.Name = "Descricao"
+        Me.Descricao.ReadOnly = True
         Me.Descricao.Width = 222
         '
         'Um
@@ -100,6 +101,7 @@ Partial Class frm_pesq_produto
         Me.Um.DefaultCellStyle = DataGridViewCellStyle4
         Me.Um.HeaderText = "Um"
         Me.Um.Name = "Um"
+        Me.Um.ReadOnly = True
         Me.Um.Width = 35
         '
         'Valor
@@ -117,6 +119,7 @@ Partial Class frm_pesq_produto
         Me.Estoque.DefaultCellStyle = DataGridViewCellStyle6
         Me.Estoque.HeaderText = "Estoque"
         Me.Estoque.Name = "Estoque"
+        Me.Estoque.ReadOnly = True
         '
         'IdFamilia
         '
@@ -124,6 +127,7 @@ Partial Class frm_pesq_produto
         Me.IdFamilia.DefaultCellStyle = DataGridViewCellStyle7
         Me.IdFamilia.HeaderText = "Cód.Fam."
         Me.IdFamilia.Name = "IdFamilia"
+        Me.IdFamilia.ReadOnly = True
         Me.IdFamilia.Width = 60
         '
         'DescricaoFamilia
@@ -132,6 +136,7 @@ Partial Class frm_pesq_produto
         Me.DescricaoFamilia.DefaultCellStyle = DataGridViewCellStyle8
         Me.DescricaoFamilia.HeaderText = "Descrição Família"
         Me.DescricaoFamilia.Name = "DescricaoFamilia"
+        Me.DescricaoFamilia.ReadOnly = True
         Me.DescricaoFamilia.Visible = False
         Me.DescricaoFamilia.Width = 250
         '
@@ -139,17 +144,20 @@ Partial Class frm_pesq_produto
         '
         Me.Impressora.HeaderText = "Imp"
         Me.Impressora.Name = "Impressora"
+        Me.Impressora.ReadOnly = True
         Me.Impressora.Width = 65
         '
         'NCM
         '
         Me.NCM.HeaderText = "NCM"
         Me.NCM.Name = "NCM"
+        Me.NCM.ReadOnly = True
         '
         'Welriza
         '
         Me.Welriza.HeaderText = "Welriza"
         Me.Welriza.Name = "Welriza"
+        Me.Welriza.ReadOnly = True
         Me.Welriza.Width = 65
         '
         'bt_sair

@@ -62,18 +62,12 @@ Public Class LorsaRioTests
     End Sub
 
     ' A key pressed on a screen (the field with the focus gets it, the form first where its KeyPreview is
-    ' on) and a left click in the middle of a control (a tile), through their own message handling.
+    ' on), through its own message handling.
     Private Shared ReadOnly WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
 
     Private Shared Sub Tecla(ByVal tela As Form, ByVal tecla As Keys)
         Dim alvo As Control = If(tela.ActiveControl, tela)
         WndProc.Invoke(alvo, {Message.Create(alvo.Handle, &H100, New IntPtr(tecla), IntPtr.Zero)})
-    End Sub
-
-    Private Shared Sub Clique(ByVal c As Control)
-        For Each m In {&H201, &H202}
-            WndProc.Invoke(c, {Message.Create(c.Handle, m, New IntPtr(1), New IntPtr(c.Height \ 2 << 16 Or c.Width \ 2))})
-        Next
     End Sub
 
     ' The next modal screen of the given type is handed to acao (a message box is answered by Dialogs);
@@ -120,7 +114,7 @@ Public Class LorsaRioTests
         Na_Tela(Of frm_pesq_escolhe_usuario)(
             Sub(f)
                 nomes.AddRange(f.flw_usuario.Controls.Cast(Of Control).Select(Function(c) c.Text))
-                Clique(f.flw_usuario.Controls.Cast(Of Control).First(Function(c) c.Text = "MARIA"))
+                Clique_No_Controle(f.flw_usuario.Controls.Cast(Of Control).First(Function(c) c.Text = "MARIA"))
             End Sub)
         Clicar(pdv.bt_garcom)
 
@@ -142,7 +136,7 @@ Public Class LorsaRioTests
         ' The burger from the family tiles, without its bread.
         Na_Tela(Of frm_pesq_escolhe_produto)(
             Sub(f)
-                Clique(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "LANCHES"))
+                Clique_No_Controle(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "LANCHES"))
                 Assert.Equal(2, f.flw_produto.Controls.Count)
                 DirectCast(f.flw_produto.Controls.Cast(Of Control).First(Function(c) c.Text = "X-BURGUER"), Button).PerformClick()
             End Sub)

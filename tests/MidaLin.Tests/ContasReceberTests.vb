@@ -147,6 +147,8 @@ Public Class ContasReceberTests
         baixa.bt_pesquisar.PerformClick()
         Assert.Equal({"000000101", "000000102"}, Coluna(baixa.dbg_conta_cliente, 0))
         Assert.Equal("80,00", baixa.lbl_valor_em_aberto.Text)
+        Clicar(baixa.dbg_conta_cliente, 0, 0, duasVezes:=True)
+        Assert.Equal({"PIZZA"}, Coluna(baixa.dbg_produto, 1))
         Clicar(baixa.dbg_conta_cliente, 5, 1, duasVezes:=True)
         Assert.Equal({"LASANHA"}, Coluna(baixa.dbg_produto, 1))
 

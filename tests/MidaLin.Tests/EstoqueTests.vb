@@ -98,6 +98,10 @@ Public Class EstoqueTests
         produto.bt_pesquisar.PerformClick()
         Dim pesquisa = Forms.frm_pesq_produto
         Assert.Equal(2, pesquisa.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        ' A price typed over in the grid (PAO, the first by name) is saved by F10.
+        Digitar_Na_Celula(pesquisa.dbg_pesq_produto, 3, 0, "0,90")
+        Tecla(pesquisa, Keys.F10)
+        Assert.Equal("0.90", Env.Sql("select valor_venda from produto where descricao = 'PAO'"))
         pesquisa.txt_pesquisa_produto.Text = "X"
         Sair(pesquisa.txt_pesquisa_produto)
         Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
@@ -129,7 +133,7 @@ Public Class EstoqueTests
         Dialogs.Answers.Enqueue(DialogResult.Yes)
         produto.bt_excluir.PerformClick()
 
-        Assert.Equal({"Deseja realmente excluir este registro?"}, Dialogs.Shown.Skip(1))
+        Assert.Equal({"Fim de processo", "Deseja realmente excluir este registro?"}, Dialogs.Shown.Skip(1))
         Assert.Equal("000002	X-BURGUER	000001	8.00	12.00	5	Sim",
                      Env.Sql("select id_produto, descricao, id_familia, valor_custo, valor_venda, estoque_minimo, no_welriza from produto order by id_produto"))
         Assert.Equal("21069090	500	01	Sim	Sim	xburguer.jpg",

@@ -195,6 +195,9 @@ Public Class ParametrosTests
         bairro.bt_pesquisar.PerformClick()
         Dim pesquisa = Forms.frm_pesq_bairro
         Assert.Equal(2, pesquisa.dbg_pesquisa_bairro.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        ' A fee typed over in the grid is saved by "Atualizar em Lote".
+        Digitar_Na_Celula(pesquisa.dbg_pesquisa_bairro, 2, 1, "7,50")
+        Clique_No_Controle(pesquisa.Button1)
         pesquisa.txt_pesquisa_bairro.Text = "Cen"
         Assert.Equal("4,50", pesquisa.dbg_pesquisa_bairro.Rows(0).Cells(2).Value)
         ' The highlighted first row is picked too (the grid puts no edit box on it under the pointer).
@@ -205,7 +208,7 @@ Public Class ParametrosTests
         bairro.txt_taxa.Text = "6,00"
         bairro.bt_salvar.PerformClick()
 
-        Assert.Equal("0001	Centro	6.00" & vbLf & "0002	Vila Nova	7.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
+        Assert.Equal("0001	Centro	6.00" & vbLf & "0002	Vila Nova	7.50", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
         Assert.Equal("6.00", Env.Sql("select taxa_entrega from cliente"))
     End Sub
 

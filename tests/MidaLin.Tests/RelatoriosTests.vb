@@ -172,6 +172,11 @@ Public Class RelatoriosTests
         Assert.Equal("000002", filtro.txt_familia_final.Text)
         Assert.Equal("", filtro.txt_familia_inicial.Text)
         Assert.False(Aberta(Of frm_pesq_familia)())
+        ' Once the report is closed, a group picked in its search fills nothing and closes the search.
+        filtro.Button2.PerformClick()
+        filtro.Close()
+        Clique_Duplo(Forms.frm_pesq_familia.dbg_pesquisa_familia, 1, 0)
+        Assert.False(Aberta(Of frm_pesq_familia)())
     End Sub
 
     <Fact>
