@@ -150,6 +150,11 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
         ' multi-line block from Justificar moves down by its full height.
         PosY += Printer.Graphics.MeasureString(sTexto, Font).Height
 
+        Font.Dispose()
+        aDir.Dispose()
+        brush.Dispose()
+        sf.Dispose()
+
     End Sub
 
     Private Function CODE128(ByVal chaine As String) As String
@@ -642,10 +647,10 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
                     If node.GetElementsByTagName("vDesc")(0).InnerText > 0 Then
                         ' PadRight(30 + (20 - length)) always pads the label to 50 characters
                         ' before the amount. For example, Subtotal (8 characters) gets 42 spaces.
-                        str = "Subtotal".PadRight(30 + (20 - "Subtotal".Length)) & node.GetElementsByTagName("vProd")(0).InnerText.PadLeft(35)
+                        str = "Subtotal".PadRight(30 + (20 - "Subtotal".Length)) & node.GetElementsByTagName("vProd")(0).InnerText
                         Escreve(str, 2, False, 8)
 
-                        str = "Desconto".PadRight(30 + (20 - "Desconto".Length)) & node.GetElementsByTagName("vDesc")(0).InnerText.PadLeft(35)
+                        str = "Desconto".PadRight(30 + (20 - "Desconto".Length)) & node.GetElementsByTagName("vDesc")(0).InnerText
                         Escreve(str, 2, False, 8)
 
                         str = "Total".PadRight(30 + (20 - "Total".Length)) & node.GetElementsByTagName("vCFe")(0).InnerText
@@ -755,7 +760,7 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
             End If
 
             DrawLine(0, False, 0, 0.25)
-            str = "SAT No. " & String.Format(vSerie, "###.###.###")
+            str = "SAT No. " & Format(Val(vSerie), "###\.###\.###")
             Escreve(str, 2, False, 8)
 
             str = vData
@@ -783,8 +788,8 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
             oCode128C.BarWidth = 1
 
             ' TiraBranco removes the grouping spaces again, so the barcode gets the key characters
-            ' alone. The image is 100 × 8 mm and PosY moves 10 mm, leaving a 2 mm gap.
-            Printer.Graphics.DrawImage(oCode128C.DrawBarCode(TiraBranco(sCodBarrasTrim)), PosX, PosY, 100, 8)
+            ' alone. The image spans the paper width (PageSize), is 8 mm tall and PosY moves 10 mm, leaving a 2 mm gap.
+            Printer.Graphics.DrawImage(oCode128C.DrawBarCode(TiraBranco(sCodBarrasTrim)), PosX, PosY, PageSize - PosX, 8)
             PosY = PosY + 10
 
             Dim sCFeQrCode As String
@@ -804,7 +809,7 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
 
             If Trim(vCanc) <> "" Then
                 Escreve("DADOS DO CUPOM FISCAL ELETRONICO DE CANCELAMENTO", 2, False, 8)
-                str = "SAT No. " & String.Format(vSerie, "###.###.###")
+                str = "SAT No. " & Format(Val(vSerie), "###\.###\.###")
                 Escreve(str, 2, False, 8)
 
                 str = vData
@@ -826,7 +831,12 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
 
                 Escreve(sCodBarrasTrimCanc, 2, False, 8)
 
+                Printer.Graphics.DrawImage(oCode128C.DrawBarCode(TiraBranco(sCodBarrasTrimCanc)), PosX, PosY, PageSize - PosX, 8)
+                PosY = PosY + 10
+
                 Dim sCFeQrCodeCanc As String = "CFe" & vCanc & "|" & vDtEmi & vHrEmi & "|" & vVlCFe & "|" & Trim(vCPFCNPJ) & "|" & vQRCODE.Trim()
+                Printer.Graphics.DrawImage(qrEncoder.Encode(sCFeQrCodeCanc), 23, Int(PosY + 3), 35, 35)
+                PosY += 40
             End If
 
             doc = Nothing
