@@ -77,6 +77,7 @@ Public Class frm_pesq_compara_periodo
                 dbg_p1.Rows.Add(y)
                 vSOMA_TOTAL = vSOMA_TOTAL + vValor
             End If
+            TB.Close()
             ' Moving the picker also changes what the user sees until it is restored after the
             ' loop.
             dt_data_inicial_p1.Value = dt_data_inicial_p1.Value.AddDays(1)
@@ -110,15 +111,16 @@ Public Class frm_pesq_compara_periodo
                 dbg_p2.Rows.Add(y)
                 vSOMA_TOTAL = vSOMA_TOTAL + vValor
             End If
+            TB.Close()
             dt_data_inicial_p2.Value = dt_data_inicial_p2.Value.AddDays(1)
         End While
         dt_data_inicial_p2.Value = vData_Agora
         ' The difference is computed from these two texts: totals of 200.00 and 250.00 give (250 /
-        ' 200 - 1) * 100 = 25.00. The first total must be nonzero.
+        ' 200 - 1) * 100 = 25.00. A first total of zero leaves the percentage empty.
         txt_total_p2.Text = Format$(vSOMA_TOTAL, "##0.00").ToString
 
         'Formula da Diferença em %
-        lbl_diferença.Text = Format((CDbl(txt_total_p2.Text) / CDbl(txt_total_p1.Text) - 1) * 100, "#0.00")
+        If CDbl(txt_total_p1.Text) <> 0 Then lbl_diferença.Text = Format((CDbl(txt_total_p2.Text) / CDbl(txt_total_p1.Text) - 1) * 100, "#0.00") Else lbl_diferença.Text = ""
 
     End Sub
 
