@@ -47,6 +47,7 @@ Public Class frm_cad_caixa_sangria
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Fornecedor()
         cmb_motivo_sangria.Items.Clear()
@@ -60,6 +61,7 @@ Public Class frm_cad_caixa_sangria
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub Carregar_Funcionario()
         cmb_motivo_sangria.Items.Clear()
@@ -75,13 +77,23 @@ Public Class frm_cad_caixa_sangria
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         ' Runs before validation because it may clear the reason. If a supplier or employee name
         ' has no match, the box is emptied, so the check below reports a missing reason and
-        ' nothing is saved.
-        Consultar_Tipo_Sangria()
+        ' nothing is saved. An empty reason is not looked up.
+        If opt_despesa.Checked = True Then
+            wTipo_Despesa = "de"
+        ElseIf opt_fornecedor.Checked = True Then
+            wTipo_Despesa = "fo"
+        ElseIf opt_funcionario.Checked = True Then
+            wTipo_Despesa = "fu"
+        ElseIf opt_outros.Checked = True Then
+            wTipo_Despesa = "ou"
+        End If
+        If cmb_motivo_sangria.Text <> "" Then Consultar_Tipo_Sangria()
 
         ' The text is converted to a number using the current culture. This relies on LostFocus
         ' having left either a number or "0,00".
@@ -113,9 +125,11 @@ Public Class frm_cad_caixa_sangria
                     ' handler. A plain local document would print a blank page.
                     ImpSangria58mm = New Drawing.Printing.PrintDocument
                     ImpSangria58mm.Print()
+                    ImpSangria58mm.Dispose()
                 Else
                     ImpSangria = New Drawing.Printing.PrintDocument
                     ImpSangria.Print()
+                    ImpSangria.Dispose()
                 End If
 
                 log_data = Now()
@@ -124,6 +138,7 @@ Public Class frm_cad_caixa_sangria
                 log_formulario = Me.Name
                 Call Log()
 
+                txt_valor_sangria.Text = ""
                 Me.Close()
             Else
                 MsgBox("Informe o motivo da sangria.", 16, "Erro.")
@@ -134,8 +149,7 @@ Public Class frm_cad_caixa_sangria
             txt_valor_sangria.Focus()
         End If
         ' Runs on every path, including after a failed check and after Close. The amount box is
-        ' left empty until its LostFocus sets it back to "0,00".
-        txt_valor_sangria.Text = ""
+        ' only emptied after a save, so a failed check keeps the amount.
         cmb_motivo_sangria.Text = ""
         wTipo_Despesa = ""
         wCodigo = ""
@@ -144,16 +158,20 @@ Public Class frm_cad_caixa_sangria
     Private Sub ImpSangria_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles ImpSangria.PrintPage
         Dim Fonte As New Font("Arial", 15, FontStyle.Bold)
         Dim Fonte1 As New Font("Arial", 12, FontStyle.Regular)
+        Dim Formato As New StringFormat()
         Dim Margem As Single
         Margem = e.MarginBounds.Left
 
         ' Text is drawn from the page origin at fixed offsets; Margem is not used.
-        e.Graphics.DrawString("Sangria de caixa", Fonte, Brushes.Black, 0, 0, New StringFormat())
-        e.Graphics.DrawString("Data:" & Format(frm_cad_caixa.lbl_data.Text, "") & " - " & Format(frm_cad_caixa.lbl_hora.Text, ""), Fonte1, Brushes.Black, 0, 25, New StringFormat())
-        e.Graphics.DrawString("---------------------------------------------", Fonte1, Brushes.Black, 0, 50, New StringFormat())
-        e.Graphics.DrawString("Valor R$: " & txt_valor_sangria.Text, Fonte1, Brushes.Black, 0, 75, New StringFormat())
-        e.Graphics.DrawString("Obs:      " & cmb_motivo_sangria.Text, Fonte1, Brushes.Black, 0, 100, New StringFormat())
-        e.Graphics.DrawString("Fim", Fonte1, Brushes.Black, 0, 150, New StringFormat())
+        e.Graphics.DrawString("Sangria de caixa", Fonte, Brushes.Black, 0, 0, Formato)
+        e.Graphics.DrawString("Data:" & Format(frm_cad_caixa.lbl_data.Text, "") & " - " & Format(frm_cad_caixa.lbl_hora.Text, ""), Fonte1, Brushes.Black, 0, 25, Formato)
+        e.Graphics.DrawString("---------------------------------------------", Fonte1, Brushes.Black, 0, 50, Formato)
+        e.Graphics.DrawString("Valor R$: " & txt_valor_sangria.Text, Fonte1, Brushes.Black, 0, 75, Formato)
+        e.Graphics.DrawString("Obs:      " & cmb_motivo_sangria.Text, Fonte1, Brushes.Black, 0, 100, Formato)
+        e.Graphics.DrawString("Fim", Fonte1, Brushes.Black, 0, 150, Formato)
+        Formato.Dispose()
+        Fonte.Dispose()
+        Fonte1.Dispose()
         e.HasMorePages = False
     End Sub
 
@@ -163,13 +181,17 @@ Public Class frm_cad_caixa_sangria
     Private Sub ImpSangria58mm_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles ImpSangria58mm.PrintPage
         Dim Fonte As New Font("Arial", 10.875, FontStyle.Bold)
         Dim Fonte1 As New Font("Arial", 8.7, FontStyle.Regular)
+        Dim Formato As New StringFormat()
         Dim Margem As Single
         Margem = e.MarginBounds.Left
 
-        e.Graphics.DrawString("Sangria de caixa", Fonte, Brushes.Black, 0, 0, New StringFormat())
-        e.Graphics.DrawString("Data:" & Format(frm_cad_caixa.lbl_data.Text, "") & " - " & Format(frm_cad_caixa.lbl_hora.Text, ""), Fonte1, Brushes.Black, 0, 25, New StringFormat())
-        e.Graphics.DrawString("Valor R$: " & txt_valor_sangria.Text, Fonte1, Brushes.Black, 0, 75, New StringFormat())
-        e.Graphics.DrawString("Obs:      " & cmb_motivo_sangria.Text, Fonte1, Brushes.Black, 0, 100, New StringFormat())
+        e.Graphics.DrawString("Sangria de caixa", Fonte, Brushes.Black, 0, 0, Formato)
+        e.Graphics.DrawString("Data:" & Format(frm_cad_caixa.lbl_data.Text, "") & " - " & Format(frm_cad_caixa.lbl_hora.Text, ""), Fonte1, Brushes.Black, 0, 25, Formato)
+        e.Graphics.DrawString("Valor R$: " & txt_valor_sangria.Text, Fonte1, Brushes.Black, 0, 75, Formato)
+        e.Graphics.DrawString("Obs:      " & cmb_motivo_sangria.Text, Fonte1, Brushes.Black, 0, 100, Formato)
+        Formato.Dispose()
+        Fonte.Dispose()
+        Fonte1.Dispose()
         e.HasMorePages = False
     End Sub
 
@@ -220,6 +242,10 @@ Public Class frm_cad_caixa_sangria
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 wCodigo = TB.Fields("id_despesa").Value
+            Else
+                MsgBox("Despesa não cadastrada.", vbInformation, "Informação.")
+                cmb_motivo_sangria.Text = ""
+                cmb_motivo_sangria.Focus()
             End If
         ElseIf wTipo_Despesa = "fo" Then
             TB.Open("select * from fornecedor where razao_social = '" & Texto_Sql(cmb_motivo_sangria.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -242,6 +268,7 @@ Public Class frm_cad_caixa_sangria
                 cmb_motivo_sangria.Focus()
             End If
         End If
+        If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
     End Sub
 
     Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox1.Enter
