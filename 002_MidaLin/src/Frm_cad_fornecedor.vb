@@ -81,6 +81,9 @@ Public Class frm_cad_fornecedor
         If cmb_uf.Text <> "" Then
 
             cmb_cidade.Items.Clear()
+
+            If TB IsNot Nothing AndAlso (TB.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then TB.Close()
+
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open(Novo_Comando("Select * from bacen where UF = ?", cmb_uf.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -98,6 +101,8 @@ Public Class frm_cad_fornecedor
                 Loop
 
             End If
+
+            TB.Close()
 
         End If
 
