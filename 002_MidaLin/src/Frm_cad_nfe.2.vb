@@ -174,11 +174,11 @@ Partial Public Class Frm_cad_nfe
     End Sub
 
     Private Sub Carregar_Estado()
-        ' Three combos share this one array as their data source, and SP comes first in the list.
+        ' Each of the three combos gets its own copy of this array as its data source, and SP comes first in the list.
         Dim conteudo() As String = {"SP", "AC", "AL", "AM", "AP", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
         Me.cmb_uf_cliente.DataSource = conteudo
-        Me.cmb_uf_transportadora.DataSource = conteudo
-        Me.cmb_uf_veiculo.DataSource = conteudo
+        Me.cmb_uf_transportadora.DataSource = conteudo.Clone()
+        Me.cmb_uf_veiculo.DataSource = conteudo.Clone()
     End Sub
 
     Private Sub Carregar_Clientes()
@@ -224,23 +224,23 @@ Partial Public Class Frm_cad_nfe
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     ' From here to the end of the procedure, any failing statement is skipped and
-                    ' the next one runs. A field whose value cannot be turned into text leaves its
-                    ' box with its previous contents, and the checks below still run.
+                    ' the next one runs. A null field empties its box, and the checks below still
+                    ' run.
                     On Error Resume Next
                     ' The fields are copied before any checks, so the warnings reflect the stored
                     ' customer record.
-                    Me.txt_cliente.Text = TB.Fields("id_cliente").Value
-                    Me.txt_endereco_cliente.Text = TB.Fields("endereco").Value
-                    Me.txt_numero.Text = TB.Fields("numero").Value
-                    Me.txt_bairro_cliente.Text = TB.Fields("bairro").Value
-                    Me.txt_municipio_cliente.Text = TB.Fields("cidade").Value
-                    Me.cmb_uf_cliente.Text = TB.Fields("uf").Value
-                    Me.txt_cep_cliente.Text = TB.Fields("cep").Value
-                    Me.txt_telefone_cliente.Text = TB.Fields("telefone_1").Value
-                    Me.txt_cnpj_cliente.Text = TB.Fields("cnpj_cpf").Value
-                    Me.txt_inscricao_cliente.Text = TB.Fields("ie_rg").Value
-                    Me.txt_email_cliente.Text = TB.Fields("email").Value
-                    Me.txt_consumidor_final.Text = TB.Fields("consumidor_final").Value
+                    Me.txt_cliente.Text = TB.Fields("id_cliente").Value & ""
+                    Me.txt_endereco_cliente.Text = TB.Fields("endereco").Value & ""
+                    Me.txt_numero.Text = TB.Fields("numero").Value & ""
+                    Me.txt_bairro_cliente.Text = TB.Fields("bairro").Value & ""
+                    Me.txt_municipio_cliente.Text = TB.Fields("cidade").Value & ""
+                    Me.cmb_uf_cliente.Text = TB.Fields("uf").Value & ""
+                    Me.txt_cep_cliente.Text = TB.Fields("cep").Value & ""
+                    Me.txt_telefone_cliente.Text = TB.Fields("telefone_1").Value & ""
+                    Me.txt_cnpj_cliente.Text = TB.Fields("cnpj_cpf").Value & ""
+                    Me.txt_inscricao_cliente.Text = TB.Fields("ie_rg").Value & ""
+                    Me.txt_email_cliente.Text = TB.Fields("email").Value & ""
+                    Me.txt_consumidor_final.Text = TB.Fields("consumidor_final").Value & ""
                     ' vMsg starts as Nothing. VB treats Nothing as "" when concatenating and when
                     ' comparing with "", so no box appears when every field is filled. The first
                     ' missing item after the address starts with a space, for example " Falta CEP.
