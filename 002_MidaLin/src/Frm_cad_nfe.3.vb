@@ -34,6 +34,7 @@ Partial Public Class Frm_cad_nfe
                 MsgBox("Município não encontrado.", vbInformation + vbOKOnly, "Informação.")
                 txt_municipio_cliente.Focus()
             End If
+            TB1.Close()
         End If
 
         'CODIGO UF
@@ -141,6 +142,7 @@ Partial Public Class Frm_cad_nfe
                 txt_cfop.Text = TB.Fields("id_cfop").Value
                 cmb_cfop.Text = TB.Fields("descricao_cfop").Value
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -218,6 +220,7 @@ Partial Public Class Frm_cad_nfe
                 'CÓDIGO
                 txt_cfop.Text = TB.Fields("id_cfop").Value
             End If
+            TB.Close()
         End If
     End Sub
 
