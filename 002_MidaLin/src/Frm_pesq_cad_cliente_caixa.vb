@@ -37,6 +37,7 @@ Public Class frm_pesq_cad_cliente_caixa
             lbl_ponto_referencia.Text = TB.Fields("ponto_referencia").Value
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
