@@ -48,6 +48,10 @@ Partial Public Class frm_cad_NFCe
             ' nRec is the only link between the send and the fetch, and both RetRecepcao calls
             ' reuse it.
             Dim nRec = lRecepcao.Retorno.nRec
+            If String.IsNullOrEmpty(Convert.ToString(nRec)) Then
+                MsgBox("O envio não retornou número de recibo. " & lRecepcao.Retorno.cStat & " " & lRecepcao.Retorno.xMotivo, MsgBoxStyle.Information, "Aviso")
+                Exit Sub
+            End If
 
             ' The same object serves both fetches, so the status checks below read Retorno after
             ' whichever call ran last.
@@ -64,7 +68,7 @@ Partial Public Class frm_cad_NFCe
                                         DalveTro.Util.NFeNFCE.NFCe, 0)
             ' One extra fetch runs for cStat "204" or "105", with the same receipt and arguments
             ' and no wait in between. It runs once only. If the answer is still "204", the message
-            ' list shows it. A second "105" has no entry below, so it ends with no message at all.
+            ' list shows it. A second "105" is shown with its receipt number so it can be queried later.
             If xRecepcao.Retorno.cStat = "204" Or xRecepcao.Retorno.cStat = "105" Then
                 xRecepcao.RetRecepcao("c:\MidaLin\nfe\assinado\" & vPasta,
                                         "c:\MidaLin\nfe\Aprovados\" & vPasta,
@@ -95,8 +99,8 @@ Partial Public Class frm_cad_NFCe
             Else
                 ' Each code has its own If rather than ElseIf. cStat does not change inside this
                 ' block, so at most one message appears. A code with no block, including the gaps
-                ' noted in the comments, ends silently. To add a code, copy one block and compare
-                ' the code as text.
+                ' noted in the comments, gets the generic message at the end. To add a code, copy
+                ' one block, compare the code as text, and add it to CStatComMensagem.
                 If xRecepcao.Retorno.cStat = "201" Then
                     MsgBox("201 Rejeição: Número máximo de numeração a inutilizar ultrapassou o limite.", MsgBoxStyle.Information, "Nota rejeitada.")
                 End If
@@ -109,6 +113,9 @@ Partial Public Class frm_cad_NFCe
                 ' This is reached only when the single retry above also answered "204".
                 If xRecepcao.Retorno.cStat = "204" Then
                     MsgBox("204 Rejeição: Duplicidade de NF-e.", MsgBoxStyle.Information, "Nota rejeitada.")
+                End If
+                If xRecepcao.Retorno.cStat = "105" Then
+                    MsgBox("105 Lote em processamento. Consulte mais tarde o recibo: " & nRec, MsgBoxStyle.Information, "Aviso")
                 End If
                 If xRecepcao.Retorno.cStat = "205" Then
                     MsgBox("205 Rejeição: NF-e está denegada na base de dados da SEFAZ", MsgBoxStyle.Information, "Nota rejeitada.")
@@ -1637,6 +1644,9 @@ Partial Public Class frm_cad_NFCe
                 If xRecepcao.Retorno.cStat = "999" Then
                     MsgBox("999 Rejeição: Erro não catalogado", MsgBoxStyle.Information, "Nota rejeitada.")
                 End If
+                If Not CStatComMensagem(xRecepcao.Retorno.cStat) Then
+                    MsgBox(xRecepcao.Retorno.cStat & " Nota não autorizada. Recibo: " & nRec, MsgBoxStyle.Information, "Nota rejeitada.")
+                End If
 
             End If
         Else
@@ -1646,5 +1656,18 @@ Partial Public Class frm_cad_NFCe
             txtdanfe.Focus()
         End If
     End Sub
+
+    Private Function CStatComMensagem(ByVal cStat As String) As Boolean
+        Dim vCodigo As Integer
+        If Not Integer.TryParse(cStat, vCodigo) OrElse cStat <> vCodigo.ToString() Then Return False
+        Select Case vCodigo
+            Case 105, 201 To 292, 294 To 299, 301 To 304, 315 To 370, 372 To 411, 416 To 418, 420,
+                 450 To 455, 461 To 468, 471, 476 To 494, 496, 501 To 565, 567 To 580, 587 To 635,
+                 650, 651, 653 To 658, 660 To 663, 678 To 691, 693 To 699, 701 To 743, 745, 746,
+                 748 To 795, 798 To 800, 805 To 807, 812 To 814, 872, 999
+                Return True
+        End Select
+        Return False
+    End Function
 
 End Class
