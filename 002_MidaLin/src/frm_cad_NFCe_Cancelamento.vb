@@ -59,5 +59,6 @@ Public Class frm_cad_NFCe_Cancelamento
             ' ("dd/MM/yyyy ..." gives "yyyyMM"), taken at form load.
             vPasta_Cancel = Mid(Now, 7, 4) & Mid(Now, 4, 2)
         End If
+        TB.Close()
     End Sub
 End Class
