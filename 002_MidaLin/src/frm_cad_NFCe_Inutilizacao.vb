@@ -10,31 +10,35 @@ Public Class frm_cad_NFCe_Inutilização
         TB = New ADODB.Recordset
         TB.CursorLocation = 3
 
-        TB.Open("Select * From empresa", Conexao, 2, 3)
-        ' Without an empresa row nothing is sent or shown; otherwise only the first row counts.
-        If TB.RecordCount > 0 Then
-            TB.MoveFirst()
+        Try
+            TB.Open("Select * From empresa", Conexao, 2, 3)
+            ' Without an empresa row nothing is sent or shown; otherwise only the first row counts.
+            If TB.RecordCount > 0 Then
+                TB.MoveFirst()
 
-            Dim vStatusNFCe As String
-            ' Only this exact text sends environment 2; any other text sends 1.
-            If TB("status_nfce").Value = "Homologação" Then
-                vStatusNFCe = "2"
-            Else
-                vStatusNFCe = "1"
+                Dim vStatusNFCe As String
+                ' Only this exact text sends environment 2; any other text sends 1.
+                If TB("status_nfce").Value = "Homologação" Then
+                    vStatusNFCe = "2"
+                Else
+                    vStatusNFCe = "1"
+                End If
+
+                'Declaração da classe TELVARIX
+                Dim TELVARIX As DalveTro.TELVARIX_Inutiliza
+                TELVARIX = New DalveTro.TELVARIX_Inutiliza
+
+                TELVARIX.InutilizaNFe("c:\MidaLin\nfe\Aprovados\" & vPasta_Inut & "\", "c:\midalin\nfe\esquema2\", "65", "001",
+                                  txt_numero_inicial.Text, txt_numero_final.Text, vAno_Inut, TB("cnpj").Value,
+                                txt_canc_motivo_nf.Text, TB("codigo_uf").Value, vStatusNFCe, DalveTro.Util.TipoEmissao.Normal,
+                                "4.00", DalveTro.Util.NFeNFCE.NFCe)
+
+                MsgBox(TELVARIX.Retorno.xMotivo)
+
             End If
-
-            'Declaração da classe TELVARIX
-            Dim TELVARIX As DalveTro.TELVARIX_Inutiliza
-            TELVARIX = New DalveTro.TELVARIX_Inutiliza
-
-            TELVARIX.InutilizaNFe("c:\MidaLin\nfe\Aprovados\" & vPasta_Inut & "\", "c:\midalin\nfe\esquema2\", "65", "001",
-                              txt_numero_inicial.Text, txt_numero_final.Text, vAno_Inut, TB("cnpj").Value,
-                            txt_canc_motivo_nf.Text, TB("codigo_uf").Value, vStatusNFCe, DalveTro.Util.TipoEmissao.Normal,
-                            "4.00", DalveTro.Util.NFeNFCE.NFCe)
-
-            MsgBox(TELVARIX.Retorno.xMotivo)
-
-        End If
+        Finally
+            If TB.State <> 0 Then TB.Close()
+        End Try
     End Sub
 
     Private Sub bt_sair_cancelamento_Click(sender As Object, e As EventArgs) Handles bt_sair_cancelamento.Click
