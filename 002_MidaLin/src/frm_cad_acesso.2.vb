@@ -51,7 +51,7 @@ Partial Public Class frm_cad_acesso
         ' therefore reaches only databases where the table is new. Tables that already exist get
         ' their columns from the alter statements further down, which is how pra_ja and viagem
         ' reach comanda_b_temp.
-        Conexao.Execute("create table if Not exists comanda_b_temp (id_interno int Not null primary key auto_increment, id_referencia varchar(12),id_usuario varchar(14), quantidade Double(8,2),id_produto varchar(6),observacao varchar(254),data_emissao Date,pago varchar(3),impresso varchar(3),valor_unitario Double(8,2), valor_total Double(8,2),baixa_estoque varchar(3),um varchar(2),id_caixa varchar(9),descricao_produto varchar(50),id_comanda varchar(15), codigo_barras varchar(15),porta_saida varchar(6),pedido_app varchar(1),id_mesa varchar(4),horario_lcto varchar(8),cliente_retira varchar(3), id_familia varchar(6),turno varchar(5),imp_compl varchar(30),status_compl varchar(30),id_fornecedor varchar(6),razao_social varchar(50), taxa_servico varchar(3), viagem varchar(3), pra_ja varchar(1))")
+        Conexao.Execute("create table if Not exists comanda_b_temp (id_interno int Not null primary key auto_increment, id_referencia varchar(12),id_usuario varchar(14), quantidade Double(8,2),id_produto varchar(6),observacao varchar(254),data_emissao Date,pago varchar(3),impresso varchar(3),valor_unitario Double(8,2), valor_total Double(8,2),baixa_estoque varchar(3),um varchar(2),id_caixa varchar(9),descricao_produto varchar(50),id_comanda varchar(15), codigo_barras varchar(15),porta_saida varchar(6),pedido_app varchar(1),id_mesa varchar(30),horario_lcto varchar(8),cliente_retira varchar(3), id_familia varchar(6),turno varchar(5),imp_compl varchar(30),status_compl varchar(30),id_fornecedor varchar(6),razao_social varchar(50), taxa_servico varchar(3), viagem varchar(3), pra_ja varchar(1))")
         Conexao.Execute("create table If Not exists comanda_a_temp (id_interno int Not null primary key auto_increment,id_comanda varchar(12),data_emissao Date,valor Double(8,2), id_caixa varchar(9),id_referencia varchar(12),hora_abertura varchar(30),hora_fechamento time,pago varchar(3),id_cliente varchar(6),observacao varchar(100), id_entregador varchar(10),id_mesa varchar(4),turno varchar(5))")
 
         Conexao.Execute("create table If Not exists categoria_opcao (id_categoria varchar(6) Not null primary key,descricao_categoria varchar(30))")
@@ -184,7 +184,7 @@ Partial Public Class frm_cad_acesso
         Conexao.Execute("update empresa set tamanho_bobina = '80mm' where (tamanho_bobina is null)")
 
         Conexao.Execute("alter table empresa add porta_email varchar(10)")
-        Conexao.Execute("update empresa set porta_email = '' where (porta_email is null)")
+        Conexao.Execute("update empresa set porta_email = '587' where (porta_email is null)")
 
         Conexao.Execute("alter table empresa add email_contador varchar(100)")
         Conexao.Execute("update empresa set email_contador = '' where (email_contador is null)")
@@ -193,7 +193,7 @@ Partial Public Class frm_cad_acesso
         Conexao.Execute("update empresa set senha_email = '' where (senha_email is null)")
 
         Conexao.Execute("alter table empresa add smtp varchar(100)")
-        Conexao.Execute("update empresa set smtp = '587' where (smtp is null)")
+        Conexao.Execute("update empresa set smtp = '' where (smtp is null)")
 
         Conexao.Execute("alter table permissao add baixa_ct_rec varchar(3)")
         Conexao.Execute("update permissao set baixa_ct_rec = '0' where (baixa_ct_rec is null)")
@@ -270,10 +270,10 @@ Partial Public Class frm_cad_acesso
         ' most empresa settings.
         Conexao.Execute("update empresa set adicionar_taxa_preco = '0' where (adicionar_taxa_preco is null)")
 
-        Conexao.Execute("alter table produto produto_adicional varchar(3)")
+        Conexao.Execute("alter table produto add produto_adicional varchar(3)")
         Conexao.Execute("update produto set produto_adicional = 'Nao' where (produto_adicional is null)")
 
-        ConexaoK.Execute("alter table produto produto_adicional varchar(3)")
+        ConexaoK.Execute("alter table produto add produto_adicional varchar(3)")
         ConexaoK.Execute("update produto set produto_adicional = 'Nao' where (produto_adicional is null)")
 
         Conexao.Execute("alter table empresa add gerar_excel varchar(3)")
@@ -600,7 +600,7 @@ Partial Public Class frm_cad_acesso
         ' already has.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            Do While Not TB.EOF = True
+            Do While TB.State = ObjectStateEnum.adStateOpen AndAlso Not TB.EOF = True
                 ' ADO binds the "?" placeholders by position, not by the names given to the
                 ' parameters. The two Append calls must stay in the same order as the
                 ' placeholders: description first, then id.
@@ -618,6 +618,7 @@ Partial Public Class frm_cad_acesso
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         ' This runs on every call and overwrites data_emissao on all delivery rows, not only
         ' nulls. Any value written to data_emissao by other code is replaced by data_entrega the
