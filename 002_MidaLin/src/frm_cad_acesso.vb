@@ -122,6 +122,7 @@ Partial Public Class frm_cad_acesso
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 If TB.Fields!razao_social.Value = "" And TB.Fields!cnpj.Value = "" Then
+                    TB.Close()
                     MsgBox("Preencha o cadastro da empresa.", MsgBoxStyle.OkCancel, "Empresa obrigatório")
                     frm_cad_empresa.Show()
                     On Error Resume Next
@@ -130,6 +131,7 @@ Partial Public Class frm_cad_acesso
                 End If
             End If
 
+            TB.Close()
             If txt_usuario.Text = "MASTER10" And txt_senha.Text = "MASTER11" Then
                 vUsuario = txt_usuario.Text
                 Me.Visible = False
@@ -148,8 +150,10 @@ Partial Public Class frm_cad_acesso
                         If TB.Fields!acesso_sistema.Value = "Sim" Then
                             vUsuario = txt_usuario.Text
                             vCargo_Funcionario = TB.Fields!funcao.Value
+                            TB.Close()
                             Me.Visible = False
                             frm_menu.Show()
+                            Exit Sub
                         Else
                             MsgBox("Você não tem acesso ao sistema.", MsgBoxStyle.Information, "Informação.")
                             txt_usuario.Focus()
@@ -162,6 +166,7 @@ Partial Public Class frm_cad_acesso
                     MsgBox("Usuário não encontrado.", MsgBoxStyle.Information, "Informação.")
                     txt_usuario.Focus()
                 End If
+                TB.Close()
             End If
         End If
     End Sub
