@@ -88,6 +88,8 @@ Public Class frm_cad_adicional
         txt_id_codigo.Text = TB.Fields!id_adicional.Value
         txt_descricao.Text = TB.Fields!descricao_adicional.Value
 
+        Carregar_Categorias()
+
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Returns one row per category the add-on is priced in.
@@ -95,6 +97,15 @@ Public Class frm_cad_adicional
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While TB.EOF = False
+                Dim Linha_Existente As DataGridViewRow = Nothing
+                For Each Linha_Grid As DataGridViewRow In dbg_categorias.Rows
+                    If Convert.ToString(Linha_Grid.Cells(0).Value) = Convert.ToString(TB.Fields!id_categoria.Value) Then Linha_Existente = Linha_Grid
+                Next
+                If Linha_Existente IsNot Nothing Then
+                    Linha_Existente.Cells(2).Value = Format(TB.Fields!valor_adicional.Value, "#0.00")
+                    TB.MoveNext()
+                    Continue Do
+                End If
                 Dim Nova_Linha As New DataGridViewRow
                 Nova_Linha.CreateCells(dbg_categorias)
                 Nova_Linha.Cells(0).Value = TB.Fields!id_categoria.Value
@@ -198,6 +209,7 @@ Public Class frm_cad_adicional
                         sql = "update produto_adicional set descricao_adicional = '" & Texto_Sql(txt_descricao.Text) & "', valor_adicional = '" & Texto_Sql(Replace(dbg_categorias.Rows(Linha).Cells(2).Value, ",", ".")) & "' where id_adicional = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_categoria = '" & Texto_Sql(dbg_categorias.Rows(Linha).Cells(0).Value) & "'"
                         Conexao.Execute(sql)
                     End If
+                    TBAdicional.Close()
                 End If
             Next
         Else ' está atualizando um produto
@@ -214,6 +226,7 @@ Public Class frm_cad_adicional
                         sql = "update produto_adicional set descricao_adicional = '" & Texto_Sql(txt_descricao.Text) & "', valor_adicional = '" & Texto_Sql(Replace(dbg_categorias.Rows(Linha).Cells(2).Value, ",", ".")) & "' where id_adicional = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_categoria = '" & Texto_Sql(dbg_categorias.Rows(Linha).Cells(0).Value) & "'"
                         Conexao.Execute(sql)
                     End If
+                    TBAdicional.Close()
                 End If
             Next
 
@@ -248,6 +261,7 @@ Public Class frm_cad_adicional
                             sql = "update produto_adicional set descricao_adicional = '" & Texto_Sql(txt_descricao.Text) & "', valor_adicional = '" & Texto_Sql(Replace(dbg_categorias.Rows(Linha).Cells(2).Value, ",", ".")) & "', venda_pausada = '" & Texto_Sql(cmb_venda_pausada_welriza.Text) & "' where " & " id_restaurante = '" & Texto_Sql(vCodigoEmpresa) & "' and id_adicional = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_categoria = '" & Texto_Sql(dbg_categorias.Rows(Linha).Cells(0).Value) & "'"
                             ConexaoK.Execute(sql)
                         End If
+                        TBAdicional.Close()
                     End If
                 Next
             Else ' está atualizando um produto
@@ -263,6 +277,7 @@ Public Class frm_cad_adicional
                             sql = "update produto_adicional set descricao_adicional = '" & Texto_Sql(txt_descricao.Text) & "', valor_adicional = '" & Texto_Sql(Replace(dbg_categorias.Rows(Linha).Cells(2).Value, ",", ".")) & "', venda_pausada = '" & Texto_Sql(cmb_venda_pausada_welriza.Text) & "' where " & " id_restaurante = '" & Texto_Sql(vCodigoEmpresa) & "' and id_adicional = '" & Texto_Sql(txt_id_codigo.Text) & "' and id_categoria = '" & Texto_Sql(dbg_categorias.Rows(Linha).Cells(0).Value) & "'"
                             ConexaoK.Execute(sql)
                         End If
+                        TBAdicional.Close()
                     End If
                 Next
 
