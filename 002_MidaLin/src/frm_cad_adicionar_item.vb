@@ -39,6 +39,8 @@ Public Class frm_cad_adicionar_item
 
     Private Sub frm_adicionar_item_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        Me.KeyPreview = True
+
         Carregar_Produto_Adicional()
 
     End Sub
@@ -107,9 +109,11 @@ Public Class frm_cad_adicionar_item
                         TBPESQ1.MoveNext()
                     End While
                 End If
+                TBPESQ1.Close()
                 TBPESQ.MoveNext()
             End While
         End If
+        TBPESQ.Close()
     End Sub
 
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
@@ -121,12 +125,17 @@ Public Class frm_cad_adicionar_item
     ''' price times its quantity to the unit price.
     ''' </summary>
     Private Sub Montar_String_Mistura()
+        If Not Valores_Validos() Then
+            MsgBox("Verifique o valor unitário e as quantidades e valores dos itens marcados.")
+            Exit Sub
+        End If
+
         ' Any note already typed for this line is discarded here, not kept.
         frm_cad_caixa.txt_observacao_produto.Text = ""
 
         For i = 0 To dbg_adicionar.Rows.Count - 1
-            ' A failing conversion skips only that statement, so a row with a non-numeric quantity
-            ' or price can still add its text without its price.
+            ' A failing conversion skips only that statement; quantities and prices of ticked rows
+            ' are checked beforehand, so a ticked row adds both its text and its price.
             On Error Resume Next
             If Convert.ToBoolean(dbg_adicionar.Rows(i).Cells(1).Value) Then
                 frm_cad_caixa.txt_observacao_produto.Text = frm_cad_caixa.txt_observacao_produto.Text & "   " & dbg_adicionar.Rows(i).Cells(0).Value & "-" & dbg_adicionar.Rows(i).Cells(2).Value & vbNewLine
@@ -141,5 +150,17 @@ Public Class frm_cad_adicionar_item
         frm_cad_caixa.txt_observacao_produto.Focus()
 
     End Sub
+
+    Private Function Valores_Validos() As Boolean
+        Dim vNum As Double
+        For i As Integer = 0 To dbg_adicionar.Rows.Count - 1
+            If Convert.ToBoolean(dbg_adicionar.Rows(i).Cells(1).Value) Then
+                If Not Double.TryParse(frm_cad_caixa.txt_valor_unitario.Text, vNum) Then Return False
+                If Not Double.TryParse(CStr(dbg_adicionar.Rows(i).Cells(0).Value), vNum) Then Return False
+                If Not Double.TryParse(CStr(dbg_adicionar.Rows(i).Cells(3).Value), vNum) Then Return False
+            End If
+        Next
+        Return True
+    End Function
 
 End Class
