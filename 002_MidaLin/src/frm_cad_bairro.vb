@@ -41,6 +41,7 @@ Public Class frm_cad_bairro
         'a partir da taxa de entrega cadastrada em cada bairro
 
         'Rotina para fazer atualizações na tabela clientes (taxa entrega)
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from bairro", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -86,7 +87,9 @@ Public Class frm_cad_bairro
             "taxa_entrega = ? " &
             "where id_bairro= ?"
         ' The values follow the placeholder order: name, fee, then code.
-        Criar_Comando(sql, txt_nome.Text, Replace(txt_taxa.Text, ",", "."), txt_id_bairro.Text).Execute()
+        Dim afetados As Object = Nothing
+        Criar_Comando(sql, txt_nome.Text, Replace(txt_taxa.Text, ",", "."), txt_id_bairro.Text).Execute(afetados)
+        If CInt(afetados) = 0 Then Salvar_Bairro()
 
         'Atualiza a tabela de clientes mudando a taxa de entrega
         sql = "update cliente set taxa_entrega = ? where id_bairro = ?"
@@ -160,12 +163,13 @@ Public Class frm_cad_bairro
 
         If txt_nome.Text = "" Then
             MsgBox("Informe a descrição do bairro.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro.")
-            txt_id_bairro.Focus()
+            txt_nome.Focus()
             Exit Sub
         End If
 
         'Se o COD. estiver vazio ele será automático
         If txt_id_bairro.Text = "" Then
+            If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Codes are read in ascending order, so the last row holds the highest code. For
@@ -204,6 +208,7 @@ Public Class frm_cad_bairro
 
         ' Padding makes a typed "7" find "0007", the same form that generated codes use.
         txt_id_bairro.Text = txt_id_bairro.Text.PadLeft(4, "0")
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open(Criar_Comando("Select * from bairro where ID_BAIRRO = ?", txt_id_bairro.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
