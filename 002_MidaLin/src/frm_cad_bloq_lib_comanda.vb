@@ -4,6 +4,7 @@ Public Class frm_cad_bloq_lib_comanda
     End Sub
 
     Private Sub txt_cod_comanda_LostFocus(sender As Object, e As EventArgs) Handles txt_cod_comanda.LostFocus
+        txt_cod_comanda.Text = txt_cod_comanda.Text.Trim(ControlChars.Cr, ControlChars.Lf)
         If txt_cod_comanda.Text <> "" Then
             ' Pads to four digits, so "7" becomes "0007"; text of four or more characters stays as
             ' is. Focus leaves the box before a button click, so the id used below is the padded
