@@ -41,7 +41,8 @@ Partial Public Class frm_cad_caixa
         Dim vNr_Imp As Integer = 1
         If vImprimir_Liberacao_Comanda = "Sim" Then
             vContador = 1
-            vNr_Imp = InputBox("Digite a quantidade de liberação a ser impressa", "Impressão de liberação")
+            Dim vResposta_Imp As String = InputBox("Digite a quantidade de liberação a ser impressa", "Impressão de liberação")
+            If Not Integer.TryParse(vResposta_Imp, vNr_Imp) Then vNr_Imp = 0
             On Error Resume Next
             ' Runs while the counter is at most the entered count, so 3 prints three copies and 0
             ' or less prints none.
