@@ -91,6 +91,15 @@ Partial Public Class frm_cad_caixa
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If txt_id_cancelar_item.Text <> "" Then
 
+            Dim vId As Integer
+            Try
+                vId = CInt(txt_id_cancelar_item.Text)
+            Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                MsgBox("Informe um código para exclusão.", MsgBoxStyle.Information, "Informação.")
+                txt_id_cancelar_item.Focus()
+                Exit Sub
+            End Try
+
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Only comanda_b_temp is checked for the code. The delete from comanda_b below runs
@@ -111,6 +120,8 @@ Partial Public Class frm_cad_caixa
                 pnl_cancelar_item.Visible = False
 
             End If
+
+            TB.Close()
 
         Else
 
@@ -232,6 +243,9 @@ Partial Public Class frm_cad_caixa
         ' Everything is drawn on one page.
         e.HasMorePages = False
 
+        fonte.Dispose()
+        fonte2.Dispose()
+
 
     End Sub
 
@@ -327,6 +341,9 @@ Partial Public Class frm_cad_caixa
                                   New StringFormat())
 
         e.HasMorePages = False
+
+        fonte.Dispose()
+        fonte2.Dispose()
 
 
     End Sub
