@@ -64,6 +64,7 @@ Partial Public Class frm_cad_caixa
                 TBPESQ.MoveFirst()
                 vGarcomDaMesa = TBPESQ.Fields("nome").Value
             End If
+            TBPESQ.Close()
 
             vPesquisa = TB.Fields("id_interno").Value
 
@@ -108,9 +109,12 @@ Partial Public Class frm_cad_caixa
                 ' For example, a start of 19:40 and a printed time of 21:05 give 85 minutes.
                 Dim vHi As Date = Format(TBPESQ1.Fields("hora_mesa_inicial").Value, "HH:mm")
                 Dim vHf As Date = lbl_hora.Text
+                Dim vMinutos As Long = DateDiff(DateInterval.Minute, vHi, vHf)
+                If vMinutos < 0 Then vMinutos = vMinutos + 1440
 
-                e.Graphics.DrawString("Tempo de permanencia: " & DateDiff(DateInterval.Minute, vHi, vHf) & " Minutos", vFonteItens, Brushes.Black, 0, 102, New StringFormat)
+                e.Graphics.DrawString("Tempo de permanencia: " & vMinutos & " Minutos", vFonteItens, Brushes.Black, 0, 102, New StringFormat)
             End If
+            TBPESQ1.Close()
 
             e.Graphics.DrawString("", vFonteCabecalho, Brushes.Black, 0, 122, New StringFormat)
 
@@ -169,7 +173,7 @@ Partial Public Class frm_cad_caixa
 
                     If vPrimeiro_Codigo <> vSegundo_Codigo Or TB.EOF = True Then
 
-                        If TB.Fields("descricao_produto").Value <> "" Then
+                        If vPrimeiro_Descricao <> "" Then
 
                             e.Graphics.DrawString(vSoma_Quantidade.ToString.PadLeft(4, " "), vFonteItens, Brushes.Black, 0, vY, New StringFormat)
                             e.Graphics.DrawString(Mid(vPrimeiro_Descricao, 1, 20).PadRight(20, " "), vFonteItens, Brushes.Black, 30, vY, New StringFormat)
@@ -219,7 +223,9 @@ Partial Public Class frm_cad_caixa
                 vY = vY + 20
                 Dim X = vY
                 Dim Y = 75
-                e.Graphics.DrawImage(Image.FromFile("c:\midalin\qrpix.jpg"), Y, X)
+                Dim vImagemPix As Image = Image.FromFile("c:\midalin\qrpix.jpg")
+                e.Graphics.DrawImage(vImagemPix, Y, X)
+                vImagemPix.Dispose()
 
                 X = 240
                 Y = 300
@@ -257,6 +263,7 @@ Partial Public Class frm_cad_caixa
                     vY = vY + 40
                 End If
             End If
+            TBPESQ2.Close()
 
             If vObservacao <> "" Then
                 e.Graphics.DrawString(vObservacao, vFonteItens, Brushes.Black, 0, vY, New StringFormat)
@@ -267,6 +274,8 @@ Partial Public Class frm_cad_caixa
             vY = vY + vSalto_Final_Impressao
             e.Graphics.DrawString("Fim", vFonteItens, Brushes.Black, 0, vY, New StringFormat)
         End If
+
+        TB.Close()
 
         ' The whole bill goes on one page; anything drawn below the printable area does not carry
         ' over to another page.

@@ -58,6 +58,7 @@ Partial Public Class frm_cad_caixa
                 mod_variavel.TBPESQ.MoveFirst()
                 mod_variavel.vGarcomDaMesa = CStr(mod_variavel.TBPESQ.Fields("nome").Value)
             End If
+            mod_variavel.TBPESQ.Close()
             mod_variavel.vPesquisa = CStr(mod_variavel.TB.Fields("id_interno").Value)
 
             Dim retX As Single = 0.0F
@@ -92,12 +93,14 @@ Partial Public Class frm_cad_caixa
             mod_variavel.TBPESQ1.Open("Select * from mesa where id_mesa = '" & comandaSql & "'", mod_abrir_mysql.Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If mod_variavel.TBPESQ1.RecordCount > 0 Then
                 mod_variavel.TBPESQ1.MoveFirst()
-                ' Only the time of day is compared; the date is dropped. For example, a start of
-                ' 21:40 and a current time of 22:15 give 35 minutes.
+                ' Only the time of day is compared; an end before the start is taken as the next
+                ' day. For example, a start of 21:40 and a current time of 22:15 give 35 minutes.
                 Dim horaInicial As Date = CDate(Format(mod_variavel.TBPESQ1.Fields("hora_mesa_inicial").Value, "HH:mm"))
                 Dim horaAtual As Date = CDate(lbl_hora.Text)
+                If horaAtual < horaInicial Then horaAtual = horaAtual.AddDays(1)
                 e.Graphics.DrawString("Tempo de permanencia: " & CStr(DateDiff(DateInterval.Minute, horaInicial, horaAtual)) & " Minutos", fonteNormal, Brushes.Black, 0, 102, New StringFormat)
             End If
+            mod_variavel.TBPESQ1.Close()
 
             e.Graphics.DrawString("", fonteTitulo, Brushes.Black, 0, 122, New StringFormat)
             e.Graphics.DrawString("Qtde", fonteNormal, Brushes.Black, 0, 147, New StringFormat)
@@ -141,7 +144,7 @@ Partial Public Class frm_cad_caixa
                     ' A group is printed when the next product differs or when there are no more
                     ' rows.
                     If idProdutoAtual <> idProdutoProximo Or mod_variavel.TB.EOF Then
-                        If mod_variavel.TB.Fields("descricao_produto").Value <> "" Then
+                        If descricaoProduto <> "" Then
                             e.Graphics.DrawString(mod_variavel.vSoma_Quantidade.ToString().PadLeft(4, " "c), fonteNormal, Brushes.Black, 0, linha, New StringFormat)
                             e.Graphics.DrawString(Mid(descricaoProduto, 1, 20).PadRight(20, " "c), fonteNormal, Brushes.Black, 20, linha, New StringFormat)
                             e.Graphics.DrawString(Format(valorUnitario, "##0.00"), fonteNormal, Brushes.Black, 125, linha, New StringFormat)
@@ -198,6 +201,7 @@ Partial Public Class frm_cad_caixa
             linha = CInt(linha + mod_variavel.vSalto_Final_Impressao)
             e.Graphics.DrawString("Fim", fonteNormal, Brushes.Black, 0, linha, New StringFormat)
         End If
+        mod_variavel.TB.Close()
         ' Content past the page height is never continued on another page.
         e.HasMorePages = False
     End Sub
