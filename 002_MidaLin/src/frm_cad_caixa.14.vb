@@ -67,6 +67,7 @@ Partial Public Class frm_cad_caixa
                 TBPESQ.MoveFirst()
                 vGarcomDaMesa = TBPESQ.Fields("nome").Value
             End If
+            TBPESQ.Close()
             vPesquisa = TB.Fields("id_interno").Value
             TBPESQ = New ADODB.Recordset
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -93,15 +94,17 @@ Partial Public Class frm_cad_caixa
                 Dim Hora_inicio As Date
                 Dim Hora_fim As Date
                 Dim Total_Destino As String
-                ' Only hours and minutes are kept, so the stay is measured as two times of the
-                ' same day. For example, 19:30 to 20:15 gives 45.
+                ' Only hours and minutes are kept; an end time before the start is taken as the
+                ' next day. For example, 19:30 to 20:15 gives 45.
                 Hora_inicio = Format(TBPESQ1.Fields("hora_mesa_inicial").Value, "HH:mm")
                 Hora_fim = lbl_hora.Text
+                If Hora_fim < Hora_inicio Then Hora_fim = Hora_fim.AddDays(1)
 
                 Total_Destino = DateDiff(DateInterval.Minute, Hora_inicio, Hora_fim)
 
                 e.Graphics.DrawString("Tempo de permanencia: " & Total_Destino & " Minutos", fontHead8, Brushes.Black, 0, 102, New StringFormat)
             End If
+            TBPESQ1.Close()
             ' The header ends at 122. The name and tax number, when present, push the item list to
             ' 142 or 162.
             X = 122
@@ -152,45 +155,45 @@ Partial Public Class frm_cad_caixa
             e.Graphics.DrawString(txt_valor_desconto.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
 
             X = X + 20
-            ' Each payment box is converted to a number for this comparison. Empty or non-numeric
-            ' text throws instead of skipping the line. Only methods above zero are listed.
-            If txt_valor_dinheiro.Text > 0 Then
+            ' Each payment box is converted to a number for this comparison. Empty boxes are
+            ' skipped; non-numeric text throws. Only methods above zero are listed.
+            If txt_valor_dinheiro.Text <> "" AndAlso txt_valor_dinheiro.Text > 0 Then
                 e.Graphics.DrawString("Valor em dinheiro (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_dinheiro.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_cheque.Text > 0 Then
+            If txt_valor_cheque.Text <> "" AndAlso txt_valor_cheque.Text > 0 Then
                 e.Graphics.DrawString("Valor em cheque (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_cheque.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_cartao_debito.Text > 0 Then
+            If txt_valor_cartao_debito.Text <> "" AndAlso txt_valor_cartao_debito.Text > 0 Then
                 e.Graphics.DrawString("Valor em cartão de debito (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_cartao_debito.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_cartao_credito.Text > 0 Then
+            If txt_valor_cartao_credito.Text <> "" AndAlso txt_valor_cartao_credito.Text > 0 Then
                 e.Graphics.DrawString("Valor em cartão de crédito (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_cartao_credito.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_ticket.Text > 0 Then
+            If txt_valor_ticket.Text <> "" AndAlso txt_valor_ticket.Text > 0 Then
                 e.Graphics.DrawString("Valor em ticket (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_ticket.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_assina.Text > 0 Then
+            If txt_valor_assina.Text <> "" AndAlso txt_valor_assina.Text > 0 Then
                 e.Graphics.DrawString("Valor em assina (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_assina.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
             End If
 
-            If txt_valor_app_delivery.Text > 0 Then
+            If txt_valor_app_delivery.Text <> "" AndAlso txt_valor_app_delivery.Text > 0 Then
                 e.Graphics.DrawString("Valor em APP (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
                 e.Graphics.DrawString(txt_valor_app_delivery.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
                 X = X + 15
@@ -208,6 +211,10 @@ Partial Public Class frm_cad_caixa
             X = X + 25
             e.Graphics.DrawString("", fontHead8, Brushes.Black, 0, X, New StringFormat)
         End If
+        TB.Close()
+        fontHead20.Dispose()
+        fontHead12.Dispose()
+        fontHead8.Dispose()
         ' Always a single page, whether or not anything was drawn.
         e.HasMorePages = False
 
