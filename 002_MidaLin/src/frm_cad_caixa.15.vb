@@ -41,6 +41,7 @@ Partial Public Class frm_cad_caixa
                 TBPESQ.MoveFirst()
                 vGarcomDaMesa = TBPESQ("nome").Value
             End If
+            TBPESQ.Close()
 
             vPesquisa = TB("id_interno").Value
             TBPESQ = New ADODB.Recordset
@@ -72,8 +73,10 @@ Partial Public Class frm_cad_caixa
                 ' minutes.
                 Dim Horario1 As Date = Format(TBPESQ1("hora_mesa_inicial").Value, "HH:mm")
                 Dim Horario2 As Date = lbl_hora.Text
+                If Horario2 < Horario1 Then Horario2 = Horario2.AddDays(1)
                 e.Graphics.DrawString("Tempo de permanencia: " & DateDiff(DateInterval.Minute, Horario1, Horario2) & " Minutos", fonte, Brushes.Black, 0, 102, New StringFormat())
             End If
+            TBPESQ1.Close()
             'fim
 
             w = 122
@@ -126,46 +129,45 @@ Partial Public Class frm_cad_caixa
             e.Graphics.DrawString(txt_valor_desconto.Text, fonte, Brushes.Black, 155, w, New StringFormat())
             w = w + 20
 
-            ' CDbl reads the text with the current culture and throws on an empty or non-numeric
-            ' box, so every payment field must hold a number. Each payment line appears only when
-            ' its amount is above zero.
-            If CDbl(txt_valor_dinheiro.Text) > 0 Then
+            ' CDbl reads the text with the current culture and throws on a non-numeric box; empty
+            ' boxes are skipped. Each payment line appears only when its amount is above zero.
+            If txt_valor_dinheiro.Text <> "" AndAlso CDbl(txt_valor_dinheiro.Text) > 0 Then
                 e.Graphics.DrawString("Valor em dinheiro (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_dinheiro.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_cheque.Text) > 0 Then
+            If txt_valor_cheque.Text <> "" AndAlso CDbl(txt_valor_cheque.Text) > 0 Then
                 e.Graphics.DrawString("Valor em cheque (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_cheque.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_cartao_debito.Text) > 0 Then
+            If txt_valor_cartao_debito.Text <> "" AndAlso CDbl(txt_valor_cartao_debito.Text) > 0 Then
                 e.Graphics.DrawString("Valor em cartão de debito (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_cartao_debito.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_cartao_credito.Text) > 0 Then
+            If txt_valor_cartao_credito.Text <> "" AndAlso CDbl(txt_valor_cartao_credito.Text) > 0 Then
                 e.Graphics.DrawString("Valor em cartão de crédito (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_cartao_credito.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_ticket.Text) > 0 Then
+            If txt_valor_ticket.Text <> "" AndAlso CDbl(txt_valor_ticket.Text) > 0 Then
                 e.Graphics.DrawString("Valor em ticket (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_ticket.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_assina.Text) > 0 Then
+            If txt_valor_assina.Text <> "" AndAlso CDbl(txt_valor_assina.Text) > 0 Then
                 e.Graphics.DrawString("Valor em assina (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_assina.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
             End If
 
-            If CDbl(txt_valor_app_delivery.Text) > 0 Then
+            If txt_valor_app_delivery.Text <> "" AndAlso CDbl(txt_valor_app_delivery.Text) > 0 Then
                 e.Graphics.DrawString("Valor em APP (-)", fonte, Brushes.Black, 0, w, New StringFormat())
                 e.Graphics.DrawString(txt_valor_app_delivery.Text, fonte, Brushes.Black, 155, w, New StringFormat())
                 w = w + 15
@@ -187,6 +189,8 @@ Partial Public Class frm_cad_caixa
             e.Graphics.DrawString("", fonte, Brushes.Black, 0, w, New StringFormat())
 
         End If
+
+        TB.Close()
 
         ' The whole bill is drawn in this one call, so there is never a second page.
         e.HasMorePages = False
