@@ -28,8 +28,9 @@ Partial Public Class frm_cad_caixa
             cmd.Parameters.Append(cmd.CreateParameter("id_caixa", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, lbl_prox_caixa.Text))
             TB.Open(cmd, , 2, 3)
 
-            ' With no opening row, vVALOR_ABERTURA and the opening label keep whatever they held
-            ' before.
+            ' With no opening row, vVALOR_ABERTURA and the opening label are set to zero.
+            vVALOR_ABERTURA = 0
+            frm_pesq_conferir_caixa.lbl_valor_abertura.Text = Format(vVALOR_ABERTURA, "##0.00")
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 vVALOR_ABERTURA = 0

@@ -10,9 +10,9 @@ Partial Public Class frm_cad_caixa
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
         TB.Open("Select * from caixa_AF where id_caixa = '" & vCODIGOCAIXA & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        vVALOR_ABERTURA = 0
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            vVALOR_ABERTURA = 0
             vVALOR_ABERTURA = TB.Fields("valor_abertura").Value
             vHora_Abertura = TB.Fields("hora_abertura").Value
             vData_Abertura = TB.Fields("data_abertura").Value
