@@ -18,6 +18,7 @@ Partial Public Class frm_cad_caixa
         ' CreateText overwrites a file of the same name, and it throws if the folder does not
         ' exist.
         Dim arq As StreamWriter = File.CreateText("C:\MidaLin\Excel\Dropbox\" & vCodigoImpressao1)
+        On Error GoTo Fechar_Arquivo
 
         arq.WriteLine(vNomeDoRestaurante)
         arq.WriteLine(vEnderecoDoCliente)
@@ -190,7 +191,7 @@ Partial Public Class frm_cad_caixa
                     If vid_produto <> vid_produto_1 Or TBPESQ.EOF = True Then
 
                         ' Only groups with a positive sum are written, and the counters are reset
-                        ' only inside this branch.
+                        ' after every group.
                         If vSoma_Valor > 0 Then
                             ' Formatação com duas casas decimais
                             vSoma_Valor = Format(vSoma_Valor, "##0.00")
@@ -208,6 +209,9 @@ Partial Public Class frm_cad_caixa
                             vSoma_Quantidade = 0
 
                         End If
+
+                        vSoma_Valor = 0
+                        vSoma_Quantidade = 0
 
                     End If
 
@@ -268,6 +272,11 @@ Partial Public Class frm_cad_caixa
 
         ' Close flushes the buffer. Without it the end of the report may never reach the file.
         arq.Close()
+        Exit Sub
+
+Fechar_Arquivo:
+        arq.Close()
+        Throw Err.GetException()
 
     End Sub
 

@@ -573,6 +573,8 @@ Partial Public Class frm_cad_caixa
                                         vSoma_Valor = 0
                                         vSoma_Quantidade = 0
                                     End If
+                                    vSoma_Valor = 0
+                                    vSoma_Quantidade = 0
                                 End If
                             Loop
                         End If
@@ -610,6 +612,8 @@ Partial Public Class frm_cad_caixa
                                                 vSoma_Valor = 0
                                                 vSoma_Quantidade = 0
                                             End If
+                                            vSoma_Valor = 0
+                                            vSoma_Quantidade = 0
                                         End If
                                     Loop
                                 End If
