@@ -212,6 +212,7 @@ Partial Public Class frm_cad_caixa
                         End If
 
                     End If
+                    TBPESQ.Close()
                     TB.MoveNext()
                 Loop
 
@@ -239,6 +240,7 @@ Partial Public Class frm_cad_caixa
             frm_rel_fechamento_caixa.lst_fechamento_caixa.Items.Add("")
             vCont += 1
         End If
+        TBPESQ.Close()
 
 
         TB = New ADODB.Recordset
@@ -281,6 +283,7 @@ Partial Public Class frm_cad_caixa
                     End If
 
                 End If
+                TBPESQ.Close()
                 TB.MoveNext()
             Loop
 
