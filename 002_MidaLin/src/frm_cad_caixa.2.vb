@@ -149,6 +149,8 @@ Partial Public Class frm_cad_caixa
 
         ePosicao = ePosicao + 25
         e.Graphics.DrawString("Fim", Fonte2, Brushes.Black, 0, ePosicao, New System.Drawing.StringFormat)
+        Fonte.Dispose()
+        Fonte2.Dispose()
 
         '' não tem mesma pagina
         e.HasMorePages = False
@@ -243,6 +245,8 @@ Partial Public Class frm_cad_caixa
 
         ePosicao = ePosicao + 25
         e.Graphics.DrawString("Fim", Fonte2, Brushes.Black, 0, ePosicao, New System.Drawing.StringFormat)
+        Fonte.Dispose()
+        Fonte2.Dispose()
 
         '' não tem mesma pagina
         e.HasMorePages = False
