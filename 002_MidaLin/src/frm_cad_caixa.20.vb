@@ -11,17 +11,17 @@ Partial Public Class frm_cad_caixa
         ' query leaves its cells empty and the workbook is still saved.
         On Error Resume Next
 
-        ' The "hh" pattern gives a 12-hour clock, so 14:07:09 becomes "020709" in the name and the
-        ' file is named like "ddMMyyyy020709FC.xlsx".
-        Dim nomeArquivo As String = Format(Now, "ddMMyyyyhhmmss") & "FC" & ".xlsx"
+        ' The "HH" pattern gives a 24-hour clock, so 14:07:09 becomes "140709" in the name and the
+        ' file is named like "ddMMyyyy140709FC.xlsx".
+        Dim nomeArquivo As String = Format(Now, "ddMMyyyyHHmmss") & "FC" & ".xlsx"
 
         Dim xlAppExcelApp As New Microsoft.Office.Interop.Excel.Application
         xlAppExcelApp.Visible = False
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbook = xlAppExcelApp.Workbooks.Add
         Dim psheet As Microsoft.Office.Interop.Excel.Worksheet
-        ' This finds the first sheet by Excel's Portuguese default name, so it depends on the
-        ' Excel install language.
-        psheet = xlBooks.Sheets("Planilha1")
+        ' This takes the first sheet by position, so it does not depend on the Excel install
+        ' language.
+        psheet = xlBooks.Sheets(1)
         With psheet
             .Range("A1").Value = vNomeDoRestaurante
             .Range("A2").Value = vEnderecoDoCliente
@@ -43,7 +43,7 @@ Partial Public Class frm_cad_caixa
             End If
             '===========================================================================================
             .Range("A7").Value = "DATA DE FECHAMENTO"
-            .Range("B7").Value = TBPESQ2.Fields("data_abertura").Value
+            .Range("B7").Value = Now
             .Range("A8").Value = ""
             .Range("B8").Value = ""
             .Range("A9").Value = "VALOR DE ABERTURA"
@@ -299,6 +299,9 @@ Partial Public Class frm_cad_caixa
         ' The folder path is fixed, and the file is written only if it already exists.
         xlBooks.SaveAs("c:\MidaLin\Excel\DropBox\" & nomeArquivo)
         xlBooks.Close()
+        xlAppExcelApp.Quit()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(xlBooks)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(xlAppExcelApp)
 
     End Sub
 

@@ -1,6 +1,6 @@
 ' Stand-in for Excel's COM library (Microsoft.Office.Interop.Excel): only the members 002_MidaLin calls
-' (frm_cad_caixa.20.vb): a new workbook with the sheet "Planilha1", cell values by address, SaveAs and
-' Close. The workbook is kept in memory and SaveAs writes it as .xlsx through ClosedXML.
+' (frm_cad_caixa.20.vb): a new workbook with the sheet "Planilha1" (by name or position), cell values by
+' address, SaveAs, Close and Quit. The workbook is kept in memory and SaveAs writes it as .xlsx through ClosedXML.
 Imports ClosedXML.Excel
 
 Namespace Microsoft.Office.Interop.Excel
@@ -8,6 +8,9 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public Property Visible As Boolean
         Public ReadOnly Property Workbooks As New Workbooks
+
+        Public Sub Quit()
+        End Sub
     End Class
 
     Public Class Workbooks
@@ -43,6 +46,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Default Public ReadOnly Property Item(ByVal Index As Object) As Worksheet
             Get
+                If TypeOf Index Is Integer Then Return New Worksheet(Pasta.Livro.Worksheet(CInt(Index)))
                 Return New Worksheet(Pasta.Livro.Worksheet(CStr(Index)))
             End Get
         End Property
