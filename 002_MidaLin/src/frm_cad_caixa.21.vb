@@ -71,8 +71,8 @@ Partial Public Class frm_cad_caixa
                 ' This check runs after the status colour, so an overdue row turns PaleVioletRed
                 ' whatever its status.
                 If wControlar_Tempo_Preparo = "Sim" Then
-                    Dim wHoraPreparo As String = Format(Now, "hh:mm")
-                    ' The comparison is on text, so cell 2 must hold the same zero-padded hh:mm
+                    Dim wHoraPreparo As String = Format(Now, "HH:mm")
+                    ' The comparison is on text, so cell 2 must hold the same zero-padded HH:mm
                     ' form for the order to hold.
                     If (dbg_mesas.Rows(i).Cells(2).Value) < wHoraPreparo Then
                         dbg_mesas.Rows(i).DefaultCellStyle.BackColor = Color.PaleVioletRed
@@ -150,8 +150,8 @@ Partial Public Class frm_cad_caixa
                 TBPESQ.Open("select * from comanda_b_temp where id_referencia = '" & Sql_Texto(txt_comanda.Text) & "' and id_mesa = '" & Sql_Texto(txt_comanda1.Text) & "' and pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
             If vMarcaImpressora = "MATRICIAL" Then
-                ' From here on an error skips only the failing statement. Later writes, the copy
-                ' and both updates still run.
+                ' From here on an error skips only the failing statement. Later writes and the copy
+                ' still run, and both updates run only when the copy succeeds.
                 On Error Resume Next
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -205,6 +205,7 @@ Partial Public Class frm_cad_caixa
                         TBPESQ1.MoveFirst()
                         Dim vHoraInicial As Date = Format(TBPESQ1("hora_mesa_inicial").Value, "HH:mm")
                         Dim vHoraFinal As Date = lbl_hora.Text
+                        If vHoraFinal < vHoraInicial Then vHoraFinal = vHoraFinal.AddDays(1)
                         regFile.WriteLine("Tempo de permanencia: " & DateDiff(DateInterval.Minute, vHoraInicial, vHoraFinal) & " Minutos")
                     End If
                     regFile.WriteLine("------------------------------------------")
@@ -243,12 +244,15 @@ Partial Public Class frm_cad_caixa
                     regFile.Close()
                     ' The combo text is the copy target, so it must be a path that takes raw text.
                     ' Overwrite is on so the copy works when the target already exists.
+                    Err.Clear()
                     File.Copy("c:\MidaLin\Comandas\" & VNomeArq, cmb_impressora_caixa.Text, True)
-                    ' Only the row whose id_interno came from the first record is marked as
-                    ' printed.
-                    Conexao.Execute("update comanda_b_temp set impresso = 'Sim' where id_interno = '" & Sql_Texto(vPesquisa) & "'")
-                    ' Marks the table with 'e', which Carregar_Cores_Mesa paints red.
-                    Conexao.Execute("update mesa set pedido_fechamento = 'e' where id_mesa = '" & Sql_Texto(txt_comanda.Text) & "'")
+                    If Err.Number = 0 Then
+                        ' Only the row whose id_interno came from the first record is marked as
+                        ' printed.
+                        Conexao.Execute("update comanda_b_temp set impresso = 'Sim' where id_interno = '" & Sql_Texto(vPesquisa) & "'")
+                        ' Marks the table with 'e', which Carregar_Cores_Mesa paints red.
+                        Conexao.Execute("update mesa set pedido_fechamento = 'e' where id_mesa = '" & Sql_Texto(txt_comanda.Text) & "'")
+                    End If
                 End If
             Else
                 ' A 58mm roll uses its own document. Every other roll size uses ImpConta.
