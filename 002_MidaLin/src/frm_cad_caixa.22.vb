@@ -234,8 +234,8 @@ Partial Public Class frm_cad_caixa
                 Exit Sub
             End If
         End If
-        ' Totals above 10000 stop here, and no coupon dialog opens.
-        If txt_valor_total.Text > 10000 Then
+        ' Totals of 10000 or above stop here, and no coupon dialog opens.
+        If txt_valor_total.Text >= 10000 Then
             MsgBox("Operação não permitida. Cupom fiscal não pode ter valor igual ou superior a R$10.000,00. Para o valor em questão, emita uma NF-E (Danfe).", MsgBoxStyle.Critical, "Aviso de irregularidade.")
             Exit Sub
         Else
@@ -276,7 +276,9 @@ Partial Public Class frm_cad_caixa
     Private Sub txt_valor_app_delivery_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_app_delivery.KeyPress
         ' The key being typed is not yet in Text. A dot typed now becomes a comma on the next
         ' keystroke, e.g. "12." turns into "12,".
+        Dim vPosCursor As Integer = txt_valor_app_delivery.SelectionStart
         txt_valor_app_delivery.Text = Replace(txt_valor_app_delivery.Text, ".", ",")
+        txt_valor_app_delivery.SelectionStart = vPosCursor
         Dim intchar As Short = Asc(e.KeyChar)
         intchar = SoNumeros(intchar)
 
@@ -335,9 +337,9 @@ Partial Public Class frm_cad_caixa
                 Dim row = New DataGridViewRow
                 row.CreateCells(dbg_mesas)
                 row.Cells(0).Value = TB.Fields("id_mesa").Value
-                ' "hh" is the 12-hour hour, so 14:30 shows as 02:30.
-                row.Cells(1).Value = Format(TB.Fields("hora_mesa_inicial").Value, "hh:mm")
-                row.Cells(2).Value = Format(TB.Fields("hora_ultimo_pedido").Value, "hh:mm")
+                ' "HH" is the 24-hour hour, so 14:30 shows as 14:30.
+                row.Cells(1).Value = Format(TB.Fields("hora_mesa_inicial").Value, "HH:mm")
+                row.Cells(2).Value = Format(TB.Fields("hora_ultimo_pedido").Value, "HH:mm")
                 row.Cells(3).Value = TB.Fields("pedido_fechamento").Value
 
 
@@ -349,7 +351,7 @@ Partial Public Class frm_cad_caixa
                     TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
                     Dim cmdMesa As New ADODB.Command
                     cmdMesa.ActiveConnection = Conexao
-                    cmdMesa.CommandText = "Select * from comanda_b_temp where id_referencia = ? and id_mesa <> '' and pago = 'Nao'"
+                    cmdMesa.CommandText = "Select * from comanda_b_temp where id_referencia = ? and id_mesa <> '' and pago = 'Nao' order by id_mesa"
                     cmdMesa.Parameters.Append(cmdMesa.CreateParameter("id_referencia", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, TB.Fields("id_mesa").Value))
                     TBPESQ.Open(cmdMesa, , 2, 3)
                     If TBPESQ.RecordCount > 0 Then
@@ -357,8 +359,8 @@ Partial Public Class frm_cad_caixa
                         vPesquisa = ""
                         Do While Not TBPESQ.EOF
 
-                            ' This query has no ORDER BY, so a repeated table is merged only when
-                            ' its rows are adjacent.
+                            ' This query orders by id_mesa, so a repeated table's rows are
+                            ' adjacent and merged.
                             If TBPESQ.Fields("id_mesa").Value <> vPesquisa Then
 
                                 wConc = wConc & " " & TBPESQ.Fields("id_mesa").Value
@@ -402,8 +404,8 @@ Partial Public Class frm_cad_caixa
                 ' Delivery rows put the phone in column 0 and leave column 3 empty.
                 rowDelivery.CreateCells(dbg_mesas)
                 rowDelivery.Cells(0).Value = TB.Fields("telefone").Value
-                rowDelivery.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "hh:mm")
-                rowDelivery.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "hh:mm")
+                rowDelivery.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "HH:mm")
+                rowDelivery.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "HH:mm")
                 rowDelivery.Cells(4).Value = TB.Fields("nome_cliente").Value
 
                 dbg_mesas.Rows.Add(rowDelivery)
@@ -585,13 +587,19 @@ Partial Public Class frm_cad_caixa
     ''' </summary>
     Private Sub bt_mastercard_Click(sender As Object, e As EventArgs) Handles bt_mastercard.Click
         If lbl_tipo_cartao.Text = "DÉBITO" Then
-            ' Choosing another brand afterwards does not clear this value, so two brands can both
-            ' hold the same amount.
+            ' Choosing a brand clears the other brands' values, so only one brand holds the
+            ' amount.
             vDebito_Mastercard = txt_valor_cartao_debito.Text
+            vDebito_Visa = 0
+            vDebito_Elo = 0
+            vDebito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_cartao_credito.Focus()
         ElseIf lbl_tipo_cartao.Text = "CRÉDITO" Then
             vCredito_Mastercard = txt_valor_cartao_credito.Text
+            vCredito_Visa = 0
+            vCredito_Elo = 0
+            vCredito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_ticket.Focus()
         End If
@@ -603,10 +611,16 @@ Partial Public Class frm_cad_caixa
     Private Sub bt_visa_Click(sender As Object, e As EventArgs) Handles bt_visa.Click
         If lbl_tipo_cartao.Text = "DÉBITO" Then
             vDebito_Visa = txt_valor_cartao_debito.Text
+            vDebito_Mastercard = 0
+            vDebito_Elo = 0
+            vDebito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_cartao_credito.Focus()
         ElseIf lbl_tipo_cartao.Text = "CRÉDITO" Then
             vCredito_Visa = txt_valor_cartao_credito.Text
+            vCredito_Mastercard = 0
+            vCredito_Elo = 0
+            vCredito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_ticket.Focus()
         End If
@@ -619,10 +633,16 @@ Partial Public Class frm_cad_caixa
 
         If lbl_tipo_cartao.Text = "DÉBITO" Then
             vDebito_Elo = txt_valor_cartao_debito.Text
+            vDebito_Mastercard = 0
+            vDebito_Visa = 0
+            vDebito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_cartao_credito.Focus()
         ElseIf lbl_tipo_cartao.Text = "CRÉDITO" Then
             vCredito_Elo = txt_valor_cartao_credito.Text
+            vCredito_Mastercard = 0
+            vCredito_Visa = 0
+            vCredito_Outros = 0
             pnl_cartao.Visible = False
             txt_valor_ticket.Focus()
         End If

@@ -37,10 +37,16 @@ Partial Public Class frm_cad_caixa
         ' hands focus to credit, and credit hands it to ticket.
         If lbl_tipo_cartao.Text = "DÉBITO" Then
             vDebito_Outros = txt_valor_cartao_debito.Text
+            vDebito_Mastercard = 0
+            vDebito_Visa = 0
+            vDebito_Elo = 0
             pnl_cartao.Visible = False
             txt_valor_cartao_credito.Focus()
         ElseIf lbl_tipo_cartao.Text = "CRÉDITO" Then
             vCredito_Outros = txt_valor_cartao_credito.Text
+            vCredito_Mastercard = 0
+            vCredito_Visa = 0
+            vCredito_Elo = 0
             pnl_cartao.Visible = False
             txt_valor_ticket.Focus()
         End If
