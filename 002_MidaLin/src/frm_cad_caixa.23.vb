@@ -185,12 +185,12 @@ Partial Public Class frm_cad_caixa
         txt_id_produto.Focus()
     End Sub
     Private Sub Rotina_Salvar_Comanda()
+        ' Tables are stored as four digits, so "7" is looked up as "0007".
+        txt_comanda.Text = txt_comanda.Text.PadLeft(4, "0")
         If vNumeracaoSequencial = "Sim" Then
             sql = "update mesa set numeracao_sequencial = 'Sim' where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'"
             Conexao.Execute(sql)
         End If
-        ' Tables are stored as four digits, so "7" is looked up as "0007".
-        txt_comanda.Text = txt_comanda.Text.PadLeft(4, "0")
         ' Posting needs a product id, a quantity above zero and a non-empty product name.
         ' Otherwise nothing is written, but the table list below is still reloaded.
         If Not txt_id_produto.Text = "" And txt_quantidade.Text > 0 And Not lbl_nome_produto.Text = "" Then
@@ -225,7 +225,7 @@ Partial Public Class frm_cad_caixa
                             vPesquisa3 = TBPESQ.Fields("razao_social").Value
                         End If
                     End If
-                    sql = "update mesa set pagamento_parcial = '0.00', mesa_aberta = 'Sim', hora_mesa_inicial = '" & lbl_hora.Text & "', garcom_abriu = '" & Texto_Sql(txt_usuario.Text) & "', hora_ultimo_pedido = '" & lbl_hora.Text & "', data_abertura = '" & lbl_data.Value & "', retira = 'Nao', nome_cliente = '" & Texto_Sql(vPesquisa3) & "', id_comanda = '" & Texto_Sql(txt_id_ncomanda.Text) & "' where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'"
+                    sql = "update mesa set pagamento_parcial = '0.00', mesa_aberta = 'Sim', hora_mesa_inicial = '" & lbl_hora.Text & "', garcom_abriu = '" & Texto_Sql(txt_usuario.Text) & "', hora_ultimo_pedido = '" & lbl_hora.Text & "', data_abertura = '" & Format(CDate(lbl_data.Value), "yyyy/MM/dd") & "', retira = 'Nao', nome_cliente = '" & Texto_Sql(vPesquisa3) & "', id_comanda = '" & Texto_Sql(txt_id_ncomanda.Text) & "' where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'"
                     Conexao.Execute(sql)
                 Else
                     sql = "update mesa set hora_ultimo_pedido = '" & lbl_hora.Text & "' where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'"
