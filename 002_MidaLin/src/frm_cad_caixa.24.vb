@@ -35,6 +35,7 @@ Partial Public Class frm_cad_caixa
 
                     TB.MoveNext()
                 End While
+                TB.Close()
 
 
                 ' A reference of exactly four characters is a table: its rows are deleted and the
@@ -59,6 +60,7 @@ Partial Public Class frm_cad_caixa
                 log_formulario = Me.Name
                 Call Log()
             Else
+                TB.Close()
                 ' With no unpaid rows in comanda_b_temp, the table or delivery is still cleared.
                 ' No itens_excluidos row and no log entry are written.
                 If Len(txt_comanda.Text) = 4 Then
@@ -407,6 +409,7 @@ Partial Public Class frm_cad_caixa
                 MsgBox("Funcionário não encontrado.", vbInformation, "Informação.")
                 cmb_entregador.Focus()
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -457,7 +460,13 @@ Partial Public Class frm_cad_caixa
         vEnviarMail_New.EnableSsl = True
         vEnviarMail_New.Port = 587
         vEnviarMail_New.Timeout = 30000
+        Err.Clear()
         vEnviarMail_New.Send(vMensagem_New)
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível enviar o e-mail de fechamento do caixa.", vbExclamation, "Aviso.")
+        End If
+        vMensagem_New.Dispose()
+        vEnviarMail_New.Dispose()
     End Sub
 
     Private Sub Label12_Click(sender As Object, e As EventArgs) Handles Label12.Click
