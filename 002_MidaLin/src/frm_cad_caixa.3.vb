@@ -316,7 +316,9 @@ Partial Public Class frm_cad_caixa
 
         ' The logo is read from a fixed path on every print. If the file is missing, FromFile
         ' throws and no slip is printed.
-        e.Graphics.DrawImage(Image.FromFile("c:\midalin\logo.jpg"), x, Y)
+        Using logo As Image = Image.FromFile("c:\midalin\logo.jpg")
+            e.Graphics.DrawImage(logo, x, Y)
+        End Using
 
         TBPESQ = New Recordset
         TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
@@ -345,7 +347,9 @@ Partial Public Class frm_cad_caixa
         Dim Y As Integer = 0
         Dim x As Integer = 43
 
-        e.Graphics.DrawImage(Image.FromFile("c:\midalin\logo.jpg"), x, Y)
+        Using logo As Image = Image.FromFile("c:\midalin\logo.jpg")
+            e.Graphics.DrawImage(logo, x, Y)
+        End Using
 
         TBPESQ = New Recordset
         TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
@@ -373,7 +377,9 @@ Partial Public Class frm_cad_caixa
         Dim Y As Integer = 0
         Dim x As Integer = 45
 
-        e.Graphics.DrawImage(Image.FromFile("c:\midalin\logo.jpg"), x, Y)
+        Using logo As Image = Image.FromFile("c:\midalin\logo.jpg")
+            e.Graphics.DrawImage(logo, x, Y)
+        End Using
 
         Y = 240
         x = 300
@@ -383,6 +389,7 @@ Partial Public Class frm_cad_caixa
         TBPESQ.Open("Select * from empresa", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockBatchOptimistic)
         e.Graphics.DrawString("Data:" & Format(Me.lbl_data.Text, ""), printFont4, Brushes.Black, 0, 160, New StringFormat)
         e.Graphics.DrawString("Hora:" & Format(Me.lbl_hora.Text, ""), printFont4, Brushes.Black, 150, 160, New StringFormat)
+        TBPESQ.Close()
         ' The quantity is always printed as a fixed "1", whatever the product.
         e.Graphics.DrawString("1  " & vProduto_Ficha_Consumo, printFont3, Brushes.Black, 0, 210, New StringFormat)
         ' The observation line is skipped when the text is empty. When present, it also carries
@@ -404,7 +411,9 @@ Partial Public Class frm_cad_caixa
         Dim Y As Integer = 0
         Dim x As Integer = 34
 
-        e.Graphics.DrawImage(Image.FromFile("c:\midalin\logo.jpg"), x, Y)
+        Using logo As Image = Image.FromFile("c:\midalin\logo.jpg")
+            e.Graphics.DrawImage(logo, x, Y)
+        End Using
 
         Y = 240
         x = 300
@@ -415,6 +424,7 @@ Partial Public Class frm_cad_caixa
         e.Graphics.DrawString("Data:" & Format(Me.lbl_data.Text, ""), printFont4, Brushes.Black, 0, 160, New StringFormat)
         ' The time sits at x 109, the same column the 58 mm payment slip uses for values.
         e.Graphics.DrawString("Hora:" & Format(Me.lbl_hora.Text, ""), printFont4, Brushes.Black, 109, 160, New StringFormat)
+        TBPESQ.Close()
         e.Graphics.DrawString("1  " & vProduto_Ficha_Consumo, printFont3, Brushes.Black, 0, 210, New StringFormat)
 
         e.HasMorePages = False
