@@ -39,6 +39,7 @@ Partial Public Class frm_cad_caixa
                             vValor = InputBox("Informe o valor para abertura do caixa.", "Abertura do caixa.")
                             vPesquisa = MsgBox("Confirma o valor de R$ " & Format(vValor, "##0.00") & " para a abertura do caixa?", vbQuestion + vbYesNo, "Confirma?")
                             If vPesquisa = vbYes Then
+                                On Error GoTo 0
 
                                 'pergunta se o sistema zera o valor de entrega automaticamente
                                 TBPESQ = New ADODB.Recordset
@@ -106,6 +107,7 @@ Partial Public Class frm_cad_caixa
                         Else
                             Carregar_Mesa_Aberta_1()
                         End If
+                        Timer1.Enabled = True
 
                     Else
                         MsgBox("Usuário ou senha incorretos.", vbInformation, "Informação.")
@@ -113,11 +115,21 @@ Partial Public Class frm_cad_caixa
                         txt_senha.Text = ""
                         txt_usuario.Focus()
                     End If
+                Else
+                    MsgBox("Usuário ou senha incorretos.", vbInformation, "Informação.")
+                    txt_usuario.Text = ""
+                    txt_senha.Text = ""
+                    txt_usuario.Focus()
                 End If
 
+            Else
+                MsgBox("Informe a senha.", vbInformation, "Informação.")
+                txt_senha.Focus()
             End If
+        Else
+            MsgBox("Informe o usuário.", vbInformation, "Informação.")
+            txt_usuario.Focus()
         End If
-        Timer1.Enabled = True
     End Sub
 
     Sub Carregar_Mesa_Aberta()
@@ -131,6 +143,7 @@ Partial Public Class frm_cad_caixa
         Dim vAviso As String
         Dim vAviso_Delivery As String
 
+        Fechar_Recordset(TB)
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
@@ -154,12 +167,13 @@ Partial Public Class frm_cad_caixa
                     Dim ROW As New DataGridViewRow
                     ROW.CreateCells(dbg_mesas)
                     ROW.Cells(0).Value = TB.Fields("id_mesa").Value
-                    ROW.Cells(1).Value = Format(TB.Fields("hora_mesa_inicial").Value, "hh:mm")
-                    ROW.Cells(2).Value = Format(TB.Fields("hora_ultimo_pedido").Value, "hh:mm")
+                    ROW.Cells(1).Value = Format(TB.Fields("hora_mesa_inicial").Value, "HH:mm")
+                    ROW.Cells(2).Value = Format(TB.Fields("hora_ultimo_pedido").Value, "HH:mm")
 
                     ROW.Cells(3).Value = TB.Fields("pedido_fechamento").Value
                     If vVerificarComandaMesa = "Sim" Then
                         'verifica se existe comanda nao imporessa ou nao lacada
+                        Fechar_Recordset(TBPESQ)
                         TBPESQ = New ADODB.Recordset
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, 2, 3)
@@ -184,6 +198,7 @@ Partial Public Class frm_cad_caixa
                     vAviso = ""
 
                     'pesquisa o nome do usuario que abriuu a mesa
+                    Fechar_Recordset(TBPESQ)
                     TBPESQ = New ADODB.Recordset
                     TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TBPESQ.Open("Select * from usuario where id_usuario = '" & TB.Fields("garcom_abriu").Value & "'", Conexao, 2, 3)
@@ -199,6 +214,7 @@ Partial Public Class frm_cad_caixa
                 vQuantidadeMesaAberta = TB.RecordCount
 
 
+                Fechar_Recordset(TB)
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -211,8 +227,8 @@ Partial Public Class frm_cad_caixa
 
                         Dorw.CreateCells(dbg_mesas)
                         Dorw.Cells(0).Value = TB.Fields("telefone").Value
-                        Dorw.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "hh:mm")
-                        Dorw.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "hh:mm")
+                        Dorw.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "HH:mm")
+                        Dorw.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "HH:mm")
 
                         Dorw.Cells(4).Value = TB.Fields("nome_cliente").Value
 
@@ -227,14 +243,17 @@ Partial Public Class frm_cad_caixa
         Else
             dbg_mesas.Rows.Clear()
             vQuantidadeDeliveryAberto = 0
+            vQuantidadeMesaAberta = 0
         End If
 
+        Fechar_Recordset(TB)
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
         If TB.RecordCount > 0 Then
             If TB.RecordCount <> vQuantidadeDeliveryAberto Then
                 dbg_mesas.Rows.Clear()
+                Fechar_Recordset(TB1)
                 TB1 = New ADODB.Recordset
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TB1.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
@@ -252,12 +271,13 @@ Partial Public Class frm_cad_caixa
 
                         DROW.CreateCells(dbg_mesas)
                         DROW.Cells(0).Value = TB1.Fields("id_mesa").Value
-                        DROW.Cells(1).Value = Format(TB1.Fields("hora_mesa_inicial").Value, "hh:mm")
-                        DROW.Cells(2).Value = Format(TB1.Fields("hora_ultimo_pedido").Value, "hh:mm")
+                        DROW.Cells(1).Value = Format(TB1.Fields("hora_mesa_inicial").Value, "HH:mm")
+                        DROW.Cells(2).Value = Format(TB1.Fields("hora_ultimo_pedido").Value, "HH:mm")
 
                         DROW.Cells(3).Value = TB1.Fields("pedido_fechamento").Value
                         If vVerificarComandaMesa = "Sim" Then
                             'verifica se existe comanda nao imporessa ou nao lacada
+                            Fechar_Recordset(TBPESQ)
                             TBPESQ = New ADODB.Recordset
                             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                             TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB1.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, 2, 3)
@@ -295,8 +315,8 @@ Partial Public Class frm_cad_caixa
                     On Error Resume Next
                     Dorw.CreateCells(dbg_mesas)
                     Dorw.Cells(0).Value = TB.Fields("telefone").Value
-                    Dorw.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "hh:mm")
-                    Dorw.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "hh:mm")
+                    Dorw.Cells(1).Value = Format(TB.Fields("horario_pedido").Value, "HH:mm")
+                    Dorw.Cells(2).Value = Format(TB.Fields("horario_saida").Value, "HH:mm")
 
                     Dorw.Cells(4).Value = TB.Fields("nome_cliente").Value
 
@@ -306,6 +326,10 @@ Partial Public Class frm_cad_caixa
                 Loop
                 vQuantidadeDeliveryAberto = TB.RecordCount
             End If
+        ElseIf vQuantidadeDeliveryAberto <> 0 Then
+            vQuantidadeDeliveryAberto = 0
+            vQuantidadeMesaAberta = 999
+            Carregar_Mesa_Aberta()
         End If
     End Sub
 
@@ -323,6 +347,11 @@ Partial Public Class frm_cad_caixa
             Dim vSelect_ As String = "Select * from mesa where mesa_aberta = 'Sim'"
             Using comando_ As New MySql.Data.MySqlClient.MySqlCommand(vSelect_, WConexao)
                 Using Reader_ = comando_.ExecuteReader
+                    For i As Integer = flow_mesas.Controls.Count - 1 To 0 Step -1
+                        Dim vAntigo As Label = TryCast(flow_mesas.Controls(i), Label)
+                        If vAntigo IsNot Nothing AndAlso vAntigo.Image IsNot Nothing Then vAntigo.Image.Dispose()
+                        flow_mesas.Controls(i).Dispose()
+                    Next
                     flow_mesas.Controls.Clear()
                     While Reader_.Read
 
@@ -349,8 +378,10 @@ Partial Public Class frm_cad_caixa
 
 
                             If vRetira = "Sim" Then
+                                arquivo.Dispose()
                                 arquivo = Image.FromFile("c:\MidaLin\retira.jpg")
-                            Else
+                            ElseIf vObservacao = "" Then
+                                arquivo.Dispose()
                                 arquivo = Image.FromFile("c:\MidaLin\Mesa.jpg")
                             End If
                             .Image = arquivo
@@ -360,6 +391,7 @@ Partial Public Class frm_cad_caixa
                                 .BackColor = Color.Red
 
                             ElseIf vAviso = "e" Then
+                                arquivo.Dispose()
                                 arquivo = Image.FromFile("c:\MidaLin\mesaf.jpg")
                                 .Image = arquivo
                                 .ForeColor = Color.Red
@@ -392,6 +424,10 @@ Partial Public Class frm_cad_caixa
 
         WConexao.Close()
 
+    End Sub
+
+    Private Sub Fechar_Recordset(ByVal rs As ADODB.Recordset)
+        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
     End Sub
 
 End Class
