@@ -14,6 +14,7 @@ Partial Public Class frm_cad_caixa
     ''' </summary>
     Public Sub Carregar_Mesa_Aberta_1()
 
+        If TB IsNot Nothing AndAlso TB.State = 1 Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = 3
         TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
@@ -28,7 +29,7 @@ Partial Public Class frm_cad_caixa
             ' If no table is open, RS is 0 and nothing here runs, so the old tiles stay. The F2
             ' handler clears the panel itself for that case.
             If TB.RecordCount <> vQuantidadeMesaAberta Then
-                flow_mesas.Controls.Clear()
+                Limpar_Flow_Mesas()
                 TB.MoveFirst()
                 While Not TB.EOF
 
@@ -47,14 +48,10 @@ Partial Public Class frm_cad_caixa
                         .TextAlign = ContentAlignment.BottomCenter
                         .Font = New Font(lbl.Font, FontStyle.Bold)
 
-                        If TB.Fields("observacao").Value <> "" Then
-                            img = Image.FromFile("c:\MidaLin\aviso.jpg")
-                        Else
-                            img = Image.FromFile("c:\MidaLin\mesa.jpg")
-                        End If
-
                         If TB.Fields("retira").Value = "Sim" Then
                             img = Image.FromFile("c:\MidaLin\retira.jpg")
+                        ElseIf TB.Fields("observacao").Value <> "" Then
+                            img = Image.FromFile("c:\MidaLin\aviso.jpg")
                         Else
                             img = Image.FromFile("c:\MidaLin\mesa.jpg")
                         End If
@@ -102,6 +99,7 @@ Partial Public Class frm_cad_caixa
 
                 ' Clear() removed the delivery tiles too, so they are added again after the
                 ' tables.
+                If TBPESQ IsNot Nothing AndAlso TBPESQ.State = 1 Then TBPESQ.Close()
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = 3
 
@@ -144,23 +142,24 @@ Partial Public Class frm_cad_caixa
 
                         TBPESQ.MoveNext()
                     End While
-                    ' Storing the delivery count here lets the second block below see no change
-                    ' and skip a second redraw.
-                    vQuantidadeDeliveryAberto = TBPESQ.RecordCount
                 End If
+                ' Storing the delivery count here lets the second block below see no change
+                ' and skip a second redraw.
+                vQuantidadeDeliveryAberto = TBPESQ.RecordCount
                 ' Set only when at least one table is open.
                 vQuantidadeMesaAberta = TB.RecordCount
             End If
         End If
 
 
+        If TBPESQ IsNot Nothing AndAlso TBPESQ.State = 1 Then TBPESQ.Close()
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = 3
 
         TBPESQ.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
 
 
-        If TBPESQ.RecordCount > 0 Then
+        If TBPESQ.RecordCount > 0 Or TBPESQ.RecordCount <> vQuantidadeDeliveryAberto Then
 
 
             ' A new or paid delivery order changes this count. The panel is then rebuilt with both
@@ -168,8 +167,9 @@ Partial Public Class frm_cad_caixa
             If TBPESQ.RecordCount <> vQuantidadeDeliveryAberto Then
 
 
-                flow_mesas.Controls.Clear()
+                Limpar_Flow_Mesas()
 
+                If TB IsNot Nothing AndAlso TB.State = 1 Then TB.Close()
                 TB = New ADODB.Recordset
                 TB.CursorLocation = 3
                 TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
@@ -261,6 +261,21 @@ Partial Public Class frm_cad_caixa
             End If
         End If
 
+    End Sub
+
+    Private Sub Limpar_Flow_Mesas()
+        Dim removidos(flow_mesas.Controls.Count - 1) As Control
+        flow_mesas.Controls.CopyTo(removidos, 0)
+        flow_mesas.Controls.Clear()
+        For Each ctl As Control In removidos
+            Dim lbl As Label = TryCast(ctl, Label)
+            If lbl IsNot Nothing AndAlso lbl.Image IsNot Nothing Then
+                Dim imagem As Image = lbl.Image
+                lbl.Image = Nothing
+                imagem.Dispose()
+            End If
+            ctl.Dispose()
+        Next
     End Sub
 
     Private Sub Button_Click(sender As Object, e As EventArgs)
@@ -662,6 +677,8 @@ Partial Public Class frm_cad_caixa
         smtp.Port = 587
         smtp.Timeout = 30000
         smtp.Send(mensagem)
+        mensagem.Dispose()
+        smtp.Dispose()
 
     End Sub
 End Class
