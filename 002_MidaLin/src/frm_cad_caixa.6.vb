@@ -74,6 +74,7 @@ Partial Public Class frm_cad_caixa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
