@@ -160,7 +160,7 @@ Partial Public Class frm_cad_caixa
                             txt_valor_pagamento_parcial.Text = Format(TBPESQ.Fields("pagamento_parcial").Value, "##0.00")
                         End If
                         If TBPESQ.Fields("taxa_consumacao").Value > 0 Then
-                            txt_valor_pagamento_parcial.Text = Format(TBPESQ.Fields("taxa_consumacao").Value, "#0.00")
+                            txt_valor_pagamento_parcial.Text = Format(TBPESQ.Fields("pagamento_parcial").Value + TBPESQ.Fields("taxa_consumacao").Value, "#0.00")
                         End If
                         If TBPESQ.Fields("observacao").Value <> "" Then
                             frm_cad_caixa_observacao_mesa.txt_observacao.Text = ""
@@ -169,14 +169,12 @@ Partial Public Class frm_cad_caixa
                         End If
                     End If
                     txt_valor_sub_total.Text = Format(vSoma_Mesa, "##0.00")
-                    If wMesa_Isenta <> "" Then
-                        If wMesa_Isenta = txt_comanda.Text Then
-                            txt_valor_garcom.Text = "0,00"
-                        Else
-                            ' Example: a fee base of 100,00 with vComissao_Garcom = 10 gives a fee
-                            ' of 10,00.
-                            txt_valor_garcom.Text = Format(vVALOR_GARCOM * (vComissao_Garcom / 100), "##0.00")
-                        End If
+                    If wMesa_Isenta <> "" AndAlso wMesa_Isenta = txt_comanda.Text Then
+                        txt_valor_garcom.Text = "0,00"
+                    Else
+                        ' Example: a fee base of 100,00 with vComissao_Garcom = 10 gives a fee
+                        ' of 10,00.
+                        txt_valor_garcom.Text = Format(vVALOR_GARCOM * (vComissao_Garcom / 100), "##0.00")
                     End If
                     txt_valor_desconto.Focus()
 
