@@ -96,6 +96,7 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_valor_garcom_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor_garcom.LostFocus
+        txt_valor_garcom.Text = Replace(txt_valor_garcom.Text, ".", ",")
         If txt_valor_garcom.Text <> "" Then
             Dim zero As Double
             zero = CStr(txt_valor_garcom.Text)
@@ -103,7 +104,6 @@ Partial Public Class frm_cad_caixa
         Else
             txt_valor_garcom.Text = CStr("0,00")
         End If
-        txt_valor_garcom.Text = Replace(txt_valor_garcom.Text, ".", ",")
 
         ' After the service fee, focus goes straight to the discount field.
         txt_valor_desconto.Focus()
