@@ -66,7 +66,7 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
     ''' </summary>
     Private Sub Imprimir_Cupom_Fiscal()
 
-        Dim row As DataGridViewRow
+        Dim row As DataGridViewRow = Nothing
 
         If txt_valor_cupom.Text <> "" Then
 
@@ -128,28 +128,39 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
 
-                    If TBPESQ.Fields("ncm").Value = "" Then
+                    If TBPESQ.Fields("ncm").Value & "" = "" Then
                         MsgBox("Falta o NCM do produto de código " & frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                        TBPESQ.Close()
+                        If row IsNot Nothing Then frm_cad_caixa.dbg_itens.Rows.Remove(row)
                         Exit Sub
                     End If
-                    If TBPESQ.Fields("Um").Value = "" Then
+                    If TBPESQ.Fields("Um").Value & "" = "" Then
                         MsgBox("Falta a UM do produto de código " & frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                        TBPESQ.Close()
+                        If row IsNot Nothing Then frm_cad_caixa.dbg_itens.Rows.Remove(row)
                         Exit Sub
                     End If
-                    If TBPESQ.Fields("id_cfop").Value = "" Then
+                    If TBPESQ.Fields("id_cfop").Value & "" = "" Then
                         MsgBox("Falta a NATUREZA DE OPERAÇÃO do produto de código " & frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                        TBPESQ.Close()
+                        If row IsNot Nothing Then frm_cad_caixa.dbg_itens.Rows.Remove(row)
                         Exit Sub
                     End If
-                    If TBPESQ.Fields("id_origem_icms").Value = "" Then
+                    If TBPESQ.Fields("id_origem_icms").Value & "" = "" Then
                         MsgBox("Falta a ORIGEM DO ICMS do produto de código " & frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                        TBPESQ.Close()
+                        If row IsNot Nothing Then frm_cad_caixa.dbg_itens.Rows.Remove(row)
                         Exit Sub
                     End If
-                    If TBPESQ.Fields("id_st").Value = "" Then
+                    If TBPESQ.Fields("id_st").Value & "" = "" Then
                         MsgBox("Falta a SITUAÇÃO TRIBUTÁRIA do produto de código " & frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                        TBPESQ.Close()
+                        If row IsNot Nothing Then frm_cad_caixa.dbg_itens.Rows.Remove(row)
                         Exit Sub
                     End If
 
                 End If
+                TBPESQ.Close()
 
             End If
         Next
