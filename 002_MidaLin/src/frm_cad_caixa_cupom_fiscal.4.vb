@@ -68,25 +68,29 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
                 TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
                 TBPESQ.Open("Select * from produto where id_produto = '" & vId_Pesquisa & "'", Conexao, CursorTypeEnum.adOpenDynamic, 3)
 
-                If TBPESQ.RecordCount > 0 Then
-                    TBPESQ.MoveFirst()
-                    If TBPESQ.Fields("ncm").Value = "" Then
-                        MsgBox("Falta o NCM do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
-                        Exit Sub
-                    ElseIf TBPESQ.Fields("Um").Value = "" Then
-                        MsgBox("Falta a UM do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
-                        Exit Sub
-                    ElseIf TBPESQ.Fields("id_cfop").Value = "" Then
-                        MsgBox("Falta a NATUREZA DE OPERAÇÃO do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
-                        Exit Sub
-                    ElseIf TBPESQ.Fields("id_origem_icms").Value = "" Then
-                        MsgBox("Falta a ORIGEM DO ICMS do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
-                        Exit Sub
-                    ElseIf TBPESQ.Fields("id_st").Value = "" Then
-                        MsgBox("Falta a SITUAÇÃO TRIBUTÁRIA do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
-                        Exit Sub
+                Try
+                    If TBPESQ.RecordCount > 0 Then
+                        TBPESQ.MoveFirst()
+                        If Convert.ToString(TBPESQ.Fields("ncm").Value) = "" Then
+                            MsgBox("Falta o NCM do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                            Exit Sub
+                        ElseIf Convert.ToString(TBPESQ.Fields("Um").Value) = "" Then
+                            MsgBox("Falta a UM do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                            Exit Sub
+                        ElseIf Convert.ToString(TBPESQ.Fields("id_cfop").Value) = "" Then
+                            MsgBox("Falta a NATUREZA DE OPERAÇÃO do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                            Exit Sub
+                        ElseIf Convert.ToString(TBPESQ.Fields("id_origem_icms").Value) = "" Then
+                            MsgBox("Falta a ORIGEM DO ICMS do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                            Exit Sub
+                        ElseIf Convert.ToString(TBPESQ.Fields("id_st").Value) = "" Then
+                            MsgBox("Falta a SITUAÇÃO TRIBUTÁRIA do produto de código " & frm_cad_caixa.dbg_itens.Rows(i2).Cells(9).Value, MsgBoxStyle.Critical, "Erro.")
+                            Exit Sub
+                        End If
                     End If
-                End If
+                Finally
+                    TBPESQ.Close()
+                End Try
 
             End If
         Next
