@@ -18,6 +18,8 @@ Public Class frm_cad_caixa_entrada
         e.Graphics.DrawString("Valor R$: " & Me.txt_valor_sangria.Text, Fonte, Brushes.Black, 0, 75, New StringFormat)
         e.Graphics.DrawString("Obs:      " & Me.txt_motivo_sangria.Text, Fonte, Brushes.Black, 0, 100, New StringFormat)
         e.Graphics.DrawString("Fim.", Fonte, Brushes.Black, 0, 125, New StringFormat)
+        FonteImp.Dispose()
+        Fonte.Dispose()
 
         e.HasMorePages = False
     End Sub
@@ -32,6 +34,8 @@ Public Class frm_cad_caixa_entrada
         ' empty.
         e.Graphics.DrawString("Valor R$: " & Me.txt_valor_sangria.Text, Fonte, Brushes.Black, 0, 75, New StringFormat)
         e.Graphics.DrawString("Obs:      " & Me.txt_motivo_sangria.Text, Fonte, Brushes.Black, 0, 100, New StringFormat)
+        FonteImp.Dispose()
+        Fonte.Dispose()
 
         e.HasMorePages = False
     End Sub
@@ -93,8 +97,11 @@ Public Class frm_cad_caixa_entrada
             ' Implicit String-to-Double conversion uses the current culture and throws on
             ' non-numeric text. "#0.00" always shows two decimals, e.g. 5 becomes "5,00" under a
             ' comma-decimal culture.
-            vResult = Me.txt_valor_sangria.Text
-            Me.txt_valor_sangria.Text = vResult.ToString("#0.00")
+            Try
+                vResult = Me.txt_valor_sangria.Text
+                Me.txt_valor_sangria.Text = vResult.ToString("#0.00")
+            Catch ex As InvalidCastException
+            End Try
         Else
             ' An empty field is filled with zero so the value is never blank.
             txt_valor_sangria.Text = "0,00"
