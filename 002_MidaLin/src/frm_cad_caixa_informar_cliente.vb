@@ -19,6 +19,7 @@ Public Class frm_cad_caixa_informar_cliente
             ' Pads the code to six digits, so "42" becomes "000042", matching the box's MaxLength
             ' and the size of the query parameter.
             txt_id_cliente.Text = txt_id_cliente.Text.PadLeft(6, "0")
+            If mod_variavel.TB IsNot Nothing AndAlso mod_variavel.TB.State = ADODB.ObjectStateEnum.adStateOpen Then mod_variavel.TB.Close()
             mod_variavel.TB = New ADODB.Recordset
             ' A client-side cursor gives a real RecordCount; the check below depends on it.
             mod_variavel.TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -29,6 +30,8 @@ Public Class frm_cad_caixa_informar_cliente
             mod_variavel.TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If mod_variavel.TB.RecordCount > 0 Then
                 Call mod_variavel.TB.MoveFirst()
+                lbl_nome_cliente.Text = ""
+                lbl_credito_atual.Text = "0,00"
                 On Error Resume Next
                 lbl_nome_cliente.Text = mod_variavel.TB.Fields("razao_social").Value
                 lbl_credito_atual.Text = Format(mod_variavel.TB.Fields("valor_credito").Value, "#0.00")
@@ -47,7 +50,8 @@ Public Class frm_cad_caixa_informar_cliente
         ' lbl_nome_cliente is empty unless the lookup found a customer, so this requires a found
         ' customer, not just a typed code.
         If txt_id_cliente.Text <> "" And lbl_nome_cliente.Text <> "" Then
-            If CDbl(txt_valor_credito.Text) > 0 Then
+            Dim wValorInformado As Double
+            If Double.TryParse(txt_valor_credito.Text, wValorInformado) AndAlso wValorInformado > 0 Then
                 wCodigo_Cliente = txt_id_cliente.Text
                 ' The shown credit is parsed back from its label text, so that label must hold a
                 ' number in the current culture's format.
@@ -85,8 +89,12 @@ Public Class frm_cad_caixa_informar_cliente
 
     Private Sub txt_valor_credito_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_credito.LostFocus
         If txt_valor_credito.Text <> "" Then
-            Dim Valor As Double = CDbl(txt_valor_credito.Text)
-            txt_valor_credito.Text = Valor.ToString("#0.00")
+            Dim Valor As Double
+            If Double.TryParse(txt_valor_credito.Text, Valor) Then
+                txt_valor_credito.Text = Valor.ToString("#0.00")
+            Else
+                txt_valor_credito.Text = "0,00"
+            End If
         Else
             txt_valor_credito.Text = "0,00"
         End If
@@ -111,7 +119,8 @@ Public Class frm_cad_caixa_informar_cliente
     End Sub
 
     Private Sub txt_id_cliente_TextChanged(sender As Object, e As EventArgs) Handles txt_id_cliente.TextChanged
-
+        lbl_nome_cliente.Text = ""
+        lbl_credito_atual.Text = "0,00"
     End Sub
 
     Private Sub frm_cad_caixa_informar_cliente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress

@@ -28,6 +28,7 @@ Public Class frm_cad_caixa_informar_cliente
             ' looked up as "000042".
             Me.txt_id_cliente.Text = Me.txt_id_cliente.Text.PadLeft(6, "0"c)
 
+            If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
@@ -42,6 +43,8 @@ Public Class frm_cad_caixa_informar_cliente
 
                 TB.MoveFirst()
 
+                lbl_nome_cliente.Text = ""
+                lbl_credito_atual.Text = "0,00"
                 On Error Resume Next
 
                 lbl_nome_cliente.Text = TB.Fields("razao_social").Value
@@ -135,6 +138,13 @@ Public Class frm_cad_caixa_informar_cliente
             Me.Close()
 
         End If
+
+    End Sub
+
+    Private Sub txt_id_cliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_id_cliente.TextChanged
+
+        lbl_nome_cliente.Text = ""
+        lbl_credito_atual.Text = "0,00"
 
     End Sub
 
