@@ -38,6 +38,7 @@ Public Class frm_cad_caixa_produto
                 Loop
             End With
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_pesquisa_produto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_pesquisa_produto.KeyPress
@@ -47,7 +48,7 @@ Public Class frm_cad_caixa_produto
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmd As New ADODB.Command
             cmd.ActiveConnection = Conexao
-            cmd.CommandText = "Select * from produto where descricao >= ? and produto_ativo = 'Sim'"
+            cmd.CommandText = "Select * from produto where descricao >= ? and produto_ativo = 'Sim' order by descricao"
             Dim vTexto As String = txt_pesquisa_produto.Text
             cmd.Parameters.Append(cmd.CreateParameter("descricao", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, vTexto.Length + 1, vTexto))
             TBPESQ.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -57,6 +58,7 @@ Public Class frm_cad_caixa_produto
                 Me.Close()
                 frm_cad_caixa.txt_id_produto.Focus()
             End If
+            TBPESQ.Close()
         End If
     End Sub
 
@@ -71,6 +73,7 @@ Public Class frm_cad_caixa_produto
     Private Sub Consulta_Produto_da_Lista()
         ' This needs a current row. Column 0 holds id_produto as loaded in
         ' Carregar_Produtos_Pesquisa.
+        If dbg_produto.CurrentRow Is Nothing Then Exit Sub
         vPesquisa = dbg_produto.Item(0, dbg_produto.CurrentRow.Index).Value
         frm_cad_caixa.txt_id_produto.Text = vPesquisa
         frm_cad_caixa.txt_id_produto.Focus()
