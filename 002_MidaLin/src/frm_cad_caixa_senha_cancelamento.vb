@@ -13,6 +13,7 @@ Public Class frm_cad_caixa_senha_cancelamento
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             If TB.Fields("senha").Value = txt_senha.Text Then
+                TB.Close()
                 TBPESQ = New ADODB.Recordset : TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 Dim cmdPermissao As New ADODB.Command
                 cmdPermissao.ActiveConnection = Conexao
@@ -20,7 +21,9 @@ Public Class frm_cad_caixa_senha_cancelamento
                 cmdPermissao.Parameters.Append(cmdPermissao.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, txt_usuario.Text))
                 TBPESQ.Open(cmdPermissao, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPESQ.RecordCount > 0 Then
-                    If TBPESQ.Fields("permite_cancelar_item").Value = "1" Then
+                    Dim vPermite As Boolean = TBPESQ.Fields("permite_cancelar_item").Value = "1"
+                    TBPESQ.Close()
+                    If vPermite Then
                         If vOnde_Vou = "CancelamentoIndividual" Then
                             My.Forms.frm_cad_caixa.ExcluirItem()
                             My.Forms.frm_cad_caixa.WindowState = FormWindowState.Normal
@@ -33,12 +36,16 @@ Public Class frm_cad_caixa_senha_cancelamento
                         MsgBox("Senha não permite fazer cancelamento de item.", MsgBoxStyle.Information, "Informação.")
                         Me.Close()
                     End If
+                Else
+                    TBPESQ.Close()
                 End If
             Else
+                TB.Close()
                 MsgBox("Senha ou usuário inválidos.", MsgBoxStyle.Information, "Informação.")
                 Me.Close()
             End If
         Else
+            TB.Close()
             MsgBox("Usuário não cadastrado.", MsgBoxStyle.Information, "Informação.")
             Me.Close()
         End If
