@@ -105,6 +105,7 @@ Public Class frm_cad_caixa_separar
     ''' slip. A full return is refused here and sent to the delete-item function.
     ''' </summary>
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
+        Dim devolucaoImpressa As Boolean = False
         For linha = 0 To dbg_escolher_produtos.RowCount - 1
             ' A cell never edited holds Nothing, which compares equal to "" here. Untouched rows
             ' and the grid's blank new row are therefore skipped.
@@ -128,17 +129,18 @@ Public Class frm_cad_caixa_separar
                         ' price, not decremented. Example: 5 ordered, 2 returned at 12,50 gives
                         ' quantity 3 and valor_total 37.5, with the comma turned into a dot for
                         ' MySQL.
-                        Conexao.Execute("update comanda_b set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                        Conexao.Execute("update comanda_b set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
                         ' comanda_b_temp receives the same change so both tables keep the same
                         ' quantity for this id_interno.
-                        Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                        Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
                         ' The date is written as yyyy-MM-dd and the time comes from the main
                         ' screen's clock label.
                         Conexao.Execute("insert into itens_excluidos(id_usuario,id_caixa,data_exclusao,hora_exclusao,quantidade,valor_unitario,valor_total,descricao_produto,id_referencia,turno,status,motivo_cancelamento) values ('" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "', '" & TextoSql(frm_cad_caixa.lbl_prox_caixa.Text) & "','" & Format(Now, "yyyy-MM-dd") & "','" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(3).Value), ",", ".") & "', '" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(4).Value), ",", ".") & "','" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(2).Value) & "','" & TextoSql(frm_cad_caixa.txt_comanda.Text) & "','" & TextoSql(frm_cad_caixa.cmb_turno.Text) & "','" & "E" & "','" & "Devolução de produto" & "')")
                     End If
                     ' Settings are compared as literal strings. Any value other than "58mm" uses
                     ' the regular layout.
-                    If vImprimirCancelamento = "Sim" Then
+                    If vImprimirCancelamento = "Sim" AndAlso Not devolucaoImpressa Then
+                        devolucaoImpressa = True
                         If vTamanho_Bobina = "58mm" Then
                             ImpDevolucao58mm = New PrintDocument
                             ImpDevolucao58mm.Print()
@@ -198,6 +200,8 @@ Public Class frm_cad_caixa_separar
         e.Graphics.DrawString("Fim", fonte8, Brushes.Black, 0, y, New StringFormat)
         ' Everything goes on one page, and a long list is not continued.
         e.HasMorePages = False
+        fonte7.Dispose()
+        fonte8.Dispose()
     End Sub
     ''' <summary>
     ''' Same layout as ImpDevolucao_PrintPage with smaller fonts for 58 mm paper. Keep the two in
@@ -232,6 +236,8 @@ Public Class frm_cad_caixa_separar
         y = y + 100
         e.Graphics.DrawString("Fim", fonte16, Brushes.Black, 0, y, New StringFormat)
         e.HasMorePages = False
+        fonte15.Dispose()
+        fonte16.Dispose()
     End Sub
 
     ''' <summary>
@@ -242,8 +248,8 @@ Public Class frm_cad_caixa_separar
     ''' </summary>
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
         For linha = 0 To dbg_escolher_produtos.RowCount - 1
-            ' On Error Resume Next stays in force for the rest of this procedure, including the
-            ' database writes in the second loop.
+            ' On Error Resume Next stays in force for this validation loop. It is switched off
+            ' before the database writes in the second loop.
             On Error Resume Next
             If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
                 ' Only the upper bound is enforced. Zero passes and yields a copy with quantity 0.
@@ -254,6 +260,7 @@ Public Class frm_cad_caixa_separar
             End If
 
         Next
+        On Error GoTo 0
         For linha = 0 To dbg_escolher_produtos.RowCount - 1
 
             If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
@@ -284,12 +291,12 @@ Public Class frm_cad_caixa_separar
                             Conexao.Execute("insert into comanda_b (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(frm_cad_caixa.txt_comanda.Text) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "9999" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
                             ' The original line is lowered by the chosen amount and its
                             ' valor_total is set to the remaining quantity × unit price.
-                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
 
                             ' comanda_b_temp gets the same copy and decrement so both tables stay
                             ' aligned.
                             Conexao.Execute("insert into comanda_b_temp (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(frm_cad_caixa.txt_comanda.Text) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "9999" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
-                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
 
                         End If
                     End If
@@ -363,6 +370,17 @@ Public Class frm_cad_caixa_separar
                             Exit Sub
                         End If
                     End If
+                    For linha = 0 To dbg_escolher_produtos.RowCount - 1
+                        On Error Resume Next
+                        If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
+                            If CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) > CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) Then
+                                MsgBox("Valor informado não pode ser maior que valor comprado. Por favor corrija", vbCritical + vbOKOnly, "Erro.")
+                                Exit Sub
+                            End If
+                        End If
+
+                    Next
+                    On Error GoTo 0
                     ' A closed mesa is opened with partial payment 0.00, and with the client's
                     ' name when clients are indexed. An open mesa only gets its last-order time
                     ' refreshed.
@@ -386,30 +404,20 @@ Public Class frm_cad_caixa_separar
 
                         End If
                         If lbl_cliente.Text = "Mesa/Comanda" Then
-                            sql = "update mesa set pagamento_parcial = '" & "0.00" & "', mesa_aberta = '" & "Sim" & "', hora_mesa_inicial = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', garcom_abriu = '" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "', hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', data_abertura = '" & CDate(frm_cad_caixa.lbl_data.Value) & "', retira = '" & "Nao" & "', nome_cliente = '" & TextoSql(vPesquisa3) & "' where id_mesa = '" & TextoSql(lbl_id_cliente.Text) & "'"
+                            sql = "update mesa set pagamento_parcial = '" & "0.00" & "', mesa_aberta = '" & "Sim" & "', hora_mesa_inicial = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', garcom_abriu = '" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "', hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', data_abertura = '" & Format(CDate(frm_cad_caixa.lbl_data.Value), "yyyy/MM/dd") & "', retira = '" & "Nao" & "', nome_cliente = '" & TextoSql(vPesquisa3) & "' where id_mesa = '" & TextoSql(lbl_id_cliente.Text) & "'"
 
                             Conexao.Execute(sql)
                         Else
-                            sql = "update mesa set pagamento_parcial = '" & "0.00" & "', mesa_aberta = '" & "Sim" & "', hora_mesa_inicial = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', garcom_abriu = '" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "', hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', data_abertura = '" & CDate(frm_cad_caixa.lbl_data.Value) & "', retira = '" & "Nao" & "', nome_cliente = '" & TextoSql(vPesquisa3) & "' where id_mesa = '" & TextoSql(Mid(lbl_id_cliente.Text, 3, 4)) & "'"
+                            sql = "update mesa set pagamento_parcial = '" & "0.00" & "', mesa_aberta = '" & "Sim" & "', hora_mesa_inicial = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', garcom_abriu = '" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "', hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "', data_abertura = '" & Format(CDate(frm_cad_caixa.lbl_data.Value), "yyyy/MM/dd") & "', retira = '" & "Nao" & "', nome_cliente = '" & TextoSql(vPesquisa3) & "' where id_mesa = '" & TextoSql(Mid(lbl_id_cliente.Text, 3, 4)) & "'"
 
                             Conexao.Execute(sql)
                         End If
 
                     Else
 
-                        sql = "update mesa set hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "' where id_mesa = '" & TextoSql(Mid(lbl_id_cliente.Text, 3, 4)) & "'"
+                        sql = "update mesa set hora_ultimo_pedido = '" & TextoSql(frm_cad_caixa.lbl_hora.Text) & "' where id_mesa = '" & TextoSql(If(lbl_cliente.Text = "Mesa/Comanda", lbl_id_cliente.Text, Mid(lbl_id_cliente.Text, 3, 4))) & "'"
                         Conexao.Execute(sql)
                     End If
-                    For linha = 0 To dbg_escolher_produtos.RowCount - 1
-                        On Error Resume Next
-                        If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
-                            If CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) > CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) Then
-                                MsgBox("Valor informado não pode ser maior que valor comprado. Por favor corrija", vbCritical + vbOKOnly, "Erro.")
-                                Exit Sub
-                            End If
-                        End If
-
-                    Next
                     For linha = 0 To dbg_escolher_produtos.RowCount - 1
 
                         If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
@@ -439,16 +447,16 @@ Public Class frm_cad_caixa_separar
                                             ' 9999. The original is then lowered by the same
                                             ' formula as a return.
                                             Conexao.Execute("insert into comanda_b (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(lbl_id_cliente.Text) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
-                                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
 
                                             Conexao.Execute("insert into comanda_b_temp (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(lbl_id_cliente.Text) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
-                                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
                                         Else
                                             Conexao.Execute("insert into comanda_b (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(Mid(lbl_id_cliente.Text, 3, 4)) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
-                                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                                            Conexao.Execute("update comanda_b set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
 
                                             Conexao.Execute("insert into comanda_b_temp (id_referencia,id_usuario,quantidade,id_produto,observacao,data_emissao,pago,impresso,valor_unitario,valor_total,baixa_estoque, um,id_caixa,descricao_produto,id_comanda,codigo_barras,porta_saida,pedido_app,id_mesa,horario_lcto,cliente_retira,id_familia,turno,imp_compl,id_fornecedor,razao_social, taxa_servico) values ('" & TextoSql(Mid(lbl_id_cliente.Text, 3, 4)) & "','" & TextoSql(frm_cad_caixa.txt_usuario.Text) & "','" & Replace(TextoSql(dbg_escolher_produtos.Rows(linha).Cells(0).Value), ",", ".") & "', '" & TextoSql(TB.Fields!id_produto.Value) & "', " & "'" & TextoSql(TB.Fields!observacao.Value) & "','" & Format(TB.Fields!data_emissao.Value, "yyyy/MM/dd") & "','" & TextoSql(TB.Fields!pago.Value) & "','" & TextoSql(TB.Fields!impresso.Value) & "','" & Replace(TextoSql(TB.Fields!valor_unitario.Value), ",", ".") & "', " & "'" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "', '" & TextoSql(TB.Fields!baixa_estoque.Value) & "','" & TextoSql(TB.Fields!um.Value) & "','" & TextoSql(TB.Fields!id_caixa.Value) & "','" & TextoSql(TB.Fields!descricao_produto.Value) & "', " & "'" & TextoSql(TB.Fields!id_comanda.Value) & "', '" & TextoSql(TB.Fields!codigo_barras.Value) & "','" & TextoSql(TB.Fields!porta_saida.Value) & "', '" & TextoSql(TB.Fields!pedido_app.Value) & "', '" & "" & "','" & TextoSql(TB.Fields!horario_lcto.Value) & "', " & "'" & TextoSql(TB.Fields!cliente_retira.Value) & "', '" & TextoSql(TB.Fields!id_familia.Value) & "', '" & TextoSql(TB.Fields!turno.Value) & "','" & TextoSql(TB.Fields!imp_compl.Value) & "','" & TextoSql(TB.Fields!id_fornecedor.Value) & "', " & "'" & TextoSql(TB.Fields!razao_social.Value) & "', '" & Replace(TextoSql(TB.Fields!taxa_servico.Value), ",", ".") & "')")
-                                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
+                                            Conexao.Execute("update comanda_b_temp set quantidade = quantidade - '" & Replace(CStr(CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)), ",", ".") & "',valor_total = '" & Replace(CStr((CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) - CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value)) * CDbl(dbg_escolher_produtos.Rows(linha).Cells(3).Value)), ",", ".") & "' where id_interno = '" & TextoSql(dbg_escolher_produtos.Rows(linha).Cells(7).Value) & "'")
                                         End If
                                     End If
                                 End If
@@ -457,9 +465,9 @@ Public Class frm_cad_caixa_separar
 
                     Next
 
-                    ' The main screen is switched to the derived id and the table list is
+                    ' The main screen is switched to the target mesa id and the table list is
                     ' refreshed before closing.
-                    frm_cad_caixa.txt_comanda.Text = Mid(lbl_id_cliente.Text, 3, 4)
+                    frm_cad_caixa.txt_comanda.Text = If(lbl_cliente.Text = "Mesa/Comanda", lbl_id_cliente.Text, Mid(lbl_id_cliente.Text, 3, 4))
                     frm_cad_caixa.Consultar_Comanda()
                     vQuantidadeMesaAberta = 0
                     frm_cad_caixa.Atualizar_Mesas()
