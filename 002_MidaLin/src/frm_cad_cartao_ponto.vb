@@ -23,6 +23,16 @@ Public Class frm_cad_cartao_ponto
         Return Replace(Replace(CStr(vValor & ""), "\", "\\"), "'", "''")
     End Function
 
+    ''' <summary>
+    ''' Reads an "h:m" or "h:m:s" total as a TimeSpan, so totals above 23 hours are kept.
+    ''' </summary>
+    Private Function HoraParaTimeSpan(ByVal vValor As Object) As TimeSpan
+        Dim vPartes() As String = Split(CStr(vValor & ""), ":")
+        Dim vSegundos As Integer = 0
+        If vPartes.Length > 2 Then vSegundos = CInt(vPartes(2))
+        Return New TimeSpan(CInt(vPartes(0)), CInt(vPartes(1)), vSegundos)
+    End Function
+
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         If txt_usuario_inicial.Text = "" Then
             MsgBox("Informe usuário inicial.", vbInformation, "Informação.")
@@ -166,6 +176,7 @@ Public Class frm_cad_cartao_ponto
         TB.Open("Select * from usuario where nome = '" & SqlTexto(cmb_nome_usuario.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
+            If txt_id_usuario.Text <> TB.Fields("id_usuario").Value & "" Then dbg_ponto.Rows.Clear()
             txt_id_usuario.Text = TB.Fields("id_usuario").Value
         Else
             MsgBox("Usuário não encontrado", MsgBoxStyle.Information, "Informação.")
@@ -186,10 +197,9 @@ Public Class frm_cad_cartao_ponto
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("select * from CartaoPonto where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "' and data >= '" & Format(dt_data_inicial.Value, "yyyy-MM-dd") & "' and data <= '" & Format(dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' The grid is cleared before every search, so an empty result leaves it empty.
+        dbg_ponto.Rows.Clear()
         If TB.RecordCount > 0 Then
-            ' The grid is cleared only when rows are found. An empty result leaves the previous
-            ' search on screen.
-            dbg_ponto.Rows.Clear()
             Do While Not TB.EOF
                 On Error Resume Next
                 Dim dgvRowNovaLinha As New DataGridViewRow
@@ -289,22 +299,23 @@ Public Class frm_cad_cartao_ponto
         If TB.RecordCount > 0 Then
             On Error Resume Next
             TB.MoveFirst()
-            dtHoraExtra = TB.Fields("hora_extra").Value
-            dtHoraDevida = TB.Fields("hora_devida").Value
+            Dim tHoraExtra As TimeSpan = HoraParaTimeSpan(TB.Fields("hora_extra").Value)
+            Dim tHoraDevida As TimeSpan = HoraParaTimeSpan(TB.Fields("hora_devida").Value)
 
             ' Overtime minus owed hours. A negative result turns into a string with a leading
             ' minus sign. Example: 10:30 extra and 12:00 owed gives -01:30:00.
-            Dim tDiferenca As TimeSpan = dtHoraExtra.Subtract(dtHoraDevida)
-            vPesquisa0 = tDiferenca.ToString
+            Dim tDiferenca As TimeSpan = tHoraExtra.Subtract(tHoraDevida)
+            Dim tAbsoluta As TimeSpan = tDiferenca.Duration
+            vPesquisa0 = If(tDiferenca < TimeSpan.Zero, "-", "") & Format(Math.Floor(tAbsoluta.TotalHours), "00") & ":" & tAbsoluta.ToString("mm\:ss")
 
             sql = "update usuario set diferenca_hora = '" & vPesquisa0 & "' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
             Conexao.Execute(sql)
 
             ' The status is "Extra" or "Devedor", or it is cleared when the two values are equal.
-            If TB.Fields("hora_extra").Value > TB.Fields("hora_devida").Value Then
+            If tHoraExtra > tHoraDevida Then
                 sql = "update usuario set status_hora = 'Extra' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
                 Conexao.Execute(sql)
-            ElseIf TB.Fields("hora_extra").Value < TB.Fields("hora_devida").Value Then
+            ElseIf tHoraExtra < tHoraDevida Then
                 sql = "update usuario set status_hora = 'Devedor' where id_usuario = '" & SqlTexto(txt_id_usuario.Text) & "'"
                 Conexao.Execute(sql)
             Else
@@ -356,6 +367,7 @@ Public Class frm_cad_cartao_ponto
                         ' failing row, and any failing step of the later passes, is skipped
                         ' silently.
                         On Error Resume Next
+                        Err.Clear()
                         vPesquisa0 = TB.Fields("codigo").Value
                         vPesquisa1 = TB.Fields("id_usuario").Value
                         dtEntrada01 = TB.Fields("entrada01").Value
@@ -363,7 +375,11 @@ Public Class frm_cad_cartao_ponto
                         dtEntrada02 = TB.Fields("entrada02").Value
                         dtSaida02 = TB.Fields("saida02").Value
 
-                        Dim vObservacao As String = TB.Fields("observacao").Value
+                        Dim vObservacao As String = TB.Fields("observacao").Value & ""
+                        If Err.Number <> 0 Then
+                            TB.MoveNext()
+                            Continue Do
+                        End If
 
                         ' Each period is exit minus entry. Example: 08:00-12:00 and 13:00-17:30
                         ' give 04:00 + 04:30 = 08:30:00.
@@ -419,10 +435,13 @@ Public Class frm_cad_cartao_ponto
                     sql = "update cartaoponto set horaacumulada = '" & SqlTexto(lbl_hora_acumulada.Text) & "' where id_usuario = '" & SqlTexto(vPesquisa1) & "'"
                     Conexao.Execute(sql)
                 End If
+                TB.Close()
                 TBPESQ.MoveNext()
             Loop
         End If
 
+
+        TBPESQ.Close()
 
         ' This second pass reads the horatrabalhada and hora_normal values the first pass just
         ' stored, so it must run after it.
@@ -461,10 +480,13 @@ Public Class frm_cad_cartao_ponto
                     Loop
 
                 End If
+                TB.Close()
 
                 TBPESQ.MoveNext()
             Loop
         End If
+
+        TBPESQ.Close()
 
         ' The holiday pass runs last so it overwrites the hora_normal, hora_extra and hora_devida
         ' values written above for holiday dates. Moved earlier, the per-day pass would recompute
@@ -491,6 +513,7 @@ Public Class frm_cad_cartao_ponto
 
 
         End If
+        TB.Close()
 
     End Sub
 
