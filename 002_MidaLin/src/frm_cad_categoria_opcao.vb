@@ -71,7 +71,11 @@ Public Class frm_cad_categoria_opcao
                 Rotina_Limpar_Categoria()
             Else
                 ' The online row is deleted before the local one.
-                ConexaoK.Execute("delete from categoria_opcao where id_restaurante = '" & vCodigoEmpresa & "' and id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'")
+                Try
+                    ConexaoK.Execute("delete from categoria_opcao where id_restaurante = '" & vCodigoEmpresa & "' and id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'")
+                Catch
+                    MsgBox("Houve um erro ao excluir a categoria de opção no Evrevo. Tente novamente em instantes.", MsgBoxStyle.Critical, "Erro")
+                End Try
                 Conexao.Execute("delete from categoria_opcao where id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'")
                 Rotina_Limpar_Categoria()
             End If
@@ -83,7 +87,7 @@ Public Class frm_cad_categoria_opcao
     Private Sub Rotina_Salvar_Categoria()
         If txt_descricao.Text = "" Then
             MsgBox("Informe a descrição da categoria de opção.", MsgBoxStyle.Critical, "Erro.")
-            txt_id_categoria.Focus()
+            txt_descricao.Focus()
         Else
             If txt_id_categoria.Text = "" Then
                 TB = New Recordset
@@ -102,11 +106,16 @@ Public Class frm_cad_categoria_opcao
                     Else
                         txt_id_categoria.Text = "000001"
                     End If
+                    .Close()
                     ' A new code is sent online before it is stored locally. Both inserts use the
                     ' code generated above.
                     If chk_salvar_welriza.Checked = True Then
                         sql = "insert into categoria_opcao (id_restaurante,id_categoria,descricao_categoria) values ('" & vCodigoEmpresa & "','" & Sql_Texto(txt_id_categoria.Text) & "','" & Sql_Texto(txt_descricao.Text) & "')"
-                        ConexaoK.Execute(sql)
+                        Try
+                            ConexaoK.Execute(sql)
+                        Catch
+                            MsgBox("Houve um erro ao salvar a categoria de opção no Evrevo. Tente novamente em instantes.", MsgBoxStyle.Critical, "Erro")
+                        End Try
                     End If
                     sql = "insert into categoria_opcao (id_categoria,descricao_categoria) values ('" & Sql_Texto(txt_id_categoria.Text) & "','" & Sql_Texto(txt_descricao.Text) & "')"
                     Conexao.Execute(sql)
@@ -116,9 +125,18 @@ Public Class frm_cad_categoria_opcao
                 ' Editing always updates the online row, even when the box is unticked. If no
                 ' online row matches, nothing changes there.
                 sql = "update categoria_opcao set descricao_categoria = '" & Sql_Texto(txt_descricao.Text) & "' where id_restaurante = '" & vCodigoEmpresa & "' and id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'"
-                ConexaoK.Execute(sql)
+                Try
+                    ConexaoK.Execute(sql)
+                Catch
+                    MsgBox("Houve um erro ao salvar a categoria de opção no Evrevo. Tente novamente em instantes.", MsgBoxStyle.Critical, "Erro")
+                End Try
                 sql = "update categoria_opcao set descricao_categoria = '" & Sql_Texto(txt_descricao.Text) & "' where id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'"
                 Conexao.Execute(sql)
+                ' A typed code not stored yet is a new category under that code.
+                Dim cmd As New ADODB.Command
+                cmd.ActiveConnection = Conexao
+                cmd.CommandText = "insert into categoria_opcao (id_categoria,descricao_categoria) select ?, ? from dual where not exists (select 1 from categoria_opcao where id_categoria = ?)"
+                cmd.Execute(, New Object() {txt_id_categoria.Text, txt_descricao.Text, txt_id_categoria.Text})
                 Rotina_Limpar_Categoria()
             End If
             Rotina_Limpar_Categoria()
@@ -135,7 +153,7 @@ Public Class frm_cad_categoria_opcao
             TB = New Recordset
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                .Open("Select * from categoria_opcao where Id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", ConexaoK, 2, 3, -1)
+                .Open("Select * from categoria_opcao where Id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", Conexao, 2, 3, -1)
                 If .RecordCount > 0 Then
                     .MoveFirst()
                     Rotina_Atualizar_Categoria()
