@@ -241,8 +241,32 @@ Public Class frm_cad_cliente
         End If
     End Sub
     Private Sub Atualizar_Formulario_Cliente()
-        ' A column that cannot be assigned, such as a null, is skipped and its control keeps its
-        ' previous content, while the remaining fields still load.
+        ' Every loaded field is first reset to its empty default.
+        txt_cpf.Text = ""
+        txt_razao_social.Text = ""
+        txt_endereco.Text = ""
+        txt_numero.Text = ""
+        txt_complemento.Text = ""
+        cmb_bairro.Text = ""
+        cmb_uf.Text = ""
+        cmb_cidade.Text = ""
+        txt_cep.Text = ""
+        txt_rg.Text = ""
+        txt_telefone_1.Text = ""
+        txt_telefone_2.Text = ""
+        txt_celular.Text = ""
+        txt_ponto_referencia.Text = ""
+        txt_taxa_entrega.Text = "0,00"
+        txt_id_bairro.Text = ""
+        cmb_status.Text = "Sim"
+        txt_sexo.Text = ""
+        txt_observacao.Text = ""
+        txt_email.Text = ""
+        cmb_consumidor_final.Text = "S"
+        txt_desconto_cliente.Text = "0,00"
+        lbl_valor_credito.Text = "0,00"
+        ' A column that cannot be assigned, such as a null, is skipped and its control keeps the
+        ' default set above, while the remaining fields still load.
         On Error Resume Next
         ' Reads from the shared recordset TB, which the caller must have left positioned on the
         ' customer row.
@@ -285,10 +309,13 @@ Public Class frm_cad_cliente
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from cliente where id_cliente = '" & Texto_Sql(Me.txt_id_cliente.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-            ' With no match the fields are left as they are, keeping the padded code.
+            ' With no match the code is cleared and the other fields are left as they are, so a
+            ' save creates a new customer.
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Call Atualizar_Formulario_Cliente()
+            Else
+                Me.txt_id_cliente.Text = ""
 
 
             End If
@@ -422,7 +449,7 @@ Public Class frm_cad_cliente
     ''' what was typed.
     ''' </summary>
     Private Sub txt_telefone_1_LostFocus(sender As Object, e As EventArgs) Handles txt_telefone_1.LostFocus
-        If Me.txt_id_cliente.Text = "" Then
+        If Me.txt_id_cliente.Text = "" And Me.txt_telefone_1.Text <> "" Then
 
             TB = CreateObject("ADODB.Recordset")
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
