@@ -30,6 +30,9 @@ Public Class frm_cad_controle_entrega_impressao
             ' and on its first row until then.
             Me.ImpRomaneio.Print()
         End If
+        If TB.State = ADODB.ObjectStateEnum.adStateOpen Then
+            TB.Close()
+        End If
     End Sub
 
     Private Sub ImpRomaneio_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRomaneio.PrintPage
@@ -57,6 +60,12 @@ Public Class frm_cad_controle_entrega_impressao
         vContador = 75
         ' This loop leaves TB at EOF, so printing again needs TB reopened.
         While Not TB.EOF()
+            If vContador > 75 And vContador + 25 > e.MarginBounds.Bottom Then
+                e.HasMorePages = True
+                FonteT.Dispose()
+                Fonte.Dispose()
+                Exit Sub
+            End If
             e.Graphics.DrawString(TB.Fields("telefone").Value.ToString.PadLeft(15, " ") & " " & Mid(TB.Fields("nome_cliente").Value, 1, 24).PadRight(24, " "), Fonte, Brushes.Black, 0, vContador, New StringFormat)
 
             vContador = vContador + 25
@@ -78,6 +87,7 @@ Public Class frm_cad_controle_entrega_impressao
                         vContador = vContador + 25
                     End While
                 End If
+                TBPESQ.Close()
             End If
             TB.MoveNext()
 
@@ -85,8 +95,10 @@ Public Class frm_cad_controle_entrega_impressao
         End While
 
         e.Graphics.DrawString("Fim", Fonte, Brushes.Black, 0, vContador, New StringFormat)
-        ' All customers are drawn on this one page.
+        ' Every customer has been drawn, so this is the last page.
         e.HasMorePages = False
+        FonteT.Dispose()
+        Fonte.Dispose()
     End Sub
 
     Private Sub frm_cad_controle_entrega_impressao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
