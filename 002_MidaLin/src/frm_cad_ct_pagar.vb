@@ -13,7 +13,7 @@ Public Class frm_cad_ct_pagar
         ElseIf e.KeyCode = Keys.F3 Then
             Call Rotina_Excluir_CtPagar()
         ElseIf e.KeyCode = Keys.F4 Then
-            Call Rotina_Baixar_CtPagar()
+            If bt_baixar.Enabled Then Call Rotina_Baixar_CtPagar()
         ElseIf e.KeyCode = Keys.F5 Then
             Call Limpar_Form_CtPag()
         ElseIf e.KeyCode = Keys.F6 Then
@@ -169,6 +169,7 @@ Public Class frm_cad_ct_pagar
     End Sub
 
     Private Sub cmb_nome_fornecedor_LostFocus(sender As Object, e As EventArgs) Handles cmb_nome_fornecedor.LostFocus
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Needs an exact match on razao_social. When nothing matches, txt_id_fornecedor keeps its
@@ -187,6 +188,7 @@ Public Class frm_cad_ct_pagar
         End If
     End Sub
     Private Sub Rotina_Consultar_Titulo()
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
         ' Key values are compared as text, so they must already be zero-padded by the LostFocus
@@ -283,7 +285,7 @@ Public Class frm_cad_ct_pagar
                 txt_parcela.Focus()
             End If
         Else
-            MsgBox("Informe o numero do titulo.", vbMsgBoxHelp, "Informação.")
+            MsgBox("Informe o numero do titulo.", vbInformation, "Informação.")
             txt_titulo.Focus()
         End If
     End Sub
