@@ -109,7 +109,7 @@ Public Class frm_cad_ct_pagar_baixa_varios_titulos
     Private Sub dbg_cp_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_cp.CellContentClick
         ' Only a click on the baixa image column settles a bill. Clicks in other columns do
         ' nothing.
-        If e.ColumnIndex <> baixa.Index Then Exit Sub
+        If e.ColumnIndex <> baixa.Index OrElse e.RowIndex < 0 Then Exit Sub
 
         ' Title, installment and supplier together identify the bill. They must stay in cells 0 to
         ' 2.
