@@ -190,6 +190,7 @@ Public Class frm_cad_ct_receber
 
 
     Private Sub cmb_nome_fornecedor_LostFocus(sender As Object, e As System.EventArgs) Handles cmb_nome_fornecedor.LostFocus
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
@@ -210,6 +211,7 @@ Public Class frm_cad_ct_receber
 
     Private Sub Rotina_Consultar_Titulo()
 
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
@@ -226,8 +228,22 @@ Public Class frm_cad_ct_receber
     ''' row.
     ''' </summary>
     Private Sub Rotina_Atualizar_CtPag()
-        ' A field that cannot be read or assigned is skipped, and the remaining fields still load.
+        ' A field that cannot be read or assigned keeps the default set below, and the remaining
+        ' fields still load.
         On Error Resume Next
+
+        txt_id_fornecedor.Text = ""
+        cmb_nome_fornecedor.Text = ""
+        txt_valor_principal.Text = "0,00"
+        txt_valor_juros.Text = "0,00"
+        txt_valor_multa.Text = "0,00"
+        txt_valor_desconto.Text = "0,00"
+        txt_valor_total.Text = "0,00"
+        txt_observacao.Text = ""
+        txt_status.Text = ""
+        dt_data_emissao.Value = Today
+        dt_data_vencimento.Value = Today
+        dt_data_pagamento.Value = Today
 
         txt_id_fornecedor.Text = TB.Fields("id_cliente").Value
 
@@ -248,6 +264,8 @@ Public Class frm_cad_ct_receber
         dt_data_vencimento.Text = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
 
         txt_status.Text = TB.Fields("status").Value
+
+        txt_observacao.Text = TB.Fields("observacao").Value
 
         dt_data_pagamento.Text = Format(TB.Fields("data_pagamento").Value, "dd/MM/yyyy")
 
@@ -305,7 +323,7 @@ Public Class frm_cad_ct_receber
 
             End If
         Else
-            MsgBox("Informe o numero do titulo.", vbMsgBoxHelp, "Informação.")
+            MsgBox("Informe o numero do titulo.", vbInformation + vbOKOnly, "Informação.")
             txt_titulo.Focus()
         End If
     End Sub
@@ -318,11 +336,11 @@ Public Class frm_cad_ct_receber
     Private Sub Rotina_Baixar_CtReceber()
         If (txt_titulo.Text <> "" And txt_parcela.Text <> "") Then
 
-            ' Marks the instalment as paid and also saves the amounts and due date shown on the
-            ' form.
-            sql = "update contas_Receber set valor_principal = ?, valor_juros = ?, valor_multa = ?, valor_desconto = ?, valor_total = ?, data_vencimento = ?, status = 'Pago', observacao = ? where id_titulo = ? and id_parcela = ?"
+            ' Marks the instalment as paid and also saves the amounts, due date and payment date
+            ' shown on the form.
+            sql = "update contas_Receber set valor_principal = ?, valor_juros = ?, valor_multa = ?, valor_desconto = ?, valor_total = ?, data_vencimento = ?, data_pagamento = ?, status = 'Pago', observacao = ? where id_titulo = ? and id_parcela = ?"
 
-            Comando_Parametros(sql, Replace(txt_valor_principal.Text, ",", "."), Replace(txt_valor_juros.Text, ",", "."), Replace(txt_valor_multa.Text, ",", "."), Replace(txt_valor_desconto.Text, ",", "."), Replace(txt_valor_total.Text, ",", "."), Format(dt_data_vencimento.Value, "yyyy-MM-dd"), txt_observacao.Text, txt_titulo.Text, txt_parcela.Text).Execute()
+            Comando_Parametros(sql, Replace(txt_valor_principal.Text, ",", "."), Replace(txt_valor_juros.Text, ",", "."), Replace(txt_valor_multa.Text, ",", "."), Replace(txt_valor_desconto.Text, ",", "."), Replace(txt_valor_total.Text, ",", "."), Format(dt_data_vencimento.Value, "yyyy-MM-dd"), Format(dt_data_pagamento.Value, "yyyy-MM-dd"), txt_observacao.Text, txt_titulo.Text, txt_parcela.Text).Execute()
 
 
             Limpar_Form_CtReceber()
