@@ -61,6 +61,7 @@ Public Class frm_cad_ct_receber_baixa
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub carregar_caixa()
         TB = New ADODB.Recordset
@@ -76,6 +77,7 @@ Public Class frm_cad_ct_receber_baixa
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
     Private Sub cmb_conta_nome_cliente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_conta_nome_cliente.SelectedIndexChanged
 
@@ -115,10 +117,10 @@ Public Class frm_cad_ct_receber_baixa
                     ' slots, the four payment amounts, then chave. Chave is the date, time and
                     ' user run together. The comma-to-dot swaps turn the "n,nn" box text into a
                     ' dot decimal for SQL.
-                    CriarComando(sql, cmb_caixa_aberto.Text, vUsuario, Format(Now, "yyyy/MM/dd"), Format(Now, "hh:mm"), Format(Now, "yyyy/MM/dd"),
+                    CriarComando(sql, cmb_caixa_aberto.Text, vUsuario, Format(Now, "yyyy/MM/dd"), Format(Now, "HH:mm"), Format(Now, "yyyy/MM/dd"),
                                  Replace(txt_valor_dinheiro.Text, ",", "."), Replace(txt_valor_cheque.Text, ",", "."),
                                  Replace(txt_valor_cartao_debito.Text, ",", "."), Replace(txt_valor_cartao_credito.Text, ",", "."),
-                                 Format(Now, "yyyy/MM/dd") & Format(Now, "hh:mm") & vUsuario).Execute()
+                                 Format(Now, "yyyy/MM/dd") & Format(Now, "HH:mm") & vUsuario).Execute()
 
                     For x = 0 To dbg_conta_cliente.Rows.Count - 1
                         If Convert.ToBoolean(dbg_conta_cliente.Rows(x).Cells(4).Value) = True Then
@@ -221,6 +223,9 @@ Public Class frm_cad_ct_receber_baixa
         e.Graphics.DrawString("Fim...", Fonte08, Brushes.Black, 0, Ypos, New StringFormat)
         ' The receipt is always one page, and rows past the page bottom are not continued.
         e.HasMorePages = False
+        Fonte10.Dispose()
+        Fonte08.Dispose()
+        Caneta.Dispose()
 
     End Sub
 
@@ -247,13 +252,13 @@ Public Class frm_cad_ct_receber_baixa
                 If Baixa < CDbl(lbl_valor_em_aberto.Text) Then
 
                     ' Every listed row is used in grid order, and the Baixar ticks are ignored. A
-                    ' row worth less than the remainder is marked paid and subtracted. The first
-                    ' row worth at least the remainder is reduced by it and the form is cleared.
+                    ' row worth no more than the remainder is marked paid and subtracted. The first
+                    ' row worth more than the remainder is reduced by it and the form is cleared.
                     ' Example: rows 30,00 and 50,00 with 40 entered → first paid, second reduced
                     ' by 10.
                     For x = 0 To dbg_conta_cliente.Rows.Count - 1
 
-                        If CDbl(dbg_conta_cliente.Rows(x).Cells(3).Value) < Baixa Then
+                        If CDbl(dbg_conta_cliente.Rows(x).Cells(3).Value) <= Baixa Then
 
                             CriarComando("update contas_receber set status = 'Pago' where id_titulo = ? and id_parcela = ?", dbg_conta_cliente.Rows(x).Cells(0).Value, dbg_conta_cliente.Rows(x).Cells(1).Value).Execute()
                             Baixa = Baixa - CDbl(dbg_conta_cliente.Rows(x).Cells(3).Value)
@@ -315,9 +320,9 @@ Public Class frm_cad_ct_receber_baixa
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
-        ' Takes the first six characters of the entry built by carregar_cliente as "id -
+        ' Takes the id before the separator of the entry built by carregar_cliente as "id -
         ' razao_social".
-        txt_conta_nome_cliente.Text = Mid(cmb_conta_nome_cliente.Text, 1, 6)
+        txt_conta_nome_cliente.Text = Split(cmb_conta_nome_cliente.Text, " - ")(0)
         dbg_conta_cliente.Rows.Clear()
         lbl_valor_em_aberto.Text = "0,00"
         TB = New ADODB.Recordset
@@ -350,6 +355,7 @@ Public Class frm_cad_ct_receber_baixa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub txt_valor_dinheiro_TextChanged(sender As Object, e As EventArgs) Handles txt_valor_dinheiro.TextChanged
