@@ -87,11 +87,12 @@ Partial Public Class frm_cad_empresa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub Carregar_Estado()
         ' SP comes first, so it is the item shown once the list is bound.
-        Dim uf As String() = {"SP", "AC", "AL", "AM", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
+        Dim uf As String() = {"SP", "AC", "AL", "AM", "AP", "BA", "CE", "DF", "ES", "GO", "MA", "MT", "MS", "MG", "PA", "PB", "PR", "PE", "PI", "RJ", "RN", "RS", "RO", "RR", "SC", "SE", "TO"}
 
         cmb_uf.DataSource = uf
 
