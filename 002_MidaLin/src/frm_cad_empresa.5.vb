@@ -227,6 +227,7 @@ Partial Public Class frm_cad_empresa
                 End If
 
             End If
+            TBPESQ.Close()
 
         End If
 
@@ -248,12 +249,13 @@ Partial Public Class frm_cad_empresa
                 cmb_desc_prod_balanca.Text = TBPESQ.Fields("descricao").Value
 
             Else
-                If lbl_descricao_produto_couvert.Text = "" Then
+                If cmb_desc_prod_balanca.Text = "" Then
                     MsgBox("Produto não encontrado.", MsgBoxStyle.Information, "Informação crítica")
 
                 End If
 
             End If
+            TBPESQ.Close()
 
         End If
 
