@@ -7,14 +7,20 @@ Partial Public Class frm_cad_empresa
 
     Private Sub Pesquisar_Empresa()
 
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
         TB = New ADODB.Recordset
         ' A client-side cursor makes RecordCount return the real row count; a server-side cursor
         ' can report -1, and the test below would then fail.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        ' The query has no filter, so the form is filled from the first row returned, whatever id
-        ' was typed.
-        TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' The query filters on the typed id, so the form is filled from the matching row; with no
+        ' id typed (the form's load), from the first row returned.
+        Dim vComando As New ADODB.Command
+        vComando.ActiveConnection = Conexao
+        vComando.CommandText = "Select * from empresa where id_empresa = ? or ? = ''"
+        vComando.Parameters.Append(vComando.CreateParameter("id_empresa", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_empresa.Text)), txt_id_empresa.Text))
+        vComando.Parameters.Append(vComando.CreateParameter("id_empresa", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_empresa.Text)), txt_id_empresa.Text))
+        TB.Open(vComando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -87,6 +93,7 @@ Partial Public Class frm_cad_empresa
 
 
             cmb_cidade.Items.Clear()
+            If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
