@@ -34,7 +34,8 @@ Partial Public Class frm_cad_empresa
 
     Private Sub txt_mesa_acima_de_LostFocus(sender As Object, e As EventArgs) Handles txt_mesa_acima_de.LostFocus
         If txt_mesa_acima_de.Text <> "" Then
-            Dim s As Double = txt_mesa_acima_de.Text
+            Dim s As Double
+            If Not Double.TryParse(txt_mesa_acima_de.Text, s) Then s = 0
             txt_mesa_acima_de.Text = s.ToString("#0.00")
         Else
             txt_mesa_acima_de.Text = "0,00"
@@ -84,7 +85,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs)
-        On Error Resume Next
+        On Error GoTo Falha
         vLocal_Acesso = "servidor-ncm.example"
         MyConex.Driver1 = "{MySQL ODBC 3.51 Driver}"
         MyConex.Name1 = "Conexão com Mysql"
@@ -108,6 +109,9 @@ Partial Public Class frm_cad_empresa
             MsgBox("Fim de processamento.")
 
         End If
+        Exit Sub
+Falha:
+        MsgBox("Erro na importação: " & Err.Description, vbCritical, "Erro.")
     End Sub
 
     Private Sub txt_taxa_debito_mastercard_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_taxa_debito_mastercard.KeyPress
@@ -314,6 +318,7 @@ Partial Public Class frm_cad_empresa
             Else
                 txt_id_produto_fiscal.Text = ""
             End If
+            TB.Close()
         Else
             txt_id_produto_fiscal.Text = ""
         End If
@@ -336,15 +341,20 @@ Partial Public Class frm_cad_empresa
     Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles Button5.Click
         'salva potas de saída...
 
+        Conexao.BeginTrans()
+        On Error GoTo Falha
         Conexao.Execute("delete from impressora")
         For i = 0 To dbg_impressora.RowCount - 1
-            On Error Resume Next
             If dbg_impressora.Rows(i).Cells(0).Value <> "" Then
                 sql = "insert into impressora(porta_saida,caminho) values (?, ?)"
                 CriarComando(Conexao, sql, dbg_impressora.Rows(i).Cells(0).Value, dbg_impressora.Rows(i).Cells(1).Value).Execute()
             End If
         Next
-
+        Conexao.CommitTrans()
+        Exit Sub
+Falha:
+        Conexao.RollbackTrans()
+        MsgBox("Erro ao salvar impressoras: " & Err.Description, vbCritical, "Erro.")
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
@@ -376,8 +386,12 @@ Partial Public Class frm_cad_empresa
         Else
             MsgBox("Dados do cliente não encontrato. Por favor entrar em contato pelo fone (00) 9-0000-0000", vbInformation, "Erro de cadastro")
             txt_cnpj.Focus()
+            TBPESQ.Close()
+            Conexao1.Close()
             Exit Sub
         End If
+        TBPESQ.Close()
+        Conexao1.Close()
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs)
@@ -431,8 +445,15 @@ Partial Public Class frm_cad_empresa
             Else
                 MsgBox("Dados do cliente não encontrato. Por favor entrar em contato pelo fone (00) 90000-0000", vbInformation, "Erro de cadastro")
                 txt_cnpj.Focus()
+                TBPESQ.Close()
+                Conexao1.Close()
                 Exit Sub
             End If
+        Else
+            MsgBox("Dados do cliente não encontrato. Por favor entrar em contato pelo fone (00) 90000-0000", vbInformation, "Erro de cadastro")
+            txt_cnpj.Focus()
         End If
+        TBPESQ.Close()
+        Conexao1.Close()
     End Sub
 End Class

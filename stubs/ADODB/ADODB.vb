@@ -106,6 +106,18 @@ Namespace ADODB
         Public Sub Close()
             If Db IsNot Nothing Then Db.Close()
         End Sub
+
+        Public Sub BeginTrans()
+            Execute("start transaction")
+        End Sub
+
+        Public Sub CommitTrans()
+            Execute("commit")
+        End Sub
+
+        Public Sub RollbackTrans()
+            Execute("rollback")
+        End Sub
     End Class
 
     Public Class Parameter
