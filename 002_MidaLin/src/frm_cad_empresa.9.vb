@@ -25,20 +25,29 @@ Partial Public Class frm_cad_empresa
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()
+            Dim vFalhas As Integer = 0
 
             Do Until TB.EOF = True
 
-                ' Errors are ignored from here on. A row that fails is skipped and the loop moves
-                ' on to the next record.
+                ' Errors do not stop the loop from here on. A row that fails is counted and skipped,
+                ' and the loop moves on to the next record.
                 On Error Resume Next
+                Err.Clear()
                 Exportar_Caixa_Af()
+                If Err.Number <> 0 Then vFalhas = vFalhas + 1
                 TB.MoveNext()
 
             Loop
 
-            MsgBox("Exportação efetuada com sucesso.", vbInformation, "Informação.")
+            If vFalhas = 0 Then
+                MsgBox("Exportação efetuada com sucesso.", vbInformation, "Informação.")
+            Else
+                MsgBox("Exportação concluída com " & vFalhas & " registro(s) não exportado(s).", vbExclamation, "Informação.")
+            End If
 
         End If
+
+        TB.Close()
 
     End Sub
 

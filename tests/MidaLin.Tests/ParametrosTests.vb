@@ -105,7 +105,7 @@ Public Class ParametrosTests
 
     ' The vendor's servers (client link, billing upload) can't be reached: Pesquisar and Salvar stop
     ' with the error of the closed connection, as the code has no handler there; the upload skips
-    ' every register and ends with its message; nothing local changes.
+    ' every register and ends telling how many were not sent; nothing local changes.
     <Fact>
     Public Sub Vinculo_e_faturamento_com_o_servidor_do_fornecedor_recusado()
         Env.Sql("insert into caixa_af(id_caixa, id_usuario) values ('000001', 'MASTER10')")
@@ -119,7 +119,7 @@ Public Class ParametrosTests
         Assert.IsType(Of MySql.Data.MySqlClient.MySqlException)(Record.Exception(Sub() empresa.Button8.PerformClick()))
         empresa.Button7.PerformClick()
 
-        Assert.Contains("Exportação efetuada com sucesso.", Dialogs.Shown)
+        Assert.Contains("Exportação concluída com 1 registro(s) não exportado(s).", Dialogs.Shown)
         Assert.Equal("Restaurante Teste", empresa.txt_razao_social.Text)
         Assert.Equal("Restaurante Teste" & vbTab & vbTab & "0", Env.Sql("select razao_social, codigo_cliente_vali, welriza_habilitado from empresa"))
     End Sub
