@@ -123,9 +123,11 @@ Public Class frm_cad_estoque
             Rotina_Somar_Estoque()
             ' PrintPage reads the form fields, and Print raises it before returning, so the slip
             ' has to print before Rotina_Limpar_Estoque empties them.
-            ImpResumo = New PrintDocument
-            ImpResumo.Print()
-            Rotina_Limpar_Estoque()
+            If txt_id_produto.Text <> "" AndAlso CDbl(txt_quantidade.Text) > 0 AndAlso CDbl(txt_valor_unitario.Text) > 0 Then
+                ImpResumo = New PrintDocument
+                ImpResumo.Print()
+                Rotina_Limpar_Estoque()
+            End If
         ElseIf e.KeyCode = Keys.F3 Then
 
             TB = New ADODB.Recordset
@@ -139,8 +141,7 @@ Public Class frm_cad_estoque
                     MsgBox("Sem permissão para fazer essa operação.", MsgBoxStyle.Information, "Informação.")
                     Exit Sub
                 Else
-                    Rotina_Diminuir_Estoque()
-                    Rotina_Limpar_Estoque()
+                    bt_excluir_Click(bt_excluir, EventArgs.Empty)
                 End If
             End If
 
@@ -275,6 +276,7 @@ Public Class frm_cad_estoque
                 TB.MoveNext()   ' Next record in recordsets
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub cmb_descricao_produto_LostFocus(sender As Object, e As EventArgs) Handles cmb_descricao_produto.LostFocus
@@ -299,7 +301,10 @@ Public Class frm_cad_estoque
                 ' the removal ledger uses for valor_total.
                 txt_valor_unitario.Text = Format(TB.Fields("valor_venda").Value, "#0.00")
 
+            Else
+                txt_id_produto.Text = ""
             End If
+            TB.Close()
         End If
 
     End Sub
@@ -318,6 +323,7 @@ Public Class frm_cad_estoque
                 TB.MoveFirst()  ' Move to first record in recordset
                 txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
             End If
+            TB.Close()
         End If
 
     End Sub
