@@ -129,6 +129,7 @@ Public Class frm_cad_excluir_nf_entrada
             If TB.RecordCount > 0 Then
                 txt_id_fornecedor.Text = TB.Fields("id_fornecedor").Value
             Else
+                txt_id_fornecedor.Text = ""
                 MsgBox("Registro não encontrado.", MsgBoxStyle.Information + vbOKOnly, "Informação.")
                 cmb_fornecedor.Focus()
             End If
