@@ -72,6 +72,7 @@ Public Class frm_cad_familia
                     sql = "update familia set descricao_familia = '" & SqlTexto(txt_descricao.Text) & "', aparecer_app = '" & SqlTexto(cmb_aparecer_APP.Text) & "' where id_restaurante = '" & SqlTexto(vCodigoEmpresa) & "' and id_familia = '" & SqlTexto(txt_id_familia.Text) & "'"
                     ConexaoK.Execute(sql)
                 End If
+                TBK.Close()
 
             End If
         Catch
@@ -136,12 +137,21 @@ Public Class frm_cad_familia
             Else
                 txt_id_familia.Text = "000001" ''se nao houver registro, inicia por 000001
             End If
+            TB.Close()
             Call Salvar_Familia()
 
             ' Runs after the local insert so the new code is already in txt_id_familia.
             If chk_cadastrar_produto_welriza.Checked = True Then Call SalvarFamiliaWelriza()
         Else ''alteracao
-            Call Alterar_Familia()
+            TB = New ADODB.Recordset
+            TB.CursorLocation = 3
+            TB.Open("Select * from familia where id_familia = '" & SqlTexto(txt_id_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            If TB.RecordCount = 0 Then
+                Call Salvar_Familia()
+            Else
+                Call Alterar_Familia()
+            End If
+            TB.Close()
             If chk_cadastrar_produto_welriza.Checked = True Then Call SalvarFamiliaWelriza()
         End If
         ' Clears the form so the next save with an empty code counts as a new group.
@@ -170,6 +180,7 @@ Public Class frm_cad_familia
                 TB.MoveFirst()
                 Call Rotina_Atualizar_Familia()
             End If
+            TB.Close()
         End If
     End Sub
 
