@@ -1,11 +1,12 @@
 Public Class frm_cad_feriado
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim i As Integer
+        Dim falhas As Integer = 0
 
         For i = 0 To dbg_feriados.RowCount - 1
             ' Errors here do not stop the loop, so one bad date or cell does not abort the other
             ' rows.
-            On Error Resume Next
+            Try
             ' Rows with no reason are skipped, including the grid's blank new row.
             If dbg_feriados.Rows(i).Cells(1).Value <> "" Then
 
@@ -13,14 +14,20 @@ Public Class frm_cad_feriado
                 ' Backslashes are doubled before quotes because MySQL treats a backslash as an
                 ' escape; a reason ending in one would otherwise break the statement.
                 sql = "insert into feriado(data_feriado,motivo_feriado)" &
-                      " values ('" & Format(CDate(dbg_feriados.Rows(i).Cells(0).Value), "yyyy-MM-dd") & "','" & _
-                      Replace(Replace(CStr(dbg_feriados.Rows(i).Cells(1).Value), "\", "\\"), "'", "''") & "')"
+                      " select '" & Format(CDate(dbg_feriados.Rows(i).Cells(0).Value), "yyyy-MM-dd") & "','" & _
+                      Replace(Replace(CStr(dbg_feriados.Rows(i).Cells(1).Value), "\", "\\"), "'", "''") & "' from dual" & _
+                      " where not exists (select 1 from feriado where data_feriado = '" & Format(CDate(dbg_feriados.Rows(i).Cells(0).Value), "yyyy-MM-dd") & _
+                      "' and motivo_feriado = '" & Replace(Replace(CStr(dbg_feriados.Rows(i).Cells(1).Value), "\", "\\"), "'", "''") & "')"
 
                 Conexao.Execute(sql)
 
             End If
+            Catch
+                falhas += 1
+            End Try
 
         Next i
+        If falhas > 0 Then MsgBox("Não foi possível salvar " & falhas & " feriado(s).", vbExclamation, "Feriados")
       
     End Sub
 
@@ -69,6 +76,8 @@ Public Class frm_cad_feriado
             End While
 
         End If
+
+        TB.Close()
 
     End Sub
 
