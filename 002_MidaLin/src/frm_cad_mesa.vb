@@ -71,7 +71,7 @@ Public Class frm_cad_mesa
         Carregar_Status_Mesa()
     End Sub
     Private Sub Rotina_Gravar_Mesa()
-        If Not txt_mesa_inicial.Text = "" And Not txt_mesa_final.Text = "" Then
+        If Not txt_mesa_inicial.Text = "" And Not txt_mesa_final.Text = "" And Integer.TryParse(txt_mesa_inicial.Text, Nothing) And Integer.TryParse(txt_mesa_final.Text, Nothing) Then
 
             ' Inserts every code from the initial to the final one, inclusive, by advancing the
             ' initial text box itself. If the initial code is greater than the final one, nothing
@@ -144,6 +144,9 @@ Public Class frm_cad_mesa
         ' Clears the grid first so a reload does not append duplicate rows.
         dbg_status_mesa.Rows.Clear()
 
+        If TB IsNot Nothing AndAlso (TB.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then
+            TB.Close()
+        End If
         TB = New ADODB.Recordset
         ' A client-side cursor is used so that RecordCount holds the real row count.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
