@@ -100,7 +100,7 @@ Partial Class frm_cad_ncm
         Me.txt_descricao.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txt_descricao.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txt_descricao.Location = New System.Drawing.Point(315, 8)
-        Me.txt_descricao.MaxLength = 8
+        Me.txt_descricao.MaxLength = 32767
         Me.txt_descricao.Name = "txt_descricao"
         Me.txt_descricao.Size = New System.Drawing.Size(358, 21)
         Me.txt_descricao.TabIndex = 33
