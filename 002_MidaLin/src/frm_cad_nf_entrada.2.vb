@@ -155,6 +155,7 @@ Partial Public Class frm_cad_nf_entrada
                 txt_fornecedor.Text = TB.Fields("id_fornecedor").Value
             Else
                 MsgBox("Registro não encontrado.", vbInformation, "Informação.")
+                TB.Close()
                 ' Leaving here skips the duplicate check and keeps the previous supplier id.
                 Exit Sub
             End If
@@ -173,14 +174,18 @@ Partial Public Class frm_cad_nf_entrada
                     ' atualizar_form_nf_compra_a reads from it. It therefore has to run before TB
                     ' is reused.
                     atualizar_form_nf_compra_a()
+                    TB.Close()
                     Carregar_Grid_Produto()
                     ' Disabling both buttons makes the loaded invoice read-only, so it cannot be
                     ' saved a second time. If the user answers No, the buttons keep their earlier
                     ' state.
                     bt_salvar.Enabled = False
                     Button1.Enabled = False
+                Else
+                    TB.Close()
                 End If
             Else
+                TB.Close()
                 ' The buttons are enabled again only when this supplier has no invoice with this
                 ' number.
                 bt_salvar.Enabled = True
