@@ -147,6 +147,9 @@ Partial Public Class frm_cad_nf_entrada
         End If
         If CDbl(txt_vlr_unitario.Text) <> vValorAntigoProduto Then
             vPesquisa0 = MsgBox("O valor que esta sendo lançado é  MAIOR do que o VALOR DE CUSTO informado no CADASTRO DO PRODUTO.", vbQuestion + vbYesNo, "Informação.")
+            If vPesquisa0 = vbNo Then
+                txt_vlr_unitario.Text = CDbl(vValorAntigoProduto).ToString("#0.0000")
+            End If
 
         End If
         Calcular_Total_Produto()
@@ -258,7 +261,6 @@ Partial Public Class frm_cad_nf_entrada
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Gravar_Produto()
-        txt_cod_prod.Focus()
     End Sub
 
     ''' <summary>
@@ -314,6 +316,7 @@ Partial Public Class frm_cad_nf_entrada
         ' Clears the line fields first, then reloads the grid so the totals include the new line.
         Limpar_Form_B()
         Carregar_Grid_Produto()
+        txt_cod_prod.Focus()
 
     End Sub
 
@@ -390,12 +393,7 @@ Partial Public Class frm_cad_nf_entrada
         ' value. Without this, a reload would double them.
         txt_base_calculo_icms.Text = "0,00"
         txt_valor_icms.Text = "0,00"
-        txt_base_icms_subst.Text = "0,00"
-        txt_valor_icms_subst.Text = "0,00"
         txt_valor_total_prod.Text = "0,0000"
-        txt_valor_frete.Text = "0,00"
-        txt_valor_seguro.Text = "0,00"
-        txt_outras_despesas.Text = "0,00"
         txt_valor_total_ipi.Text = "0,00"
         txt_valor_total_nota.Text = "0,00"
         dbg_produtos.Rows.Clear()

@@ -99,8 +99,8 @@ Public Class NotaEntradaTests
     End Sub
 
     ' Os totais da nota: base do ICMS = soma dos itens; total = base + ICMS ST + frete + seguro + outras
-    ' despesas + IPI - desconto; excluir um item (duplo clique) refaz a soma dos itens (frete, seguro, despesas
-    ' e IPI voltam a zero; o desconto fica).
+    ' despesas + IPI - desconto; excluir um item (duplo clique) refaz a soma dos itens (o IPI volta à soma
+    ' dos itens; frete, seguro, despesas e desconto ficam).
     <Fact>
     Public Sub Total_da_nota_soma_frete_seguro_despesas_e_ipi_menos_desconto_e_refaz_ao_excluir_item()
         Dim nota = Lancar_Nota()
@@ -113,7 +113,7 @@ Public Class NotaEntradaTests
         Assert.Equal(52.0, CDbl(nota.txt_valor_total_nota.Text))
 
         Clicar_Duas_Vezes(nota.dbg_produtos, 1, 0)
-        Assert.Equal(18.0, CDbl(nota.txt_valor_total_nota.Text))
+        Assert.Equal(25.0, CDbl(nota.txt_valor_total_nota.Text))
         Assert.Equal("000002", Env.Sql("select id_produto from nf_compra_b"))
 
         Dialogs.Shown.Clear()
