@@ -137,11 +137,15 @@ Public Class frm_cad_permissao
                 TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' The id is compared as quoted text.
                 TBPESQ.Open("Select * from permissao where id_usuario = '" & TB.Fields("id_usuario").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-                ' With no permission row for the user, the boxes are left exactly as they were.
+                ' With no permission row for the user, every box is cleared.
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
                     Call Atualizar_Formulario()
+                Else
+                    Call Limpar_Formulario()
                 End If
+            Else
+                txt_usuario.Text = ""
             End If
         End If
     End Sub
