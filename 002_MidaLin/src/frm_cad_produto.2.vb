@@ -214,6 +214,7 @@ Partial Public Class frm_cad_produto
                         Criar_Comando(sql, dbg_categorias.Rows(i).Cells(2).Value, dbg_categorias.Rows(i).Cells(0).Value, txt_id_codigo.Text).Execute()
 
                     End If
+                    TBCategoria.Close()
 
                 End If
 

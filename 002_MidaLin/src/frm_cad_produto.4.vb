@@ -350,6 +350,7 @@ Partial Public Class frm_cad_produto
                                 ConexaoK.Execute(sql)
 
                             End If
+                            TBCategoria.Close()
 
                         End If
 
