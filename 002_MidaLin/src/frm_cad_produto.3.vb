@@ -117,6 +117,7 @@ Partial Public Class frm_cad_produto
                         sql = "update categoria_opcao_produto set gratuitos = '" & Sql_Texto(dbg_categorias.Rows(i).Cells(2).Value) & "' where id_categoria = '" & Sql_Texto(dbg_categorias.Rows(i).Cells(0).Value) & "' and id_produto = '" & Sql_Texto(txt_id_codigo.Text) & "'"
                         Conexao.Execute(sql)
                     End If
+                    TBCategoria.Close()
                 End If
             Next
         End If
