@@ -34,7 +34,7 @@ Partial Public Class frm_cad_produto
         cmb_desc_sit_icms.Text = TB.Fields("descricao_origem_icms").Value
         txt_id_ST.Text = TB.Fields("id_st").Value
         cmb_desc_ST.Text = TB.Fields("descricao_st").Value
-        txt_aliq_icms.Text = TB.Fields("aliq_icms").Value
+        txt_aliq_icms.Text = Format(TB.Fields("aliq_icms").Value, "#0.00")
         txt_letra_aliquota.Text = TB.Fields("letra_aliquota").Value
         txt_descricao_completa.Text = TB.Fields("descricao_completa").Value
         cmb_produto_comodato.Text = TB.Fields("produto_comodato").Value
@@ -79,32 +79,32 @@ Partial Public Class frm_cad_produto
         txt_perc_cofins.Text = Format(TB.Fields("perc_cofins").Value, "#0.00")
         txt_tempo_de_preparo.Text = TB.Fields("tempo_de_preparo").Value
         ' Only the exact text "Sim" checks the box. Any other stored value leaves it unchecked.
-        If TB.Fields("tp_adic_mis").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_mis").Value) = "Sim" Then
             chk_tp_adic_mis.Checked = True
         Else
             chk_tp_adic_mis.Checked = False
         End If
-        If TB.Fields("tp_adic_gua").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_gua").Value) = "Sim" Then
             chk_tp_adic_gua.Checked = True
         Else
             chk_tp_adic_gua.Checked = False
         End If
-        If TB.Fields("tp_adic_adi").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_adi").Value) = "Sim" Then
             chk_tp_adic_adi.Checked = True
         Else
             chk_tp_adic_adi.Checked = False
         End If
-        If TB.Fields("tp_adic_pon").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_pon").Value) = "Sim" Then
             chk_tp_adic_pon.Checked = True
         Else
             chk_tp_adic_pon.Checked = False
         End If
-        If TB.Fields("tp_adic_out").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_out").Value) = "Sim" Then
             chk_tp_adic_out.Checked = True
         Else
             chk_tp_adic_out.Checked = False
         End If
-        If TB.Fields("tp_adic_opc").Value = "Sim" Then
+        If Convert.ToString(TB.Fields("tp_adic_opc").Value) = "Sim" Then
             chk_tp_adic_opc.Checked = True
         Else
             chk_tp_adic_opc.Checked = False
@@ -142,7 +142,7 @@ Partial Public Class frm_cad_produto
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from categoria_opcao order by id_categoria", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If TB.RecordCount > 0 Then
+        If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
                 On Error Resume Next
@@ -187,7 +187,7 @@ Partial Public Class frm_cad_produto
         If txt_valor_custo.Text <> "" Then
             ' The implicit String to Double conversion follows the current culture. The "0,00"
             ' default below assumes a comma decimal separator.
-            Dim n As Double = txt_valor_custo.Text
+            Dim n As Double = If(IsNumeric(txt_valor_custo.Text), CDbl(txt_valor_custo.Text), 0)
             txt_valor_custo.Text = n.ToString("#0.00")
         Else
             txt_valor_custo.Text = "0,00"
@@ -353,12 +353,12 @@ Partial Public Class frm_cad_produto
         End If
     End Sub
     ''' <summary>
-    ''' Assigning Text here raises TextChanged again. The second pass reformats an already formatted
-    ''' value to the same string, so it settles.
+    ''' The value is formatted once the box loses focus, so typing is not rewritten on each
+    ''' keystroke.
     ''' </summary>
-    Private Sub txt_aliq_icms_TextChanged(sender As Object, e As EventArgs) Handles txt_aliq_icms.TextChanged
+    Private Sub txt_aliq_icms_LostFocus(sender As Object, e As EventArgs) Handles txt_aliq_icms.LostFocus
         If txt_aliq_icms.Text <> "" Then
-            Dim n As Double = txt_aliq_icms.Text
+            Dim n As Double = If(IsNumeric(txt_aliq_icms.Text), CDbl(txt_aliq_icms.Text), 0)
             txt_aliq_icms.Text = n.ToString("#0.00")
         Else
             txt_aliq_icms.Text = "0,00"
