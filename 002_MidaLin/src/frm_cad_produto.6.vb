@@ -207,7 +207,9 @@ Partial Public Class frm_cad_produto
     End Sub
     Private Sub txt_quantidade_LostFocus(sender As Object, e As EventArgs) Handles txt_quantidade.LostFocus
         ' Line total is quantity times unit cost. For example, 2,5 × 4,00 gives 10,00.
-        txt_valor_total.Text = Format((CDbl(txt_quantidade.Text) * CDbl(txt_valor_unitario.Text)), "#0.00")
+        If txt_quantidade.Text <> "" Then
+            txt_valor_total.Text = Format((CDbl(txt_quantidade.Text) * CDbl(txt_valor_unitario.Text)), "#0.00")
+        End If
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         If txt_id_codigo.Text <> "" Then
