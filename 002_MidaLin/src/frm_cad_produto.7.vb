@@ -32,9 +32,9 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_iva_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_iva.LostFocus
         If txt_perc_iva.Text <> "" Then
             Dim Valor As Double
-            ' The implicit String-to-Double conversion uses the current culture. Text that is not
-            ' a number throws here.
-            Valor = txt_perc_iva.Text
+            ' Double.TryParse uses the current culture. Text that is not a number leaves zero
+            ' here.
+            Double.TryParse(txt_perc_iva.Text, Valor)
 
             ' "#0.00" always keeps one integer digit and two decimals, so 0.5 becomes "0,50" under
             ' a comma-decimal culture. The separator follows the current culture.
@@ -50,7 +50,7 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_red_icms_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_red_icms.LostFocus
         If txt_perc_red_icms.Text <> "" Then
             Dim Valor As Double
-            Valor = txt_perc_red_icms.Text
+            Double.TryParse(txt_perc_red_icms.Text, Valor)
             txt_perc_red_icms.Text = Valor.ToString("#0.00")
         Else
             txt_perc_red_icms.Text = "0,00"
@@ -60,7 +60,7 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_ipi_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_ipi.LostFocus
         If txt_perc_ipi.Text <> "" Then
             Dim Valor As Double
-            Valor = txt_perc_ipi.Text
+            Double.TryParse(txt_perc_ipi.Text, Valor)
             txt_perc_ipi.Text = Valor.ToString("#0.00")
         Else
             txt_perc_ipi.Text = "0,00"
@@ -70,7 +70,7 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_pis_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_pis.LostFocus
         If txt_perc_pis.Text <> "" Then
             Dim Valor As Double
-            Valor = txt_perc_pis.Text
+            Double.TryParse(txt_perc_pis.Text, Valor)
             txt_perc_pis.Text = Valor.ToString("#0.00")
         Else
             txt_perc_pis.Text = "0,00"
@@ -80,7 +80,7 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_cofins_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_perc_cofins.LostFocus
         If txt_perc_cofins.Text <> "" Then
             Dim Valor As Double
-            Valor = txt_perc_cofins.Text
+            Double.TryParse(txt_perc_cofins.Text, Valor)
             txt_perc_cofins.Text = Valor.ToString("#0.00")
         Else
             txt_perc_cofins.Text = "0,00"
