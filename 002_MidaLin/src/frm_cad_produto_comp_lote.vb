@@ -31,6 +31,7 @@ Public Class frm_cad_produto_comp_lote
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
 #End Region
@@ -69,6 +70,7 @@ Public Class frm_cad_produto_comp_lote
                 ' If several families share a description, the first row returned supplies the id.
                 txt_id_familia.Text = TB.Fields("id_familia").Value
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -87,6 +89,13 @@ Public Class frm_cad_produto_comp_lote
         Return Replace(Replace(CStr(Valor), "\", "\\"), "'", "''")
     End Function
 
+    Private Function Valor_Numerico(ByVal Valor As Object) As Double
+        Dim Resultado As Double
+        If Valor Is Nothing OrElse IsDBNull(Valor) Then Return 0
+        Double.TryParse(CStr(Valor), Resultado)
+        Return Resultado
+    End Function
+
     Private Sub bt_salvar_Click(sender As Object, e As EventArgs) Handles bt_salvar.Click
         ' Unlike F2, the button also refreshes the product form's grid and closes this screen.
         Rotina_Salvar()
@@ -97,6 +106,8 @@ Public Class frm_cad_produto_comp_lote
     Private Sub Rotina_Salvar()
         ' The current composition of the product being edited is deleted first, so the grid
         ' replaces it entirely and rows left at zero are not kept.
+        dbg_produto_composicao.EndEdit()
+        dbg_produto_composicao_CellEnter(dbg_produto_composicao, Nothing)
         sql = "delete from composicao_produto where id_produto = '" & Texto_Sql(frm_cad_produto.txt_id_codigo.Text) & "'"
         Conexao.Execute(sql)
         Dim Qui As Integer
@@ -138,6 +149,7 @@ Public Class frm_cad_produto_comp_lote
                     TB.MoveNext()
                 End While
             End If
+            TB.Close()
         End If
     End Sub
 
@@ -146,7 +158,7 @@ Public Class frm_cad_produto_comp_lote
         For Qui = 0 To dbg_produto_composicao.RowCount - 1
             ' Every row's total is recomputed whenever any cell is entered, so a typed quantity
             ' counts only once focus moves to another cell. Example: 2,00 × 4,50 gives 9,00.
-            dbg_produto_composicao.Rows(Qui).Cells(5).Value = Format(CDbl(dbg_produto_composicao.Rows(Qui).Cells(3).Value) * CDbl(dbg_produto_composicao.Rows(Qui).Cells(4).Value), "#0.00")
+            dbg_produto_composicao.Rows(Qui).Cells(5).Value = Format(Valor_Numerico(dbg_produto_composicao.Rows(Qui).Cells(3).Value) * Valor_Numerico(dbg_produto_composicao.Rows(Qui).Cells(4).Value), "#0.00")
         Next
         Calcular_Total()
     End Sub
