@@ -35,7 +35,7 @@ Public Class frm_cad_produto_import_imposto
         dt.Columns.Add("3", Type.GetType("System.String"))
         dt.Columns.Add("4", Type.GetType("System.String"))
 
-        Dim sr As New StreamReader(Me.txt_arquivo.Text)
+        Using sr As New StreamReader(Me.txt_arquivo.Text)
 
         ' Peek returns -1 at end of file, so an empty file gives an empty grid.
         Do Until sr.Peek() = -1
@@ -48,6 +48,7 @@ Public Class frm_cad_produto_import_imposto
             dt.Rows.Add(row)
 
         Loop
+        End Using
 
         Me.dbg_itens.DataSource = (dt)
 
@@ -61,6 +62,7 @@ Public Class frm_cad_produto_import_imposto
         CaXL.Title = "Abrir como"
         CaXL.FileName = "Nome do arquivo"
         Dim resultado As DialogResult = CaXL.ShowDialog()
+        If resultado <> DialogResult.OK Then Exit Sub
         Dim arquivo As StreamReader
         Dim arq As String = CaXL.FileName
         Me.txt_arquivo.Text = arq
@@ -84,7 +86,7 @@ Public Class frm_cad_produto_import_imposto
                 Dim id_produto As String = Me.dbg_itens.Rows(r).Cells(0).Value.ToString.PadLeft(6, "0")
                 ' Example: "8471.30.12" becomes "84713012".
                 Dim NCM As String = Replace(Me.dbg_itens.Rows(r).Cells(2).Value.ToString, ".", "")
-                Dim id_cfop As String = Me.dbg_itens.Rows(r).Cells(3).Value
+                Dim id_cfop As String = Convert.ToString(Me.dbg_itens.Rows(r).Cells(3).Value)
                 Dim descricao_cfop As String
                 Dim id_origem_icms As String = "0"
                 Dim descricao_origem_icms As String = "0 - Nacional, exceto as indicadas nos códigos 3, 4, 5 e 8"
