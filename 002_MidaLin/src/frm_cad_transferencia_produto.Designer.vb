@@ -195,7 +195,7 @@ Partial Class frm_cad_transferencia_produto
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(88, 16)
         Me.Label3.TabIndex = 5
-        Me.Label3.Text = "Referencia 2"
+        Me.Label3.Text = "Referencia 1"
         '
         'Label7
         '
