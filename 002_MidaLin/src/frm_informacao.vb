@@ -49,6 +49,8 @@ Public Class frm_informacao
 
         End If
 
+        TB.Close()
+
         MsgBox("Fim do processo")
 
     End Sub
