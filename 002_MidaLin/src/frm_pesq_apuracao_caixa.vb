@@ -40,21 +40,22 @@ Public Class frm_pesq_apuracao_caixa
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
         TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
+        Dim sf As New StringFormat
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
-            e.Graphics.DrawString(TBPESQ.Fields("razao_social").Value, fb, Brushes.Black, 3, 5, New StringFormat)
+            e.Graphics.DrawString(TBPESQ.Fields("razao_social").Value, fb, Brushes.Black, 3, 5, sf)
         End If
         TBPESQ.Close()
 
 
-        e.Graphics.DrawString("RECEBIMENTOS POR DIA", rb, Brushes.Black, 3, 30, New StringFormat)  ' escreve o cabeçalho para a receita 
+        e.Graphics.DrawString("RECEBIMENTOS POR DIA", rb, Brushes.Black, 3, 30, sf)  ' escreve o cabeçalho para a receita 
 
         ' Column titles sit at y = 55 and rows start at 80, 17 apart; the third row (X = 2) lands
         ' at 80 + 34 = 114.
         Dim y As Integer = 55
 
-        e.Graphics.DrawString("Data", rb, Brushes.Black, 0, y, New StringFormat)
-        e.Graphics.DrawString("Valor", rb, Brushes.Black, 90, y, New StringFormat)
+        e.Graphics.DrawString("Data", rb, Brushes.Black, 0, y, sf)
+        e.Graphics.DrawString("Valor", rb, Brushes.Black, 90, y, sf)
 
         y += 25
 
@@ -62,12 +63,16 @@ Public Class frm_pesq_apuracao_caixa
         ' blank date.
         For X = 0 To dbg_apura_caixa.RowCount - 1
 
-            e.Graphics.DrawString(dbg_apura_caixa.Rows(X).Cells(2).Value, rb, Brushes.Black, 0, y, New StringFormat)
-            e.Graphics.DrawString(dbg_apura_caixa.Rows(X).Cells(5).Value, rb, Brushes.Black, 90, y, New StringFormat)
+            e.Graphics.DrawString(dbg_apura_caixa.Rows(X).Cells(2).Value, rb, Brushes.Black, 0, y, sf)
+            e.Graphics.DrawString(dbg_apura_caixa.Rows(X).Cells(5).Value, rb, Brushes.Black, 90, y, sf)
             y += 17
         Next
         ' Only one page is ever printed, however many rows the grid holds.
         e.HasMorePages = False
+        sf.Dispose()
+        pnC.Dispose()
+        rb.Dispose()
+        fb.Dispose()
     End Sub
 
     Private Sub frm_pesq_apuracao_caixa_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -241,6 +246,7 @@ Public Class frm_pesq_apuracao_caixa
             lbl_valor_total.Text = Format(t_total, "currency")
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
@@ -309,9 +315,11 @@ Public Class frm_pesq_apuracao_caixa
                 ' cmb_impressora_caixa, overwriting it.
                 File.Copy(vPesquisa, cmb_impressora_caixa.Text, True)
 
-            Catch
-                ' Every copy failure shows this same message.
+            Catch ex As FileNotFoundException
+                ' A missing source file shows this message; other failures show their own error.
                 MsgBox("Não foi informado nenhum arquivo para reimpressão.")
+            Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
         End If
