@@ -141,6 +141,7 @@ Public Class frm_pesq_apuracao_caixa_detalhado
             ' server-side cursor can report -1.
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TBPESQ.Open("Select * from caixa where id_caixa = '" & CDbl(lbl_id_caixa.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            Try
             ' The spacer and totals rows are only added when the session has at least one record.
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
@@ -257,6 +258,9 @@ Public Class frm_pesq_apuracao_caixa_detalhado
                     dbg_grid_detalhado.Rows.Add(row2)
                 End If
             End If
+            Finally
+                TBPESQ.Close()
+            End Try
         End If
     End Sub
 
