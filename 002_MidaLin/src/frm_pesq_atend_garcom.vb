@@ -56,8 +56,9 @@ Public Class frm_pesq_atend_garcom
                         TBPESQ.MoveNext()
                     Loop
                 End If
+                TBPESQ.Close()
                 Dim row As New DataGridViewRow
-                ' From here to the end of the procedure, a runtime error moves on to the next
+                ' From here until the row is added, a runtime error moves on to the next
                 ' statement, so a failing field leaves its cell empty.
                 On Error Resume Next
                 row.CreateCells(dbg_resultado)
@@ -72,9 +73,11 @@ Public Class frm_pesq_atend_garcom
                     row.Cells(4).Value = "0,00"
                 End If
                 dbg_resultado.Rows.Add(row)
+                On Error GoTo 0
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub Rotina_Limpar_Pesquisa()
@@ -121,6 +124,7 @@ Public Class frm_pesq_atend_garcom
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_limpar_Click(sender As Object, e As EventArgs) Handles bt_limpar.Click
