@@ -67,6 +67,7 @@ Public Class frm_pesq_avaliacao
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
         lbl_uma.Text = contarum
         lbl_duas.Text = contardois
         lbl_tres.Text = contartres
