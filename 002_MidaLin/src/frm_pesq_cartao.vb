@@ -59,6 +59,7 @@ Public Class frm_pesq_cartao
                 lbl_taxa.Text = Format(TB.Fields("taxa_Credito_outros").Value, "#0.00")
             End If
         End If
+        TB.Close()
     End Sub
 
     Private Sub cmb_cartao_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_cartao.SelectedIndexChanged
@@ -145,6 +146,7 @@ Public Class frm_pesq_cartao
         ' Cleared after display so the next search starts from zero. With no records the labels
         ' keep the 0,00 set above.
         vValor_Total_Bruto = 0
+        TB.Close()
     End Sub
 
     Private Sub frm_pesq_cartao_Load(sender As Object, e As EventArgs) Handles Me.Load
