@@ -73,6 +73,7 @@ Public Class frm_pesq_cliente
                     TB.MoveNext()
                 End While
             End If
+            TB.Close()
 
         End If
 
