@@ -14,6 +14,7 @@ Public Class frm_pesq_comanda_por_nome
         ' The grid is cleared first so each keystroke replaces the results instead of appending to
         ' them.
         dbg_pesquisa.Rows.Clear()
+        If TB IsNot Nothing AndAlso (TB.State And ADODB.ObjectStateEnum.adStateOpen) = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
 
         If chk_procurar_por_cliente.Checked = False Then
 
@@ -113,6 +114,7 @@ Public Class frm_pesq_comanda_por_nome
         dbg_pesquisa.Rows.Clear()
         If chk_procurar_por_cliente.Checked = True Then
             Me.txt_nome.Text = ""
+            dbg_pesquisa.Rows.Clear()
 
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -135,6 +137,7 @@ Public Class frm_pesq_comanda_por_nome
         Else
             ' Clearing text that is not already empty raises TextChanged, which refills the grid
             ' from mesa.
+            If Me.txt_nome.Text = "" Then txt_nome_TextChanged(Me.txt_nome, EventArgs.Empty)
             Me.txt_nome.Text = ""
         End If
     End Sub
