@@ -60,6 +60,7 @@ Public Class frm_pesq_cupom
                     .MoveNext()
                 End While
             End If
+            .Close()
         End With
     End Sub
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
