@@ -8,6 +8,7 @@ Public Class frm_pesq_entrega
     ''' ImpPesquisa_PrintPage through its Handles clause.
     ''' </summary>
     Private WithEvents ImpPesquisa As PrintDocument
+    Private vLinhaImp As Integer
     ''' <summary>
     ''' KeyPreview is set on the form, so these keys reach it even while a child control has focus.
     ''' They match the button captions: Esc closes, F4 searches, F5 prints.
@@ -30,12 +31,13 @@ Public Class frm_pesq_entrega
     Private Sub Imprimir()
         'Imprime Relatório de Pesquisa
         ImpPesquisa = New PrintDocument()
+        vLinhaImp = 0
         ImpPesquisa.Print()
     End Sub
 
     ''' <summary>
-    ''' The whole report is drawn in this single call at fixed Y positions. HasMorePages is False,
-    ''' so printing always ends after this page.
+    ''' Each page is drawn at fixed Y positions. When a page is full, HasMorePages is set and the
+    ''' next call continues from vLinhaImp; the last page ends with HasMorePages False.
     ''' </summary>
     Private Sub ImpPesquisa_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles ImpPesquisa.PrintPage
         Dim Fonte1 As Font = New Drawing.Font("Arial", 12, FontStyle.Bold)
@@ -69,13 +71,28 @@ Public Class frm_pesq_entrega
         vContador = 150
 
         ' Only grid columns 0, 1, 3 and 4 are printed: date, phone, fee and order value.
-        For vlinha As Integer = 0 To dbg_pesquisa.RowCount - 1
-            e.Graphics.DrawString(dbg_pesquisa.Rows(vlinha).Cells(0).Value, Fonte, Brushes.Black, 0, vContador, New StringFormat)
-            e.Graphics.DrawString(dbg_pesquisa.Rows(vlinha).Cells(1).Value, Fonte, Brushes.Black, 85, vContador, New StringFormat)
-            e.Graphics.DrawString(dbg_pesquisa.Rows(vlinha).Cells(3).Value, Fonte, Brushes.Black, 200, vContador, New StringFormat)
-            e.Graphics.DrawString(dbg_pesquisa.Rows(vlinha).Cells(4).Value, Fonte, Brushes.Black, 260, vContador, New StringFormat)
+        Do While vLinhaImp < dbg_pesquisa.RowCount
+            If vContador > 150 AndAlso vContador + 25 > e.MarginBounds.Bottom Then
+                Fonte1.Dispose()
+                Fonte.Dispose()
+                e.HasMorePages = True
+                Exit Sub
+            End If
+            e.Graphics.DrawString(dbg_pesquisa.Rows(vLinhaImp).Cells(0).Value, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString(dbg_pesquisa.Rows(vLinhaImp).Cells(1).Value, Fonte, Brushes.Black, 85, vContador, New StringFormat)
+            e.Graphics.DrawString(dbg_pesquisa.Rows(vLinhaImp).Cells(3).Value, Fonte, Brushes.Black, 200, vContador, New StringFormat)
+            e.Graphics.DrawString(dbg_pesquisa.Rows(vLinhaImp).Cells(4).Value, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
-        Next
+            vLinhaImp = vLinhaImp + 1
+        Loop
+
+        ' The summary takes up to twelve lines of 25.
+        If vContador > 150 AndAlso vContador + 12 * 25 > e.MarginBounds.Bottom Then
+            Fonte1.Dispose()
+            Fonte.Dispose()
+            e.HasMorePages = True
+            Exit Sub
+        End If
 
         e.Graphics.DrawString("Quantidade de entregas realizadas: " & lbl_quantidade_entrega.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
         vContador = vContador + 25
@@ -89,49 +106,51 @@ Public Class frm_pesq_entrega
         ' A payment line is printed only when its total is above zero. The label text is parsed
         ' back with CDbl, so it must stay parseable in the current culture.
         If CDbl(txt_valor_dinheiro.Text) > 0 Then
-            e.Graphics.DrawString("Total em Dinheiro " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em Dinheiro ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_dinheiro.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_cheque.Text) > 0 Then
-            e.Graphics.DrawString("Total em Cheque " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em Cheque ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_cheque.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_cartao_debito.Text) > 0 Then
-            e.Graphics.DrawString("Total em Cartão de Débito " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em Cartão de Débito ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_cartao_debito.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_cartao_credito.Text) > 0 Then
-            e.Graphics.DrawString("Total em Cartão de Crédito " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em Cartão de Crédito ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_cartao_credito.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_ticket.Text) > 0 Then
-            e.Graphics.DrawString("Total em Ticket " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em Ticket ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_ticket.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_app_delivery.Text) > 0 Then
-            e.Graphics.DrawString("Total em APP " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total em APP ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_app_delivery.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         If CDbl(txt_valor_assina.Text) > 0 Then
-            e.Graphics.DrawString("Total Assina " & lbl_total_geral.Text, Fonte, Brushes.Black, 0, vContador, New StringFormat)
+            e.Graphics.DrawString("Total Assina ", Fonte, Brushes.Black, 0, vContador, New StringFormat)
             e.Graphics.DrawString(txt_valor_assina.Text, Fonte, Brushes.Black, 260, vContador, New StringFormat)
             vContador = vContador + 25
         End If
 
         e.Graphics.DrawString("Fim", Fonte, Brushes.Black, 0, vContador, New StringFormat)
         e.HasMorePages = False
+        Fonte1.Dispose()
+        Fonte.Dispose()
     End Sub
 
     Private Sub frm_pesq_entrega_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -224,7 +243,7 @@ Public Class frm_pesq_entrega
                 Do While Not TB.EOF
 
                     NovaLinha = New DataGridViewRow
-                    On Error Resume Next
+                    On Error GoTo TrataErro
                     NovaLinha.CreateCells(dbg_pesquisa)
                     NovaLinha.Cells(0).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy")
                     NovaLinha.Cells(1).Value = TB.Fields("telefone").Value
@@ -274,6 +293,9 @@ Public Class frm_pesq_entrega
                 Loop
             End If
         End If
+        Exit Sub
+TrataErro:
+        MsgBox("Erro ao carregar as entregas: " & Err.Description, vbExclamation, "Atenção.")
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
