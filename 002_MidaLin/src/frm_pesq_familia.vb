@@ -71,9 +71,12 @@ Public Class frm_pesq_familia
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBPESQ.Open(cmdPesq, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                Dim vEncontrado As Boolean = False
+                vEncontrado = TBPESQ.RecordCount > 0
+                TBPESQ.Close()
                 ' Image 0 marks a group found for vCodigoEmpresa through ConexaoK; image 1 marks
                 ' one not found.
-                If TBPESQ.RecordCount > 0 Then
+                If vEncontrado Then
                     Row.Cells(3).Value = ImageList1.Images(0)
                 Else
                     Row.Cells(3).Value = ImageList1.Images(1)
@@ -85,6 +88,7 @@ Public Class frm_pesq_familia
             Loop
 
         End If
+        TB.Close()
 
     End Sub
 
