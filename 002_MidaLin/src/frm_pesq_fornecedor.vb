@@ -30,18 +30,18 @@ Public Class frm_pesq_fornecedor
     Private Sub Carregar_Grid_Pesquisa()
         ' Clearing first keeps each reload from appending to the previous results.
         dbg_pesq_fornecedor.Rows.Clear()
+        If TB IsNot Nothing AndAlso TB.State <> ObjectStateEnum.adStateClosed Then TB.Close()
         TB = New Recordset
         ' A client-side cursor makes RecordCount return the real row count, so the check below can
         ' be trusted.
         TB.CursorLocation = CursorLocationEnum.adUseClient
         Dim cmd As New Command
         cmd.ActiveConnection = Conexao
-        ' Suppliers whose name sorts at or after the typed text are listed; empty text matches
+        ' Suppliers whose name contains the typed text are listed in name order; empty text matches
         ' every non-null name.
-        cmd.CommandText = "Select * from fornecedor where razao_social >= ?"
-        ' Size is kept at least 1 so an empty search box still builds a valid parameter: empty
-        ' text gives size 1, "Acme" gives 4.
-        cmd.Parameters.Append(cmd.CreateParameter("razao_social", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Math.Max(1, Len(Me.txt_pesquisa.Text)), Me.txt_pesquisa.Text))
+        cmd.CommandText = "Select * from fornecedor where razao_social like ? order by razao_social"
+        ' Size covers the text plus the two wildcards: empty text gives size 2, "Acme" gives 6.
+        cmd.Parameters.Append(cmd.CreateParameter("razao_social", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, Len(Me.txt_pesquisa.Text) + 2, "%" & Me.txt_pesquisa.Text & "%"))
         TB.Open(cmd, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
