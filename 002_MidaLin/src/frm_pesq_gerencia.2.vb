@@ -137,6 +137,7 @@ Partial Public Class frm_pesq_gerencia
             Loop
 
         End If
+        TB.Close()
 
         ' The index order here must match Qtd_Horas below, because DataBindXY pairs the two arrays
         ' position by position.
@@ -215,6 +216,7 @@ Partial Public Class frm_pesq_gerencia
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
     ''' <summary>
@@ -228,9 +230,6 @@ Partial Public Class frm_pesq_gerencia
         Dim vMelhor_Dia, vPior_Dia As Double
         Dim vNome_Pior, vNome_Melhor As String
 
-        ' From here to the end of the method, any line that raises an error is skipped and the
-        ' next line runs, so a failure does not stop the labels from being drawn.
-        On Error Resume Next
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from comanda_a where data_emissao >= '" & Format(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data_emissao <= '" & Format(dt_data_final.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -266,6 +265,7 @@ Partial Public Class frm_pesq_gerencia
         vSOMA_TOTAL = vDomingo + vSegunda + vTerca + vQuarta + vQuinta + vSexta + vSabado
 
         'CALCULAR O PERCENTUAL DE VENDAS POR DIA
+        If vSOMA_TOTAL > 0 Then
         vPercentual_domingo = Format(vDomingo / vSOMA_TOTAL * 100, "#0.00")
         ' Format rounds to two decimals and the resulting text is turned back into a Double, so
         ' each percentage carries at most two decimals.
@@ -275,6 +275,7 @@ Partial Public Class frm_pesq_gerencia
         vPercentual_Quinta = Format(vQuinta / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Sexta = Format(vSexta / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Sabado = Format(vSabado / vSOMA_TOTAL * 100, "#0.00")
+        End If
 
 
         lbl_segunda.Text = " Segunda (" & vPercentual_Segunda & "%)"
@@ -326,6 +327,7 @@ Partial Public Class frm_pesq_gerencia
         ' Both trackers start at 0, so a day is only picked as highest if its share is above zero.
         vMelhor_Dia = 0
         vPior_Dia = 0
+        If vSOMA_TOTAL > 0 Then
         vPercentual_domingo = Format(vDomingo / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Segunda = Format(vSegunda / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Terca = Format(vTerca / vSOMA_TOTAL * 100, "#0.00")
@@ -333,6 +335,7 @@ Partial Public Class frm_pesq_gerencia
         vPercentual_Quinta = Format(vQuinta / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Sexta = Format(vSexta / vSOMA_TOTAL * 100, "#0.00")
         vPercentual_Sabado = Format(vSabado / vSOMA_TOTAL * 100, "#0.00")
+        End If
 
         ' Strict greater-than keeps the earliest day, from Domingo to Sabado, when shares tie.
         ' After this chain vNome_Pior holds the day with the highest share.
@@ -373,9 +376,9 @@ Partial Public Class frm_pesq_gerencia
 
         ' The first check sets the Domingo share as the starting point, and the strict less-than
         ' checks that follow move to any lower day. vNome_Melhor ends holding the lowest day, the
-        ' earliest one on ties. If Domingo's share is 0, no later day is below it, so vNome_Melhor
-        ' stays unset and no label turns red.
-        If vPior_Dia < vPercentual_domingo Then
+        ' earliest one on ties. If Domingo's share is 0, no later day is below it, so Domingo
+        ' stays the lowest and turns red.
+        If vPior_Dia <= vPercentual_domingo Then
             vPior_Dia = vPercentual_domingo
             vNome_Melhor = "Domingo"
         End If
@@ -494,6 +497,7 @@ Partial Public Class frm_pesq_gerencia
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     ''' <summary>
     ''' Totals every open receivable. Unlike the other totals, this query has no date filter, so the
@@ -512,6 +516,7 @@ Partial Public Class frm_pesq_gerencia
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     ''' <summary>
     ''' Totals open payables due inside the range, bounds included, and appends one row per payable
@@ -540,5 +545,6 @@ Partial Public Class frm_pesq_gerencia
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 End Class
