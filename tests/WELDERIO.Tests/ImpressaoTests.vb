@@ -96,7 +96,7 @@ Public Class ImpressaoTests
     <Fact>
     Public Sub Extrato_do_cancelamento_na_impressora_instalada()
         Dim c As New Caixa
-        c.VendaAutorizada()
+        Dim venda = c.VendaAutorizada()
         Dim canc As New TelmeTo.CancelaUltimaVenda
         canc.CancelarUltimaVenda("12345678", "16716114000172", "SGR-SAT", "001", "12345678909", c.Pasta & "\Aprovados", 0)
 
@@ -105,5 +105,8 @@ Public Class ImpressaoTests
         Assert.Contains("CANCELAMENTO", texto)
         Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 31.00", texto)
         Assert.Contains(ChaveAgrupada(canc.RETORNO.chaveConsulta), texto)
+        ' The cancelled sale's section gets its QR code too.
+        Dim codigos = Directory.GetFiles(c.Pasta, "imagem-*.png").Select(Function(f) New ZXing.BarcodeReader().Decode(New Bitmap(f))).ToList()
+        Assert.Contains(codigos, Function(r) r IsNot Nothing AndAlso r.BarcodeFormat = ZXing.BarcodeFormat.QR_CODE AndAlso r.Text.StartsWith(venda.RETORNO.chaveConsulta & "|"))
     End Sub
 End Class
