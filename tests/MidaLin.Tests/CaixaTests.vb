@@ -858,6 +858,41 @@ Public Class CaixaTests
     End Sub
 
     <Fact>
+    Public Sub Sangria_por_outro_motivo_e_a_fornecedor_apos_faltar_o_motivo()
+        Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Distribuidora')")
+        Dim caixa = Abrir_Caixa()
+
+        ' A free reason, on "outros" picked after the supplier option.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.opt_fornecedor.Checked = True
+                                              saida.opt_outros.Checked = True
+                                              saida.cmb_motivo_sangria.Text = "Troco do motoboy"
+                                              saida.txt_valor_sangria.Text = "10"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+        ' The amount stays when the reason is missing, and the supplier is found on the next save.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.opt_fornecedor.Checked = True
+                                              saida.txt_valor_sangria.Text = "12,5"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                              saida.cmb_motivo_sangria.Text = "Distribuidora"
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+
+        Assert.Equal({"Informe o motivo da sangria."}, Dialogs.Shown.Skip(1))
+        Assert.Equal("10.00" & vbTab & "Troco do motoboy" & vbLf & "12.50" & vbTab & "Distribuidora",
+                     Env.Sql("select valor_sangria, observacao from caixa where id_caixa = '000000001' and valor_sangria > 0"))
+        Assert.Equal("Distribuidora" & vbTab & "12.50" & vbTab & "fo" & vbTab & "000001",
+                     Env.Sql("select desc_despesa, valor, tipo_despesa, id_despesa from movimento_despesa"))
+    End Sub
+
+    <Fact>
     Public Sub Conferir_o_caixa_e_os_recebimentos_no_meio_do_turno()
         Dim caixa = Abrir_Caixa("100,00")
         Lancar(caixa, "1", "1", "2")
