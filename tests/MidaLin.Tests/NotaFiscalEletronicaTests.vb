@@ -62,6 +62,23 @@ Public Class NotaFiscalEletronicaTests
     End Sub
 
     <Fact>
+    Public Sub Cliente_sem_email_esvazia_o_campo_e_sua_uf_nao_muda_as_da_transportadora_e_do_veiculo()
+        Env.Sql("insert into cliente(id_cliente, razao_social, endereco, numero, bairro, cidade, uf, cep, telefone_1, cnpj_cpf, ie_rg, email, consumidor_final) values " &
+                "('000003', 'Bar Estrela', 'Rua D', '30', 'Centro', 'Rio de Janeiro', 'RJ', '20000000', '6734220000', '11222333000181', '789', NULL, 'Sim')")
+        Menu_do_Master().NotaFiscalEletrônicaToolStripMenuItem.PerformClick()
+        Dim nfe = Forms.Frm_cad_nfe
+        nfe.cmb_tipo_emissao.SelectedItem = "1 - Saída"
+        Dim transportadora = nfe.cmb_uf_transportadora.Text
+
+        nfe.cmb_cliente.SelectedItem = "Mercado Sol"
+        nfe.cmb_cliente.SelectedItem = "Bar Estrela"
+
+        Assert.Equal({"RJ", transportadora, transportadora}, {nfe.cmb_uf_cliente.Text, nfe.cmb_uf_transportadora.Text, nfe.cmb_uf_veiculo.Text})
+        Assert.Equal("", nfe.txt_email_cliente.Text)
+        Assert.Equal({" Falta email."}, Dialogs.Shown)
+    End Sub
+
+    <Fact>
     Public Sub Nota_de_entrada_lista_os_fornecedores_e_trocar_o_tipo_limpa_o_destinatario()
         Menu_do_Master().NotaFiscalEletrônicaToolStripMenuItem.PerformClick()
         Dim nfe = Forms.Frm_cad_nfe
