@@ -61,4 +61,26 @@ Public Class CartaoPontoTests
         Assert.Equal("9:30" & vbTab & "1:30" & vbTab & "Extra", Env.Sql("select hora_trabalhada, hora_extra, status_hora from usuario where id_usuario = 'ANA'"))
     End Sub
 
+    ' The cards on screen belong to the employee they were searched for: picking another employee and
+    ' saving writes nothing of them onto the other's cards.
+    <Fact>
+    Public Sub Outro_funcionario_escolhido_nao_recebe_as_marcacoes_da_lista_anterior()
+        Env.Sql("insert into usuario (id_usuario,nome,senha,acesso_sistema,funcionario_ativo) values ('ANA','Ana','1','Sim','Sim'),('BIA','Bia','2','Sim','Sim')")
+        Env.Sql("insert into cartaoponto (codigo,id_usuario,entrada01,saida01,entrada02,saida02,data,faltou) values " &
+            "('12022024','ANA','00:00','00:00','00:00','00:00','2024-02-12','Nao'),('12022024','BIA','00:00','00:00','00:00','00:00','2024-02-12','Nao')")
+        Menu_do_Master().CadUsuarioToolStripMenuItem.PerformClick()
+        Forms.frm_cad_usuario.bt_cartao_ponto.PerformClick()
+        Dim ponto = Forms.frm_cad_cartao_ponto
+        Digitar(ponto.cmb_nome_usuario, "Ana")
+        ponto.dt_data_inicial.Value = New Date(2024, 2, 12)
+        ponto.dt_data_final.Value = New Date(2024, 2, 12)
+        ponto.bt_pesquisar.PerformClick()
+        ponto.dbg_ponto.Rows(0).Cells("entrada01").Value = "08:00:00"
+
+        Digitar(ponto.cmb_nome_usuario, "Bia")
+        ponto.Button1.PerformClick()
+
+        Assert.Equal("00:00:00", Env.Sql("select entrada01 from cartaoponto where id_usuario = 'BIA'"))
+    End Sub
+
 End Class
