@@ -178,6 +178,18 @@ Public Class ParametrosTests
         Assert.Equal(Color.Red, mesa.dbg_status_mesa.Rows(1).Cells(0).Style.BackColor)
     End Sub
 
+    ' Table codes that are not numbers are not saved, and the screen goes on.
+    <Fact>
+    Public Sub Mesa_com_codigo_nao_numerico_nao_e_gravada()
+        Menu_do_Master().CadMesaToolStripMenuItem.PerformClick()
+        Dim mesa = Forms.frm_cad_mesa
+        mesa.txt_mesa_inicial.Text = "A1"
+        mesa.txt_mesa_final.Text = "A3"
+        mesa.bt_salvar.PerformClick()
+
+        Assert.Equal("0", Env.Sql("select count(*) from mesa"))
+    End Sub
+
     <Fact>
     Public Sub Bairros_e_taxas_de_entrega_com_a_pesquisa()
         Env.Sql("insert into cliente(id_cliente, razao_social, id_bairro, taxa_entrega) values ('000001', 'Ana', '0001', 3)")
@@ -210,6 +222,20 @@ Public Class ParametrosTests
 
         Assert.Equal("0001	Centro	6.00" & vbLf & "0002	Vila Nova	7.50", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
         Assert.Equal("6.00", Env.Sql("select taxa_entrega from cliente"))
+    End Sub
+
+    ' A code typed for a district not stored yet saves the district under that code.
+    <Fact>
+    Public Sub Bairro_novo_com_codigo_digitado_e_gravado()
+        Menu_do_Master().CadBairroToolStripMenuItem.PerformClick()
+        Dim bairro = Forms.frm_cad_bairro
+        bairro.txt_id_bairro.Text = "7"
+        Sair(bairro.txt_id_bairro)
+        bairro.txt_nome.Text = "Jardim"
+        bairro.txt_taxa.Text = "5,00"
+        bairro.bt_salvar.PerformClick()
+
+        Assert.Equal("0007" & vbTab & "Jardim" & vbTab & "5.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro"))
     End Sub
 
     <Fact>
