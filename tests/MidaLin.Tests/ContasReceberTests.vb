@@ -52,6 +52,24 @@ Public Class ContasReceberTests
         Assert.Equal("000002", Env.Sql("select id_cliente from cliente"))
     End Sub
 
+    ' A customer with no address, brought up after another customer, shows and keeps no address.
+    <Fact>
+    Public Sub Cliente_sem_endereco_nao_recebe_o_endereco_do_cliente_anterior()
+        Cliente("000001", "MARIA SILVA", "11999990001")
+        Cliente("000002", "JOAO SOUZA", "11999990002")
+        Env.Sql("update cliente set endereco = if(id_cliente = '000001', 'RUA A', null)")
+        Menu_do_Master().CadClienteToolStripMenuItem.PerformClick()
+        Dim cad = Forms.frm_cad_cliente
+        Digitar(cad.txt_id_cliente, "1")
+        Assert.Equal("RUA A", cad.txt_endereco.Text)
+        Digitar(cad.txt_id_cliente, "2")
+        Assert.Equal("JOAO SOUZA", cad.txt_razao_social.Text)
+        Assert.Equal("", cad.txt_endereco.Text)
+        cad.bt_salvar.PerformClick()
+
+        Assert.Equal("000001|RUA A" & vbLf & "000002|", Env.Sql("select concat(id_cliente, '|', coalesce(endereco, '')) from cliente order by id_cliente"))
+    End Sub
+
     ' A real double click on the search's row, as Mono delivers it, brings the customer back (issue 19).
     <Fact>
     Public Sub Duplo_clique_do_mouse_na_pesquisa_de_cliente_traz_o_cliente_ao_cadastro()
