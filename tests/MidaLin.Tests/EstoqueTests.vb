@@ -188,7 +188,7 @@ Public Class EstoqueTests
         pesquisa.bt_pesquisar_familia.PerformClick()
         Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
         Assert.Equal("CHEDDAR", adicional.txt_descricao.Text)
-        ' The add-on's prices are listed below the blank category rows.
+        ' The add-on's price shows on its option group's row.
         adicional.dbg_categorias.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "2,50").Cells(2).Value = "3,00"
         adicional.bt_salvar.PerformClick()
 
@@ -206,6 +206,26 @@ Public Class EstoqueTests
         Assert.Equal(Loja & "	000001	000001	3.50" & vbLf & Loja & "	000001	000002	2.00",
                      Env.Sql("select id_restaurante, id_adicional, id_categoria, valor_adicional from evrevo_evrevo.produto_adicional order by id_categoria"))
         Assert.Equal("000001	000001	2.00", Env.Sql("select id_categoria, id_produto, gratuitos from categoria_opcao_produto"))
+    End Sub
+
+    ' An add-on brought up by the search lists each option group once, its price on its group's row.
+    <Fact>
+    Public Sub Adicional_pesquisado_lista_cada_grupo_uma_vez()
+        Env.Sql("insert into categoria_opcao(id_categoria, descricao_categoria) values ('000001', 'PONTO'), ('000002', 'MOLHOS')")
+        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5)")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Forms.frm_cad_produto.bt_adicionais_de_produto.PerformClick()
+        Dim adicional = Forms.frm_cad_adicional
+        adicional.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_prod_adicional
+        pesquisa.txt_pesquisa_produto.Text = "B"
+        pesquisa.bt_pesquisar_familia.PerformClick()
+        Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
+
+        Assert.Equal("BACON", adicional.txt_descricao.Text)
+        Assert.Equal({"000001|PONTO|3,50", "000002|MOLHOS|"},
+                     adicional.dbg_categorias.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                         Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))))
     End Sub
 
     ' Three groups of one product each, priced 10, 20 and 30.
