@@ -52,6 +52,25 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("67999990002 Bia Reis", pagina)
     End Sub
 
+    ' A route sheet longer than a page goes on over the next pages, down to its last customer.
+    <Fact>
+    Public Sub Romaneio_maior_que_uma_pagina_segue_nas_paginas_seguintes()
+        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega) values " &
+                String.Join(", ", Enumerable.Range(1, 30).Select(Function(i) "('" & i.ToString("0000") & "', '6799999" & i.ToString("0000") & "', 'Cliente " & i & "', 10, 'Nao', 'Aberto', curdate())")))
+        Menu_do_Master().bt_entrega.PerformClick()
+        If Not IO.File.Exists("c:/MidaLin/caixa.txt") Then IO.File.WriteAllText("c:/MidaLin/caixa.txt", "c:\MidaLin\Impressoras\CAIXA")
+        Dim impressora = Impressora_Padrao()
+        Forms.frm_cad_controle_entrega.Button1.PerformClick()
+        Dim romaneio = Forms.frm_cad_controle_entrega_impressao
+        romaneio.opt_entrega.Checked = True
+        romaneio.Button1.PerformClick()
+
+        Dim impresso = Impressos(impressora, 1).Single()
+        Assert.Contains("67999990001 Cliente 1", impresso)
+        Assert.Contains("67999990030 Cliente 30", impresso)
+        Assert.Contains("Fim", impresso)
+    End Sub
+
     ' With "Baixar Delivery" checked, a double-click marks the delivery delivered and the list of the
     ' status chosen is shown again without it.
     <Fact>
