@@ -281,6 +281,18 @@ Public Class CaixaTests
         Assert.Equal("25.00", Env.Sql("select valor_credito from cliente"))
         Assert.Equal("0000" & vbTab & "20.00", Env.Sql("select id_referencia, valor_dinheiro from caixa"))
     End Sub
+    ' A delivery paid at another station while the open tables stay the same: the next refresh drops its tile.
+    <Fact>
+    Public Sub Delivery_pago_em_outro_lugar_sai_dos_quadros_no_proximo_refresh()
+        Env.Sql("insert into delivery(telefone, nome_cliente, pago, valor_taxa) values ('11999990000', 'Maria', 'Nao', 5)")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "1")
+        Assert.Equal({"0001", "11999990000"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+
+        Env.Sql("update delivery set pago = 'Sim'")
+        Evento(caixa.Timer1, "OnTick", EventArgs.Empty)
+        Assert.Equal({"0001"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+    End Sub
     <Fact>
     Public Sub Lancar_itens_com_adicionais_e_observacao_para_a_fila_de_impressao()
         Env.Sql("insert into categoria_opcao_produto(id_produto, id_categoria) values ('000001', '1')")
