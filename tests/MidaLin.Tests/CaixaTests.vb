@@ -421,6 +421,22 @@ Public Class CaixaTests
         Assert.Equal("12,50", caixa.txt_valor_total.Text)
     End Sub
 
+    ' With no exempt table set, the fee is still charged; a fee typed with a dot is read as decimals.
+    <Fact>
+    Public Sub Taxa_de_servico_sem_mesa_isenta_e_digitada_com_ponto()
+        Env.Sql("update empresa set mesa_isenta = ''")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+
+        Abrir_Mesa(caixa, "1")
+        Assert.Equal("2,50", caixa.txt_valor_garcom.Text)
+        Assert.Equal("27,50", caixa.txt_valor_total.Text)
+        caixa.txt_valor_garcom.Text = "3.5"
+        Sair(caixa.txt_valor_garcom)
+        Assert.Equal("3,50", caixa.txt_valor_garcom.Text)
+        Assert.Equal("28,50", caixa.txt_valor_total.Text)
+    End Sub
+
     <Fact>
     Public Sub Fechar_conta_em_dinheiro_com_desconto_baixa_estoque_pela_ficha_e_libera_a_mesa()
         Env.Sql("update empresa set imp_como_foi_recebido = 'Sim'")
