@@ -549,6 +549,23 @@ Public Class CaixaTests
         Assert.Equal("6.00" & vbTab & "6.00" & vbTab & "0.00", Env.Sql("select valor_cartao_credito, credito_elo, credito_visa from caixa where id_referencia = '0002'"))
     End Sub
 
+    ' The cashier corrects the brand: the amount stays only with the brand chosen last.
+    <Fact>
+    Public Sub Bandeira_corrigida_grava_so_a_ultima_escolhida()
+        Env.Sql("update empresa set separar_cartao = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "2", "2", "1")
+        Abrir_Mesa(caixa, "0002")
+        caixa.txt_valor_cartao_debito.Text = "6"
+        Sair(caixa.txt_valor_cartao_debito)
+        Clicar_Na_Tela(caixa.bt_visa)
+        Sair(caixa.txt_valor_cartao_debito)
+        Clicar_Na_Tela(caixa.bt_mastercard)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.Equal("6.00" & vbTab & "6.00" & vbTab & "0.00", Env.Sql("select valor_cartao_debito, debito_mastercard, debito_visa from caixa where id_referencia = '0002'"))
+    End Sub
+
     <Fact>
     Public Sub Conta_assinada_vai_para_o_contas_a_receber_do_cliente()
         Env.Sql("insert into cliente(id_cliente, razao_social, telefone_1) values ('000001', 'Maria', '11999990000'), ('000002', 'Mario', '11888880000')")
