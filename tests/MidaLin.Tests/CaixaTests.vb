@@ -1139,6 +1139,27 @@ Public Class CaixaTests
         Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
         Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
     End Sub
+
+    ' A free item (value zero) in the closing's product summary, printed and exported: its quantity
+    ' does not go to the next product's line.
+    <Fact>
+    Public Sub Fechamento_nao_soma_item_gratis_ao_produto_seguinte()
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL', imp_resumo_caixa = 'Nao', gerar_excel = 'Sim'")
+        For Each f In Directory.GetFiles("c:/MidaLin/Excel/Dropbox")
+            File.Delete(f)
+        Next
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "3", "2")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Env.Sql("insert into comanda_b_temp(id_caixa, id_referencia, id_produto, descricao_produto, quantidade, valor_unitario, valor_total, pago) values ('000000001', '0002', '000002', 'Refrigerante', 1, 0, 0, 'Sim')")
+        caixa.bt_fechar_caixa.PerformClick()
+
+        Dim arquivo = Env.Sql("select substring_index(caminho_arquivo, char(92), -1) from caixa_af")
+        Assert.Contains("   2 " & "Pao".PadRight(24) & "     2", File.ReadAllText("c:/MidaLin/Caixa/" & arquivo))
+        Assert.Contains("Produto;2;Pao;2", File.ReadAllText(Directory.GetFiles("c:/MidaLin/Excel/Dropbox", "*FC.txt").Single()))
+    End Sub
     ' The company issues SAT coupons (printed on CX_SAT) and closes the bill with them; the X-Burguer
     ' goes on the coupon.
     Private Shared Sub Empresa_com_SAT()
