@@ -779,6 +779,23 @@ Public Class CaixaTests
         Assert.Equal("Refrigerante" & vbTab & "2" & vbLf & "X-Burguer" & vbTab & "2",
                      Env.Sql("select descricao_produto, sum(quantidade) from comanda_b where pago = 'Sim' group by descricao_produto order by 1"))
     End Sub
+    ' Half a kilo of meat returned: the bill keeps one and a half kilos, at their price.
+    <Fact>
+    Public Sub Devolver_parte_de_um_item_vendido_a_peso()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "4", "2")
+        Abrir_Mesa(caixa, "0001")
+        Acoes("frm_cad_caixa_separar") = Sub(f)
+                                              Dim separar = DirectCast(f, frm_cad_caixa_separar)
+                                              separar.dbg_escolher_produtos.Rows(0).Cells(0).Value = "0,5"
+                                              separar.Button22.PerformClick()
+                                          End Sub
+
+        caixa.Button19.PerformClick()
+
+        Assert.Equal("1.5" & vbTab & "45.00" & vbLf & "1.5" & vbTab & "45.00",
+                     Env.Sql("select quantidade, valor_total from comanda_b union all select quantidade, valor_total from comanda_b_temp"))
+    End Sub
     <Fact>
     Public Sub Cancelar_item_e_mesa_com_motivo_senha_via_da_cozinha_e_email_ao_dono()
         Env.Sql("update empresa set solicita_senha_cancelamento_item = 'Sim', email_cancelamento_produto = 'Sim', " &
@@ -1230,6 +1247,22 @@ Public Class CaixaTests
         Dim extratos = Impresso("CX_SAT", 2)
         Assert.Contains("CANCELAMENTO", extratos(1))
         Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 33.50", extratos(1))
+    End Sub
+    ' A product whose NCM was never filled in (stored as NULL) stops the coupon with the same message.
+    <Fact>
+    Public Sub Cupom_SAT_para_no_produto_com_NCM_nulo()
+        Empresa_com_SAT()
+        Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim', ncm = NULL where id_produto = '000002'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Acoes("frm_cad_caixa_cupom_fiscal") = Sub(f) DirectCast(f, frm_cad_caixa_cupom_fiscal).Button11.PerformClick()
+
+        caixa.Button10.PerformClick()
+
+        Assert.Equal("Falta o NCM do produto de código 000002", Dialogs.Shown.Last())
+        Assert.Equal("Sim", Env.Sql("select mesa_aberta from mesa where id_mesa = '0001'"))
     End Sub
     ' A bill closed with its SAT coupon approved counts on the dashboard (Meu Negócio) as issued.
     <Fact>
