@@ -98,6 +98,25 @@ Public Class ContasPagarTests
         Assert.Equal("0", Env.Sql("select count(*) from contas_pagar where id_titulo = '000000011'"))
     End Sub
 
+    ' F4 on a title already paid, whose Baixar button is off, settles nothing again.
+    <Fact>
+    Public Sub F4_nao_baixa_de_novo_um_titulo_ja_pago()
+        Fornecedor("000001", "DISTRIBUIDORA BEBIDAS")
+        Titulo("000000010", "001", "000001", "DISTRIBUIDORA BEBIDAS", "204.00", "2025-03-05")
+        Env.Sql("update contas_pagar set status = 'Pago', data_pagamento = '2025-03-04'")
+        Menu_do_Master().CadManContasÀPagarToolStripMenuItem.PerformClick()
+        Dim ct = Forms.frm_cad_ct_pagar
+
+        Digitar(ct.txt_titulo, "10")
+        Digitar(ct.txt_parcela, "1")
+        Digitar(ct.cmb_nome_fornecedor, "DISTRIBUIDORA BEBIDAS")
+        Assert.False(ct.bt_baixar.Enabled)
+        ct.dt_data_pagamento.Value = New Date(2025, 6, 2)
+        Tecla(ct, Keys.F4)
+
+        Assert.Equal("Pago" & vbTab & "2025-03-04", Env.Sql("select status, data_pagamento from contas_pagar"))
+    End Sub
+
     <Fact>
     Public Sub Baixa_de_varios_titulos_paga_cada_um_clicado_entre_os_abertos_do_periodo()
         Fornecedor("000001", "DISTRIBUIDORA BEBIDAS")
