@@ -151,6 +151,32 @@ Public Class ContasReceberTests
         Assert.Equal("000000001", Env.Sql("select id_titulo from contas_receber"))
     End Sub
 
+    ' A title opened again and saved keeps its note, and settling it records the payment date shown.
+    <Fact>
+    Public Sub Titulo_a_receber_reaberto_guarda_a_observacao_e_a_baixa_grava_a_data_de_pagamento()
+        Cliente("000001", "MARIA SILVA", "11999990001")
+        Menu_do_Master().CadManContasÀReceberToolStripMenuItem.PerformClick()
+        Dim ct = Forms.frm_cad_ct_receber
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        Digitar(ct.cmb_nome_fornecedor, "MARIA SILVA")
+        Digitar(ct.txt_valor_principal, "100")
+        Digitar(ct.txt_observacao, "ENTREGA EM CASA")
+        ct.bt_salvar.PerformClick()
+
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        Digitar(ct.txt_valor_juros, "2")
+        ct.bt_salvar.PerformClick()
+        Assert.Equal("102.00" & vbTab & "ENTREGA EM CASA", Env.Sql("select valor_total, observacao from contas_receber"))
+
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        ct.dt_data_pagamento.Value = New Date(2025, 4, 8)
+        ct.bt_baixar.PerformClick()
+        Assert.Equal("Pago" & vbTab & "2025-04-08" & vbTab & "ENTREGA EM CASA", Env.Sql("select status, data_pagamento, observacao from contas_receber"))
+    End Sub
+
     <Fact>
     Public Sub Conta_do_cliente_e_paga_no_caixa_aberto_com_recibo()
         Impressora_Padrao()
