@@ -320,6 +320,34 @@ Public Class EstoqueTests
         Assert.Equal("5,00", produto.lbl_total.Text)
     End Sub
 
+    ' Compor em lote takes the quantity typed last even when F2 comes before another cell is entered,
+    ' and a quantity cleared counts as zero.
+    <Fact>
+    Public Sub Composicao_em_lote_salva_a_ultima_quantidade_digitada()
+        Tres_Grupos()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values ('000004', 'MATE', 'UN', 'Sim', '000002', 1, 2.5)")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        Ao_Abrir(Of frm_cad_produto_comp_lote)(Sub(lote)
+                             lote.cmb_familia.Text = "BEBIDAS"
+                             Sair(lote.cmb_familia)
+                             Digitar_Na_Celula(lote.dbg_produto_composicao, 3, 0, "1")
+                             Digitar_Na_Celula(lote.dbg_produto_composicao, 3, 0, "")
+                             Clique_Duplo(lote.dbg_produto_composicao, 3, 1)
+                             lote.dbg_produto_composicao.EditingControl.Text = "2"
+                             Tecla(lote, Keys.F2)
+                             lote.Close()
+                         End Sub)
+        produto.TabControl1.SelectedTab = produto.TabPage4
+        produto.Button14.PerformClick()
+
+        Assert.Null(Falha)
+        Assert.Equal({"Composição efetuada."}, Dialogs.Shown)
+        Assert.Equal("000004	2	5.00", Env.Sql("select id_produto_comp, quantidade, valor_total from composicao_produto"))
+    End Sub
+
     ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open
     ' (issue 21): left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
     ' and the program died. It goes on through a collection of its garbage and opens them again.
