@@ -348,6 +348,23 @@ Public Class EstoqueTests
         Assert.Equal("000004	2	5.00", Env.Sql("select id_produto_comp, quantidade, valor_total from composicao_produto"))
     End Sub
 
+    ' The ICMS rate typed key by key is kept as typed: 18 is saved as 18, not 81.
+    <Fact>
+    Public Sub Aliquota_de_icms_digitada_tecla_a_tecla()
+        Tres_Grupos()
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        produto.txt_aliq_icms.SelectAll()
+        Teclar(produto.txt_aliq_icms, "18")
+        Sair(produto.txt_aliq_icms)
+        Assert.Equal("18,00", produto.txt_aliq_icms.Text)
+        produto.bt_salvar.PerformClick()
+
+        Assert.Equal("18.00", Env.Sql("select aliq_icms from produto where id_produto = '000001'"))
+    End Sub
+
     ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open
     ' (issue 21): left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
     ' and the program died. It goes on through a collection of its garbage and opens them again.
@@ -604,6 +621,15 @@ Public Class EstoqueTests
         Sair(produto.txt_valor_custo)
         produto.txt_margem_venda.Text = margem
         Sair(produto.txt_margem_venda)
+    End Sub
+
+    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
+    ' own message handling, where it lands at the caret.
+    Private Shared Sub Teclar(ByVal caixa As TextBox, ByVal texto As String)
+        For Each c In texto
+            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            If Not caixa.PreProcessMessage(tecla) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
+        Next
     End Sub
 
 End Class
