@@ -415,6 +415,25 @@ Public Class EstoqueTests
                      Env.Sql("select ncm, id_cfop, descricao_cfop, id_st, id_pis from produto order by id_produto"))
     End Sub
 
+    ' A line of the tax file that stops at the NCM (no CFOP) still sets it, and the lines after it
+    ' are imported too.
+    <Fact>
+    Public Sub Importar_impostos_com_linha_sem_cfop()
+        Tres_Grupos()
+        File.WriteAllText("impostos.txt", "1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90" & vbLf & "3;PUDIM;1905.90.90;5102" & vbLf)
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
+                             importar.txt_arquivo.Text = "impostos.txt"
+                             importar.bt_carregar.PerformClick()
+                             importar.Button1.PerformClick()
+                             importar.Close()
+                         End Sub)
+        Tecla(Forms.frm_cad_produto, Keys.F12)
+
+        Assert.Null(Falha)
+        Assert.Equal("16025000	5102" & vbLf & "20098990	" & vbLf & "19059090	5102", Env.Sql("select ncm, id_cfop from produto order by id_produto"))
+    End Sub
+
     ' NCM: registered from the product form, searched and put in the product, and the check of the
     ' products whose NCM is not registered.
     <Fact>
