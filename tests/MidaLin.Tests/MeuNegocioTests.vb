@@ -323,6 +323,30 @@ Public Class MeuNegocioTests
     End Sub
 
     <Fact>
+    Public Sub Relacao_de_entregas_longa_continua_na_pagina_seguinte_com_o_total_de_cada_forma_de_pagamento()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Env.Sql("insert into delivery (telefone,nome_cliente,id_comanda,data_entrega,valor,valor_taxa,forma_pgto,id_usuario_motoboy,pago) values " &
+            String.Join(",", Enumerable.Range(1, 59).Select(Function(i) "('119000000" & Format(i, "00") & "','CLIENTE','','2025-03-11','10.00','2.00','DI','BETO','Sim')")))
+        Menu_do_Master().PesquisaEntregasToolStripMenuItem.PerformClick()
+        Dim entregas = Forms.frm_pesq_entrega
+
+        Digitar(entregas.cmb_entregador, "Beto")
+        entregas.dt_data_inicial.Value = New Date(2025, 3, 10)
+        entregas.dt_data_final.Value = New Date(2025, 3, 11)
+        entregas.bt_pesquisar.PerformClick()
+        Assert.Equal({"60", "632,00", "590,00"}, {entregas.lbl_quantidade_entrega.Text, entregas.lbl_total_geral.Text, entregas.txt_valor_dinheiro.Text})
+        entregas.bt_sair.PerformClick()
+
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("11900000059", pagina)
+        Assert.Contains("Quantidade de entregas realizadas: 60", pagina)
+        Assert.Contains("Total em Dinheiro 590,00", pagina)
+        Assert.Contains("Total em Cartão de Crédito 42,00", pagina)
+        Assert.Contains("Fim", pagina)
+    End Sub
+
+    <Fact>
     Public Sub Movimento_de_despesas_lanca_tipo_e_despesa_com_comprovante_e_lista_completo_resumido_e_sangrias()
         Impressora_Padrao()
         Env.Sql("insert into tipo_despesa (desc_despesa) values ('GAS');" &
