@@ -141,6 +141,22 @@ Public Class BarraDeFerramentasTests
     End Sub
 
     <Fact>
+    Public Sub Pesquisa_comanda_por_nome_troca_entre_clientes_e_mesas_sem_repetir_nem_perder_linhas()
+        Env.Sql("insert into mesa(id_mesa, nome_cliente) values ('0005', 'Joao'), ('0006', 'Maria')")
+        Env.Sql("insert into cliente(id_cliente, razao_social) values ('000123', 'Mariana Costa'), ('000456', 'Pedro')")
+        Dim menu = Menu_do_Master()
+
+        Na_Tela(Of frm_pesq_comanda_por_nome)(AddressOf menu.ToolStripButton5.PerformClick,
+            Sub(pesquisa)
+                pesquisa.txt_nome.Text = "M"
+                pesquisa.chk_procurar_por_cliente.Checked = True
+                Assert.Equal({"Mariana Costa", "Pedro"}, Coluna(pesquisa.dbg_pesquisa, 1))
+                pesquisa.chk_procurar_por_cliente.Checked = False
+                Assert.Equal({"Joao", "Maria"}, Coluna(pesquisa.dbg_pesquisa, 1))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Volta_numeracao_da_entrega_so_com_a_confirmacao()
         Env.Sql("update empresa set prox_entrega = '57'")
         Dim menu = Menu_do_Master()
