@@ -144,6 +144,27 @@ Public Class NotaEntradaTests
                      Env.Sql("select tipo_movimento, id_produto, descricao_produto, estoque_anterior, quantidade, estoque_atual, valor_unitario from kardex order by tipo_movimento desc, id_produto"))
     End Sub
 
+    ' A supplier name that matches no supplier, typed over the one chosen before, leaves no supplier:
+    ' the delete asks for one and the earlier supplier's note stays.
+    <Fact>
+    Public Sub Excluir_nota_com_fornecedor_inexistente_nao_apaga_a_nota_do_fornecedor_anterior()
+        Lancar_Nota().bt_salvar.PerformClick()
+        Forms.frm_cad_nf_entrada.bt_excluir.PerformClick()
+        Dim excluir = Forms.frm_cad_excluir_nf_entrada
+        Digitar(excluir.txt_n_nota, "123")
+        Digitar(excluir.cmb_fornecedor, "Distribuidora Alfa")
+        ' Leaving the name that matches none, whose message puts the focus back in the box.
+        excluir.cmb_fornecedor.Text = "Distribuidora Gama"
+        Dialogs.Shown.Clear()
+        Gestos.Sair(excluir.cmb_fornecedor)
+        excluir.bt_excluir.PerformClick()
+        ' Limpar empties the box, which would otherwise give its message again as the screen closes.
+        excluir.bt_limpar.PerformClick()
+
+        Assert.Contains("Escolha o fornecedor.", Dialogs.Shown)
+        Assert.Equal("1" & vbTab & "2" & vbTab & "2", Env.Sql("select (select count(*) from nf_compra_a), (select count(*) from nf_compra_b), (select count(*) from contas_pagar)"))
+    End Sub
+
     ' Estoque > Pesquisa Kardex lists the invoice's items on the day it was saved, with their unit cost.
     <Fact>
     Public Sub Pesquisa_kardex_lista_os_itens_da_nota_de_entrada()
