@@ -539,6 +539,31 @@ Public Class EstoqueTests
         Assert.Equal("Foi feita uma baixa manual do estoque do produto CERVEJA Quantidade baixada: 4,00 Observação infomada: Garrafas quebradas", corpo)
     End Sub
 
+    ' F3 removes under the button's rules (a note is asked for, the typed data stays); a description
+    ' that matches no product, typed over the one picked, leaves no product to enter stock for.
+    <Fact>
+    Public Sub Saida_sem_observacao_e_entrada_de_descricao_sem_produto_nao_mudam_o_estoque()
+        Produtos_em_Estoque()
+        Menu_do_Master().CadAvulsoEstoqueToolStripMenuItem.PerformClick()
+        Dim estoque = Forms.frm_cad_estoque
+        estoque.cmb_descricao_produto.Text = "CERVEJA"
+        Sair(estoque.cmb_descricao_produto)
+        estoque.txt_quantidade.Text = "4"
+        Sair(estoque.txt_quantidade)
+        Tecla(estoque, Keys.F3)
+        Assert.Equal({"Informe o motivo para estar diminuindo o estoque."}, Dialogs.Shown)
+        Assert.Equal("CERVEJA", estoque.cmb_descricao_produto.Text)
+
+        estoque.cmb_descricao_produto.Text = "VINHO"
+        Sair(estoque.cmb_descricao_produto)
+        estoque.txt_valor_unitario.Text = "3,00"
+        estoque.bt_salvar.PerformClick()
+
+        Assert.Equal("Informe um produto.", Dialogs.Shown.Last())
+        Assert.Equal("10" & vbLf & "0", Env.Sql("select quantidade_estoque from produto order by id_produto"))
+        Assert.Equal("0", Env.Sql("select count(*) from kardex"))
+    End Sub
+
     ' Pesquisa Kardex lists a product's movements of a period by type, totalling entries and
     ' removals (S and C) apart; Acerto lists the manual adjustments of every product.
     <Fact>
