@@ -155,6 +155,37 @@ Public Class ParametrosTests
         Assert.Equal("CAIO" & vbTab & "1" & vbTab & "0", Env.Sql("select id_usuario, cad_estoque, cad_empresa from permissao where id_usuario <> 'MASTER10'"))
     End Sub
 
+    ' A user with no permissions yet, chosen after another user's were shown, starts with every box
+    ' unticked, so saving gives him only what is ticked for him.
+    <Fact>
+    Public Sub Permissoes_de_usuario_novo_nao_herdam_as_do_usuario_mostrado_antes()
+        Env.Sql("insert into usuario(id_usuario, nome, senha, funcao) values ('BIA', 'Beatriz', '1', 'Gerente'), ('CAIO', 'Caio', '1', 'Entregador')")
+        Env.Sql("insert into permissao(id_usuario, cad_estoque, cad_empresa) values ('BIA', '1', '1')")
+        Menu_do_Master().CadUsuarioToolStripMenuItem.PerformClick()
+        Forms.frm_cad_usuario.txt_id_usuario.Text = "BIA"
+        Forms.frm_cad_usuario.bt_permissao.PerformClick()
+        Dim permissao = Forms.frm_cad_permissao
+        Assert.True(permissao.chk_cad_empresa.Checked)
+        permissao.cmb_usuario.Text = "Caio"
+        Sair(permissao.cmb_usuario)
+        permissao.chk_cad_bairro.Checked = True
+        permissao.bt_salvar.PerformClick()
+
+        Assert.Equal("CAIO" & vbTab & "1" & vbTab & "0" & vbTab & "0", Env.Sql("select id_usuario, cad_bairro, cad_estoque, cad_empresa from permissao where id_usuario = 'CAIO'"))
+    End Sub
+
+    ' The company's "mesa acima de" number typed with a letter (the field takes any key) is read as
+    ' zero when the field is left.
+    <Fact>
+    Public Sub Mesa_acima_de_com_letras_fica_zero()
+        Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
+        Dim empresa = Forms.frm_cad_empresa
+        empresa.txt_mesa_acima_de.Text = "1O"
+        Sair(empresa.txt_mesa_acima_de)
+
+        Assert.Equal("0,00", empresa.txt_mesa_acima_de.Text)
+    End Sub
+
     <Fact>
     Public Sub Mesas_e_comandas_numeradas_bloqueadas_e_liberadas()
         Menu_do_Master().CadMesaToolStripMenuItem.PerformClick()
