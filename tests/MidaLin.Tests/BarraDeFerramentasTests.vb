@@ -52,6 +52,25 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("67999990002 Bia Reis", pagina)
     End Sub
 
+    ' A route sheet longer than a page goes on over the next pages, down to its last customer.
+    <Fact>
+    Public Sub Romaneio_maior_que_uma_pagina_segue_nas_paginas_seguintes()
+        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega) values " &
+                String.Join(", ", Enumerable.Range(1, 30).Select(Function(i) "('" & i.ToString("0000") & "', '6799999" & i.ToString("0000") & "', 'Cliente " & i & "', 10, 'Nao', 'Aberto', curdate())")))
+        Menu_do_Master().bt_entrega.PerformClick()
+        If Not IO.File.Exists("c:/MidaLin/caixa.txt") Then IO.File.WriteAllText("c:/MidaLin/caixa.txt", "c:\MidaLin\Impressoras\CAIXA")
+        Dim impressora = Impressora_Padrao()
+        Forms.frm_cad_controle_entrega.Button1.PerformClick()
+        Dim romaneio = Forms.frm_cad_controle_entrega_impressao
+        romaneio.opt_entrega.Checked = True
+        romaneio.Button1.PerformClick()
+
+        Dim impresso = Impressos(impressora, 1).Single()
+        Assert.Contains("67999990001 Cliente 1", impresso)
+        Assert.Contains("67999990030 Cliente 30", impresso)
+        Assert.Contains("Fim", impresso)
+    End Sub
+
     ' With "Baixar Delivery" checked, a double-click marks the delivery delivered and the list of the
     ' status chosen is shown again without it.
     <Fact>
@@ -119,6 +138,22 @@ Public Class BarraDeFerramentasTests
         Assert.Equal({"Informe a mesa/comanda.", "Mesa/comanda não cadastrada."}, Dialogs.Shown)
         Assert.Equal("0005" & vbTab & "Joao Silva" & vbLf & "0006" & vbTab & "Maria" & vbLf & "0007" & vbTab & "Paulo",
                      Env.Sql("select id_mesa, nome_cliente from mesa order by id_mesa"))
+    End Sub
+
+    <Fact>
+    Public Sub Pesquisa_comanda_por_nome_troca_entre_clientes_e_mesas_sem_repetir_nem_perder_linhas()
+        Env.Sql("insert into mesa(id_mesa, nome_cliente) values ('0005', 'Joao'), ('0006', 'Maria')")
+        Env.Sql("insert into cliente(id_cliente, razao_social) values ('000123', 'Mariana Costa'), ('000456', 'Pedro')")
+        Dim menu = Menu_do_Master()
+
+        Na_Tela(Of frm_pesq_comanda_por_nome)(AddressOf menu.ToolStripButton5.PerformClick,
+            Sub(pesquisa)
+                pesquisa.txt_nome.Text = "M"
+                pesquisa.chk_procurar_por_cliente.Checked = True
+                Assert.Equal({"Mariana Costa", "Pedro"}, Coluna(pesquisa.dbg_pesquisa, 1))
+                pesquisa.chk_procurar_por_cliente.Checked = False
+                Assert.Equal({"Joao", "Maria"}, Coluna(pesquisa.dbg_pesquisa, 1))
+            End Sub)
     End Sub
 
     <Fact>

@@ -281,6 +281,18 @@ Public Class CaixaTests
         Assert.Equal("25.00", Env.Sql("select valor_credito from cliente"))
         Assert.Equal("0000" & vbTab & "20.00", Env.Sql("select id_referencia, valor_dinheiro from caixa"))
     End Sub
+    ' A delivery paid at another station while the open tables stay the same: the next refresh drops its tile.
+    <Fact>
+    Public Sub Delivery_pago_em_outro_lugar_sai_dos_quadros_no_proximo_refresh()
+        Env.Sql("insert into delivery(telefone, nome_cliente, pago, valor_taxa) values ('11999990000', 'Maria', 'Nao', 5)")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "1")
+        Assert.Equal({"0001", "11999990000"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+
+        Env.Sql("update delivery set pago = 'Sim'")
+        Evento(caixa.Timer1, "OnTick", EventArgs.Empty)
+        Assert.Equal({"0001"}, caixa.flow_mesas.Controls.Cast(Of Control).Select(Function(c) c.Name))
+    End Sub
     <Fact>
     Public Sub Lancar_itens_com_adicionais_e_observacao_para_a_fila_de_impressao()
         Env.Sql("insert into categoria_opcao_produto(id_produto, id_categoria) values ('000001', '1')")
@@ -409,6 +421,22 @@ Public Class CaixaTests
         Assert.Equal("12,50", caixa.txt_valor_total.Text)
     End Sub
 
+    ' With no exempt table set, the fee is still charged; a fee typed with a dot is read as decimals.
+    <Fact>
+    Public Sub Taxa_de_servico_sem_mesa_isenta_e_digitada_com_ponto()
+        Env.Sql("update empresa set mesa_isenta = ''")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "1", "2")
+
+        Abrir_Mesa(caixa, "1")
+        Assert.Equal("2,50", caixa.txt_valor_garcom.Text)
+        Assert.Equal("27,50", caixa.txt_valor_total.Text)
+        caixa.txt_valor_garcom.Text = "3.5"
+        Sair(caixa.txt_valor_garcom)
+        Assert.Equal("3,50", caixa.txt_valor_garcom.Text)
+        Assert.Equal("28,50", caixa.txt_valor_total.Text)
+    End Sub
+
     <Fact>
     Public Sub Fechar_conta_em_dinheiro_com_desconto_baixa_estoque_pela_ficha_e_libera_a_mesa()
         Env.Sql("update empresa set imp_como_foi_recebido = 'Sim'")
@@ -519,6 +547,23 @@ Public Class CaixaTests
 
         Assert.False(caixa.pnl_cartao.Visible)
         Assert.Equal("6.00" & vbTab & "6.00" & vbTab & "0.00", Env.Sql("select valor_cartao_credito, credito_elo, credito_visa from caixa where id_referencia = '0002'"))
+    End Sub
+
+    ' The cashier corrects the brand: the amount stays only with the brand chosen last.
+    <Fact>
+    Public Sub Bandeira_corrigida_grava_so_a_ultima_escolhida()
+        Env.Sql("update empresa set separar_cartao = 'Sim'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "2", "2", "1")
+        Abrir_Mesa(caixa, "0002")
+        caixa.txt_valor_cartao_debito.Text = "6"
+        Sair(caixa.txt_valor_cartao_debito)
+        Clicar_Na_Tela(caixa.bt_visa)
+        Sair(caixa.txt_valor_cartao_debito)
+        Clicar_Na_Tela(caixa.bt_mastercard)
+        caixa.bt_fechar_mesa.PerformClick()
+
+        Assert.Equal("6.00" & vbTab & "6.00" & vbTab & "0.00", Env.Sql("select valor_cartao_debito, debito_mastercard, debito_visa from caixa where id_referencia = '0002'"))
     End Sub
 
     <Fact>
@@ -734,6 +779,23 @@ Public Class CaixaTests
         Assert.Equal("Refrigerante" & vbTab & "2" & vbLf & "X-Burguer" & vbTab & "2",
                      Env.Sql("select descricao_produto, sum(quantidade) from comanda_b where pago = 'Sim' group by descricao_produto order by 1"))
     End Sub
+    ' Half a kilo of meat returned: the bill keeps one and a half kilos, at their price.
+    <Fact>
+    Public Sub Devolver_parte_de_um_item_vendido_a_peso()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "4", "2")
+        Abrir_Mesa(caixa, "0001")
+        Acoes("frm_cad_caixa_separar") = Sub(f)
+                                              Dim separar = DirectCast(f, frm_cad_caixa_separar)
+                                              separar.dbg_escolher_produtos.Rows(0).Cells(0).Value = "0,5"
+                                              separar.Button22.PerformClick()
+                                          End Sub
+
+        caixa.Button19.PerformClick()
+
+        Assert.Equal("1.5" & vbTab & "45.00" & vbLf & "1.5" & vbTab & "45.00",
+                     Env.Sql("select quantidade, valor_total from comanda_b union all select quantidade, valor_total from comanda_b_temp"))
+    End Sub
     <Fact>
     Public Sub Cancelar_item_e_mesa_com_motivo_senha_via_da_cozinha_e_email_ao_dono()
         Env.Sql("update empresa set solicita_senha_cancelamento_item = 'Sim', email_cancelamento_produto = 'Sim', " &
@@ -855,6 +917,41 @@ Public Class CaixaTests
         Assert.Contains("Valor R$: 20,00", recibos(0))
         Assert.Contains("Sangria de caixa", recibos(1))
         Assert.Contains("Obs: Gas", recibos(1))
+    End Sub
+
+    <Fact>
+    Public Sub Sangria_por_outro_motivo_e_a_fornecedor_apos_faltar_o_motivo()
+        Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Distribuidora')")
+        Dim caixa = Abrir_Caixa()
+
+        ' A free reason, on "outros" picked after the supplier option.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.opt_fornecedor.Checked = True
+                                              saida.opt_outros.Checked = True
+                                              saida.cmb_motivo_sangria.Text = "Troco do motoboy"
+                                              saida.txt_valor_sangria.Text = "10"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+        ' The amount stays when the reason is missing, and the supplier is found on the next save.
+        Acoes("frm_cad_caixa_sangria") = Sub(f)
+                                              Dim saida = DirectCast(f, frm_cad_caixa_sangria)
+                                              saida.opt_fornecedor.Checked = True
+                                              saida.txt_valor_sangria.Text = "12,5"
+                                              Sair(saida.txt_valor_sangria)
+                                              saida.bt_salvar.PerformClick()
+                                              saida.cmb_motivo_sangria.Text = "Distribuidora"
+                                              saida.bt_salvar.PerformClick()
+                                          End Sub
+        caixa.bt_sangria.PerformClick()
+
+        Assert.Equal({"Informe o motivo da sangria."}, Dialogs.Shown.Skip(1))
+        Assert.Equal("10.00" & vbTab & "Troco do motoboy" & vbLf & "12.50" & vbTab & "Distribuidora",
+                     Env.Sql("select valor_sangria, observacao from caixa where id_caixa = '000000001' and valor_sangria > 0"))
+        Assert.Equal("Distribuidora" & vbTab & "12.50" & vbTab & "fo" & vbTab & "000001",
+                     Env.Sql("select desc_despesa, valor, tipo_despesa, id_despesa from movimento_despesa"))
     End Sub
 
     <Fact>
@@ -1059,6 +1156,27 @@ Public Class CaixaTests
         Assert.Equal(fechamento, File.ReadAllText("c:/MidaLin/impressoras/caixa.txt"))
         Assert.Contains("FECHAMENTO DE CAIXA    000000001", fechamento)
     End Sub
+
+    ' A free item (value zero) in the closing's product summary, printed and exported: its quantity
+    ' does not go to the next product's line.
+    <Fact>
+    Public Sub Fechamento_nao_soma_item_gratis_ao_produto_seguinte()
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL', imp_resumo_caixa = 'Nao', gerar_excel = 'Sim'")
+        For Each f In Directory.GetFiles("c:/MidaLin/Excel/Dropbox")
+            File.Delete(f)
+        Next
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "3", "2")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        caixa.bt_fechar_mesa.PerformClick()
+        Env.Sql("insert into comanda_b_temp(id_caixa, id_referencia, id_produto, descricao_produto, quantidade, valor_unitario, valor_total, pago) values ('000000001', '0002', '000002', 'Refrigerante', 1, 0, 0, 'Sim')")
+        caixa.bt_fechar_caixa.PerformClick()
+
+        Dim arquivo = Env.Sql("select substring_index(caminho_arquivo, char(92), -1) from caixa_af")
+        Assert.Contains("   2 " & "Pao".PadRight(24) & "     2", File.ReadAllText("c:/MidaLin/Caixa/" & arquivo))
+        Assert.Contains("Produto;2;Pao;2", File.ReadAllText(Directory.GetFiles("c:/MidaLin/Excel/Dropbox", "*FC.txt").Single()))
+    End Sub
     ' The company issues SAT coupons (printed on CX_SAT) and closes the bill with them; the X-Burguer
     ' goes on the coupon.
     Private Shared Sub Empresa_com_SAT()
@@ -1129,6 +1247,22 @@ Public Class CaixaTests
         Dim extratos = Impresso("CX_SAT", 2)
         Assert.Contains("CANCELAMENTO", extratos(1))
         Assert.Contains("DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ 33.50", extratos(1))
+    End Sub
+    ' A product whose NCM was never filled in (stored as NULL) stops the coupon with the same message.
+    <Fact>
+    Public Sub Cupom_SAT_para_no_produto_com_NCM_nulo()
+        Empresa_com_SAT()
+        Env.Sql("update produto set imprimir_no_cupom_fiscal = 'Sim', ncm = NULL where id_produto = '000002'")
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "1")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Acoes("frm_cad_caixa_cupom_fiscal") = Sub(f) DirectCast(f, frm_cad_caixa_cupom_fiscal).Button11.PerformClick()
+
+        caixa.Button10.PerformClick()
+
+        Assert.Equal("Falta o NCM do produto de código 000002", Dialogs.Shown.Last())
+        Assert.Equal("Sim", Env.Sql("select mesa_aberta from mesa where id_mesa = '0001'"))
     End Sub
     ' A bill closed with its SAT coupon approved counts on the dashboard (Meu Negócio) as issued.
     <Fact>

@@ -52,6 +52,24 @@ Public Class ContasReceberTests
         Assert.Equal("000002", Env.Sql("select id_cliente from cliente"))
     End Sub
 
+    ' A customer with no address, brought up after another customer, shows and keeps no address.
+    <Fact>
+    Public Sub Cliente_sem_endereco_nao_recebe_o_endereco_do_cliente_anterior()
+        Cliente("000001", "MARIA SILVA", "11999990001")
+        Cliente("000002", "JOAO SOUZA", "11999990002")
+        Env.Sql("update cliente set endereco = if(id_cliente = '000001', 'RUA A', null)")
+        Menu_do_Master().CadClienteToolStripMenuItem.PerformClick()
+        Dim cad = Forms.frm_cad_cliente
+        Digitar(cad.txt_id_cliente, "1")
+        Assert.Equal("RUA A", cad.txt_endereco.Text)
+        Digitar(cad.txt_id_cliente, "2")
+        Assert.Equal("JOAO SOUZA", cad.txt_razao_social.Text)
+        Assert.Equal("", cad.txt_endereco.Text)
+        cad.bt_salvar.PerformClick()
+
+        Assert.Equal("000001|RUA A" & vbLf & "000002|", Env.Sql("select concat(id_cliente, '|', coalesce(endereco, '')) from cliente order by id_cliente"))
+    End Sub
+
     ' A real double click on the search's row, as Mono delivers it, brings the customer back (issue 19).
     <Fact>
     Public Sub Duplo_clique_do_mouse_na_pesquisa_de_cliente_traz_o_cliente_ao_cadastro()
@@ -131,6 +149,32 @@ Public Class ContasReceberTests
         Dialogs.Answers.Enqueue(DialogResult.Yes)
         ct.bt_excluir.PerformClick()
         Assert.Equal("000000001", Env.Sql("select id_titulo from contas_receber"))
+    End Sub
+
+    ' A title opened again and saved keeps its note, and settling it records the payment date shown.
+    <Fact>
+    Public Sub Titulo_a_receber_reaberto_guarda_a_observacao_e_a_baixa_grava_a_data_de_pagamento()
+        Cliente("000001", "MARIA SILVA", "11999990001")
+        Menu_do_Master().CadManContasÀReceberToolStripMenuItem.PerformClick()
+        Dim ct = Forms.frm_cad_ct_receber
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        Digitar(ct.cmb_nome_fornecedor, "MARIA SILVA")
+        Digitar(ct.txt_valor_principal, "100")
+        Digitar(ct.txt_observacao, "ENTREGA EM CASA")
+        ct.bt_salvar.PerformClick()
+
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        Digitar(ct.txt_valor_juros, "2")
+        ct.bt_salvar.PerformClick()
+        Assert.Equal("102.00" & vbTab & "ENTREGA EM CASA", Env.Sql("select valor_total, observacao from contas_receber"))
+
+        Digitar(ct.txt_titulo, "1")
+        Digitar(ct.txt_parcela, "1")
+        ct.dt_data_pagamento.Value = New Date(2025, 4, 8)
+        ct.bt_baixar.PerformClick()
+        Assert.Equal("Pago" & vbTab & "2025-04-08" & vbTab & "ENTREGA EM CASA", Env.Sql("select status, data_pagamento, observacao from contas_receber"))
     End Sub
 
     <Fact>

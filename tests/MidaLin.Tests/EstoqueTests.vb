@@ -188,7 +188,7 @@ Public Class EstoqueTests
         pesquisa.bt_pesquisar_familia.PerformClick()
         Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
         Assert.Equal("CHEDDAR", adicional.txt_descricao.Text)
-        ' The add-on's prices are listed below the blank category rows.
+        ' The add-on's price shows on its option group's row.
         adicional.dbg_categorias.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "2,50").Cells(2).Value = "3,00"
         adicional.bt_salvar.PerformClick()
 
@@ -206,6 +206,26 @@ Public Class EstoqueTests
         Assert.Equal(Loja & "	000001	000001	3.50" & vbLf & Loja & "	000001	000002	2.00",
                      Env.Sql("select id_restaurante, id_adicional, id_categoria, valor_adicional from evrevo_evrevo.produto_adicional order by id_categoria"))
         Assert.Equal("000001	000001	2.00", Env.Sql("select id_categoria, id_produto, gratuitos from categoria_opcao_produto"))
+    End Sub
+
+    ' An add-on brought up by the search lists each option group once, its price on its group's row.
+    <Fact>
+    Public Sub Adicional_pesquisado_lista_cada_grupo_uma_vez()
+        Env.Sql("insert into categoria_opcao(id_categoria, descricao_categoria) values ('000001', 'PONTO'), ('000002', 'MOLHOS')")
+        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5)")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Forms.frm_cad_produto.bt_adicionais_de_produto.PerformClick()
+        Dim adicional = Forms.frm_cad_adicional
+        adicional.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_prod_adicional
+        pesquisa.txt_pesquisa_produto.Text = "B"
+        pesquisa.bt_pesquisar_familia.PerformClick()
+        Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
+
+        Assert.Equal("BACON", adicional.txt_descricao.Text)
+        Assert.Equal({"000001|PONTO|3,50", "000002|MOLHOS|"},
+                     adicional.dbg_categorias.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                         Select(Function(r) String.Join("|", CStr(r.Cells(0).Value), CStr(r.Cells(1).Value), CStr(r.Cells(2).Value))))
     End Sub
 
     ' Three groups of one product each, priced 10, 20 and 30.
@@ -300,6 +320,51 @@ Public Class EstoqueTests
         Assert.Equal("5,00", produto.lbl_total.Text)
     End Sub
 
+    ' Compor em lote takes the quantity typed last even when F2 comes before another cell is entered,
+    ' and a quantity cleared counts as zero.
+    <Fact>
+    Public Sub Composicao_em_lote_salva_a_ultima_quantidade_digitada()
+        Tres_Grupos()
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values ('000004', 'MATE', 'UN', 'Sim', '000002', 1, 2.5)")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        Ao_Abrir(Of frm_cad_produto_comp_lote)(Sub(lote)
+                             lote.cmb_familia.Text = "BEBIDAS"
+                             Sair(lote.cmb_familia)
+                             Digitar_Na_Celula(lote.dbg_produto_composicao, 3, 0, "1")
+                             Digitar_Na_Celula(lote.dbg_produto_composicao, 3, 0, "")
+                             Clique_Duplo(lote.dbg_produto_composicao, 3, 1)
+                             lote.dbg_produto_composicao.EditingControl.Text = "2"
+                             Tecla(lote, Keys.F2)
+                             lote.Close()
+                         End Sub)
+        produto.TabControl1.SelectedTab = produto.TabPage4
+        produto.Button14.PerformClick()
+
+        Assert.Null(Falha)
+        Assert.Equal({"Composição efetuada."}, Dialogs.Shown)
+        Assert.Equal("000004	2	5.00", Env.Sql("select id_produto_comp, quantidade, valor_total from composicao_produto"))
+    End Sub
+
+    ' The ICMS rate typed key by key is kept as typed: 18 is saved as 18, not 81.
+    <Fact>
+    Public Sub Aliquota_de_icms_digitada_tecla_a_tecla()
+        Tres_Grupos()
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Dim produto = Forms.frm_cad_produto
+        produto.txt_id_codigo.Text = "1"
+        Sair(produto.txt_id_codigo)
+        produto.txt_aliq_icms.SelectAll()
+        Teclar(produto.txt_aliq_icms, "18")
+        Sair(produto.txt_aliq_icms)
+        Assert.Equal("18,00", produto.txt_aliq_icms.Text)
+        produto.bt_salvar.PerformClick()
+
+        Assert.Equal("18.00", Env.Sql("select aliq_icms from produto where id_produto = '000001'"))
+    End Sub
+
     ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open
     ' (issue 21): left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
     ' and the program died. It goes on through a collection of its garbage and opens them again.
@@ -348,6 +413,25 @@ Public Class EstoqueTests
         Assert.Null(Falha)
         Assert.Equal("16025000	5102	VENDA	102	07" & vbLf & "20098990	5405	VENDA ST	500	07" & vbLf & "	5102	Venda	102",
                      Env.Sql("select ncm, id_cfop, descricao_cfop, id_st, id_pis from produto order by id_produto"))
+    End Sub
+
+    ' A line of the tax file that stops at the NCM (no CFOP) still sets it, and the lines after it
+    ' are imported too.
+    <Fact>
+    Public Sub Importar_impostos_com_linha_sem_cfop()
+        Tres_Grupos()
+        File.WriteAllText("impostos.txt", "1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90" & vbLf & "3;PUDIM;1905.90.90;5102" & vbLf)
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
+                             importar.txt_arquivo.Text = "impostos.txt"
+                             importar.bt_carregar.PerformClick()
+                             importar.Button1.PerformClick()
+                             importar.Close()
+                         End Sub)
+        Tecla(Forms.frm_cad_produto, Keys.F12)
+
+        Assert.Null(Falha)
+        Assert.Equal("16025000	5102" & vbLf & "20098990	" & vbLf & "19059090	5102", Env.Sql("select ncm, id_cfop from produto order by id_produto"))
     End Sub
 
     ' NCM: registered from the product form, searched and put in the product, and the check of the
@@ -455,6 +539,31 @@ Public Class EstoqueTests
         Assert.Equal("Foi feita uma baixa manual do estoque do produto CERVEJA Quantidade baixada: 4,00 Observação infomada: Garrafas quebradas", corpo)
     End Sub
 
+    ' F3 removes under the button's rules (a note is asked for, the typed data stays); a description
+    ' that matches no product, typed over the one picked, leaves no product to enter stock for.
+    <Fact>
+    Public Sub Saida_sem_observacao_e_entrada_de_descricao_sem_produto_nao_mudam_o_estoque()
+        Produtos_em_Estoque()
+        Menu_do_Master().CadAvulsoEstoqueToolStripMenuItem.PerformClick()
+        Dim estoque = Forms.frm_cad_estoque
+        estoque.cmb_descricao_produto.Text = "CERVEJA"
+        Sair(estoque.cmb_descricao_produto)
+        estoque.txt_quantidade.Text = "4"
+        Sair(estoque.txt_quantidade)
+        Tecla(estoque, Keys.F3)
+        Assert.Equal({"Informe o motivo para estar diminuindo o estoque."}, Dialogs.Shown)
+        Assert.Equal("CERVEJA", estoque.cmb_descricao_produto.Text)
+
+        estoque.cmb_descricao_produto.Text = "VINHO"
+        Sair(estoque.cmb_descricao_produto)
+        estoque.txt_valor_unitario.Text = "3,00"
+        estoque.bt_salvar.PerformClick()
+
+        Assert.Equal("Informe um produto.", Dialogs.Shown.Last())
+        Assert.Equal("10" & vbLf & "0", Env.Sql("select quantidade_estoque from produto order by id_produto"))
+        Assert.Equal("0", Env.Sql("select count(*) from kardex"))
+    End Sub
+
     ' Pesquisa Kardex lists a product's movements of a period by type, totalling entries and
     ' removals (S and C) apart; Acerto lists the manual adjustments of every product.
     <Fact>
@@ -556,6 +665,15 @@ Public Class EstoqueTests
         Sair(produto.txt_valor_custo)
         produto.txt_margem_venda.Text = margem
         Sair(produto.txt_margem_venda)
+    End Sub
+
+    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
+    ' own message handling, where it lands at the caret.
+    Private Shared Sub Teclar(ByVal caixa As TextBox, ByVal texto As String)
+        For Each c In texto
+            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            If Not caixa.PreProcessMessage(tecla) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
+        Next
     End Sub
 
 End Class

@@ -99,8 +99,8 @@ Public Class NotaEntradaTests
     End Sub
 
     ' Os totais da nota: base do ICMS = soma dos itens; total = base + ICMS ST + frete + seguro + outras
-    ' despesas + IPI - desconto; excluir um item (duplo clique) refaz a soma dos itens (frete, seguro, despesas
-    ' e IPI voltam a zero; o desconto fica).
+    ' despesas + IPI - desconto; excluir um item (duplo clique) refaz a soma dos itens (o IPI volta à soma
+    ' dos itens; frete, seguro, despesas e desconto ficam).
     <Fact>
     Public Sub Total_da_nota_soma_frete_seguro_despesas_e_ipi_menos_desconto_e_refaz_ao_excluir_item()
         Dim nota = Lancar_Nota()
@@ -113,7 +113,7 @@ Public Class NotaEntradaTests
         Assert.Equal(52.0, CDbl(nota.txt_valor_total_nota.Text))
 
         Clicar_Duas_Vezes(nota.dbg_produtos, 1, 0)
-        Assert.Equal(18.0, CDbl(nota.txt_valor_total_nota.Text))
+        Assert.Equal(25.0, CDbl(nota.txt_valor_total_nota.Text))
         Assert.Equal("000002", Env.Sql("select id_produto from nf_compra_b"))
 
         Dialogs.Shown.Clear()
@@ -142,6 +142,27 @@ Public Class NotaEntradaTests
         Assert.Equal("NFENTR	000001	ARROZ 5KG	10	10	20	2.50" & vbLf & "NFENTR	000002	FEIJAO 1KG	0	5	5	4.20" & vbLf &
                      "EXNFENTR	000001	ARROZ 5KG	20	10	10	2.50" & vbLf & "EXNFENTR	000002	FEIJAO 1KG	5	5	0	4.20",
                      Env.Sql("select tipo_movimento, id_produto, descricao_produto, estoque_anterior, quantidade, estoque_atual, valor_unitario from kardex order by tipo_movimento desc, id_produto"))
+    End Sub
+
+    ' A supplier name that matches no supplier, typed over the one chosen before, leaves no supplier:
+    ' the delete asks for one and the earlier supplier's note stays.
+    <Fact>
+    Public Sub Excluir_nota_com_fornecedor_inexistente_nao_apaga_a_nota_do_fornecedor_anterior()
+        Lancar_Nota().bt_salvar.PerformClick()
+        Forms.frm_cad_nf_entrada.bt_excluir.PerformClick()
+        Dim excluir = Forms.frm_cad_excluir_nf_entrada
+        Digitar(excluir.txt_n_nota, "123")
+        Digitar(excluir.cmb_fornecedor, "Distribuidora Alfa")
+        ' Leaving the name that matches none, whose message puts the focus back in the box.
+        excluir.cmb_fornecedor.Text = "Distribuidora Gama"
+        Dialogs.Shown.Clear()
+        Gestos.Sair(excluir.cmb_fornecedor)
+        excluir.bt_excluir.PerformClick()
+        ' Limpar empties the box, which would otherwise give its message again as the screen closes.
+        excluir.bt_limpar.PerformClick()
+
+        Assert.Contains("Escolha o fornecedor.", Dialogs.Shown)
+        Assert.Equal("1" & vbTab & "2" & vbTab & "2", Env.Sql("select (select count(*) from nf_compra_a), (select count(*) from nf_compra_b), (select count(*) from contas_pagar)"))
     End Sub
 
     ' Estoque > Pesquisa Kardex lists the invoice's items on the day it was saved, with their unit cost.

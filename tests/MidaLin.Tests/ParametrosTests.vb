@@ -105,7 +105,7 @@ Public Class ParametrosTests
 
     ' The vendor's servers (client link, billing upload) can't be reached: Pesquisar and Salvar stop
     ' with the error of the closed connection, as the code has no handler there; the upload skips
-    ' every register and ends with its message; nothing local changes.
+    ' every register and ends telling how many were not sent; nothing local changes.
     <Fact>
     Public Sub Vinculo_e_faturamento_com_o_servidor_do_fornecedor_recusado()
         Env.Sql("insert into caixa_af(id_caixa, id_usuario) values ('000001', 'MASTER10')")
@@ -119,7 +119,7 @@ Public Class ParametrosTests
         Assert.IsType(Of MySql.Data.MySqlClient.MySqlException)(Record.Exception(Sub() empresa.Button8.PerformClick()))
         empresa.Button7.PerformClick()
 
-        Assert.Contains("Exportação efetuada com sucesso.", Dialogs.Shown)
+        Assert.Contains("Exportação concluída com 1 registro(s) não exportado(s).", Dialogs.Shown)
         Assert.Equal("Restaurante Teste", empresa.txt_razao_social.Text)
         Assert.Equal("Restaurante Teste" & vbTab & vbTab & "0", Env.Sql("select razao_social, codigo_cliente_vali, welriza_habilitado from empresa"))
     End Sub
@@ -155,6 +155,37 @@ Public Class ParametrosTests
         Assert.Equal("CAIO" & vbTab & "1" & vbTab & "0", Env.Sql("select id_usuario, cad_estoque, cad_empresa from permissao where id_usuario <> 'MASTER10'"))
     End Sub
 
+    ' A user with no permissions yet, chosen after another user's were shown, starts with every box
+    ' unticked, so saving gives him only what is ticked for him.
+    <Fact>
+    Public Sub Permissoes_de_usuario_novo_nao_herdam_as_do_usuario_mostrado_antes()
+        Env.Sql("insert into usuario(id_usuario, nome, senha, funcao) values ('BIA', 'Beatriz', '1', 'Gerente'), ('CAIO', 'Caio', '1', 'Entregador')")
+        Env.Sql("insert into permissao(id_usuario, cad_estoque, cad_empresa) values ('BIA', '1', '1')")
+        Menu_do_Master().CadUsuarioToolStripMenuItem.PerformClick()
+        Forms.frm_cad_usuario.txt_id_usuario.Text = "BIA"
+        Forms.frm_cad_usuario.bt_permissao.PerformClick()
+        Dim permissao = Forms.frm_cad_permissao
+        Assert.True(permissao.chk_cad_empresa.Checked)
+        permissao.cmb_usuario.Text = "Caio"
+        Sair(permissao.cmb_usuario)
+        permissao.chk_cad_bairro.Checked = True
+        permissao.bt_salvar.PerformClick()
+
+        Assert.Equal("CAIO" & vbTab & "1" & vbTab & "0" & vbTab & "0", Env.Sql("select id_usuario, cad_bairro, cad_estoque, cad_empresa from permissao where id_usuario = 'CAIO'"))
+    End Sub
+
+    ' The company's "mesa acima de" number typed with a letter (the field takes any key) is read as
+    ' zero when the field is left.
+    <Fact>
+    Public Sub Mesa_acima_de_com_letras_fica_zero()
+        Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
+        Dim empresa = Forms.frm_cad_empresa
+        empresa.txt_mesa_acima_de.Text = "1O"
+        Sair(empresa.txt_mesa_acima_de)
+
+        Assert.Equal("0,00", empresa.txt_mesa_acima_de.Text)
+    End Sub
+
     <Fact>
     Public Sub Mesas_e_comandas_numeradas_bloqueadas_e_liberadas()
         Menu_do_Master().CadMesaToolStripMenuItem.PerformClick()
@@ -176,6 +207,18 @@ Public Class ParametrosTests
         Assert.Equal("0001	Nao" & vbLf & "0002	Sim" & vbLf & "0003	Nao", Env.Sql("select id_mesa, comanda_bloqueada from mesa order by id_mesa"))
         Assert.Equal({"0001", "0002", "0003"}, mesa.dbg_status_mesa.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
         Assert.Equal(Color.Red, mesa.dbg_status_mesa.Rows(1).Cells(0).Style.BackColor)
+    End Sub
+
+    ' Table codes that are not numbers are not saved, and the screen goes on.
+    <Fact>
+    Public Sub Mesa_com_codigo_nao_numerico_nao_e_gravada()
+        Menu_do_Master().CadMesaToolStripMenuItem.PerformClick()
+        Dim mesa = Forms.frm_cad_mesa
+        mesa.txt_mesa_inicial.Text = "A1"
+        mesa.txt_mesa_final.Text = "A3"
+        mesa.bt_salvar.PerformClick()
+
+        Assert.Equal("0", Env.Sql("select count(*) from mesa"))
     End Sub
 
     <Fact>
@@ -210,6 +253,20 @@ Public Class ParametrosTests
 
         Assert.Equal("0001	Centro	6.00" & vbLf & "0002	Vila Nova	7.50", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro order by id_bairro"))
         Assert.Equal("6.00", Env.Sql("select taxa_entrega from cliente"))
+    End Sub
+
+    ' A code typed for a district not stored yet saves the district under that code.
+    <Fact>
+    Public Sub Bairro_novo_com_codigo_digitado_e_gravado()
+        Menu_do_Master().CadBairroToolStripMenuItem.PerformClick()
+        Dim bairro = Forms.frm_cad_bairro
+        bairro.txt_id_bairro.Text = "7"
+        Sair(bairro.txt_id_bairro)
+        bairro.txt_nome.Text = "Jardim"
+        bairro.txt_taxa.Text = "5,00"
+        bairro.bt_salvar.PerformClick()
+
+        Assert.Equal("0007" & vbTab & "Jardim" & vbTab & "5.00", Env.Sql("select id_bairro, nome_bairro, taxa_entrega from bairro"))
     End Sub
 
     <Fact>
