@@ -99,15 +99,6 @@ Public Class frm_cad_caixa_sangria
         ' having left either a number or "0,00".
         If txt_valor_sangria.Text > 0 Then
             If cmb_motivo_sangria.Text <> "" Then
-                If opt_despesa.Checked = True Then
-                    wTipo_Despesa = "de"
-                ElseIf opt_fornecedor.Checked = True Then
-                    wTipo_Despesa = "fo"
-                ElseIf opt_funcionario.Checked = True Then
-                    wTipo_Despesa = "fu"
-                ElseIf opt_outros.Checked = True Then
-                    wTipo_Despesa = "ou"
-                End If
                 ' The decimal comma becomes a dot for SQL, so "12,50" is stored as 12.50. Only
                 ' valor_sangria carries an amount; the other totals are '0'. chave joins time,
                 ' date and user into one string.

@@ -14,7 +14,7 @@ Partial Public Class frm_cad_caixa
     ''' </summary>
     Public Sub Carregar_Mesa_Aberta_1()
 
-        If TB IsNot Nothing AndAlso TB.State = 1 Then TB.Close()
+        Fechar_Recordset(TB)
         TB = New ADODB.Recordset
         TB.CursorLocation = 3
         TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
@@ -99,7 +99,7 @@ Partial Public Class frm_cad_caixa
 
                 ' Clear() removed the delivery tiles too, so they are added again after the
                 ' tables.
-                If TBPESQ IsNot Nothing AndAlso TBPESQ.State = 1 Then TBPESQ.Close()
+                Fechar_Recordset(TBPESQ)
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = 3
 
@@ -152,7 +152,7 @@ Partial Public Class frm_cad_caixa
         End If
 
 
-        If TBPESQ IsNot Nothing AndAlso TBPESQ.State = 1 Then TBPESQ.Close()
+        Fechar_Recordset(TBPESQ)
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = 3
 
@@ -169,7 +169,7 @@ Partial Public Class frm_cad_caixa
 
                 Limpar_Flow_Mesas()
 
-                If TB IsNot Nothing AndAlso TB.State = 1 Then TB.Close()
+                Fechar_Recordset(TB)
                 TB = New ADODB.Recordset
                 TB.CursorLocation = 3
                 TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)

@@ -241,26 +241,32 @@ Public Class frm_cad_caixa_separar
     End Sub
 
     ''' <summary>
+    ''' True, after telling the user, when a chosen quantity is above the ordered one. On Error
+    ''' Resume Next holds in this check only, not in the writes of its callers.
+    ''' </summary>
+    Private Function Quantidade_Maior_Que_Comprada() As Boolean
+        For linha = 0 To dbg_escolher_produtos.RowCount - 1
+            On Error Resume Next
+            If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
+                ' Only the upper bound is enforced. Zero passes and yields a copy with quantity 0.
+                If CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) > CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) Then
+                    MsgBox("Valor informado não pode ser maior que valor comprado. Por favor corrija", vbCritical + vbOKOnly, "Erro.")
+                    Return True
+                End If
+            End If
+
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Splits chosen quantities off the order. All entries are checked first, so one quantity above
     ''' the ordered amount aborts before anything is written. A full quantity moves the existing
     ''' line by setting its id_mesa. A partial one copies the line with the chosen quantity and
     ''' lowers the original.
     ''' </summary>
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
-        For linha = 0 To dbg_escolher_produtos.RowCount - 1
-            ' On Error Resume Next stays in force for this validation loop. It is switched off
-            ' before the database writes in the second loop.
-            On Error Resume Next
-            If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
-                ' Only the upper bound is enforced. Zero passes and yields a copy with quantity 0.
-                If CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) > CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) Then
-                    MsgBox("Valor informado não pode ser maior que valor comprado. Por favor corrija", vbCritical + vbOKOnly, "Erro.")
-                    Exit Sub
-                End If
-            End If
-
-        Next
-        On Error GoTo 0
+        If Quantidade_Maior_Que_Comprada() Then Exit Sub
         For linha = 0 To dbg_escolher_produtos.RowCount - 1
 
             If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
@@ -370,17 +376,7 @@ Public Class frm_cad_caixa_separar
                             Exit Sub
                         End If
                     End If
-                    For linha = 0 To dbg_escolher_produtos.RowCount - 1
-                        On Error Resume Next
-                        If dbg_escolher_produtos.Rows(linha).Cells(0).Value <> "" Then
-                            If CDbl(dbg_escolher_produtos.Rows(linha).Cells(0).Value) > CDbl(dbg_escolher_produtos.Rows(linha).Cells(1).Value) Then
-                                MsgBox("Valor informado não pode ser maior que valor comprado. Por favor corrija", vbCritical + vbOKOnly, "Erro.")
-                                Exit Sub
-                            End If
-                        End If
-
-                    Next
-                    On Error GoTo 0
+                    If Quantidade_Maior_Que_Comprada() Then Exit Sub
                     ' A closed mesa is opened with partial payment 0.00, and with the client's
                     ' name when clients are indexed. An open mesa only gets its last-order time
                     ' refreshed.

@@ -164,6 +164,13 @@ Public Class frm_cad_cliente
     Private Sub Rotina_Limpar_Cliente()
 
         txt_id_cliente.Text = ""
+        Limpar_Dados_Cliente()
+        txt_id_cliente.Focus()
+
+    End Sub
+
+    ' Every field the customer row loads back to its empty default.
+    Private Sub Limpar_Dados_Cliente()
         txt_cpf.Text = ""
         txt_razao_social.Text = ""
         txt_endereco.Text = ""
@@ -188,8 +195,6 @@ Public Class frm_cad_cliente
         txt_taxa_entrega.Text = "0,00"
         txt_desconto_cliente.Text = "0,00"
         lbl_valor_credito.Text = "0,00"
-        txt_id_cliente.Focus()
-
     End Sub
     ''' <summary>
     ''' Cities are reloaded from bacen for the chosen UF each time focus leaves. With an empty UF
@@ -242,29 +247,7 @@ Public Class frm_cad_cliente
     End Sub
     Private Sub Atualizar_Formulario_Cliente()
         ' Every loaded field is first reset to its empty default.
-        txt_cpf.Text = ""
-        txt_razao_social.Text = ""
-        txt_endereco.Text = ""
-        txt_numero.Text = ""
-        txt_complemento.Text = ""
-        cmb_bairro.Text = ""
-        cmb_uf.Text = ""
-        cmb_cidade.Text = ""
-        txt_cep.Text = ""
-        txt_rg.Text = ""
-        txt_telefone_1.Text = ""
-        txt_telefone_2.Text = ""
-        txt_celular.Text = ""
-        txt_ponto_referencia.Text = ""
-        txt_taxa_entrega.Text = "0,00"
-        txt_id_bairro.Text = ""
-        cmb_status.Text = "Sim"
-        txt_sexo.Text = ""
-        txt_observacao.Text = ""
-        txt_email.Text = ""
-        cmb_consumidor_final.Text = "S"
-        txt_desconto_cliente.Text = "0,00"
-        lbl_valor_credito.Text = "0,00"
+        Limpar_Dados_Cliente()
         ' A column that cannot be assigned, such as a null, is skipped and its control keeps the
         ' default set above, while the remaining fields still load.
         On Error Resume Next

@@ -131,6 +131,12 @@ Public Class frm_cad_ct_receber
     Private Sub Limpar_Form_CtReceber()
         txt_titulo.Text = ""
         txt_parcela.Text = ""
+        Limpar_Dados_CtReceber()
+        txt_titulo.Focus()
+    End Sub
+
+    ' Every field a title loads back to its empty default.
+    Private Sub Limpar_Dados_CtReceber()
         txt_id_fornecedor.Text = ""
         cmb_nome_fornecedor.Text = ""
         txt_valor_principal.Text = "0,00"
@@ -140,7 +146,6 @@ Public Class frm_cad_ct_receber
         txt_valor_total.Text = "0,00"
         txt_observacao.Text = ""
         txt_status.Text = ""
-        txt_titulo.Focus()
     End Sub
 
     Private Sub txt_valor_multa_LostFocus(sender As Object, e As System.EventArgs) Handles txt_valor_multa.LostFocus
@@ -232,15 +237,7 @@ Public Class frm_cad_ct_receber
         ' fields still load.
         On Error Resume Next
 
-        txt_id_fornecedor.Text = ""
-        cmb_nome_fornecedor.Text = ""
-        txt_valor_principal.Text = "0,00"
-        txt_valor_juros.Text = "0,00"
-        txt_valor_multa.Text = "0,00"
-        txt_valor_desconto.Text = "0,00"
-        txt_valor_total.Text = "0,00"
-        txt_observacao.Text = ""
-        txt_status.Text = ""
+        Limpar_Dados_CtReceber()
         dt_data_emissao.Value = Today
         dt_data_vencimento.Value = Today
         dt_data_pagamento.Value = Today

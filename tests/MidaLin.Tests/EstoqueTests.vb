@@ -395,12 +395,9 @@ Public Class EstoqueTests
         Assert.NotSame(dialogos(1), dialogos(2))
     End Sub
 
-    ' F12 on the product form reads a ';' file (code;description;NCM;CFOP) and sets each product's
-    ' NCM, CFOP and the tax situations that go with the CFOP.
-    <Fact>
-    Public Sub Importar_impostos_de_arquivo()
-        Tres_Grupos()
-        File.WriteAllText("impostos.txt", "1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90;5405" & vbLf & "3;;0000.00.00;5102" & vbLf)
+    ' Writes the tax file and imports it through F12 on the product form.
+    Private Sub Importar_Impostos(linhas As String)
+        File.WriteAllText("impostos.txt", linhas)
         Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
         Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
                              importar.txt_arquivo.Text = "impostos.txt"
@@ -409,6 +406,14 @@ Public Class EstoqueTests
                              importar.Close()
                          End Sub)
         Tecla(Forms.frm_cad_produto, Keys.F12)
+    End Sub
+
+    ' F12 on the product form reads a ';' file (code;description;NCM;CFOP) and sets each product's
+    ' NCM, CFOP and the tax situations that go with the CFOP.
+    <Fact>
+    Public Sub Importar_impostos_de_arquivo()
+        Tres_Grupos()
+        Importar_Impostos("1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90;5405" & vbLf & "3;;0000.00.00;5102" & vbLf)
 
         Assert.Null(Falha)
         Assert.Equal("16025000	5102	VENDA	102	07" & vbLf & "20098990	5405	VENDA ST	500	07" & vbLf & "	5102	Venda	102",
@@ -420,15 +425,7 @@ Public Class EstoqueTests
     <Fact>
     Public Sub Importar_impostos_com_linha_sem_cfop()
         Tres_Grupos()
-        File.WriteAllText("impostos.txt", "1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90" & vbLf & "3;PUDIM;1905.90.90;5102" & vbLf)
-        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
-        Ao_Abrir(Of frm_cad_produto_import_imposto)(Sub(importar)
-                             importar.txt_arquivo.Text = "impostos.txt"
-                             importar.bt_carregar.PerformClick()
-                             importar.Button1.PerformClick()
-                             importar.Close()
-                         End Sub)
-        Tecla(Forms.frm_cad_produto, Keys.F12)
+        Importar_Impostos("1;X-BURGUER;1602.50.00;5102" & vbLf & "2;SUCO;2009.89.90" & vbLf & "3;PUDIM;1905.90.90;5102" & vbLf)
 
         Assert.Null(Falha)
         Assert.Equal("16025000	5102" & vbLf & "20098990	" & vbLf & "19059090	5102", Env.Sql("select ncm, id_cfop from produto order by id_produto"))
