@@ -63,47 +63,47 @@ Partial Public Class frm_cad_caixa
                 If vMesaAcimaDe > 0 Then
                     If TB.Fields("valor_total").Value > vMesaAcimaDe Then
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 1 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 2 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 2 Then
                                 qMesa1 = qMesa1 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 2 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 3 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 3 Then
                                 qMesa2 = qMesa2 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 3 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 4 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 4 Then
                                 qMesa3 = qMesa3 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 4 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 5 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 5 Then
                                 qMesa4 = qMesa4 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 5 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 6 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 6 Then
                                 qMesa5 = qMesa5 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 6 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 7 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 7 Then
                                 qMesa6 = qMesa6 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 7 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 8 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 8 Then
                                 qMesa7 = qMesa7 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 8 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 9 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 9 Then
                                 qMesa8 = qMesa8 + 1
                             End If
                         End If
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 9 Then
-                            If TB.Fields("valor_total").Value < vMesaAcimaDe * 10 - 0.01 Then
+                            If TB.Fields("valor_total").Value <= vMesaAcimaDe * 10 Then
                                 qMesa9 = qMesa9 + 1
                             End If
                         End If

@@ -30,9 +30,10 @@ Partial Public Class frm_pesq_gerencia
         On Error Resume Next
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        ' caixa is matched with dd/MM/yyyy text, unlike the yyyy-MM-dd used for the comanda
-        ' tables. Gerar_Qtde_Mesas queries caixa the same way, so change both together.
-        TB.Open("Select * from caixa where data_fechamento >= '" & Format(Me.dt_data_inicial.Value, "dd/MM/yyyy") & "' and data_fechamento <= '" & Format(Me.dt_data_final.Value, "dd/MM/yyyy") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        ' caixa keeps data_fechamento as dd/MM/yyyy text, so it is read back as a date and compared
+        ' with yyyy-MM-dd, like the comanda tables. Gerar_Qtde_Mesas queries caixa the same way, so
+        ' change both together.
+        TB.Open("Select * from caixa where str_to_date(data_fechamento, '%d/%m/%Y') >= '" & Format(Me.dt_data_inicial.Value, "yyyy-MM-dd") & "' and str_to_date(data_fechamento, '%d/%m/%Y') <= '" & Format(Me.dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         Dim vCupom_Emitido As Double
         Dim vCupom_Nao_Emitido As Double
@@ -78,10 +79,11 @@ Partial Public Class frm_pesq_gerencia
         qMesa8 = 0
         qMesa9 = 0
         qMesa10 = 0
+        vMensagem = ""
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from caixa where data_fechamento >= '" & Format(Me.dt_data_inicial.Value, "dd/MM/yyyy") & "' and data_fechamento <= '" & Format(Me.dt_data_final.Value, "dd/MM/yyyy") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        TB.Open("Select * from caixa where str_to_date(data_fechamento, '%d/%m/%Y') >= '" & Format(Me.dt_data_inicial.Value, "yyyy-MM-dd") & "' and str_to_date(data_fechamento, '%d/%m/%Y') <= '" & Format(Me.dt_data_final.Value, "yyyy-MM-dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -94,58 +96,58 @@ Partial Public Class frm_pesq_gerencia
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 1) Then
                             ' Band k counts bills strictly above k times the threshold and
-                            ' strictly below (k+1) times it minus 0.01. With a threshold of 50,
-                            ' band 1 takes 50.01 to 99.98, while 50.00, 99.99 and 100.00 fall in
+                            ' up to (k+1) times it. With a threshold of 50,
+                            ' band 1 takes 50.01 to 100.00, while 50.00 falls in
                             ' no band.
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 2 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 2) Then
                                 qMesa1 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 2) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 3 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 3) Then
                                 qMesa2 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 3) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 4 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 4) Then
                                 qMesa3 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 4) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 5 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 5) Then
                                 qMesa4 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 5) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 6 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 6) Then
                                 qMesa5 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 6) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 7 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 7) Then
                                 qMesa6 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 7) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 8 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 8) Then
                                 qMesa7 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 8) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 9 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 9) Then
                                 qMesa8 += 1
                             End If
                         End If
 
                         If TB.Fields("valor_total").Value > (vMesaAcimaDe * 9) Then
-                            If TB.Fields("valor_total").Value < (vMesaAcimaDe * 10 - 0.01) Then
+                            If TB.Fields("valor_total").Value <= (vMesaAcimaDe * 10) Then
                                 qMesa9 += 1
                             End If
                         End If
@@ -204,7 +206,6 @@ Partial Public Class frm_pesq_gerencia
             vMensagem += " Qtde. Mesa acima de " & Format((vMesaAcimaDe * 10), "#0.00") & " " & qMesa10 & Chr(13)
         End If
 
-        vMensagem = ""
     End Sub
     Private Sub Gerar_Turnos()
         'Gerar gráfico de turnos

@@ -157,11 +157,11 @@ Public Class frm_pesq_movimento_despesa
         TB = New ADODB.Recordset
         With TB
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            vData_Inicial = Format(dt_data_inicial.Value, "dd/MM/yyyy")
-            vData_Final = Format(dt_data_final.Value, "dd/MM/yyyy")
-            ' These dates are built as dd/MM/yyyy and compared as text with data_fechamento. This
-            ' differs from the yyyy/MM/dd used for movimento_despesa.
-            .Open("Select * from caixa where data_fechamento >= '" & vData_Inicial & "' and data_fechamento <= '" & vData_Final & "' order by observacao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+            vData_Inicial = Format(dt_data_inicial.Value, "yyyy-MM-dd")
+            vData_Final = Format(dt_data_final.Value, "yyyy-MM-dd")
+            ' data_fechamento holds dd/MM/yyyy text, so it is read back as a date before it is
+            ' compared with these yyyy-MM-dd dates.
+            .Open("Select * from caixa where str_to_date(data_fechamento, '%d/%m/%Y') >= '" & vData_Inicial & "' and str_to_date(data_fechamento, '%d/%m/%Y') <= '" & vData_Final & "' order by observacao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         End With
 
         If TB.RecordCount > 0 Then
