@@ -18,6 +18,7 @@ Partial Public Class frm_pesq_gerencia
         vValor_Mesa = 0
         vValor_Delivery = 0
 
+        If TB IsNot Nothing AndAlso TB.State = ObjectStateEnum.adStateOpen Then TB.Close()
         TB = CreateObject("Adodb.Recordset")
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
