@@ -826,7 +826,7 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
         e.Graphics.DrawString("MESA:  " & TB.Fields("id_referencia").Value, myFont, Brushes.Black, 0, 0,
                        New StringFormat)
         e.Graphics.DrawString("Data:" & Format(Now(), "dd/MM/yyyy") & " - " &
-                              Format(Now(), "hh:mm"), myFont, Brushes.Black, 0, 50, New StringFormat)
+                              Format(Now(), "HH:mm"), myFont, Brushes.Black, 0, 50, New StringFormat)
 
         rowYPosition = 105
 

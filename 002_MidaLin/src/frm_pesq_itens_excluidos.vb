@@ -7,6 +7,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 Public Class frm_pesq_itens_excluidos
     Private WithEvents ImpRel1 As PrintDocument
+    Private vLinhaImp As Integer
 
     Private Sub ImRel1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
         Dim fonte3 As New Font("Arial", 12, FontStyle.Bold)
@@ -41,17 +42,24 @@ Public Class frm_pesq_itens_excluidos
         End If
         TBPESQ.Close()
         e.Graphics.DrawString("ITENS EXCLUIDOS", fonte, Brushes.Black, 3, 30, New StringFormat())
-        ' "hh" is the 12-hour clock with no AM/PM, so 15:10 prints as 03:10.
-        e.Graphics.DrawString("Data: " & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "hh:mm"), fonte, Brushes.Black, 3, 55, New StringFormat())
+        ' "HH" is the 24-hour clock, so 15:10 prints as 15:10.
+        e.Graphics.DrawString("Data: " & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"), fonte, Brushes.Black, 3, 55, New StringFormat())
         e.Graphics.DrawString("Data Inicial " & dt_data_inicial.Value, fonte, Brushes.Black, 3, 85, New StringFormat())
         e.Graphics.DrawString("Data Final " & dt_data_final.Value, fonte, Brushes.Black, 3, 110, New StringFormat())
         e.Graphics.DrawString("Produto                   Qtde Referencia", fonte, Brushes.Black, 3, 135, New StringFormat())
         e.Graphics.DrawString("Dt.Exc.  - Hr.Exc - Id.Caixa - Id.Usuario", fonte, Brushes.Black, 3, 160, New StringFormat())
         Dim pl As Integer = 185
+        Dim vMaisPaginas As Boolean = False
         ' Cell indexes follow the designer column order: 0 usuario, 1 IdCaixa, 2 DataExclusao, 3
         ' Quantidade, 4 DescricaoProduto, 7 HRExc, 8 IdRef. Reordering the columns changes this
         ' layout.
-        For X As Integer = 0 To Me.dbg_itens_excluidos.RowCount - 1
+        For X As Integer = vLinhaImp To Me.dbg_itens_excluidos.RowCount - 1
+            ' An item that would run past the bottom margin starts the next page.
+            If X > vLinhaImp AndAlso pl + 60 > e.MarginBounds.Bottom Then
+                vLinhaImp = X
+                vMaisPaginas = True
+                Exit For
+            End If
             ' If a statement fails, for example an empty cell whose Value is Nothing, only that
             ' line is lost and the loop carries on.
             On Error Resume Next
@@ -66,11 +74,21 @@ Public Class frm_pesq_itens_excluidos
              & " " & Me.dbg_itens_excluidos.Rows(X).Cells(1).Value.ToString.PadLeft(6, " "c) & " " & Me.dbg_itens_excluidos.Rows(X).Cells(0).Value.ToString.PadLeft(6, " "c), fonte, Brushes.Black, 3, pl, New StringFormat())
             pl = pl + 35
         Next
-        ' The printed total is the text box value. The text report at 569 sums column 6 again
-        ' instead.
-        e.Graphics.DrawString("Total............................" & txt_valor_cancelado.Text, fonte3, Brushes.Black, 3, pl, New StringFormat())
-        ' Everything is drawn on one page, and no second page is ever requested.
-        e.HasMorePages = False
+        If Not vMaisPaginas AndAlso pl > 185 AndAlso pl + fonte3.GetHeight(e.Graphics) > e.MarginBounds.Bottom Then
+            vLinhaImp = Me.dbg_itens_excluidos.RowCount
+            vMaisPaginas = True
+        End If
+        If Not vMaisPaginas Then
+            ' The printed total is the text box value. The text report at 569 sums column 6 again
+            ' instead.
+            e.Graphics.DrawString("Total............................" & txt_valor_cancelado.Text, fonte3, Brushes.Black, 3, pl, New StringFormat())
+            vLinhaImp = 0
+        End If
+        ' Another page is requested while items or the total remain.
+        e.HasMorePages = vMaisPaginas
+        ByteCaneta.Dispose()
+        fonte.Dispose()
+        fonte3.Dispose()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
@@ -105,10 +123,12 @@ Public Class frm_pesq_itens_excluidos
             TB.MoveFirst()
             Do While TB.EOF = False
                 Dim NewRow As New DataGridViewRow()
+                Dim vNoPeriodo As Boolean = False
                 On Error Resume Next
                 ' The query narrows only by user, so the date range is applied here, row by row. A
                 ' row outside the dates is skipped and adds nothing to the total.
-                If TB.Fields("data_exclusao").Value >= Format(dt_data_inicial.Value, "dd-MM-yyyy") And TB.Fields("data_exclusao").Value <= Format(dt_data_final.Value, "dd-MM-yyyy") Then
+                vNoPeriodo = TB.Fields("data_exclusao").Value >= Format(dt_data_inicial.Value, "dd-MM-yyyy") And TB.Fields("data_exclusao").Value <= Format(dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
                     NewRow.CreateCells(dbg_itens_excluidos)
                     NewRow.Cells(0).Value = TB.Fields("id_usuario").Value
                     NewRow.Cells(1).Value = TB.Fields("id_caixa").Value
@@ -131,6 +151,7 @@ Public Class frm_pesq_itens_excluidos
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub frm_pesq_itens_excluidos_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
@@ -189,7 +210,7 @@ Public Class frm_pesq_itens_excluidos
         End If
         TBPESQ.Close()
         Arq2.WriteLine("-----RELACAO DE PRODUTOS EXCLUIDOS----")
-        Arq2.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "hh:mm"))
+        Arq2.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"))
         Arq2.WriteLine("------------------------------------------")
         Arq2.WriteLine("Data Inicial " & dt_data_inicial.Value)
         Arq2.WriteLine("Data Final   " & dt_data_final.Value)
@@ -227,6 +248,7 @@ Public Class frm_pesq_itens_excluidos
         ' Assigning a WithEvents field attaches the Handles ImpRel1.PrintPage handler, so Print
         ' runs ImRel1_PrintPage.
         ImpRel1 = New PrintDocument
+        vLinhaImp = 0
         ImpRel1.Print()
     End Sub
 

@@ -114,7 +114,9 @@ Public Class frm_pesq_prod_garcom
 
                 ' The query returns every comanda_b row for the user, so the period is applied
                 ' here, against the date pickers on frm_pesq_atend_garcom.
-                If TBPESQ.Fields("data_emissao").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_emissao").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy") Then
+                Dim vNoPeriodo As Boolean = False
+                vNoPeriodo = TBPESQ.Fields("data_emissao").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_emissao").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
 
                     vSoma_Quantidade = vSoma_Quantidade + TBPESQ.Fields("quantidade").value
                     vSoma_Valor = vSoma_Valor + TBPESQ.Fields("valor_total").value
@@ -165,7 +167,9 @@ Public Class frm_pesq_prod_garcom
 
             Do While Not TBPESQ.EOF
 
-                If TBPESQ.Fields("data_lancamento").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_lancamento").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy") Then
+                Dim vNoPeriodo As Boolean = False
+                vNoPeriodo = TBPESQ.Fields("data_lancamento").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_lancamento").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
 
                     Dim linha7 As New DataGridViewRow
 

@@ -40,8 +40,10 @@ Public Class frm_pesq_relacao_comandas
                 ' Both ends of the range are inclusive. The bounds are passed as dd-MM-yyyy text,
                 ' so the field's type decides how the comparison runs. Every row of comanda_a is
                 ' fetched and filtered here on the client.
-                If TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd-MM-yyyy") _
-                   And TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd-MM-yyyy") Then
+                Dim vNoPeriodo As Boolean = False
+                vNoPeriodo = TB.Fields("data_emissao").Value >= Format(dt_data_inicial.Value, "dd-MM-yyyy") _
+                   And TB.Fields("data_emissao").Value <= Format(dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
 
                     Dim row As New DataGridViewRow()
                     row.CreateCells(dbg_comandas)
