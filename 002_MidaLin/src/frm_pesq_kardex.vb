@@ -15,6 +15,7 @@ Public Class frm_pesq_kardex
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         ElseIf e.KeyCode = Keys.F4 Then
+            If cmb_descricao_produto.Focused Then cmb_descricao_produto_LostFocus(cmb_descricao_produto, EventArgs.Empty)
             Consultar_Kardex()
         End If
     End Sub
@@ -109,6 +110,8 @@ Public Class frm_pesq_kardex
             TB.MoveFirst()
             ' If several products share a description, the first row returned is used.
             txt_id_produto.Text = TB.Fields("id_produto").Value
+        Else
+            txt_id_produto.Text = ""
         End If
     End Sub
 
@@ -138,7 +141,7 @@ Public Class frm_pesq_kardex
                 TB.Open("Select * from kardex where data >= '" & Format(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format(dt_data_final.Value, "yyyy/MM/dd") & "' and (id_cliente = 'LCTO.SAIDA' OR id_cliente = 'LCTO.ENTRADA')", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Else
                 ' The product filter uses txt_id_produto, which is filled when the combo loses
-                ' focus. If the description matches no product, the box keeps its previous value.
+                ' focus. If the description matches no product, the box is cleared.
                 If cmb_descricao_produto.Text <> "" Then
                     If cmb_status.Text = "Todos" Then
                         TB.Open("Select * from kardex where id_produto = '" & Texto_Sql(txt_id_produto.Text) & "' and data >= '" & Format(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format(dt_data_final.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -159,7 +162,7 @@ Public Class frm_pesq_kardex
                 End If
             End If
 
-            If TB.RecordCount > 0 Then
+            If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
                     ' Once this runs, any later error in this procedure is skipped and execution
