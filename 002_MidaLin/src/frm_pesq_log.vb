@@ -63,6 +63,8 @@ Public Class frm_pesq_log
 
             End If
 
+            TB.Close()
+
         Else
 
             MsgBox("Informe o código do usuário a ser consultado.", MsgBoxStyle.Information, "Informação")
