@@ -1,6 +1,7 @@
 Imports System.Drawing.Printing
 Public Class frm_pesq_mov_produto
     Private WithEvents ImpRelatorio As PrintDocument
+    Private linha_impressao As Integer
     Private Sub frm_pesq_mov_produto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Visual styles must be off, otherwise the header BackColor set below is ignored.
         dbg_pesq_produto.EnableHeadersVisualStyles = False
@@ -39,6 +40,7 @@ Public Class frm_pesq_mov_produto
             Loop
 
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -50,9 +52,8 @@ Public Class frm_pesq_mov_produto
     End Function
 
     Private Sub bt_pesquisar_familia_Click(sender As Object, e As EventArgs) Handles bt_pesquisar_familia.Click
-        ' Any runtime error from here to the end of the handler is skipped and execution carries
-        ' on with the next statement.
-        On Error Resume Next
+        ' Any runtime error up to the row colouring shows its message and ends the search.
+        On Error GoTo Falha_Pesquisa
 
         ' The search runs for any status text other than the prompt "Tipo de Movimento".
         If cmb_status.Text <> "Tipo de Movimento" Then
@@ -90,6 +91,7 @@ Public Class frm_pesq_mov_produto
                     TB.MoveNext()
                 End While
             End If
+            TB.Close()
 
             For i As Integer = 0 To dbg_pesq_produto.RowCount - 1
                 On Error Resume Next
@@ -105,13 +107,17 @@ Public Class frm_pesq_mov_produto
             cmb_status.Focus()
         End If
 
-
+        Exit Sub
+Falha_Pesquisa:
+        If TB IsNot Nothing AndAlso TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Erro.")
     End Sub
 
     Private Sub bt_imprimir_Click(sender As Object, e As EventArgs) Handles bt_imprimir.Click
         ' Assigning a new document to the WithEvents field wires PrintPage again, so
         ' ImpRelatorio_PrintPage handles this print.
         ImpRelatorio = New PrintDocument
+        linha_impressao = 0
         ImpRelatorio.Print()
     End Sub
     Private Sub ImpRelatorio_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpRelatorio.PrintPage
@@ -152,16 +158,23 @@ Public Class frm_pesq_mov_produto
         ' y 155.
         topo = 121
 
-        For i As Integer = 0 To dbg_pesq_produto.RowCount - 1
-            e.Graphics.DrawString(dbg_pesq_produto.Rows(i).Cells(3).Value, fonte_2, Brushes.Black, 0, topo, New StringFormat)
-            e.Graphics.DrawString(dbg_pesq_produto.Rows(i).Cells(2).Value, fonte_2, Brushes.Black, 40, topo, New StringFormat)
+        Do While linha_impressao < dbg_pesq_produto.RowCount
+            If topo + 17 > e.MarginBounds.Bottom Then Exit Do
+            e.Graphics.DrawString(dbg_pesq_produto.Rows(linha_impressao).Cells(3).Value, fonte_2, Brushes.Black, 0, topo, New StringFormat)
+            e.Graphics.DrawString(dbg_pesq_produto.Rows(linha_impressao).Cells(2).Value, fonte_2, Brushes.Black, 40, topo, New StringFormat)
 
             topo += 17
-        Next
+            linha_impressao += 1
+        Loop
 
         topo += 30
         e.Graphics.DrawString("_", fonte_2, Brushes.Black, 0, topo, New StringFormat)
-        ' The report always ends after this one page.
-        e.HasMorePages = False
+        fonte.Dispose()
+        fonte_grande.Dispose()
+        fonte_2.Dispose()
+        fonte_ite.Dispose()
+        Pen.Dispose()
+        ' The report goes on to another page while rows remain.
+        e.HasMorePages = (linha_impressao < dbg_pesq_produto.RowCount)
     End Sub
 End Class
