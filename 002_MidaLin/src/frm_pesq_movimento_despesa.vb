@@ -77,6 +77,7 @@ Public Class frm_pesq_movimento_despesa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
@@ -94,10 +95,10 @@ Public Class frm_pesq_movimento_despesa
             If cmb_motivo_sangria.Text <> "" Then
                 ' Insert and print run in this order because PrintPage reads the value and type
                 ' still on screen. Print returns only after the page is drawn, so the fields can
-                ' be cleared afterwards. The comma is replaced so a typed "12,50" is stored as
-                ' 12.50. The date is written as yyyy/MM/dd. Values bind to the ? marks in order:
-                ' type first, then user.
-                Comando_Sql("insert into movimento_despesa(data_lancamento,valor,desc_despesa,cod_usuario) values ('" & Format(Now, "yyyy/MM/dd") & "','" & Replace(txt_valor_sangria.Text, ",", ".") & "',?,?)", cmb_motivo_sangria.Text, vUsuario).Execute()
+                ' be cleared afterwards. The value is read as a number and written with a dot, so
+                ' a typed "12,50" is stored as 12.5. The date is written as yyyy/MM/dd. Values bind
+                ' to the ? marks in order: type first, then user.
+                Comando_Sql("insert into movimento_despesa(data_lancamento,valor,desc_despesa,cod_usuario) values ('" & Format(Now, "yyyy/MM/dd") & "','" & CDbl(txt_valor_sangria.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & "',?,?)", cmb_motivo_sangria.Text, vUsuario).Execute()
                 ImpSangria = New PrintDocument
                 ImpSangria.Print()
                 ' The field goes back to the "0,00" layout ready for the next entry.
@@ -191,6 +192,7 @@ Public Class frm_pesq_movimento_despesa
 
             Loop
         End If
+        TB.Close()
 
         Dim aRow As New DataGridViewRow
         aRow.CreateCells(dbg_itens)
@@ -216,6 +218,7 @@ Public Class frm_pesq_movimento_despesa
     Private Sub Detalhar_Resumidamente()
         Dim vDescricao As String = ""
         Dim vDescricao_Aux As String
+        Dim vUsuario_Grupo As Object = Nothing
 
         vVALOR_TOTAL = 0
 
@@ -241,6 +244,7 @@ Public Class frm_pesq_movimento_despesa
             Do While Not TB.EOF
                 vDescricao = TB.Fields("desc_despesa").Value
                 vSubTotal = vSubTotal + TB.Fields("valor").Value
+                vUsuario_Grupo = TB.Fields("cod_usuario").Value
                 TB.MoveNext()
 
                 ' From here to the end of the procedure, a failing statement is skipped instead of
@@ -262,12 +266,13 @@ Public Class frm_pesq_movimento_despesa
                     aSubRow.Cells(2).Value = Format(vSubTotal, "##0.00")
                     vVALOR_TOTAL = vVALOR_TOTAL + vSubTotal
                     vSubTotal = 0
-                    aSubRow.Cells(3).Value = TB.Fields("cod_usuario").Value
+                    aSubRow.Cells(3).Value = vUsuario_Grupo
                     dbg_itens.Rows.Add(aSubRow)
 
                 End If
             Loop
         End If
+        TB.Close()
 
         Dim aRow As New DataGridViewRow
         aRow.CreateCells(dbg_itens)
@@ -328,6 +333,7 @@ Public Class frm_pesq_movimento_despesa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
         Dim aRowT As New DataGridViewRow
         aRowT.CreateCells(dbg_itens)
