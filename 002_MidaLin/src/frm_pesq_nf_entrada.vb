@@ -113,6 +113,7 @@ Public Class frm_pesq_nf_entrada
 
 
         End If
+        TB.Close()
         ' Format uses the current culture's decimal separator, so 1234.5 shows as 1234,50 under a
         ' comma-decimal culture.
         lbl_total.Text = Format(total, "#0.00")
