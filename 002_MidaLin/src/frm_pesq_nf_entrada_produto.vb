@@ -40,7 +40,6 @@ Public Class frm_pesq_nf_entrada_produto
             TB.MoveFirst
 
             While TB.EOF = False
-                On Error Resume Next
                 Dim novalinha As New DataGridViewRow()
 
                 novalinha.CreateCells(dbg_pesquisa)
@@ -57,6 +56,7 @@ Public Class frm_pesq_nf_entrada_produto
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 
