@@ -10,8 +10,8 @@ Public Class frm_pesq_nf_entrada_produto_mostra
         ' compare as text, so that range follows alphabetical order.
         rel_nf_entrada1.RecordSelectionFormula = "{nf_compra_a1.data_lancamento} >= date(" & Format$(frm_pesq_nf_entrada.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") " & _
                                                 "and {nf_compra_a1.data_lancamento} <= date(" & Format$(frm_pesq_nf_entrada.dt_data_final.Value, "yyyy,MM,dd").ToString & ") " & _
-                                                "And {nf_compra_a1.razao_social} >= '" & frm_pesq_nf_entrada.cmb_fornecedor_inicial.Text & _
-                                                "' and {nf_compra_a1.razao_social} <= '" & frm_pesq_nf_entrada.cmb_fornecedor_final.Text & "'"
+                                                "And {nf_compra_a1.razao_social} >= '" & frm_pesq_nf_entrada.cmb_fornecedor_inicial.Text.Replace("'", "''") & _
+                                                "' and {nf_compra_a1.razao_social} <= '" & frm_pesq_nf_entrada.cmb_fornecedor_final.Text.Replace("'", "''") & "'"
 
         rpt_relatorio.ReportSource = rel_nf_entrada1
         ' Refresh reruns the report so the new selection formula takes effect.
