@@ -37,6 +37,7 @@ Public Class frm_pesq_prod_adicional
                     TBPESQ.MoveFirst()
                     dgv_grid.Cells(3).Value = TBPESQ.Fields("descricao_categoria").Value
                 End If
+                TBPESQ.Close()
                 ' The column named NCM shows the paused-sale flag.
                 dgv_grid.Cells(4).Value = TB.Fields("venda_pausada").Value
 
@@ -45,6 +46,7 @@ Public Class frm_pesq_prod_adicional
             Loop
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
