@@ -45,7 +45,7 @@ Public Class frm_pesq_prod_garcom
 
         For i = 0 To dbg_resultado.RowCount - 1
             On Error Resume Next
-            If dbg_resultado.Rows(i).Cells(3).Value > 0.5 Then
+            If dbg_resultado.Rows(i).Cells(6).Value > 0.5 Then
                 e.Graphics.DrawString((dbg_resultado.Rows(i).Cells(3).Value), vfont8, Brushes.Black, 0, pos_Y, New StringFormat())
                 e.Graphics.DrawString((dbg_resultado.Rows(i).Cells(6).Value), vfont8, Brushes.Black, 210, pos_Y, New StringFormat())
             End If
@@ -64,7 +64,7 @@ Public Class frm_pesq_prod_garcom
 
         For i = 0 To dbg_despesas_funcionarios.RowCount - 1
             On Error Resume Next
-            If dbg_despesas_funcionarios.Rows(i).Cells(3).Value > 0 Then
+            If dbg_despesas_funcionarios.Rows(i).Cells(1).Value > 0 Then
                 e.Graphics.DrawString((dbg_despesas_funcionarios.Rows(i).Cells(0).Value), vfont8, Brushes.Black, 0, pos_Y, New StringFormat())
                 e.Graphics.DrawString((dbg_despesas_funcionarios.Rows(i).Cells(1).Value), vfont8, Brushes.Black, 210, pos_Y, New StringFormat())
             End If
@@ -85,6 +85,10 @@ Public Class frm_pesq_prod_garcom
 
         ' The whole statement is drawn on one page. Lines below the page bottom are not printed.
         e.HasMorePages = False
+        vfont.Dispose()
+        vfont8.Dispose()
+        vfont10.Dispose()
+        lpCaneta.Dispose()
     End Sub
 
     Private Sub frm_pesq_prod_garcom_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -140,6 +144,7 @@ Public Class frm_pesq_prod_garcom
                         ' empty.
                         linha8.Cells(6).Value = Format(CDbl(TBPESQ.Fields("quantidade").value) * CDbl(TBPESQ1.Fields("valor_custo").value), "#0.00")
                     End If
+                    TBPESQ1.Close()
 
 
                     ' Cell 5, under the header "Valor Total", holds the sale total. Cell 6, under
@@ -151,6 +156,8 @@ Public Class frm_pesq_prod_garcom
                 TBPESQ.MoveNext()
             Loop
         End If
+
+        TBPESQ.Close()
 
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -187,6 +194,8 @@ Public Class frm_pesq_prod_garcom
                 TBPESQ.MoveNext()
             Loop
         End If
+
+        TBPESQ.Close()
 
         For i = 0 To dbg_resultado.RowCount - 1
             On Error Resume Next
