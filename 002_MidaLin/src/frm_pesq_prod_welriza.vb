@@ -41,6 +41,7 @@ Public Class frm_pesq_prod_welriza
             Loop
 
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
