@@ -116,7 +116,7 @@ Public Class frm_pesq_produto
 
                 ' Only the exact text "Sim" gets image 0 (bt_circ_vermelho). Any other value gets
                 ' image 1 (bt_circ_branco).
-                If TB.Fields("no_welriza").Value = "Sim" Then
+                If Convert.ToString(TB.Fields("no_welriza").Value) = "Sim" Then
                     itemGer.Cells(9).Value = ImageList1.Images(0)
                 Else
 
@@ -164,6 +164,13 @@ Public Class frm_pesq_produto
                     itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
                     itemGer.Cells(5).Value = TB.Fields("id_familia").Value
                     itemGer.Cells(6).Value = TB.Fields("descricao_familia").Value
+                    itemGer.Cells(7).Value = TB.Fields("porta_saida").Value
+                    itemGer.Cells(8).Value = TB.Fields("ncm").Value
+                    If Convert.ToString(TB.Fields("no_welriza").Value) = "Sim" Then
+                        itemGer.Cells(9).Value = ImageList1.Images(0)
+                    Else
+                        itemGer.Cells(9).Value = ImageList1.Images(1)
+                    End If
                     dbg_pesq_produto.Rows.Add(itemGer)
                     TB.MoveNext()
                 Loop
@@ -239,6 +246,13 @@ Public Class frm_pesq_produto
                     itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
                     itemGer.Cells(5).Value = TB.Fields("id_familia").Value
                     itemGer.Cells(6).Value = TB.Fields("descricao_familia").Value
+                    itemGer.Cells(7).Value = TB.Fields("porta_saida").Value
+                    itemGer.Cells(8).Value = TB.Fields("ncm").Value
+                    If Convert.ToString(TB.Fields("no_welriza").Value) = "Sim" Then
+                        itemGer.Cells(9).Value = ImageList1.Images(0)
+                    Else
+                        itemGer.Cells(9).Value = ImageList1.Images(1)
+                    End If
                     dbg_pesq_produto.Rows.Add(itemGer)
                     TB.MoveNext()
                 Loop
