@@ -66,6 +66,8 @@ Public Class frm_pesq_produtos_lancados
 
             Loop
         End If
+
+        TB.Close()
     End Sub
 
 End Class
