@@ -87,6 +87,7 @@ Public Class frm_pesq_relacao_comandas
         ' while the Imprimir button goes through PrintDocument.
         If e.KeyCode = 115 Then
 
+            txt_total.Text = "0,00"
             Rotina_Pesquisa_Comandas()
 
         ElseIf e.KeyCode = 116 Then
@@ -108,7 +109,7 @@ Public Class frm_pesq_relacao_comandas
 
         If vPesquisa2 <> "" Then
 
-            On Error Resume Next
+            On Error GoTo Erro_Segunda_Via
 
             TB = New Recordset
             TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -146,8 +147,8 @@ Public Class frm_pesq_relacao_comandas
                 arquivocomanda.WriteLine("------------ SEGUNDA VIA ----------------")
                 arquivocomanda.WriteLine()
                 arquivocomanda.WriteLine("COMANDA MESA/TELEFONE: " & vCODIGOMESA)
-                ' "hh:mm" is a 12-hour time with no AM/PM marker. ImpRel1 uses "HH".
-                arquivocomanda.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "hh:mm"))
+                ' "HH:mm" is a 24-hour time, as in ImpRel1.
+                arquivocomanda.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"))
                 arquivocomanda.WriteLine("-----------------------------------------")
                 ' An item row is 4 + 1 + 23 + 6 + 1 + 6 = 41 characters. PadLeft never truncates,
                 ' so a value of seven or more characters, such as 1000.00, makes the line longer.
@@ -157,6 +158,8 @@ Public Class frm_pesq_relacao_comandas
 
                 For Linha As Integer = 0 To dbg_itens_comanda.RowCount - 1
 
+                    ' The grid's empty row for a new entry is no item.
+                    If dbg_itens_comanda.Rows(Linha).IsNewRow Then Continue For
                     Dim Col1 As String = dbg_itens_comanda.Rows(Linha).Cells(0).Value 'Quantidade
                     Dim Col2 As String = dbg_itens_comanda.Rows(Linha).Cells(1).Value 'Descrição
                     Dim Col3 As String = dbg_itens_comanda.Rows(Linha).Cells(2).Value 'Vlr.Unit
@@ -197,6 +200,11 @@ Public Class frm_pesq_relacao_comandas
         Else
             MsgBox("Informe uma referencia para impressão da conta.", MsgBoxStyle.Information, "Informação.")
         End If
+
+        Exit Sub
+
+Erro_Segunda_Via:
+        MsgBox("Não foi possível imprimir a segunda via: " & Err.Description, MsgBoxStyle.Critical, "Erro.")
 
     End Sub
 
@@ -452,19 +460,19 @@ Public Class frm_pesq_relacao_comandas
 
                         e.Graphics.DrawString(Mid(Col10, 1, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
                         vContador_linha += 15
-                        e.Graphics.DrawString(Mid(Col10, 30, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col10, 31, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
 
                     Else
 
                         ' A reference point longer than 60 characters is drawn as three
-                        ' 30-character pieces. Anything after character 89 is not drawn.
+                        ' 30-character pieces. Anything after character 90 is not drawn.
                         If Len(Col10) > 60 Then
 
                             e.Graphics.DrawString(Mid(Col10, 1, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
                             vContador_linha += 15
-                            e.Graphics.DrawString(Mid(Col10, 30, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
+                            e.Graphics.DrawString(Mid(Col10, 31, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
                             vContador_linha += 15
-                            e.Graphics.DrawString(Mid(Col10, 60, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
+                            e.Graphics.DrawString(Mid(Col10, 61, 30).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
 
                         End If
 
@@ -525,6 +533,7 @@ Public Class frm_pesq_relacao_comandas
                 End If
 
             End If
+            TBPESQ1.Close()
 
             e.Graphics.DrawString("Qtde", Fonte2, Brushes.Black, 3, vContador_linha, New StringFormat)
             e.Graphics.DrawString("Ref", Fonte2, Brushes.Black, 33, vContador_linha, New StringFormat)
@@ -555,9 +564,9 @@ Public Class frm_pesq_relacao_comandas
 
                     If Len(Col2) >= 26 And Len(Col2) <= 50 Then
 
-                        e.Graphics.DrawString(Mid(Col2, 1, 22).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(30, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
                         vContador_linha += 15
-                        e.Graphics.DrawString(Mid(Col2, 26, 22).PadRight(22, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col2, 26, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, vContador_linha, New StringFormat)
 
                     End If
 
@@ -601,6 +610,11 @@ Public Class frm_pesq_relacao_comandas
             MsgBox("Informe uma referencia para impressão da conta.", MsgBoxStyle.Information, "Informação.")
 
         End If
+        TBPESQ.Close()
+
+        Fonte1.Dispose()
+        Fonte2.Dispose()
+        txpen.Dispose()
 
     End Sub
 
@@ -669,9 +683,9 @@ Public Class frm_pesq_relacao_comandas
 
                     If Len(Col2) >= 26 And Len(Col2) <= 50 Then
 
-                        e.Graphics.DrawString(Mid(Col2, 1, 22).PadRight(30, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(30, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
                         Col5 = Col5 + 15
-                        e.Graphics.DrawString(Mid(Col2, 26, 22).PadRight(22, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col2, 26, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
 
                     End If
 
@@ -703,6 +717,10 @@ Public Class frm_pesq_relacao_comandas
             e.Graphics.DrawString(Format(CType(vValor, Double), "##0.00"), Fonte2, Brushes.Black, 235, Col5, New StringFormat)
 
             e.HasMorePages = False
+
+            Fonte1.Dispose()
+            Fonte2.Dispose()
+            txpen.Dispose()
 
         Else
 
@@ -743,7 +761,7 @@ Public Class frm_pesq_relacao_comandas
 
         e.Graphics.DrawString("RELAÇÃO DE COMANDAS", Fonte2, Brushes.Black, 3, 30, New StringFormat)
 
-        ' "HH" is a 24-hour time, unlike the 12-hour time in the text-file reprint.
+        ' "HH" is a 24-hour time, as in the text-file reprint.
         e.Graphics.DrawString("Data: " + Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"), Fonte2, Brushes.Black, 3, 55, New StringFormat)
 
         ' The pickers' Value includes a time of day, so the printed dates carry one too.
@@ -781,6 +799,10 @@ Public Class frm_pesq_relacao_comandas
         Col5 = Col5 + 25
 
         e.HasMorePages = False
+
+        Fonte1.Dispose()
+        Fonte2.Dispose()
+        txpen.Dispose()
 
     End Sub
 
