@@ -28,6 +28,7 @@ Public Class frm_pesq_reservas
                 End With
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub dbg_pesquisa_bairro_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_bairro.CellContentClick
@@ -53,6 +54,7 @@ Public Class frm_pesq_reservas
             frm_cad_reserva.txt_local.Text = TB.Fields("local").Value
             frm_cad_reserva.txt_observacao.Text = TB.Fields("observacao").Value
         End If
+        TB.Close()
         ' The window closes even when no record matched.
         Me.Close()
     End Sub
