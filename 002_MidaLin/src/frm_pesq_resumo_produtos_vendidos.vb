@@ -24,6 +24,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
     Private Sub ImRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
         ' Reset so the first group heading prints no subtotal.
         vValor_Parcial = 0
+        vQtde_Parcial = 0
 
         Dim vFont_Titulo As New Font("Arial", 12, FontStyle.Bold)
         Dim vFont As New Font("Arial", 8, FontStyle.Regular)
@@ -54,7 +55,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
         TBPESQ.Close()
         e.Graphics.DrawString("RELAÇÃO DE PRODUTOS VENDIDOS", vFont, Brushes.Black, 3, 30, New StringFormat)
 
-        e.Graphics.DrawString("Data: " & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "hh:mm"), vFont, Brushes.Black, 3, 55, New StringFormat)
+        e.Graphics.DrawString("Data: " & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"), vFont, Brushes.Black, 3, 55, New StringFormat)
 
         e.Graphics.DrawString("Data Inicial " & dt_data_inicial.Value, vFont, Brushes.Black, 3, 85, New StringFormat)
 
@@ -102,10 +103,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
             Dim vFamilia As String = ""
             For vContador As Integer = 0 To dbg_pesquisa.RowCount - 1
 
-                ' Group break: whenever Cells(10) changes, the pending subtotal is printed (only
+                ' Group break: whenever Cells(12) changes, the pending subtotal is printed (only
                 ' if it is positive) and reset. A heading with the first 30 characters of that
                 ' cell is then drawn. Rows group correctly only when equal values are adjacent.
-                If vFamilia <> dbg_pesquisa.Rows(vContador).Cells(10).Value Then
+                If vFamilia <> dbg_pesquisa.Rows(vContador).Cells(12).Value Then
                     If vValor_Parcial > 0 Then
                         e.Graphics.DrawString("Total da familia", vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
                         e.Graphics.DrawString("Qtde.: " & vQtde_Parcial, vFont10, Brushes.Black, 150, vLinha_imprimir, New StringFormat)
@@ -115,10 +116,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
                         ' 35 units leave a gap after a subtotal, before the next heading.
                         vLinha_imprimir = vLinha_imprimir + 35
                     End If
-                    e.Graphics.DrawString(Mid(dbg_pesquisa.Rows(vContador).Cells(10).Value, 1, 30), vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
+                    e.Graphics.DrawString(Mid(dbg_pesquisa.Rows(vContador).Cells(12).Value, 1, 30), vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
                     vLinha_imprimir = vLinha_imprimir + 17
 
-                    vFamilia = dbg_pesquisa.Rows(vContador).Cells(10).Value
+                    vFamilia = dbg_pesquisa.Rows(vContador).Cells(12).Value
                 End If
                 On Error Resume Next
 
@@ -142,6 +143,14 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vLinha_imprimir = vLinha_imprimir + 17
 
             Next
+            If vValor_Parcial > 0 Then
+                e.Graphics.DrawString("Total da familia", vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
+                e.Graphics.DrawString("Qtde.: " & vQtde_Parcial, vFont10, Brushes.Black, 150, vLinha_imprimir, New StringFormat)
+                e.Graphics.DrawString(Format(vValor_Parcial, "Currency"), vFont10, Brushes.Black, 225, vLinha_imprimir, New StringFormat)
+                vQtde_Parcial = 0
+                vValor_Parcial = 0
+                vLinha_imprimir = vLinha_imprimir + 35
+            End If
 
 
         End If
@@ -207,6 +216,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub Carregar_Caixa()
@@ -271,6 +281,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
@@ -312,6 +323,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             End While
 
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -341,6 +353,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             End While
             lbl_quantidade_atendimento.Text = vQtde_Delivery + vQtde_Mesa
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -435,8 +448,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
                         ' The family description comes from the product's id_familia, not from
                         ' comanda_b.
                         TBPESQ2.Open("Select * from familia where id_familia = '" & TBPESQ1("id_familia").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                        Dim vDescricao_Familia As String = ""
                         If TBPESQ2.RecordCount > 0 Then
                             TBPESQ2.MoveFirst()
+                            vDescricao_Familia = TBPESQ2("descricao_familia").Value & ""
                         End If
                         ' When checked, every group is inserted. Otherwise only products whose
                         ' produto_ativo is "Sim" are inserted. The two insert statements are
@@ -448,10 +463,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
                             ' Example: quantity 4, valor_custo 3, sales 20 gives valor_custo 12
                             ' and margem_lucro 8. With wAliquota_Imposto 5 it gives valor_imposto
                             ' 1. wTaxa_Cartao works the same way.
-                            Conexao.Execute("insert into pesquisa_produto(id_produto,descricao_produto,quantidade,valor_custo, valor_venda,margem_lucro,perc,periodo,descricao_familia,valor_imposto,valor_cartao) values ('" & vId_Produto_Valido & "', '" & Sql_Texto(vProduto_Anterior) & "', '" & Replace(vSoma_Quantidade, ",", ".") & "', '" & Replace(vSoma_Quantidade * vValor_Custo, ",", ".") & "', '" & Replace(vSoma_Valor, ",", ".") & "','" & Replace(vSoma_Valor - (vValor_Custo * vSoma_Quantidade), ",", ".") & "', '0','Periodo de: " & Format(dt_data_inicial.Value, "dd/MM/yyyy") & " até " & Format(dt_data_final.Value, "dd/MM/yyyy") & "', '" & Sql_Texto(TBPESQ2("descricao_familia").Value) & "','" & Replace(vSoma_Valor * (wAliquota_Imposto / 100), ",", ".") & "'," & "'" & Replace(vSoma_Valor * (wTaxa_Cartao / 100), ",", ".") & "')")
+                            Conexao.Execute("insert into pesquisa_produto(id_produto,descricao_produto,quantidade,valor_custo, valor_venda,margem_lucro,perc,periodo,descricao_familia,valor_imposto,valor_cartao) values ('" & vId_Produto_Valido & "', '" & Sql_Texto(vProduto_Anterior) & "', '" & Replace(vSoma_Quantidade, ",", ".") & "', '" & Replace(vSoma_Quantidade * vValor_Custo, ",", ".") & "', '" & Replace(vSoma_Valor, ",", ".") & "','" & Replace(vSoma_Valor - (vValor_Custo * vSoma_Quantidade), ",", ".") & "', '0','Periodo de: " & Format(dt_data_inicial.Value, "dd/MM/yyyy") & " até " & Format(dt_data_final.Value, "dd/MM/yyyy") & "', '" & Sql_Texto(vDescricao_Familia) & "','" & Replace(vSoma_Valor * (wAliquota_Imposto / 100), ",", ".") & "'," & "'" & Replace(vSoma_Valor * (wTaxa_Cartao / 100), ",", ".") & "')")
                         Else
                             If vProduto_Ativo = "Sim" Then
-                                Conexao.Execute("insert into pesquisa_produto(id_produto,descricao_produto,quantidade,valor_custo, valor_venda,margem_lucro,perc,periodo,descricao_familia,valor_imposto,valor_cartao) values ('" & vId_Produto_Valido & "', '" & Sql_Texto(vProduto_Anterior) & "', '" & Replace(vSoma_Quantidade, ",", ".") & "', '" & Replace(vSoma_Quantidade * vValor_Custo, ",", ".") & "', '" & Replace(vSoma_Valor, ",", ".") & "','" & Replace(vSoma_Valor - (vValor_Custo * vSoma_Quantidade), ",", ".") & "', '0','Periodo de: " & Format(dt_data_inicial.Value, "dd/MM/yyyy") & " até " & Format(dt_data_final.Value, "dd/MM/yyyy") & "', '" & Sql_Texto(TBPESQ2("descricao_familia").Value) & "','" & Replace(vSoma_Valor * (wAliquota_Imposto / 100), ",", ".") & "'," & "'" & Replace(vSoma_Valor * (wTaxa_Cartao / 100), ",", ".") & "')")
+                                Conexao.Execute("insert into pesquisa_produto(id_produto,descricao_produto,quantidade,valor_custo, valor_venda,margem_lucro,perc,periodo,descricao_familia,valor_imposto,valor_cartao) values ('" & vId_Produto_Valido & "', '" & Sql_Texto(vProduto_Anterior) & "', '" & Replace(vSoma_Quantidade, ",", ".") & "', '" & Replace(vSoma_Quantidade * vValor_Custo, ",", ".") & "', '" & Replace(vSoma_Valor, ",", ".") & "','" & Replace(vSoma_Valor - (vValor_Custo * vSoma_Quantidade), ",", ".") & "', '0','Periodo de: " & Format(dt_data_inicial.Value, "dd/MM/yyyy") & " até " & Format(dt_data_final.Value, "dd/MM/yyyy") & "', '" & Sql_Texto(vDescricao_Familia) & "','" & Replace(vSoma_Valor * (wAliquota_Imposto / 100), ",", ".") & "'," & "'" & Replace(vSoma_Valor * (wTaxa_Cartao / 100), ",", ".") & "')")
                             End If
                         End If
                     End If
@@ -478,7 +493,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 ' Share of total sales as a percent. It needs the grand total, so it runs as a
                 ' second pass after all the inserts. Example: 50 of 200 in sales gives perc 25.
                 vPercentual_enxergar = (TBPESQ1("valor_venda").Value / vValor_Custo_Parcial) * 100
-                Conexao.Execute("update pesquisa_produto set perc = '" & Replace(vPercentual_enxergar, ",", ".") & "' where id_produto = '" & TBPESQ1("id_produto").Value & "'")
+                Conexao.Execute("update pesquisa_produto set perc = '" & Replace(vPercentual_enxergar, ",", ".") & "' where id_produto = '" & TBPESQ1("id_produto").Value & "' and descricao_produto = '" & Sql_Texto(TBPESQ1("descricao_produto").Value) & "'")
                 TBPESQ1.MoveNext()
             End While
         End If
@@ -538,10 +553,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
             lbl_valor_imposto.Text = Format(CDbl(lbl_valor_imposto.Text) + dbg_pesquisa.Rows(vContador).Cells(7).Value, "#0.00")
             lbl_valor_cartao.Text = Format(CDbl(lbl_valor_cartao.Text) + dbg_pesquisa.Rows(vContador).Cells(8).Value, "#0.00")
         Next
-        ' Average price per unit is lbl_venda divided by the summed grid quantities. Example: 900
+        ' Average price per unit is lbl_venda divided by the quantity summed with it. Example: 900
         ' in sales over 150 units gives 6.00. "Currency" adds the current culture's currency
         ' symbol.
-        lbl_valor_medio_produto.Text = Format(CDbl(lbl_venda.Text) / vSoma_Medio, "Currency")
+        lbl_valor_medio_produto.Text = Format(CDbl(lbl_venda.Text) / vValor_Qtde_Parcial, "Currency")
 
     End Sub
 
@@ -677,7 +692,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
     ''' <summary>
     ''' Turns the chosen family name into txt_id_familia, which Realizar_Pesquisa uses as its
-    ''' filter. Only a name that matches changes the id.
+    ''' filter. Only a name that matches changes the id, and an empty box clears it.
     ''' </summary>
     Private Sub cmb_nome_familia_LostFocus(sender As Object, e As EventArgs) Handles cmb_nome_familia.LostFocus
         TB = New ADODB.Recordset
@@ -686,7 +701,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_id_familia.Text = TB("id_familia").Value
+        ElseIf cmb_nome_familia.Text = "" Then
+            txt_id_familia.Text = ""
         End If
+        TB.Close()
     End Sub
 
     ''' <summary>
@@ -726,6 +744,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -768,6 +787,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -810,6 +830,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -852,6 +873,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -894,6 +916,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -936,6 +959,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
@@ -978,6 +1002,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vRowNew.Cells(9).Value = Format(TBPESQ1("valor_venda").Value / TBPESQ1("quantidade").Value, "#0.00")
                 vRowNew.Cells(10).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_pessoas.Text), "#0.00")
                 vRowNew.Cells(11).Value = Format(TBPESQ1("valor_venda").Value / CDbl(lbl_quantidade_atendimento.Text), "#0.00")
+                vRowNew.Cells(12).Value = TBPESQ1("descricao_familia").Value
                 dbg_pesquisa.Rows.Add(vRowNew)
                 TBPESQ1.MoveNext()
 
