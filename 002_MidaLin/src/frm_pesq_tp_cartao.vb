@@ -34,9 +34,9 @@ Public Class frm_pesq_tp_cartao
 
             Do While TB.EOF = False
 
-                ' From here on, any error in the method skips to the next statement instead of
-                ' stopping the load.
-                On Error Resume Next
+                ' From here on, any error in the method stops the load and is raised to the
+                ' caller.
+                On Error GoTo 0
                 Dim newdatarow As New DataGridViewRow()
                 newdatarow.CreateCells(dbg_pesquisa_familia)
                 newdatarow.Cells(0).Value = TB.Fields("descricao_tp_cartao").Value
