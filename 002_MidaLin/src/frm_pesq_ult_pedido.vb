@@ -29,52 +29,62 @@ Public Class frm_pesq_ult_pedido
 
         dbg_pedidos.Rows.Clear()
         WConexao.Open()
-        sql = "Select " &
-              "comanda_a.data_emissao, comanda_a.id_referencia, cliente.razao_social, comanda_a.valor, comanda_a.id_comanda " &
-              "From comanda_a, cliente where " &
-              "Date(comanda_a.data_emissao) >= @dataI and Date(comanda_a.data_emissao) <= @dataF " &
-              "and comanda_a.id_referencia = cliente.telefone_1"
+        Try
+            sql = "Select " &
+                  "comanda_a.data_emissao, comanda_a.id_referencia, cliente.razao_social, comanda_a.valor, comanda_a.id_comanda " &
+                  "From comanda_a, cliente where " &
+                  "Date(comanda_a.data_emissao) >= @dataI and Date(comanda_a.data_emissao) <= @dataF " &
+                  "and comanda_a.id_referencia = cliente.telefone_1"
 
-        Dim comando As New MySqlCommand(sql, WConexao)
-        comando.Parameters.AddWithValue("@dataI", vDataI)
-        comando.Parameters.AddWithValue("@dataF", vDataF)
-        Dim LerDados As MySqlDataReader = comando.ExecuteReader
-        Do While LerDados.Read
-            Dim vData As Date = LerDados.GetDateTime(0)
-            Dim vTelefone As String = LerDados.GetString(1)
-            Dim vCliente As String = LerDados.GetString(2)
-            Dim vValor As Decimal = LerDados.GetDecimal(3)
-            Dim vId_Comanda As String = LerDados.GetString(4)
-            Dim Data As String() = {CStr(vData), vTelefone, vCliente, vValor.ToString("C"), vId_Comanda}
-            dbg_pedidos.Rows.Add(Data)
-        Loop
-        LerDados.Close()
-        WConexao.Close()
+            Dim comando As New MySqlCommand(sql, WConexao)
+            comando.Parameters.AddWithValue("@dataI", vDataI)
+            comando.Parameters.AddWithValue("@dataF", vDataF)
+            Dim LerDados As MySqlDataReader = comando.ExecuteReader
+            Do While LerDados.Read
+                Dim vData As Date = LerDados.GetDateTime(0)
+                Dim vTelefone As String = LerDados.GetString(1)
+                Dim vCliente As String = LerDados.GetString(2)
+                Dim vValor As Decimal = LerDados.GetDecimal(3)
+                Dim vId_Comanda As String = LerDados.GetString(4)
+                Dim Data As String() = {CStr(vData), vTelefone, vCliente, vValor.ToString("C"), vId_Comanda}
+                dbg_pedidos.Rows.Add(Data)
+            Loop
+            LerDados.Close()
+        Finally
+            WConexao.Close()
+        End Try
     End Sub
 
     Private Sub Pesquisar_Produtos_Cliente()
         dbg_produtos.Rows.Clear()
         WConexao.Open()
-        sql = "Select quantidade, descricao_produto, data_emissao From comanda_b where id_referencia = @referencia order by data_emissao desc"
-        Dim comando As New MySqlCommand(sql, WConexao)
-        comando.Parameters.AddWithValue("@referencia", vPesquisa)
-        Dim LerDados As MySqlDataReader = comando.ExecuteReader
-        Do While LerDados.Read
-            Dim vQuantidade As String = LerDados.GetString(0)
-            Dim vProduto As String = LerDados.GetString(1)
-            Dim vData As String = LerDados.GetDateTime(2)
-            Dim produto As String() = {vQuantidade, vProduto, vData}
-            dbg_produtos.Rows.Add(produto)
-        Loop
-        LerDados.Close()
-        WConexao.Close()
+        Try
+            sql = "Select quantidade, descricao_produto, data_emissao From comanda_b where id_referencia = @referencia order by data_emissao desc"
+            Dim comando As New MySqlCommand(sql, WConexao)
+            comando.Parameters.AddWithValue("@referencia", vPesquisa)
+            Dim LerDados As MySqlDataReader = comando.ExecuteReader
+            Do While LerDados.Read
+                Dim vQuantidade As String = LerDados.GetString(0)
+                Dim vProduto As String = LerDados.GetString(1)
+                Dim vData As String = LerDados.GetDateTime(2)
+                Dim produto As String() = {vQuantidade, vProduto, vData}
+                dbg_produtos.Rows.Add(produto)
+            Loop
+            LerDados.Close()
+        Finally
+            WConexao.Close()
+        End Try
 
+        Colorir_Produtos()
+    End Sub
+
+    Private Sub Colorir_Produtos()
         For lin As Integer = 0 To dbg_produtos.RowCount - 1
             On Error Resume Next
-            ' The cell holds the date as text, converted back here for the comparison. The picker
-            ' value keeps the time of day set in Limpar_Form, so full timestamps are compared. On
+            ' The cell holds the date as text, converted back here for the comparison. Only the
+            ' calendar dates are compared, ignoring the time of day kept in the picker. On
             ' Error Resume Next skips any row whose cell cannot be compared.
-            If dbg_produtos.Rows(lin).Cells(2).Value > dt_data_final.Value Then
+            If CDate(dbg_produtos.Rows(lin).Cells(2).Value).Date > dt_data_final.Value.Date Then
                 dbg_produtos.Rows(lin).DefaultCellStyle.ForeColor = Color.Green
             Else
                 dbg_produtos.Rows(lin).DefaultCellStyle.ForeColor = Color.Black
