@@ -20,6 +20,7 @@ Public Class frm_pesq_venda_welriza
         ' result leaves an empty grid.
         dbg_pesquisa.Rows.Clear()
 
+        If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim Comando As New ADODB.Command
@@ -93,6 +94,7 @@ Public Class frm_pesq_venda_welriza
         ' This is 6% of the summed subtotals, so it and the net label add back to the subtotal
         ' label. For example, 250.00 gives 15.00 here and 235.00 as net.
         lbl_seis_porcento.Text = Format(vTotal_pedido_pesq * 0.06, "#0.00")
+        TB.Close()
     End Sub
     Private Sub Rotina_Pesquisar_link()
 
@@ -161,6 +163,7 @@ Public Class frm_pesq_venda_welriza
         lbl_total_online.Text = Format(vTotal_Online_pesq, "#0.00")
         ' The 6% share is shown only for the welriza channel. Here it is always 0,00.
         lbl_seis_porcento.Text = "0,00"
+        TB.Close()
     End Sub
 
     Private Sub frm_pesq_venda_welriza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
