@@ -22,6 +22,7 @@ Public Class frm_pesquisa_produto_cliente
     End Sub
 
     Private Sub Carregar_Cliente()
+        If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
         TB = New ADODB.Recordset()
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -52,6 +53,7 @@ Public Class frm_pesquisa_produto_cliente
     Private Sub txt_cliente_LostFocus(sender As Object, e As EventArgs) Handles txt_cliente.LostFocus
         If txt_cliente.Text <> "" Then
 
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset()
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Backslashes are doubled as well as quotes because MySQL reads a backslash inside a
@@ -84,6 +86,7 @@ Public Class frm_pesquisa_produto_cliente
     Private Sub cmb_cliente_LostFocus(sender As Object, e As EventArgs) Handles cmb_cliente.LostFocus
         If cmb_cliente.Text <> "" Then
 
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset()
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from cliente where razao_social = '" & Replace(Replace(cmb_cliente.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -118,6 +121,7 @@ Public Class frm_pesquisa_produto_cliente
             dbg_pesquisa.Rows.Clear()
             lbl_soma_total.Text = Format(vSOMA_TOTAL, "#0.00")
 
+            If TB IsNot Nothing AndAlso TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
             TB = New ADODB.Recordset()
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Sales lines are keyed by the phone in txt_cliente, so choosing a name only works
