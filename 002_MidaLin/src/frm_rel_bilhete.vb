@@ -26,7 +26,7 @@ Public Class frm_rel_bilhete
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            txt_bilhete.Text = TB.Fields("bilhete").Value
+            txt_bilhete.Text = Convert.ToString(TB.Fields("bilhete").Value)
         End If
 
 
@@ -58,10 +58,15 @@ Public Class frm_rel_bilhete
         Dim printFont As Font = New Font("Lucida Handwriting", 10, FontStyle.Bold)
         Dim printFont1 As Font = New Font("Arial", 8, FontStyle.Regular)
         Dim vLinha As Single = e.MarginBounds.Left
+        Dim vFormato As StringFormat = New StringFormat()
 
-        e.Graphics.DrawString("Olá " & txt_cliente.Text, printFont, Brushes.Black, 0, 0, New StringFormat())
+        e.Graphics.DrawString("Olá " & txt_cliente.Text, printFont, Brushes.Black, 0, 0, vFormato)
 
-        e.Graphics.DrawString(vBilhete, printFont, Brushes.Black, 0, 40, New StringFormat())
+        e.Graphics.DrawString(vBilhete, printFont, Brushes.Black, 0, 40, vFormato)
+
+        vFormato.Dispose()
+        printFont.Dispose()
+        printFont1.Dispose()
 
 
         ' Only one page is printed, so text that runs past the page is not carried over.
