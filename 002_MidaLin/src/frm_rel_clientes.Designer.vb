@@ -41,7 +41,7 @@ Partial Class frm_rel_clientes
         Me.cmb_fornecedor_final.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmb_fornecedor_final.FormattingEnabled = True
         Me.cmb_fornecedor_final.Location = New System.Drawing.Point(98, 43)
-        Me.cmb_fornecedor_final.MaxLength = 1
+        Me.cmb_fornecedor_final.MaxLength = 0
         Me.cmb_fornecedor_final.Name = "cmb_fornecedor_final"
         Me.cmb_fornecedor_final.Size = New System.Drawing.Size(520, 23)
         Me.cmb_fornecedor_final.TabIndex = 10
