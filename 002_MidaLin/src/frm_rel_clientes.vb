@@ -93,6 +93,8 @@ Public Class frm_rel_clientes
             Loop
         End If
 
+        TB.Close()
+
     End Sub
 
 #End Region

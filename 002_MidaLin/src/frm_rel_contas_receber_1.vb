@@ -121,6 +121,7 @@ Public Class frm_rel_contas_receber_1
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 

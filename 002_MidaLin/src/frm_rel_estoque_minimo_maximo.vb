@@ -103,6 +103,7 @@ Public Class frm_rel_estoque_minimo_maximo
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Function Criar_Comando(texto As String, ParamArray valores() As String) As ADODB.Command

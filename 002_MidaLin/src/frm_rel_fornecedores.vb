@@ -50,6 +50,7 @@ Public Class frm_rel_fornecedores
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click

@@ -229,6 +229,7 @@ Public Class frm_rel_lista_preco
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
 
     End Sub
 
