@@ -45,6 +45,7 @@ Public Class frm_rel_contas_pagar_1
                     .MoveNext()
                 End While
             End If
+            .Close()
 
         End With
 
