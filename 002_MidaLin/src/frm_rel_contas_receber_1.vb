@@ -35,6 +35,7 @@ Public Class frm_rel_contas_receber_1
             TBPESQ.MoveFirst()
             txt_id_cliente.Text = TBPESQ.Fields("id_cliente").Value
         End If
+        TBPESQ.Close()
         Dim fontX As New System.Drawing.Font("Arial", 12, System.Drawing.FontStyle.Bold)
         Dim fontY As New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Regular)
         Dim posYx As Single = e.MarginBounds.Left
@@ -83,6 +84,7 @@ Public Class frm_rel_contas_receber_1
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
         vSoma_Valor = Format(vSoma_Valor, "#0.00")
         e.Graphics.DrawString("TOTAL DA CONTA", fontX, Brushes.Black, 0, yPosicao, New StringFormat)
         e.Graphics.DrawString(Format(vSoma_Valor, "#0.00"), fontX, Brushes.Black, 200, yPosicao, New StringFormat)
@@ -195,6 +197,7 @@ Public Class frm_rel_contas_receber_1
                     ' expects, e.g. "14,75" becomes "14.75".
                     Conexao.Execute("update pesquisa_resumo_contas_receber set valor_total = '" & Replace(vSomaB, ",", ".") & "' where id_cliente = '" & Escapar_Sql(TB.Fields("id_cliente").Value) & "'")
                 End If
+                TBPESQ.Close()
                 TB.MoveNext()
             End While
         End If
