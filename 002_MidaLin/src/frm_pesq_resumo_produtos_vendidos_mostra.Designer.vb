@@ -11,6 +11,12 @@ Partial Class frm_pesq_resumo_produtos_vendidos_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_pesq_resumo_produtos_vendidos1 IsNot Nothing Then
+                rpt_pesq_resumo_produtos_vendidos1.Dispose()
+            End If
+            If disposing AndAlso rpt_pesq_resumo_produtos_vendidos2 IsNot Nothing Then
+                rpt_pesq_resumo_produtos_vendidos2.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,15 @@ Partial Class frm_rel_apuracao_caixa_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_apuracao_caixa1 IsNot Nothing Then
+                rpt_apuracao_caixa1.Dispose()
+            End If
+            If disposing AndAlso rpt_apuracao_caixa2 IsNot Nothing Then
+                rpt_apuracao_caixa2.Dispose()
+            End If
+            If disposing AndAlso rpt_apuracao_caixa3 IsNot Nothing Then
+                rpt_apuracao_caixa3.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_cartao_ponto_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_cartao_ponto1 IsNot Nothing Then
+                rpt_cartao_ponto1.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,12 @@ Partial Class frm_rel_clientes_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_clientes1 IsNot Nothing Then
+                rpt_clientes1.Dispose()
+            End If
+            If disposing AndAlso rpt_clientes2 IsNot Nothing Then
+                rpt_clientes2.Dispose()
+            End If
         End Try
     End Sub
 

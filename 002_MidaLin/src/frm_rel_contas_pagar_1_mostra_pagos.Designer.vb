@@ -11,6 +11,9 @@ Partial Class frm_rel_contas_pagar_1_mostra_pagos
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_contas_pagar_titulos_pagos1 IsNot Nothing Then
+                rpt_contas_pagar_titulos_pagos1.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_contas_receber_3_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_contas_receber_11 IsNot Nothing Then
+                rpt_contas_receber_11.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_cupom_fiscal_emitido_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_cupom_fiscal_emitido1 IsNot Nothing Then
+                rpt_cupom_fiscal_emitido1.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_estoque_maximo_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_estoque_maximo1 IsNot Nothing Then
+                rpt_estoque_maximo1.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_estoque_minimo_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_estoque_minimo1 IsNot Nothing Then
+                rpt_estoque_minimo1.Dispose()
+            End If
         End Try
     End Sub
 

@@ -11,6 +11,9 @@ Partial Class frm_rel_ficha_tecnica_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_ficha_tecnica1 IsNot Nothing Then
+                rpt_ficha_tecnica1.Dispose()
+            End If
         End Try
     End Sub
 

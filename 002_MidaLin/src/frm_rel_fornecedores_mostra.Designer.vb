@@ -11,6 +11,9 @@ Partial Class frm_rel_fornecedores_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_rel_fornecedores1 IsNot Nothing Then
+                rpt_rel_fornecedores1.Dispose()
+            End If
         End Try
     End Sub
 

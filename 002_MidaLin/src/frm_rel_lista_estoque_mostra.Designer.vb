@@ -11,6 +11,9 @@ Partial Class frm_rel_lista_estoque_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_lista_estoque1 IsNot Nothing Then
+                rpt_lista_estoque1.Dispose()
+            End If
         End Try
     End Sub
 

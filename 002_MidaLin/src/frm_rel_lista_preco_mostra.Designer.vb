@@ -11,6 +11,9 @@ Partial Class frm_rel_lista_preco_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_relacao_preco1 IsNot Nothing Then
+                rpt_relacao_preco1.Dispose()
+            End If
         End Try
     End Sub
 

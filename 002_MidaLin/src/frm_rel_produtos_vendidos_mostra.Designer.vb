@@ -11,6 +11,9 @@ Partial Class frm_rel_produtos_vendidos_mostra
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing AndAlso rpt_produtos_vendidos1 IsNot Nothing Then
+                rpt_produtos_vendidos1.Dispose()
+            End If
         End Try
     End Sub
 
