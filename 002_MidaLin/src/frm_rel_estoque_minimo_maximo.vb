@@ -245,6 +245,13 @@ Public Class frm_rel_estoque_minimo_maximo
         sql = "update produto set semana_1 = '0',semana_2 = '0',semana_3 = '0', semana_4 = '0'"
         Conexao.Execute(sql)
 
+        If txt_familia_inicial.Text = "" Then
+            txt_familia_inicial.Text = "000000"
+        End If
+        If txt_familia_final.Text = "" Then
+            txt_familia_final.Text = "999999"
+        End If
+
         Dim data_inicio, data_fim As Date
         data_inicio = Format(Now.AddDays(-28), "dd/MM/yyyy")
         data_fim = Format(Now, "dd/MM/yyyy")
@@ -266,13 +273,13 @@ Public Class frm_rel_estoque_minimo_maximo
                 intervalo = DateDiff(DateInterval.Day, data_pedido, data_fim).ToString()
 
                 If intervalo >= 0 And intervalo <= 7 Then
-                    sql = "update produto set semana_1 = semana_1 + '" & TB.Fields("quantidade").Value & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
+                    sql = "update produto set semana_1 = semana_1 + '" & Replace(TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
                 ElseIf intervalo >= 8 And intervalo <= 14 Then
-                    sql = "update produto set semana_2 = semana_2 + '" & TB.Fields("quantidade").Value & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
+                    sql = "update produto set semana_2 = semana_2 + '" & Replace(TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
                 ElseIf intervalo >= 15 And intervalo <= 21 Then
-                    sql = "update produto set semana_3 = semana_3 + '" & TB.Fields("quantidade").Value & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
+                    sql = "update produto set semana_3 = semana_3 + '" & Replace(TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
                 ElseIf intervalo >= 22 And intervalo <= 28 Then
-                    sql = "update produto set semana_4 = semana_4 + '" & TB.Fields("quantidade").Value & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
+                    sql = "update produto set semana_4 = semana_4 + '" & Replace(TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & TB.Fields("id_produto").Value & "'"
                 End If
 
                 Conexao.Execute(sql)
@@ -282,10 +289,13 @@ Public Class frm_rel_estoque_minimo_maximo
 
         End If
 
+        TB.Close()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
         TB.Open(Criar_Comando("Select * from produto where descricao >= ? and descricao <= ? and id_familia >= ? and id_familia <= ?", cmb_produto_inicial.Text, cmb_produto_final.Text, txt_familia_inicial.Text, txt_familia_final.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+
+        dbg_pesquisa.Rows.Clear()
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
