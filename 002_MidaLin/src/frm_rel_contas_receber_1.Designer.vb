@@ -364,6 +364,7 @@ Partial Class frm_rel_contas_receber_1
         Me.Controls.Add(Me.bt_limpar)
         Me.Controls.Add(Me.cmb_impressora)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Name = "frm_rel_contas_receber_1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Relação de títulos à vencer e vencidos do contas a receber"

@@ -150,6 +150,7 @@ Partial Class frm_rel_ficha_tecnica
         Me.Controls.Add(Me.bt_sair)
         Me.Controls.Add(Me.bt_limpar)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Name = "frm_rel_ficha_tecnica"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Imprimir ficha técnica"
