@@ -37,6 +37,7 @@ Public Class frm_rel_ficha_tecnica
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
