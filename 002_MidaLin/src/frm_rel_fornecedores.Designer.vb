@@ -73,7 +73,7 @@ Partial Class frm_rel_fornecedores
         Me.cmb_fornecedor_final.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.cmb_fornecedor_final.FormattingEnabled = True
         Me.cmb_fornecedor_final.Location = New System.Drawing.Point(124, 44)
-        Me.cmb_fornecedor_final.MaxLength = 1
+        Me.cmb_fornecedor_final.MaxLength = 0
         Me.cmb_fornecedor_final.Name = "cmb_fornecedor_final"
         Me.cmb_fornecedor_final.Size = New System.Drawing.Size(520, 23)
         Me.cmb_fornecedor_final.TabIndex = 3
