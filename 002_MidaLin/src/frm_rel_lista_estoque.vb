@@ -87,11 +87,15 @@ Public Class frm_rel_lista_estoque
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
         altura = altura + 30
         e.Graphics.DrawString("_", fonte_pequena, Brushes.Black, 0, altura, New StringFormat)
 
         ' This is always a single page, however many rows were drawn.
         e.HasMorePages = False
+        ODemonstrativoBox.Dispose()
+        fonte_pequena.Dispose()
+        nome_relatorio.Dispose()
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
@@ -149,6 +153,7 @@ Public Class frm_rel_lista_estoque
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
 
     Private Sub bt_pesquisar_Click(sender As Object, e As EventArgs) Handles bt_pesquisar.Click
