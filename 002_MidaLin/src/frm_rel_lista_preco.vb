@@ -6,6 +6,8 @@ Public Class frm_rel_lista_preco
     ''' </summary>
     Private WithEvents ImRel1 As Printing.PrintDocument
     Private WithEvents ImpRel2 As Printing.PrintDocument
+    ' True while the family report continues on the next page from the current family and product rows.
+    Private produto_pendente As Boolean
     Public Property PaperSize As Printing.PaperSize
 
     ''' <summary>
@@ -18,7 +20,8 @@ Public Class frm_rel_lista_preco
 
     ''' <summary>
     ''' Draws rows from TB starting at its current position, so Rotina_Gerar_Relatorio must open TB
-    ''' and move it to the first row before Print. The loop leaves TB at EOF.
+    ''' and move it to the first row before Print. Each page draws rows until the page is full; the
+    ''' last page leaves TB at EOF.
     ''' </summary>
     Private Sub ImRel1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles ImRel1.PrintPage
         Dim ft As Font
@@ -65,7 +68,7 @@ Public Class frm_rel_lista_preco
         ' = 233.
         pos = pos + 25
 
-        While Not TB.EOF
+        While Not TB.EOF AndAlso pos + 17 <= e.MarginBounds.Bottom
             e.Graphics.DrawString(TB.Fields("id_produto").Value, fr, Brushes.Black, 0.0F, pos, New StringFormat())
             ' The description is cut to 27 characters for the column between x = 55 and the price
             ' at x = 245.
@@ -77,14 +80,18 @@ Public Class frm_rel_lista_preco
             pos = pos + 17
         End While
 
-        ' Every row goes on this one page; no second page is ever requested.
-        e.HasMorePages = False
+        ' Another page is requested while rows remain.
+        e.HasMorePages = Not TB.EOF
+
+        ft.Dispose()
+        fr.Dispose()
+        lapis.Dispose()
 
     End Sub
 
     ''' <summary>
-    ''' Every family row is visited, and each one runs its own product query. The family fields on
-    ''' the form are not applied here; only the product description range is.
+    ''' Every family row in the range typed on the form is visited, and each one runs its own
+    ''' product query limited by the product description range.
     ''' </summary>
     Private Sub ImRel2_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles ImpRel2.PrintPage
         Dim ft As Font
@@ -123,26 +130,35 @@ Public Class frm_rel_lista_preco
 
         Dim pos As Integer = 55
 
-        TBPESQ1 = New ADODB.Recordset
-        TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPESQ1.Open("Select * from familia", Conexao,
-                         ADODB.CursorTypeEnum.adOpenDynamic,
-                         ADODB.LockTypeEnum.adLockOptimistic)
+        If Not produto_pendente Then
+            TBPESQ1 = New ADODB.Recordset
+            TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            TBPESQ1.Open("Select * from familia where id_familia >= '" & Texto_Sql(txt_familia_inicial.Text) & "' and id_familia <= '" & Texto_Sql(txt_familia_final.Text) & "'", Conexao,
+                             ADODB.CursorTypeEnum.adOpenDynamic,
+                             ADODB.LockTypeEnum.adLockOptimistic)
+        End If
         If TBPESQ1.RecordCount > 0 Then
-            TBPESQ1.MoveFirst()
+            If Not produto_pendente Then TBPESQ1.MoveFirst()
 
             While Not TBPESQ1.EOF
 
-                TB = New ADODB.Recordset
-                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open("select * from produto where descricao >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and descricao <= '" & Texto_Sql(cmb_produto_final.Text) & "' and id_familia = '" & Texto_Sql(CStr(TBPESQ1.Fields("id_familia").Value)) & "' order by descricao", Conexao,
-                     ADODB.CursorTypeEnum.adOpenDynamic,
-                     ADODB.LockTypeEnum.adLockOptimistic)
+                If Not produto_pendente Then
+                    TB = New ADODB.Recordset
+                    TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                    TB.Open("select * from produto where descricao >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and descricao <= '" & Texto_Sql(cmb_produto_final.Text) & "' and id_familia = '" & Texto_Sql(CStr(TBPESQ1.Fields("id_familia").Value)) & "' order by descricao", Conexao,
+                         ADODB.CursorTypeEnum.adOpenDynamic,
+                         ADODB.LockTypeEnum.adLockOptimistic)
+                End If
 
                 ' A family with no matching products prints no header or columns.
                 If TB.RecordCount > 0 Then
 
-                    TB.MoveFirst()
+                    If Not produto_pendente Then TB.MoveFirst()
+                    produto_pendente = False
+                    If pos > 55 AndAlso pos + 67 > e.MarginBounds.Bottom Then
+                        produto_pendente = True
+                        Exit While
+                    End If
                     e.Graphics.DrawString("Familia " & TBPESQ1.Fields("descricao_familia").Value, ffr, Brushes.Black, 0.0F, pos, New StringFormat())
                     pos = pos + 25
 
@@ -151,6 +167,10 @@ Public Class frm_rel_lista_preco
                     e.Graphics.DrawString("Valor", fr, Brushes.Black, 245.0F, pos, New StringFormat())
                     pos = pos + 25
                     While Not TB.EOF
+                        If pos + 17 > e.MarginBounds.Bottom Then
+                            produto_pendente = True
+                            Exit While
+                        End If
                         e.Graphics.DrawString(TB.Fields("id_produto").Value, fr, Brushes.Black, 0.0F, pos, New StringFormat())
                         e.Graphics.DrawString(Mid(TB.Fields("descricao").Value, 1, 27), fr, Brushes.Black, 55.0F, pos, New StringFormat())
                         e.Graphics.DrawString(Format(TB.Fields("valor_venda").Value, "##0.00"), fr, Brushes.Black, 245.0F, pos, New StringFormat())
@@ -158,12 +178,20 @@ Public Class frm_rel_lista_preco
                         pos = pos + 17
                     End While
                 End If
+                If produto_pendente Then Exit While
+                TB.Close()
                 ' This still advances 25 for a family with no products.
                 pos = pos + 25
                 TBPESQ1.MoveNext()
             End While
-            e.HasMorePages = False
+            e.HasMorePages = produto_pendente
         End If
+        If Not produto_pendente Then TBPESQ1.Close()
+
+        ft.Dispose()
+        fr.Dispose()
+        ffr.Dispose()
+        lapis.Dispose()
 
     End Sub
 
@@ -275,6 +303,7 @@ Public Class frm_rel_lista_preco
             If opt_produto_familia.Checked Then 'impressão por familia
                 ' This prints even when no product matches.
                 ImpRel2 = New Printing.PrintDocument
+                produto_pendente = False
                 ImpRel2.Print()
             Else
                 ' On the print path the products are not required. A blank final product limits
