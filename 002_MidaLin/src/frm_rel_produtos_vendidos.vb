@@ -48,6 +48,8 @@ Public Class frm_rel_produtos_vendidos
 
         End If
 
+        TB.Close()
+
 
     End Sub
 
