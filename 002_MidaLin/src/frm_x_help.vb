@@ -37,9 +37,11 @@ Public Class Frm_X_Help
 
                     Me.dbg_pesquisa.Rows.Add(Linha)
                 End If
+                TBPESQ.Close()
                 TB.MoveNext()
             End While
 
         End If
+        TB.Close()
     End Sub
 End Class
