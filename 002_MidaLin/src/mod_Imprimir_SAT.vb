@@ -24,6 +24,7 @@ Module mod_Imprimir_SAT
         Dim xml As TelmeTo.TELVARIX_GERAXML = New TelmeTo.TELVARIX_GERAXML()
         xml.TELVARIX_INICIA_XML("c:\lanlevo\SAT", "00000000000000", frm_cad_caixa.cmb_assinatura_digital.Text, "001", vPROX_CUPOM, "0.07")
         Call xml.TELVARIX_Emitente(TB2.Fields("cnpj").Value, TB2.Fields("razao_social").Value, TB2.Fields("nome_fantasia").Value, TB2.Fields("endereco").Value, TB2.Fields("numero_predio").Value, "", TB2.Fields("bairro").Value, TB2.Fields("cidade").Value, TB2.Fields("cep").Value, TB2.Fields("ie").Value, "", "", "S", "")
+        TB2.Close()
         Call xml.TELVARIX_Destinatario(vCPF_SAT, "")
         Call xml.TELVARIX_Entrega("", "", "", "", "", "")
         ' Items are numbered from 1. Only rows found in produto take a number, so skipped rows
@@ -56,8 +57,9 @@ Module mod_Imprimir_SAT
                     ' The rate is the federal and state percentages added together, for example
                     ' 13,45 plus 18 gives 31,45.
                     vVALOR_APROX_PRODUTO = TBPESQ1.Fields("imposto_federal").Value + TBPESQ1.Fields("imposto_estadual").Value
-                    vVALOR_APROX_PRODUTO = CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value) * (vVALOR_APROX_PRODUTO / 100)
+                    vVALOR_APROX_PRODUTO = CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(0).Value) * CDbl(frm_cad_caixa.dbg_itens.Rows(i).Cells(2).Value) * (vVALOR_APROX_PRODUTO / 100)
                 End If
+                TBPESQ1.Close()
 
                 Call xml.TELVARIX_Produto(vContador, frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value, "",
                                       frm_cad_caixa.dbg_itens.Rows(i).Cells(1).Value, TBPESQ.Fields("ncm").Value, TBPESQ.Fields("id_cfop").Value,
@@ -70,6 +72,7 @@ Module mod_Imprimir_SAT
                 Call xml.TELVARIX_Produto_Fecha()
                 vContador = CStr(CInt(vContador) + 1)
             End If
+            TBPESQ.Close()
         Next
 
         Call xml.TELVARIX_Total("")

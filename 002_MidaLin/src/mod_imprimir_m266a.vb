@@ -46,7 +46,7 @@ Module mod_imprimir_m266a
                 ' The approximate tax is the sum of the federal and state percentages applied to
                 ' the row value. Example: 10 + 18 = 28 on 20.00 gives 20 × 0.28 = 5.60.
                 vValor_Aprox_Produto = TBPESQ1.Fields("imposto_federal").Value + TBPESQ1.Fields("imposto_estadual").Value
-                vValor_Aprox_Produto = CDbl(frm_cad_caixa.dbg_itens.Rows(iA).Cells(9).Value) * (vValor_Aprox_Produto / 100)
+                vValor_Aprox_Produto = CDbl(frm_cad_caixa.dbg_itens.Rows(iA).Cells(3).Value) * (vValor_Aprox_Produto / 100)
 
                 Dim vAliquota As String
                 vAliquota = frm_cad_caixa.dbg_itens.Rows(iA).Cells(9).Value
