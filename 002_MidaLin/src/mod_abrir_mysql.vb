@@ -139,19 +139,19 @@ Erro_:
             MyConex.Banco & "  No HOST : " & MyConex.Host
 
         Else
-            MyConex.bConex = False
+            MyConex.bConex1 = False
             Conexao_Mysql1 = False
             MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & _
-            MyConex.Banco & "  No HOST : " & MyConex.Host
+            MyConex.Banco1 & "  No HOST : " & MyConex.Host1
 
         End If
 
         Exit Function
 Erro_:
-        MyConex.bConex = False
+        MyConex.bConex1 = False
         Conexao_Mysql1 = False
         MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & _
-            MyConex.Banco & "  No HOST : " & MyConex.Host
+            MyConex.Banco1 & "  No HOST : " & MyConex.Host1
     End Function
 
     Public Function Conexao_MysqlK() As Boolean
@@ -185,19 +185,19 @@ Erro_:
             MyConex.Banco & "  No HOST : " & MyConex.Host
 
         Else
-            MyConex.bConex = False
+            MyConex.bConexK = False
             Conexao_MysqlK = False
             MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & _
-            MyConex.Banco & "  No HOST : " & MyConex.Host
+            MyConex.BancoK & "  No HOST : " & MyConex.HostK
 
         End If
 
         Exit Function
 Erro_:
-        MyConex.bConex = False
+        MyConex.bConexK = False
         Conexao_MysqlK = False
         MyConex.MensConex = "Falha Conectar ao Server: MySQL  Banco :" & _
-            MyConex.Banco & "  No HOST : " & MyConex.Host
+            MyConex.BancoK & "  No HOST : " & MyConex.HostK
     End Function
 
 
