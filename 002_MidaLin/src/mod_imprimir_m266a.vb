@@ -81,7 +81,7 @@ Module mod_imprimir_m266a
         Next
         Dim vSub_Total As String
         vSub_Total = Space(13)
-        iREtorno = InterfaceEpson.EPSON_Fiscal_Obter_SubTotal(frm_cad_caixa.txt_valor_sub_total.Text)
+        iREtorno = InterfaceEpson.EPSON_Fiscal_Obter_SubTotal(vSub_Total)
         vPesquisa = ""
         ' Later checks override earlier ones. Credit wins over debit, debit over cheque, and
         ' cheque over cash/ticket. With mixed payments only one name is sent, with the full total.
@@ -105,7 +105,7 @@ Module mod_imprimir_m266a
         vMens1 = "Valor aprox. produtos R$ " & Format(vValor_Aprox_Produto_Total, "##0.00")
         vMens2 = "Corresponde a " & Format(vValor_Aprox_Produto_Total_Porcento, "#0.00") & "% Fonte IBPT"
         vMens3 = "Lei 12.741/2012"
-        iREtorno = InterfaceEpson.EPSON_Fiscal_Imprimir_Mensagem("<AN>Linha1 negrito", "<AL>Linha2 Largura dupla", "3", "4", "5", "6", "7", "8")
+        iREtorno = InterfaceEpson.EPSON_Fiscal_Imprimir_Mensagem(vMens1, vMens2, vMens3, "", "", "", "", "")
 
         ' Closing comes after payment is recorded.
         iREtorno = InterfaceEpson.EPSON_Fiscal_Fechar_Cupom(1, 0)
