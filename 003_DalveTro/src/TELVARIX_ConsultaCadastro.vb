@@ -57,7 +57,7 @@
         End If
 
         ' When IE is given, it takes precedence over CNPJ. The request then carries IE only.
-        If Len(IE) > 0 Then
+        If Trim(IE) <> "" Then
             DadosSalva = "<?xml version=""1.0"" encoding=""UTF-8""?><ConsCad xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""" & VersaoAtualNfe _
                 & """><infCons><xServ>CONS-CAD</xServ><UF>" & Util.ConverteEstado(CodigoEstado) _
                 & "</UF><IE>" & IE & "</IE></infCons></ConsCad>"
