@@ -153,8 +153,11 @@ Public Class TELVARIX_Cancelamento
                 ' 120000 ms, which is two minutes.
                 oWSRecepcao.Timeout = 120000
                 oWSRecepcao.InitializeLifetimeService()
-                oRetorno = oWSRecepcao.nfeRecepcaoEvento(Util.StringTOXml(eXmlEnv))
-                oWSRecepcao.Dispose()
+                Try
+                    oRetorno = oWSRecepcao.nfeRecepcaoEvento(Util.StringTOXml(eXmlEnv))
+                Finally
+                    oWSRecepcao.Dispose()
+                End Try
                 oWSRecepcao = Nothing
                 oCabec = Nothing
                 eXmlEnv = Convert.ToString(oRetorno.OuterXml)

@@ -94,10 +94,12 @@
                 ws.InitializeLifetimeService()
 
                 'Executa a chamada do serviço
-                _Retorno = ws.consultaCadastro2(Util.StringTOXml(DadosSalva))
-
-                'Descarrega o objeto da memória
-                ws.Dispose()
+                Try
+                    _Retorno = ws.consultaCadastro2(Util.StringTOXml(DadosSalva))
+                Finally
+                    'Descarrega o objeto da memória
+                    ws.Dispose()
+                End Try
                 ws = Nothing
                 wsHeader3 = Nothing
 
@@ -135,10 +137,12 @@
                 ws.InitializeLifetimeService()
 
                 'Executa a chamada do serviço
-                _Retorno = ws.consultaCadastro2(Util.StringTOXml(DadosSalva))
-
-                'Descarrega o objeto da memória
-                ws.Dispose()
+                Try
+                    _Retorno = ws.consultaCadastro2(Util.StringTOXml(DadosSalva))
+                Finally
+                    'Descarrega o objeto da memória
+                    ws.Dispose()
+                End Try
                 ws = Nothing
                 wsHeader = Nothing
 

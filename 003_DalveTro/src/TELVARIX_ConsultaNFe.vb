@@ -40,6 +40,7 @@
             End If
         End If
 
+        If SalvaRetorno Is Nothing Then SalvaRetorno = ""
         If SalvaRetorno.Trim() <> "" Then
             If Right(SalvaRetorno, 1) <> "\" Then
                 SalvaRetorno = SalvaRetorno & "\"
@@ -78,9 +79,12 @@
                 ws.InitializeLifetimeService()
 
                 'Executa a chamada do serviço
-                _Retorno = ws.nfeConsultaNF(Util.StringTOXml(NewDatas))
-                'Descarrega o objeto da memória
-                ws.Dispose()
+                Try
+                    _Retorno = ws.nfeConsultaNF(Util.StringTOXml(NewDatas))
+                Finally
+                    'Descarrega o objeto da memória
+                    ws.Dispose()
+                End Try
                 ws = Nothing
                 wsHeader3 = Nothing
 
@@ -114,9 +118,12 @@
                 ws.InitializeLifetimeService()
 
                 'Executa a chamada do serviço
-                _Retorno = ws.nfeConsultaNF2(Util.StringTOXml(NewDatas))
-                'Descarrega o objeto da memória
-                ws.Dispose()
+                Try
+                    _Retorno = ws.nfeConsultaNF2(Util.StringTOXml(NewDatas))
+                Finally
+                    'Descarrega o objeto da memória
+                    ws.Dispose()
+                End Try
                 ws = Nothing
                 wsHeader = Nothing
 

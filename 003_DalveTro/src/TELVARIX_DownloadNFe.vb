@@ -67,8 +67,11 @@ Imports System.Text
             Servico.Timeout = 120000
             Servico.InitializeLifetimeService()
 
-            objRetorno = Servico.nfeDownloadNF(Util.StringTOXml(Retorno))
-            Servico.Dispose()
+            Try
+                objRetorno = Servico.nfeDownloadNF(Util.StringTOXml(Retorno))
+            Finally
+                Servico.Dispose()
+            End Try
             Servico = Nothing
             cabecalho = Nothing
 

@@ -90,8 +90,11 @@
             ws.ClientCertificates.Add(TELVARIX_Certificado.oCertificado)
             ws.Timeout = 120000
 
-            Dados = Convert.ToString(ws.nfeInutilizacaoNF2(Util.StringTOXml(oAssinatura.vXMLStringAssinado)).OuterXml)
-            ws.Dispose()
+            Try
+                Dados = Convert.ToString(ws.nfeInutilizacaoNF2(Util.StringTOXml(oAssinatura.vXMLStringAssinado)).OuterXml)
+            Finally
+                ws.Dispose()
+            End Try
 
             Retorno = Util.RetornoInutiliza(Dados)
             Util.GravarXML(SalvaRetorno & Id & "-inu.xml", Dados)

@@ -179,9 +179,11 @@ Public Class TELVARIX_RecepcaoRetorno
 
                 retRecepcao2.InitializeLifetimeService()
 
-                oiRec = retRecepcao2.nfeRetAutorizacaoLote(Util.StringTOXml(TextoXML))
-
-                retRecepcao2.Dispose()
+                Try
+                    oiRec = retRecepcao2.nfeRetAutorizacaoLote(Util.StringTOXml(TextoXML))
+                Finally
+                    retRecepcao2.Dispose()
+                End Try
 
                 retRecepcao2 = Nothing
                 cabecMsg = Nothing
@@ -248,9 +250,11 @@ Public Class TELVARIX_RecepcaoRetorno
 
                 retRecepcao3.InitializeLifetimeService()
 
-                oiRec = retRecepcao3.nfeRetAutorizacao(Util.StringTOXml(TextoXML))
-
-                retRecepcao3.Dispose()
+                Try
+                    oiRec = retRecepcao3.nfeRetAutorizacao(Util.StringTOXml(TextoXML))
+                Finally
+                    retRecepcao3.Dispose()
+                End Try
 
                 retRecepcao3 = Nothing
                 cabecMsg3 = Nothing

@@ -62,8 +62,11 @@
             ws.ClientCertificates.Add(TELVARIX_Certificado.oCertificado)
             ws.Timeout = 120000
 
-            Dados = Convert.ToString(ws.nfeStatusServicoNF2(Util.StringTOXml(Dados)).OuterXml)
-            ws.Dispose()
+            Try
+                Dados = Convert.ToString(ws.nfeStatusServicoNF2(Util.StringTOXml(Dados)).OuterXml)
+            Finally
+                ws.Dispose()
+            End Try
 
             Retorno = Util.RetornoStatus(Dados)
 
