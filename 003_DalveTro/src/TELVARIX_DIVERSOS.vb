@@ -303,9 +303,8 @@ Imports System.Security.Cryptography
             strValores = Trim(Mid(Campo, 1, Tamanho))
         ElseIf Tipo = FormatarEM.DataHora Then
 
-            ' The time part is the current culture's long-time text of Campo, placed inside
-            ' the format pattern. The offset comes from TZDFormatado.
-            strValores = Format(CDate(Campo), "yyyy-MM-ddT" & FormatDateTime(Campo, DateFormat.LongTime) & TZDFormatado(TZD))
+            ' The time part is written as 24-hour HH:mm:ss. The offset comes from TZDFormatado.
+            strValores = Format(CDate(Campo), "yyyy-MM-ddTHH\:mm\:ss") & TZDFormatado(TZD)
         End If
         Return strValores
     End Function
