@@ -78,6 +78,11 @@ Imports System.Text
 
             Retorno = ""
             Retorno = Convert.ToString(objRetorno.OuterXml)
+            ' SalvaRetorno is a folder, as in the other services: the invoice is saved as the key
+            ' plus "-downNFe.xml" there.
+            If Trim(SalvaRetorno) <> "" And Right(SalvaRetorno, 1) <> "\" Then SalvaRetorno &= "\"
+            Call Util.GravarXML(SalvaRetorno & ChaveNFe & "-downNFe.xml", Retorno)
+            Download = True
 
         Catch ex As Exception
             ' Errors are shown in a message box and not rethrown.
