@@ -70,6 +70,7 @@ Partial Public Class frm_cad_NFCe
         ' Timeout is in milliseconds, so 30000 is 30 seconds.
         client.Timeout = 30000
         client.Send(mail)
+        client.Dispose()
     End Function
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

@@ -116,6 +116,7 @@ Partial Public Class frm_cad_caixa
         ' 30000 ms is 30 seconds. Send is synchronous, so the form waits up to that long.
         vEnviarMail_New.Timeout = 30000
         vEnviarMail_New.Send(vMensagem_New)
+        vEnviarMail_New.Dispose()
 
     End Sub
 

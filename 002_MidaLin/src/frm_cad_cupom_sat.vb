@@ -188,6 +188,7 @@ Public Class frm_cad_cupom_sat
         smtp.Port = 587
         smtp.Timeout = 30000
         smtp.Send(mail)
+        smtp.Dispose()
 
     End Function
 

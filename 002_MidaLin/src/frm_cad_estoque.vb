@@ -464,6 +464,7 @@ Public Class frm_cad_estoque
                 Smtp.Port = 587
                 Smtp.Timeout = 30000
                 Smtp.Send(Email)
+                Smtp.Dispose()
             End If
 
         Catch ex As Exception

@@ -190,6 +190,7 @@ Imports System.Windows.Forms
                 ' The default is written back to the property, so later calls keep port 25.
                 Porta = "25"
             End If
+            Dim PortaNumero As Integer = CInt(Porta)
 
             'Define o e-mail do Remetente (De)
             Mensagem.From = New MailAddress(Remetente)
@@ -242,10 +243,10 @@ Imports System.Windows.Forms
             EnviarEmail.Timeout = Timeout
             'Define o SMTP para envio, normalmente é algo como smtp.seudominio.com (verifique com seu provedor)
             EnviarEmail.Host = SMTP
-            ' CInt here and the address parsing above run outside the Try. A non-numeric Porta
-            ' or a malformed address therefore raises to the caller instead of setting
-            ' RetornoProcesso.
-            EnviarEmail.Port = CInt(Porta)
+            ' CInt of Porta (done before the attachments are opened) and the address parsing
+            ' above run outside the Try. A non-numeric Porta or a malformed address therefore
+            ' raises to the caller instead of setting RetornoProcesso.
+            EnviarEmail.Port = PortaNumero
             ' This must come before Credentials. Assigning UseDefaultCredentials resets
             ' Credentials, so swapping the order would drop the user name and password.
             EnviarEmail.UseDefaultCredentials = False
@@ -267,6 +268,7 @@ Imports System.Windows.Forms
                 ' Disposing the message also releases the attachment files it opened.
                 Mensagem.Dispose()
                 Mensagem = Nothing
+                EnviarEmail.Dispose()
                 EnviarEmail = Nothing
                 AnexoEmail = Nothing
             End Try
