@@ -120,8 +120,11 @@ Imports System.Web.Services.Protocols
                                     NfeServ.InitializeLifetimeService()
                                     ' The header carries the data version and the state code, and
                                     ' the batch text is parsed back into XML for the request body.
-                                    xmlRetorno = NfeServ.nfeAutorizacaoLote(Util.StringTOXml(LoteNFe))
-                                    NfeServ.Dispose()
+                                    Try
+                                        xmlRetorno = NfeServ.nfeAutorizacaoLote(Util.StringTOXml(LoteNFe))
+                                    Finally
+                                        NfeServ.Dispose()
+                                    End Try
                                     NfeServ = Nothing
                                     NfeCab = Nothing
                                     System.Threading.Thread.Sleep(50)
@@ -160,8 +163,11 @@ Imports System.Web.Services.Protocols
                                     NfeServ.ClientCertificates.Add(TELVARIX_Certificado.oCertificado)
                                     NfeServ.Timeout = 120000
                                     NfeServ.InitializeLifetimeService()
-                                    xmlRetorno = NfeServ.nfeAutorizacaoLote(Util.StringTOXml(LoteNFe))
-                                    NfeServ.Dispose()
+                                    Try
+                                        xmlRetorno = NfeServ.nfeAutorizacaoLote(Util.StringTOXml(LoteNFe))
+                                    Finally
+                                        NfeServ.Dispose()
+                                    End Try
                                     NfeServ = Nothing
                                     NfeCab = Nothing
                                     System.Threading.Thread.Sleep(50)
