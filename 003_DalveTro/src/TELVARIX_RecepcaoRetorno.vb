@@ -69,6 +69,7 @@ Public Class TELVARIX_RecepcaoRetorno
         If Util.VerificaFile(XMLAssinado) = False Then
             Me.Retorno.xMotivo = "Arquivo Assinado: " & XMLAssinado & " ,não localizado na pasta"
             Me.Retorno.cStat = "999"
+            Exit Function
         End If
 
 
@@ -106,20 +107,22 @@ Public Class TELVARIX_RecepcaoRetorno
             If Right(SalvaRetorno, 1) <> "\" Then SalvaRetorno &= "\"
         End If
 
+        If Right(SalvaArqAutorizadoEm, 1) <> "\" Then SalvaArqAutorizadoEm &= "\"
+
         PastaImpressao = SalvaArqAutorizadoEm
 
         If Right(PastaImpressao, 1) <> "\" Then PastaImpressao &= "\"
 
         '3 enviar solicitação
         Dim oiRec As XmlElement
-        ' The versao attribute in the body is fixed text; VersaoAtualNfe reaches only the SOAP
-        ' header. Ambiente is concatenated as its numeric enum value.
+        ' The versao attribute in the body and the SOAP header both take VersaoAtualNfe.
+        ' Ambiente is concatenated as its numeric enum value.
         Dim TextoXML As String
 
         '=======================================================================================
         ' 3.1 preparar variaveis
         '=======================================================================================
-        TextoXML = "<?xml version=""1.0"" encoding=""UTF-8""?><consReciNFe xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""3.10"">" & _
+        TextoXML = "<?xml version=""1.0"" encoding=""UTF-8""?><consReciNFe xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""" & VersaoAtualNfe & """>" & _
                                                                "<tpAmb>" & Ambiente & "</tpAmb>" & _
                                                                "<nRec>" & NumRecibo.Trim & "</nRec>" & _
                                                            "</consReciNFe>"
@@ -297,7 +300,7 @@ Public Class TELVARIX_RecepcaoRetorno
             Thread.Sleep(50)
 
             'Verifica se a Chave da NFe é a mesma que esta no arquivo Assinado.
-            If Config.ChaveNFe.Trim() = Retorno.chNFe.Trim() Then
+            If Config.ChaveNFe.Trim() = Trim(Retorno.chNFe) Then
                 ' Only statuses 100, 150, 302 and 110 reach LerRetornoLote, which itself writes
                 ' output only for per-invoice 100, 150 and 302. The path it receives is the
                 ' -InfRec.xml name used when a reply folder was given.
@@ -308,7 +311,7 @@ Public Class TELVARIX_RecepcaoRetorno
                     Return RetornoOD
                 End If
 
-            Else
+            ElseIf Trim(Retorno.chNFe) <> "" Then
                 Me.Retorno.xMotivo = "Chave Autorizado no Fisco : " & Me.Retorno.chNFe & vbCr & "Chave do xml informado : " & Config.ChaveNFe & vbCr & "Recibo Informado :" & NumRecibo
                 Me.Retorno.cStat = "999"
             End If
@@ -318,8 +321,12 @@ Public Class TELVARIX_RecepcaoRetorno
 
         Catch ex As Exception
             ' Any failure, such as a SOAP fault, a timeout or a missing element, ends as False.
-            ' The exception is discarded, so Retorno may hold whatever was set before it.
+            ' The exception message is kept in Retorno.xMotivo with cStat 999.
             RetornoOD = False
+            If Not Me.Retorno Is Nothing Then
+                Me.Retorno.xMotivo = ex.Message
+                Me.Retorno.cStat = "999"
+            End If
         Finally
             oiRec = Nothing
             TextoXML = Nothing
