@@ -634,6 +634,8 @@ Imports System.Xml.XPath
                 strEstado = "CE"
             Case "53"
                 strEstado = "DF"
+            Case "32"
+                strEstado = "ES"
             Case "52"
                 strEstado = "GO"
             Case "21"
