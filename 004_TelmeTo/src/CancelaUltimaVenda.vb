@@ -55,7 +55,7 @@ Public Class CancelaUltimaVenda
             Dim collStatus As ConsultarStatusOperacional = New ConsultarStatusOperacional()
             ' The operational status supplies the key of the last CFe sent. The cancel key and the
             ' chCanc attribute are both built from that key.
-            Call collStatus.StatusOperacional(cod_Ativacao, sessao)
+            Call collStatus.StatusOperacional(cod_Ativacao, SessaoConsultaStatus)
             ' Cancellation is attempted only when the status query returns code "10000". Any other
             ' status code and message are copied into RETORNO, and the method still returns True,
             ' so callers must check codigoRetorno.
@@ -66,13 +66,13 @@ Public Class CancelaUltimaVenda
                 Dim dadosCanc As String = "<?xml version=""1.0"" encoding=""UTF-8"" ?><CFeCanc><infCFe chCanc=""CFe" & collStatus.RETORNO.ultimoCFeSAT.Trim & """><ide><CNPJ>" & CNPJSoftHouse & "</CNPJ><signAC>" & Assinatura & "</signAC><numeroCaixa>" & numeroCaixa & "</numeroCaixa></ide><emit />"
                 If CPFCNPJDestinatario.Trim <> "" Then
                     dadosCanc = dadosCanc & "<dest>"
-                    ' A value longer than 11 characters is sent as CNPJ, otherwise as CPF. For
-                    ' example "12345678901" (11) goes as CPF, and an 18-character formatted CNPJ
-                    ' goes as CNPJ.
-                    If Len(CPFCNPJDestinatario) > 11 Then
-                        dadosCanc = dadosCanc & "<CNPJ>" & CPFCNPJDestinatario & "</CNPJ>"
+                    ' A value longer than 11 characters, ignoring spaces and punctuation, is sent as
+                    ' CNPJ, otherwise as CPF. For example "12345678901" (11) goes as CPF, and an
+                    ' 18-character formatted CNPJ goes as CNPJ.
+                    If Len(Replace(Replace(Replace(CPFCNPJDestinatario.Trim, ".", ""), "-", ""), "/", "")) > 11 Then
+                        dadosCanc = dadosCanc & "<CNPJ>" & CPFCNPJDestinatario.Trim & "</CNPJ>"
                     Else
-                        dadosCanc = dadosCanc & "<CPF>" & CPFCNPJDestinatario & "</CPF>"
+                        dadosCanc = dadosCanc & "<CPF>" & CPFCNPJDestinatario.Trim & "</CPF>"
                     End If
                     dadosCanc = dadosCanc & "</dest>"
                 Else
