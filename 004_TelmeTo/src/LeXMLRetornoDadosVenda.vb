@@ -22,16 +22,18 @@ Public Class LeXMLRetornoDadosVenda
             If VerificaFile(CaminhoXml) = True Then
                 Reader = System.IO.File.OpenText(CaminhoXml)
                 arq = Reader.ReadToEnd
-                RETORNO = New RETORNO_ENVIADADOS
-                RETORNO = RetornoEnviaDados(arq)
                 Reader.Close()
                 Reader = Nothing
+                RETORNO = New RETORNO_ENVIADADOS
+                RETORNO = RetornoEnviaDados(arq)
                 Return RETORNO
             Else
+                RETORNO = New RETORNO_ENVIADADOS
                 RETORNO.codigoAlerta = "Arquivo não localizado"
                 Return RETORNO
             End If
         Catch ex As Exception
+            If RETORNO Is Nothing Then RETORNO = New RETORNO_ENVIADADOS
             RETORNO.codigoAlerta = ex.Message
             Return RETORNO
         End Try
