@@ -63,7 +63,7 @@ Partial Public Class TELVARIX_DIVERSOS
         End If
 
         If Tipo = FormatarEM.DataHora Then
-            retorno = Format(CDate(Campo), "yyyy-MM-ddT" & FormatDateTime(CDate(Campo), DateFormat.LongTime) & TZDFormatado(TZD))
+            retorno = Format(CDate(Campo), "yyyy-MM-ddTHH\:mm\:ss") & TZDFormatado(TZD)
             Return retorno
         End If
 
@@ -211,7 +211,7 @@ Partial Public Class TELVARIX_DIVERSOS
         End If
 
         Try
-            Dim bytesText() As Byte = Encoding.UTF8.GetBytes("CNPJSoftHouse|CNPJCliente")
+            Dim bytesText() As Byte = Encoding.UTF8.GetBytes(CNPJSoftHouse & CNPJCliente)
             Dim signer As RSACryptoServiceProvider = TELVARIX_Certificado.oCertificado.PrivateKey
             Dim sha As SHA256Managed = New SHA256Managed()
             Dim digest() As Byte = sha.ComputeHash(bytesText)
@@ -226,9 +226,9 @@ Partial Public Class TELVARIX_DIVERSOS
 
     End Function
     Public Shared Function Base64ToString(ByVal base64 As String) As String
-        ' With ASCIIEncoding, bytes above 127 decode as "?". Base64 that is not valid throws
+        ' The bytes are decoded as UTF-8. Base64 that is not valid throws
         ' FormatException.
-        Dim asciiEncoding As New System.Text.ASCIIEncoding()
+        Dim asciiEncoding As New System.Text.UTF8Encoding()
         Dim bytes() As Byte
         bytes = System.Convert.FromBase64String(base64)
         Base64ToString = asciiEncoding.GetString(bytes)
