@@ -89,6 +89,7 @@ Public Class TELVARIX_GERAXML
 
             ' File.CreateText writes UTF-8 without a byte order mark, which matches the
             ' declaration written next.
+            If SW IsNot Nothing Then SW.Close()
             SW = IO.File.CreateText(GravaArquivoEm & NumeroCupom & "-CFe.xml")
             SW.WriteLine("<?xml version=""1.0"" encoding=""UTF-8""?>")
 
