@@ -182,8 +182,11 @@ Partial Public Class frm_gerenciado_impressao
 
                                     End If
 
+                                    TBPESQ.Close()
+
                                 End If
 
+                                TB3.Close()
 
                                 TB2.MoveNext()
 
@@ -191,11 +194,15 @@ Partial Public Class frm_gerenciado_impressao
 
                         End If
 
+                        TB2.Close()
+
                         TB1.MoveNext()
 
                     Loop
 
                 End If
+
+                TB1.Close()
 
                 TB.MoveNext()
 
@@ -243,8 +250,8 @@ Partial Public Class frm_gerenciado_impressao
                             TBPESQ = New ADODB.Recordset
                             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                            ' There is no fallback when no user matches. vCodigoGarcom and
-                            ' vNomeGarcom keep whatever the previous ticket set.
+                            ' When no user matches, the same placeholder as the table pass is
+                            ' used for vCodigoGarcom and vNomeGarcom.
                             TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
 
                             If TBPESQ.RecordCount > 0 Then
@@ -254,6 +261,12 @@ Partial Public Class frm_gerenciado_impressao
                                 vCodigoGarcom = TBPESQ.Fields("id_usuario").Value
 
                                 vNomeGarcom = TBPESQ.Fields("nome").Value
+
+                            Else
+
+                                vCodigoGarcom = "NE"
+
+                                vNomeGarcom = "CGE"
 
                             End If
 
@@ -289,14 +302,20 @@ Partial Public Class frm_gerenciado_impressao
 
                             End If
 
+                            TBPESQ.Close()
+
 
                         End If
+
+                        TB3.Close()
 
                         TB1.MoveNext()
 
                     Loop
 
                 End If
+
+                TB1.Close()
 
                 TB.MoveNext()
 
@@ -458,13 +477,19 @@ Partial Public Class frm_gerenciado_impressao
 
                             End If
 
+                            TBPESQ.Close()
+
                         End If
+
+                        TB3.Close()
 
                         TB1.MoveNext()
 
                     Loop
 
                 End If
+
+                TB1.Close()
 
                 TB.MoveNext()
 
@@ -532,6 +557,12 @@ Partial Public Class frm_gerenciado_impressao
 
                                 vNomeGarcom = TBPESQ.Fields("nome").Value
 
+                            Else
+
+                                vCodigoGarcom = "NE"
+
+                                vNomeGarcom = "CGE"
+
                             End If
 
                             ' In this pass deliveries always use the standard layout, whatever
@@ -549,7 +580,11 @@ Partial Public Class frm_gerenciado_impressao
 
                             End If
 
+                            TBPESQ.Close()
+
                         End If
+
+                        TB3.Close()
 
 
                         TB1.MoveNext()
@@ -557,6 +592,8 @@ Partial Public Class frm_gerenciado_impressao
                     Loop
 
                 End If
+
+                TB1.Close()
 
                 TB.MoveNext()
 
