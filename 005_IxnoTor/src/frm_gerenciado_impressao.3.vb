@@ -59,9 +59,9 @@ Partial Public Class frm_gerenciado_impressao
             ' whatever spacing is set.
             vcontador_linha1 = vcontador_linha1 + 15
 
-            ' Indented five spaces, taken from name character 28 for up to 54 characters.
-            ' Characters past 81 never print.
-            e.Graphics.DrawString("     " & Mid(VNOME_PRODUTO, 28, 54), NOME_subgrupo, System.Drawing.Brushes.Black, 0, vcontador_linha1, New StringFormat)
+            ' Indented five spaces, taken from the first name character the line above left out,
+            ' for up to 54 characters. Characters after those never print.
+            e.Graphics.DrawString("     " & Mid(VNOME_PRODUTO, 30 - Len(TB3.Fields("quantidade").Value & " - "), 54), NOME_subgrupo, System.Drawing.Brushes.Black, 0, vcontador_linha1, New StringFormat)
         End If
 
 
@@ -196,6 +196,9 @@ Partial Public Class frm_gerenciado_impressao
         ' The product name is cleared after each print. The caller has to set it again before the
         ' next ticket, or the product row shows only the quantity and " - ".
         VNOME_PRODUTO = ""
+
+        NOME_subgrupo1.Dispose()
+        NOME_subgrupo.Dispose()
 
     End Sub
 
