@@ -51,7 +51,7 @@ Partial Public Class frm_gerenciado_impressao
         If Len(VNOME_PRODUTO) <= 27 Then
             e.Graphics.DrawString(TB3.Fields("quantidade").Value & " - " & VNOME_PRODUTO, stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
         Else
-            e.Graphics.DrawString(Mid(TB3.Fields("quantidade").Value & " - " & VNOME_PRODUTO, 1, 29), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
+            e.Graphics.DrawString(TB3.Fields("quantidade").Value & " - " & Mid(VNOME_PRODUTO, 1, 27), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
             ' The second product line moves down a fixed 15 units, not by vespaco_linha.
             vcontador_linha1 = vcontador_linha1 + 15
             e.Graphics.DrawString("     " & Mid(VNOME_PRODUTO, 28, 54), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
@@ -114,7 +114,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 201, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 281 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 280 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
@@ -129,7 +129,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 241, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 281 And Len(TB3.Fields("observacao").Value) <= 321 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 280 And Len(TB3.Fields("observacao").Value) <= 320 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
@@ -146,7 +146,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 281, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 321 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 320 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
                     vcontador_linha1 = vcontador_linha1 + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), stringFont02, Brushes.Black, 0, vcontador_linha1, New StringFormat())
@@ -174,6 +174,8 @@ Partial Public Class frm_gerenciado_impressao
         ' The name is cleared after each print. A later print that doesn't set it again prints
         ' only the quantity and the separator.
         VNOME_PRODUTO = ""
+        stringFont01.Dispose()
+        stringFont02.Dispose()
     End Sub
 
 
