@@ -211,7 +211,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 201, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3!observacao) > 240 And Len(TB3!observacao) <= 281 Then
+                ElseIf Len(TB3!observacao) > 240 And Len(TB3!observacao) <= 280 Then
                     e.Graphics.DrawString(Mid(TB3!observacao, 1, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 41, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
@@ -226,7 +226,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 241, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3!observacao) > 281 And Len(TB3!observacao) <= 321 Then
+                ElseIf Len(TB3!observacao) > 280 And Len(TB3!observacao) <= 320 Then
                     e.Graphics.DrawString(Mid(TB3!observacao, 1, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 41, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
@@ -243,7 +243,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 281, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3!observacao) > 321 And Len(TB3!observacao) <= 4000 Then
+                ElseIf Len(TB3!observacao) > 320 And Len(TB3!observacao) <= 4000 Then
                     e.Graphics.DrawString(Mid(TB3!observacao, 1, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3!observacao, 41, 40), vFont, Brushes.Black, 0, vcontador_linha, New StringFormat())
@@ -352,7 +352,11 @@ Partial Public Class frm_gerenciado_impressao
                 ImpControleCozinheiro = New PrintDocument()
                 ImpControleCozinheiro.PrinterSettings.PrinterName = vCODIGO_IMPRESSORA
 
-                ImpControleCozinheiro.Print()
+                If ImpControleCozinheiro.PrinterSettings.IsValid Then
+                    ImpControleCozinheiro.Print()
+                Else
+                    Erro_de_Impressao()
+                End If
             End If
         Loop
 
@@ -368,6 +372,10 @@ Partial Public Class frm_gerenciado_impressao
 
         ' The whole ticket is one page. Anything drawn past the page's height is not printed.
         e.HasMorePages = False
+
+        vFont_Maior.Dispose()
+        vFont.Dispose()
+        vFont_Cod_Sequencia.Dispose()
 
 
     End Sub
