@@ -308,6 +308,7 @@ Partial Public Class frm_gerenciado_impressao
             cmdAtualiza.Execute()
 
             ' TB2 is replaced on every item. It holds only the current item's product row.
+            If TB2.State = ADODB.ObjectStateEnum.adStateOpen Then TB2.Close()
             TB2 = New ADODB.Recordset
             TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             Dim cmdProduto As New ADODB.Command

@@ -176,7 +176,7 @@ Partial Class frm_gerenciado_impressao
 										e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 201, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 										vcontador_linha = vcontador_linha + vespaco_linha
 									Else
-										If Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 281 Then
+										If Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 280 Then
 											e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 											vcontador_linha = vcontador_linha + vespaco_linha
 
@@ -198,7 +198,7 @@ Partial Class frm_gerenciado_impressao
 											e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 241, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 											vcontador_linha = vcontador_linha + vespaco_linha
 										Else
-											If Len(TB3.Fields("observacao").Value) > 281 And Len(TB3.Fields("observacao").Value) <= 321 Then
+											If Len(TB3.Fields("observacao").Value) > 280 And Len(TB3.Fields("observacao").Value) <= 320 Then
 												e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 												vcontador_linha = vcontador_linha + vespaco_linha
 
@@ -223,10 +223,10 @@ Partial Class frm_gerenciado_impressao
 												e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 281, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 												vcontador_linha = vcontador_linha + vespaco_linha
 											Else
-												' Notes longer than 321 characters print nine lines,
+												' Notes longer than 320 characters print nine lines,
 												' which ends at character 360. Any text after that
 												' is not printed.
-												If Len(TB3.Fields("observacao").Value) > 321 Then
+												If Len(TB3.Fields("observacao").Value) > 320 Then
 													e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), printFont2, System.Drawing.Brushes.Black, 0, vcontador_linha, New System.Drawing.StringFormat())
 													vcontador_linha = vcontador_linha + vespaco_linha
 
@@ -282,6 +282,9 @@ Partial Class frm_gerenciado_impressao
 			' value has.
 			cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, TB3.Fields("id_produto").Value))
 
+			If TB2 IsNot Nothing AndAlso TB2.State = ADODB.ObjectStateEnum.adStateOpen Then
+				TB2.Close()
+			End If
 			TB2 = New ADODB.Recordset
 			' A client-side cursor makes RecordCount return the real row count, which the check
 			' below relies on.
