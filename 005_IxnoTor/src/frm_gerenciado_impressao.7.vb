@@ -225,7 +225,7 @@ Partial Public Class frm_gerenciado_impressao
 
                                     Else
 
-                                        If Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 281 Then
+                                        If Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 280 Then
 
                                             e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), wFonteTitulo02, Brushes.Black, 0, vcontador_linha, New StringFormat)
                                             vcontador_linha = vcontador_linha + vespaco_linha
@@ -244,7 +244,7 @@ Partial Public Class frm_gerenciado_impressao
 
                                         Else
 
-                                            If Len(TB3.Fields("observacao").Value) > 281 And Len(TB3.Fields("observacao").Value) <= 321 Then
+                                            If Len(TB3.Fields("observacao").Value) > 280 And Len(TB3.Fields("observacao").Value) <= 320 Then
 
                                                 e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), wFonteTitulo02, Brushes.Black, 0, vcontador_linha, New StringFormat)
                                                 vcontador_linha = vcontador_linha + vespaco_linha
@@ -265,7 +265,7 @@ Partial Public Class frm_gerenciado_impressao
 
                                             Else
 
-                                                If Len(TB3.Fields("observacao").Value) > 321 And Len(TB3.Fields("observacao").Value) <= 4000 Then
+                                                If Len(TB3.Fields("observacao").Value) > 320 And Len(TB3.Fields("observacao").Value) <= 4000 Then
 
                                                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), wFonteTitulo02, Brushes.Black, 0, vcontador_linha, New StringFormat)
                                                     vcontador_linha = vcontador_linha + vespaco_linha
@@ -329,6 +329,9 @@ Partial Public Class frm_gerenciado_impressao
             ' integer.
             cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, TB3.Fields("id_produto").Value))
 
+            If TB2.State = ADODB.ObjectStateEnum.adStateOpen Then
+                TB2.Close()
+            End If
             TB2 = New ADODB.Recordset
             ' A client-side cursor makes RecordCount an actual row count. A server-side cursor can
             ' report -1, which would skip the production ticket.
@@ -382,6 +385,11 @@ Partial Public Class frm_gerenciado_impressao
 
         ' The ticket is always a single page. Content past the page bottom is not continued.
         e.HasMorePages = False
+
+        wFonteTitulo.Dispose()
+        wFonteTitulo01.Dispose()
+        wFonteTitulo02.Dispose()
+        wFonteTitulo03.Dispose()
 
     End Sub
 End Class
