@@ -148,7 +148,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 201, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 281 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 240 And Len(TB3.Fields("observacao").Value) <= 280 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
@@ -163,7 +163,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 241, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 281 And Len(TB3.Fields("observacao").Value) <= 321 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 280 And Len(TB3.Fields("observacao").Value) <= 320 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
@@ -180,7 +180,7 @@ Partial Public Class frm_gerenciado_impressao
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 281, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
-                ElseIf Len(TB3.Fields("observacao").Value) > 321 Then
+                ElseIf Len(TB3.Fields("observacao").Value) > 320 Then
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 1, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
                     vcontador_linha = vcontador_linha + vespaco_linha
                     e.Graphics.DrawString(Mid(TB3.Fields("observacao").Value, 41, 40), FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
@@ -221,6 +221,7 @@ Partial Public Class frm_gerenciado_impressao
             ' string through the & "".
             cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, TB3.Fields("id_produto").Value & ""))
 
+            If TB2.State = ADODB.ObjectStateEnum.adStateOpen Then TB2.Close()
             TB2 = New ADODB.Recordset
             ' A client-side cursor is needed so RecordCount below holds the real row count.
             TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -267,6 +268,9 @@ Partial Public Class frm_gerenciado_impressao
 
         ' The ticket is always a single page; every item is drawn on this one page.
         e.HasMorePages = False
+
+        FonCab1.Dispose()
+        FonItens.Dispose()
 
     End Sub
 
