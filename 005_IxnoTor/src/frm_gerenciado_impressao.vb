@@ -101,20 +101,24 @@ Partial Public Class frm_gerenciado_impressao
                         TBPESQ.MoveFirst()
                         ' A slip is printed only while the table is still open.
                         If TBPESQ.Fields("mesa_aberta").Value = "Sim" Then
-                            ' Once reached, any runtime error in the rest of this call is skipped
-                            ' and execution continues at the next statement, including later rows
-                            ' of the loop.
-                            On Error Resume Next
-                            ImpControleCozinheiro = New System.Drawing.Printing.PrintDocument
-                            ImpControleCozinheiro.PrinterSettings.PrinterName = vCODIGO_IMPRESSORA
-                            ' Print raises PrintPage, which draws from form fields, so those
-                            ' fields must hold this row's values before Print is called.
-                            ImpControleCozinheiro.Print()
+                            ' A print that fails is listed in DbgErro and the loop goes on with
+                            ' the next row.
+                            Try
+                                ImpControleCozinheiro = New System.Drawing.Printing.PrintDocument
+                                ImpControleCozinheiro.PrinterSettings.PrinterName = vCODIGO_IMPRESSORA
+                                ' Print raises PrintPage, which draws from form fields, so those
+                                ' fields must hold this row's values before Print is called.
+                                ImpControleCozinheiro.Print()
+                            Catch ex As Exception
+                                DbgErro.Rows.Add(vCODIGO_IMPRESSORA, wDescricao_Cozinheiro)
+                            End Try
                         End If
                     End If
+                    TBPESQ.Close()
                     TB3.MoveNext()
                 Loop
             End If
+            TB3.Close()
         End If
     End Sub
 
@@ -123,17 +127,21 @@ Partial Public Class frm_gerenciado_impressao
 
         Dim fnt As New Drawing.Font("Arial", 11, Drawing.FontStyle.Bold)
         Dim fnt1 As New Drawing.Font("Arial", 9, Drawing.FontStyle.Regular)
+        Dim sf As New StringFormat
         Dim leftMargin As Single = e.MarginBounds.Left
-        e.Graphics.DrawString("Mesa:" & vCODIGO_REFERENCIA, fnt, Brushes.Black, 0, 5, New StringFormat)
-        e.Graphics.DrawString("Data:" & Format(lbl_data.Value, "dd/MM/yyyy") & " - " & Format(lbl_hora.Text, ""), fnt, Brushes.Black, 0, 30, New StringFormat)
-        e.Graphics.DrawString("Qtde     Produto", fnt1, Brushes.Black, 0, 55, New StringFormat)
+        e.Graphics.DrawString("Mesa:" & vCODIGO_REFERENCIA, fnt, Brushes.Black, 0, 5, sf)
+        e.Graphics.DrawString("Data:" & Format(lbl_data.Value, "dd/MM/yyyy") & " - " & Format(lbl_hora.Text, ""), fnt, Brushes.Black, 0, 30, sf)
+        e.Graphics.DrawString("Qtde     Produto", fnt1, Brushes.Black, 0, 55, sf)
         ' Rows are drawn at y = 5, 30, 55, then the item at 80 and the footer at 80 + 40 = 120,
         ' all at x = 0 on a single page.
         vcontador_linha1 = 80
-        e.Graphics.DrawString(wQuantidade_Cozinheiro & " - " & wDescricao_Cozinheiro, fnt1, Brushes.Black, 0, vcontador_linha1, New StringFormat)
+        e.Graphics.DrawString(wQuantidade_Cozinheiro & " - " & wDescricao_Cozinheiro, fnt1, Brushes.Black, 0, vcontador_linha1, sf)
         vcontador_linha1 = vcontador_linha1 + 40
-        e.Graphics.DrawString("Guarde para conferência.", fnt1, Brushes.Black, 0, vcontador_linha1, New StringFormat)
+        e.Graphics.DrawString("Guarde para conferência.", fnt1, Brushes.Black, 0, vcontador_linha1, sf)
         e.HasMorePages = False
+        sf.Dispose()
+        fnt1.Dispose()
+        fnt.Dispose()
 
     End Sub
 
