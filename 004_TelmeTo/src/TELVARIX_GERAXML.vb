@@ -433,8 +433,10 @@ Public Class TELVARIX_GERAXML
 
             SW.WriteLine("<xLgr>" & Mid(Logradouro, 1, 60) & "</xLgr>")
             SW.WriteLine("<nro>" & Mid(numero, 1, 60) & "</nro>")
-            ' Unlike the pickup block, xCpl and xMun are written even when empty.
-            SW.WriteLine("<xCpl>" & Mid(Complemento, 1, 60) & "</xCpl>")
+            ' Unlike the pickup block, xMun is written even when empty.
+            If Trim(Complemento) <> "" Then
+                SW.WriteLine("<xCpl>" & Mid(Complemento, 1, 60) & "</xCpl>")
+            End If
             SW.WriteLine("<xBairro>" & Mid(Bairro, 1, 60) & "</xBairro>")
             SW.WriteLine("<xMun>" & Mid(Municipio, 1, 60) & "</xMun>")
             SW.WriteLine("<UF>" & UF & "</UF>")

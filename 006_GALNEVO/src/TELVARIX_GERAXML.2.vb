@@ -212,7 +212,9 @@ Partial Public Class TELVARIX_GERAXML
             SW.WriteLine("<nro>" & Mid(numero, 1, 60) & "</nro>")
 
             ' .COMPLEMENTO
-            SW.WriteLine("<xCpl>" & Mid(Complemento, 1, 60) & "</xCpl>")
+            If Trim(Complemento) <> "" Then
+                SW.WriteLine("<xCpl>" & Mid(Complemento, 1, 60) & "</xCpl>")
+            End If
 
             ' .BAIRRO
             SW.WriteLine("<xBairro>" & Mid(Bairro, 1, 120) & "</xBairro>")
