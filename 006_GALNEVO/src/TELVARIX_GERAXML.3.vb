@@ -386,6 +386,7 @@ Partial Public Class TELVARIX_GERAXML
 
         Dim _lRetorno As Boolean = False
         Dim sPag As String
+        Dim sBand As String
         Try
             'VALOR da Forma de Pagamento
             'maximo de VOlor é 15
@@ -397,7 +398,7 @@ Partial Public Class TELVARIX_GERAXML
             End If
             ' Two-digit code from the enum value, e.g. 3 becomes "03".
             sPag = CDbl(FormaPagamento).ToString("00")
-            tBandeira = CDbl(tBandeira).ToString("00")
+            sBand = CDbl(tBandeira).ToString("00")
             SW.WriteLine("<detPag>")
             ' FP_Outros means no indPag element. Other values are written as their numeric enum
             ' value.
@@ -414,7 +415,7 @@ Partial Public Class TELVARIX_GERAXML
                 If CNPJ_Credenciadora.Trim <> "" Then
                     SW.WriteLine("<CNPJ>" & CNPJ_Credenciadora & "</CNPJ>") 'opcional
                 End If
-                SW.WriteLine("<tBand>" & tBandeira & "</tBand>") 'opcional
+                SW.WriteLine("<tBand>" & sBand & "</tBand>") 'opcional
                 If Autorizacao.Trim <> "" Then
                     SW.WriteLine("<cAut>" & Autorizacao & "</cAut>") 'opcional
                 End If
