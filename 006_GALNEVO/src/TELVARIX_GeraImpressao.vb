@@ -10,6 +10,8 @@ Public Class TELVARIX_GeraImpressao
     ''' </summary>
     Public _Retorno As TELVARIX_RETORNOGENERICO
 
+    Private _ChaveProt As String = ""
+
 
     Public Property Retorno As TELVARIX_RETORNOGENERICO
         Get
@@ -43,6 +45,7 @@ Public Class TELVARIX_GeraImpressao
             GravarImpressao = GravarImpressao & "\"
         End If
         Dim strProtRec As String
+        _ChaveProt = Replace(Nfe2.ChaveNFe, "NFe", "")
 
         ' XML text takes precedence over the file path. This runs outside the Try, so a load
         ' error reaches the caller and Retorno is not filled.
@@ -67,8 +70,11 @@ Public Class TELVARIX_GeraImpressao
             node = xmlLista(0)
 
             Dim xml As String = node.OuterXml
-            ' With no protNFe found strProtRec is empty, yet the file is still written and
-            ' reported as 100.
+            ' With no protNFe found strProtRec is empty; no file is written and cStat 999 is
+            ' returned.
+            If Trim(strProtRec) = "" Then
+                Throw New Exception("Protocolo de autorização da NF-e não encontrado.")
+            End If
             xml = "<?xml version=""1.0"" encoding=""utf-8"" ?>" & "<nfeProc xmlns=""http://www.portalfiscal.inf.br/nfe"" versao=""4.00"">" & xml & strProtRec & "</nfeProc>"
             Dim ArqDest As String = GravarImpressao & Nfe2.ChaveNFe & "-procNFe.xml"
             'Cria o arquivo
@@ -91,8 +97,8 @@ Public Class TELVARIX_GeraImpressao
         Return ret
     End Function
     ''' <summary>
-    ''' indSinc 0 reads retConsReciNFe, any other value retEnviNFe. Returns "" with no protNFe;
-    ''' with several, the last one wins.
+    ''' indSinc 0 reads retConsReciNFe, any other value retEnviNFe. Returns "" with no protNFe
+    ''' whose chNFe matches the invoice key.
     ''' </summary>
     Private Function SeparaProtocolo(ByVal strArqProRec As String, ByVal XMLString As String, ByVal indSinc As Integer) As String
         Dim xml As String = String.Empty
@@ -117,7 +123,10 @@ Public Class TELVARIX_GeraImpressao
             xmlLista3 = elem.GetElementsByTagName("protNFe")
             For Each node3 As XmlNode In xmlLista3
                 Dim elem3 As XmlElement = DirectCast(node3, XmlElement)
-                xml = elem3.OuterXml
+                Dim listaCh As XmlNodeList = elem3.GetElementsByTagName("chNFe")
+                If listaCh.Count > 0 AndAlso listaCh(0).InnerText.Trim = _ChaveProt Then
+                    xml = elem3.OuterXml
+                End If
             Next
         Next
         Return xml
