@@ -32,8 +32,9 @@ Public Class frm_abrir_comanda
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
 
-            If TB.Fields("mesa_aberta").Value = "Nao" Then
+            If TB.Fields("mesa_aberta").Value & "" = "Nao" Then
                 Comando("update mesa set mesa_aberta = 'Sim', nome_cliente = ?, retira = 'Nao' where id_mesa = ?", txt_nome.Text, txt_id_mesa.Text).Execute()
+                frm_cad_pdv.txt_id_comanda.Text = txt_id_mesa.Text
 
                 ' When this flag is "Sim", opening a tab also registers the customer by phone if
                 ' that phone is not yet stored.
@@ -83,7 +84,7 @@ Public Class frm_abrir_comanda
 
             ' Only the exact text "Nao" opens the tab; any other value shows the already-open
             ' message.
-            If TB.Fields("mesa_aberta").Value = "Nao" Then
+            If TB.Fields("mesa_aberta").Value & "" = "Nao" Then
                 Comando("update mesa set mesa_aberta = 'Sim', nome_cliente = ?, retira = 'Nao' where id_mesa = ?", txt_nome.Text, txt_id_mesa.Text).Execute()
                 frm_cad_pdv.txt_id_comanda.Text = txt_id_mesa.Text
 
@@ -132,9 +133,8 @@ Public Class frm_abrir_comanda
         If txt_id_mesa.Text <> "" Then
             If txt_nome.Text <> "" Then
                 Call Rotina_Abrir_Comanda()
-                frm_cad_pdv.txt_id_comanda.Text = txt_id_mesa.Text
             Else
-                MsgBox("Informe o nome do cliente.", MsgBoxStyle.MsgBoxHelp, "Informação")
+                MsgBox("Informe o nome do cliente.", MsgBoxStyle.Information, "Informação")
                 txt_nome.Focus()
             End If
         Else
@@ -178,14 +178,15 @@ Public Class frm_abrir_comanda
                     lbl_mensagem_cliente.Text = TB.Fields("observacao").Value
                     ' The notes banner and its button show only when the customer has non-empty
                     ' notes.
-                    If TB.Fields("observacao").Value <> "" Then
+                    Dim temObservacao As Boolean = False
+                    temObservacao = TB.Fields("observacao").Value <> ""
+                    If temObservacao Then
                         lbl_mensagem_cliente.Visible = True
                         Button1.Visible = True
                     Else
                         lbl_mensagem_cliente.Visible = False
                         Button1.Visible = False
                     End If
-                    txt_cpf.Focus()
                 End If
             End If
         Else
@@ -205,7 +206,9 @@ Public Class frm_abrir_comanda
                 txt_telefone.Text = TB.Fields("telefone_1").Value
 
                 lbl_mensagem_cliente.Text = TB.Fields("observacao").Value
-                If TB.Fields("observacao").Value <> "" Then
+                Dim temObservacao As Boolean = False
+                temObservacao = TB.Fields("observacao").Value <> ""
+                If temObservacao Then
                     lbl_mensagem_cliente.Visible = True
                     Button1.Visible = True
                 Else
