@@ -58,6 +58,8 @@ Public Class frm_cad_caixa_informar_cliente
 
             End If
 
+            TB.Close()
+
         End If
 
     End Sub
