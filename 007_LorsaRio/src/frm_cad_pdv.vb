@@ -386,9 +386,11 @@ Public Class frm_cad_pdv
                 Comando("update produto set quantidade_estoque = quantidade_estoque - ? where id_produto = ?", Replace(CDbl(TBPesq.Fields("quantidade").Value) * CDbl(TB.Fields("quantidade").Value), ",", "."), TBPesq.Fields("id_produto_comp").Value).Execute()
                 TBPesq.MoveNext()
             Loop
+            TBPesq.Close()
 
             TB.MoveNext()
         Loop
+        TB.Close()
         Comando("update comanda_b set baixa_estoque = 'Sim' where id_comanda = ?", txt_id_ncomanda.Text).Execute()
         Comando("update comanda_b_temp set baixa_estoque = 'Sim' where id_comanda = ?", txt_id_ncomanda.Text).Execute()
     End Sub

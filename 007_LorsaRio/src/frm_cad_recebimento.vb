@@ -198,6 +198,7 @@ Public Class frm_cad_recebimento
                         sql = "update produto set quantidade_estoque = '" & Replace(vQuantEstAtual - CDbl(TB.Fields("quantidade").Value), ",", ".") & "' where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'"
                         Conexao.Execute(sql)
                     End If
+                    TBPROD.Close()
 
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -213,12 +214,14 @@ Public Class frm_cad_recebimento
                             TBPesq.MoveNext()
                         Loop
                     End If
+                    TBPesq.Close()
 
 
                     TB.MoveNext()
                 Loop
 
             End If
+            If TB.State = ADODB.ObjectStateEnum.adStateOpen Then TB.Close()
             ' Marks the items whose stock was lowered, here and in the copy the cashier reads, so a
             ' later payment of the same tab does not lower it again.
             For Each wTabela As String In New String() {"comanda_b", "comanda_b_temp"}
