@@ -94,6 +94,7 @@ Public Class frm_pesq_cliente
     ''' form's id box.
     ''' </summary>
     Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
+        If dbg_pesquisa.CurrentRow Is Nothing Then Exit Sub
         If vOnde_Vou = "frm_cad_caixa" Then
             ' The cashier's request is answered once; the customer form's own search comes back to it.
             vOnde_Vou = ""

@@ -67,11 +67,13 @@ Public Class frm_pesq_cliente
                 TB.MoveNext()
             End While
         End If
+        TB.Close()
     End Sub
 
     
     Private Sub dbg_pesquisa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
 
+        If dbg_pesquisa.CurrentRow Is Nothing Then Exit Sub
         If vIndexar_Cliente_Comanda = "Nao" Then
             ' Column 0 holds telefone_1 when vIndexar_Cliente_Comanda is "Nao".
             vPesquisa = dbg_pesquisa.Item(0, dbg_pesquisa.CurrentRow.Index).Value
