@@ -212,7 +212,7 @@ Partial Public Class frm_cad_caixa
 
                 ' A closed table is opened here. Partial payment is reset and the opening time,
                 ' waiter, client name and tab number are recorded.
-                If TB.Fields("mesa_aberta").Value = "Nao" Then
+                If TB.Fields("mesa_aberta").Value & "" = "Nao" Then
                     vPesquisa3 = ""
                     If vIndexar_Cliente_Comanda = "Sim" Then
                         TBPESQ = New ADODB.Recordset

@@ -380,7 +380,7 @@ Public Class frm_cad_caixa_separar
                     ' A closed mesa is opened with partial payment 0.00, and with the client's
                     ' name when clients are indexed. An open mesa only gets its last-order time
                     ' refreshed.
-                    If TB.Fields!mesa_aberta.Value = "Nao" Then
+                    If TB.Fields!mesa_aberta.Value & "" = "Nao" Then
 
                         vPesquisa3 = ""
                         If vIndexar_Cliente_Comanda = "Sim" Then

@@ -108,7 +108,7 @@ Public Class frm_cad_transferencia_produto
                         ' A closed target table is opened with a zero partial payment and the
                         ' current time and user. An open table only gets its last-order time
                         ' updated.
-                        If TB.Fields("mesa_aberta").Value = "Nao" Then
+                        If TB.Fields("mesa_aberta").Value & "" = "Nao" Then
                             sql = "update mesa set pagamento_parcial = '0.00', mesa_aberta = 'Sim', hora_mesa_inicial = '" + Format(Now, "HH:mm:ss") + "', garcom_abriu = ?, hora_ultimo_pedido = '" + Format(Now, "HH:mm:ss") + "', data_abertura = '" + Format(Now, "yyyy/MM/dd") + "', retira = 'Nao', nome_cliente = '', id_comanda = ? where id_mesa = ?" : Novo_Comando(sql, Id_Usuario, ProximaComanda, txt_para_1.Text).Execute()
                         Else
                             ProximaComanda = TB.Fields("id_comanda").Value

@@ -100,7 +100,7 @@ Partial Public Class frm_gerenciado_impressao
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
                         ' A slip is printed only while the table is still open.
-                        If TBPESQ.Fields("mesa_aberta").Value = "Sim" Then
+                        If Convert.ToString(TBPESQ.Fields("mesa_aberta").Value) = "Sim" Then
                             ' A print that fails is listed in DbgErro and the loop goes on with
                             ' the next row.
                             Try

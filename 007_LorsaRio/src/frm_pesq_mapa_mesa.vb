@@ -40,7 +40,7 @@ Public Class frm_pesq_mapa_mesa
                     .ImageAlign = ContentAlignment.TopCenter
                     ' Only the exact value "Sim" marks a table as occupied (red). Any other value
                     ' shows it as free (green).
-                    If TB.Fields("mesa_aberta").Value = "Sim" Then
+                    If Convert.ToString(TB.Fields("mesa_aberta").Value) = "Sim" Then
                         .BackColor = Color.Red
                         .ForeColor = Color.White
                     Else
@@ -57,6 +57,7 @@ Public Class frm_pesq_mapa_mesa
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
 
     End Sub
 
