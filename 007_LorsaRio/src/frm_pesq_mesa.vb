@@ -103,6 +103,7 @@ Public Class frm_pesq_mesa
         Else
             Panel1.BackColor = Color.DarkGreen
         End If
+        TB.Close()
         txt_mesa.Focus()
 
     End Sub
