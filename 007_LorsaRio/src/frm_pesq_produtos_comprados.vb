@@ -37,6 +37,7 @@ Public Class frm_pesq_produtos_comprados
                     TB.MoveNext()
                 Loop
             End If
+            TB.Close()
         End If
     End Sub
 End Class
