@@ -1,7 +1,9 @@
 Public Class frm_remove_item
     Private Sub frm_remove_item_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
+            ' As the Salvar [F2] button does.
             Me.Remove_Item()
+            Me.Close()
         ElseIf e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
@@ -11,6 +13,7 @@ Public Class frm_remove_item
         Me.Close()
     End Sub
     Private Sub frm_remove_item_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.KeyPreview = True
         Call Carregar_Produtos()
     End Sub
     ''' <summary>
@@ -48,9 +51,11 @@ Public Class frm_remove_item
                         TBPesq.MoveNext()
                     Loop
                 End If
+                TBPesq.Close()
                 TB.MoveNext()
             Loop
         End If
+        TB.Close()
     End Sub
     Private Sub bt_salvar_Click(sender As System.Object, e As System.EventArgs) Handles bt_salvar.Click
         Call Remove_Item()
