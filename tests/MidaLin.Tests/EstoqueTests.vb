@@ -592,6 +592,21 @@ Public Class EstoqueTests
         Assert.Equal({"30,00", "4,00"}, {kardex.lbl_valor_entrada.Text, kardex.lbl_valor_saida.Text})
     End Sub
 
+    ' F4 pressed while the product typed is still in its combo lists that product.
+    <Fact>
+    Public Sub Pesquisa_kardex_com_F4_sobre_o_produto_digitado()
+        Produtos_em_Estoque()
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, tipo_movimento) values (curdate(), '000001', 'CERVEJA', 24, 'E'), (curdate(), '000002', 'REFRIGERANTE', 6, 'E')")
+        Menu_do_Master().PesquisaKardexToolStripMenuItem.PerformClick()
+        Dim kardex = Forms.frm_pesq_kardex
+        kardex.cmb_status.Text = "Todos"
+        kardex.cmb_descricao_produto.Focus()
+        kardex.cmb_descricao_produto.Text = "CERVEJA"
+        Tecla(kardex, Keys.F4)
+
+        Assert.Equal({"CERVEJA"}, kardex.dbg_kardex.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+    End Sub
+
     ' Pesquisa Movimento Produto lists the movements of a range of products in a period and prints
     ' them on the default printer.
     <Fact>
