@@ -635,6 +635,26 @@ Public Class EstoqueTests
         Assert.Matches("3,00\s+REFRIGERANTE", relatorio)
     End Sub
 
+    ' A listing longer than a page goes on to the next page.
+    <Fact>
+    Public Sub Movimento_de_produtos_alem_de_uma_pagina_continua_na_seguinte()
+        Produtos_em_Estoque()
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, tipo_movimento) values " &
+                String.Join(",", Enumerable.Range(1, 70).Select(Function(i) "(curdate(), '000001', 'CERVEJA', " & i & ", 'E')")))
+        Preparar_Impressora()
+        Menu_do_Master().PesquisaMovimentoProdutoToolStripMenuItem.PerformClick()
+        Dim movimento = Forms.frm_pesq_mov_produto
+        movimento.cmb_produto_inicial.Text = "CERVEJA"
+        movimento.cmb_produto_final.Text = "CERVEJA"
+        movimento.cmb_status.Text = "Entrada"
+        movimento.bt_pesquisar_familia.PerformClick()
+        movimento.bt_imprimir.PerformClick()
+
+        Dim paginas = Impressos_Na_Fila(1).Single().Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.Equal(2, paginas.Length)
+        Assert.Matches("70,00\s+CERVEJA", String.Join("", paginas))
+    End Sub
+
     ' The default printer's queue on the printer stand-in (made once a run), emptied.
     Private Shared FilaPronta As Boolean
     Private Sub Preparar_Impressora()
