@@ -91,6 +91,19 @@ Public Class MeuNegocioTests
         Assert.False(painel.Visible)
     End Sub
 
+    ' A period from one month into the next takes in the register's bills of every day in it.
+    <Fact>
+    Public Sub Painel_gerencial_de_um_periodo_que_passa_de_um_mes_ao_outro_soma_os_cupons_do_caixa()
+        Dois_Dias_de_Vendas()
+        Menu_do_Master()
+        Dim painel = Forms.frm_pesq_gerencia
+        painel.dt_data_inicial.Value = New Date(2025, 2, 28)
+        painel.dt_data_final.Value = New Date(2025, 3, 11)
+        painel.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"Emitidos: 55", "Não Emitidos: 72"}, Pontos(painel.cht_cupom))
+    End Sub
+
     <Fact>
     Public Sub Apuracao_de_caixa_lista_os_caixas_do_periodo_detalha_um_e_imprime_o_faturamento()
         Dois_Dias_de_Vendas()
