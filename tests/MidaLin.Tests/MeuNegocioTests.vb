@@ -215,6 +215,25 @@ Public Class MeuNegocioTests
         Assert.DoesNotContain("REFRIGERANTE", pagina)
     End Sub
 
+    ' A list longer than a page goes on to the next page, which ends with the total.
+    <Fact>
+    Public Sub Itens_excluidos_alem_de_uma_pagina_continuam_na_seguinte_com_o_total()
+        Impressora_Padrao()
+        Env.Sql("insert into itens_excluidos (id_usuario,id_caixa,data_exclusao,hora_exclusao,quantidade,valor_unitario,valor_total,descricao_produto,id_referencia) values " &
+            String.Join(",", Enumerable.Range(1, 20).Select(Function(i) "('ANA','000000007','2025-03-10','20:05',1,'5.00','5.00','ITEM " & Format(i, "00") & "','0012')")))
+        Menu_do_Master().PesqItensExcluidosToolStripMenuItem.PerformClick()
+        Dim excluidos = Forms.frm_pesq_itens_excluidos
+        excluidos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        excluidos.dt_data_final.Value = New Date(2025, 3, 10)
+        excluidos.bt_pesquisar.PerformClick()
+        excluidos.Button1.PerformClick()
+
+        Dim paginas = Assert.Single(Impressos()).Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.Equal(2, paginas.Length)
+        Assert.Contains("ITEM 20", paginas(1))
+        Assert.Contains("Total", paginas(1))
+    End Sub
+
     <Fact>
     Public Sub Resumo_de_produtos_vendidos_soma_quantidade_custo_venda_e_margem_por_produto_e_grupo()
         Dois_Dias_de_Vendas()
