@@ -414,6 +414,21 @@ Public Class MeuNegocioTests
         Assert.Equal({"50,00", "50,00"}, Coluna(despesa.dbg_itens, 2))
     End Sub
 
+    ' An amount typed with the thousands separator is recorded as typed: 1.500,00 is 1500.
+    <Fact>
+    Public Sub Despesa_com_separador_de_milhar_e_gravada_pelo_valor_digitado()
+        Impressora_Padrao()
+        Env.Sql("insert into tipo_despesa (desc_despesa) values ('GAS')")
+        Menu_do_Master().MovimentoDeDepesasToolStripMenuItem.PerformClick()
+        Dim despesa = Forms.frm_pesq_movimento_despesa
+
+        despesa.txt_valor_sangria.Text = "1.500,00"
+        despesa.cmb_motivo_sangria.Text = "GAS"
+        despesa.Button1.PerformClick()
+
+        Assert.Equal("1500.00", Env.Sql("select valor from movimento_despesa"))
+    End Sub
+
     <Fact>
     Public Sub Produtos_comprados_pelo_cliente_pelo_nome_ou_telefone()
         Dois_Dias_de_Vendas()
