@@ -170,6 +170,29 @@ Public Class MeuNegocioTests
         Assert.Contains("LASANHA", paginas(1))
     End Sub
 
+    ' F4 searches again from a zero total; F5 sends the second copy of the double-clicked tab, as a
+    ' text file, to the cashier's printer (the first path of c:\MidaLin\caixa.txt).
+    <Fact>
+    Public Sub Pesquisa_de_consumos_refeita_com_F4_e_segunda_via_com_F5()
+        Dois_Dias_de_Vendas()
+        File.Delete("c:/MidaLin/impressoras/caixa.txt")
+        Menu_do_Master().RelVendasToolStripMenuItem.PerformClick()
+        Dim consumos = Forms.frm_pesq_relacao_comandas
+
+        consumos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        consumos.dt_data_final.Value = New Date(2025, 3, 10)
+        consumos.bt_pesquisar.PerformClick()
+        Tecla(consumos, Keys.F4)
+        Assert.Equal("97,00", consumos.txt_total.Text)
+        Clicar(consumos.dbg_comandas, 0, 0, duasVezes:=True)
+        Tecla(consumos, Keys.F5)
+
+        Assert.Empty(Dialogs.Shown)
+        Dim segundaVia = File.ReadAllText("c:/MidaLin/impressoras/caixa.txt")
+        Assert.Contains("SEGUNDA VIA", segundaVia)
+        Assert.Contains("REFRIGERANTE", segundaVia)
+    End Sub
+
     <Fact>
     Public Sub Atendimento_do_garcom_soma_suas_vendas_e_detalha_itens_custo_e_adiantamentos()
         Dois_Dias_de_Vendas()
