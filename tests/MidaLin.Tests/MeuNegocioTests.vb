@@ -284,6 +284,54 @@ Public Class MeuNegocioTests
         Assert.DoesNotContain("REFRIGERANTE", pagina)
     End Sub
 
+    Private Shared Function Resumo_de_Marco() As frm_pesq_resumo_produtos_vendidos
+        Menu_do_Master().PesqResumoEProdutosVendidosToolStripMenuItem.PerformClick()
+        Dim resumo = Forms.frm_pesq_resumo_produtos_vendidos
+        resumo.dt_data_inicial.Value = New Date(2025, 3, 10)
+        resumo.dt_data_final.Value = New Date(2025, 3, 11)
+        Return resumo
+    End Function
+
+    ' A product sold that belongs to no group is listed too.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_lista_o_produto_sem_grupo()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into produto (id_produto,descricao,um,produto_ativo,valor_custo,valor_venda) values ('000004','AGUA','UN','Sim','1.00','3.00');" &
+            "insert into comanda_b (id_referencia,quantidade,id_produto,data_emissao,pago,valor_unitario,valor_total,descricao_produto,id_comanda) values ('0005',1,'000004','2025-03-11','Sim','3.00','3.00','AGUA','000000103')")
+        Dim resumo = Resumo_de_Marco()
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Contains("AGUA", Coluna(resumo.dbg_pesquisa, 1))
+    End Sub
+
+    ' The group box emptied takes the group filter off again.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_sem_o_grupo_volta_a_todos_os_produtos()
+        Dois_Dias_de_Vendas()
+        Dim resumo = Resumo_de_Marco()
+        Digitar(resumo.cmb_nome_familia, "MASSAS")
+        resumo.bt_pesquisar.PerformClick()
+        Digitar(resumo.cmb_nome_familia, "")
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Equal({"REFRIGERANTE", "PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
+    End Sub
+
+    ' Printed by group, sorted by product first: each group's name heads its products.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_impresso_por_grupo_mostra_os_grupos()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Dim resumo = Resumo_de_Marco()
+        resumo.chk_imprimir_familia_x_produto.Checked = True
+        resumo.bt_pesquisar.PerformClick()
+        resumo.Button3.PerformClick()
+        resumo.Button1.PerformClick()
+
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("MASSAS", pagina)
+        Assert.Contains("BEBIDAS", pagina)
+        Assert.Contains("Qtde.: 7", pagina)
+    End Sub
+
     <Fact>
     Public Sub Log_lista_o_que_o_usuario_fez_no_dia_e_pede_o_usuario()
         Env.Sql("insert into log (data,id_usuario,movimento,formulario) values ('10/03/2025 18:00:02','ANA','ABERTURA DE CAIXA 000000007','frm_cad_caixa')," &
