@@ -291,6 +291,16 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("Olá Bruno", paginas(1))
     End Sub
 
+    ' A company with no note written yet (bilhete null) still opens the note screen, empty.
+    <Fact>
+    Public Sub Bilhete_abre_vazio_sem_texto_da_empresa()
+        Env.Sql("update empresa set bilhete = NULL")
+        Dim menu = Menu_do_Master()
+        Dim texto As String = Nothing
+        Na_Tela(Of frm_rel_bilhete)(Sub() menu.tool_bilhete.PerformClick(), Sub(bilhete) texto = bilhete.txt_bilhete.Text)
+        Assert.Equal("", texto)
+    End Sub
+
     ' Nothing in the program opens this screen (no menu item or button names it); it is opened here as
     ' the menu opens its other searches.
     <Fact>
