@@ -64,6 +64,21 @@ Public Class EstoqueTests
                      Env.Sql("select id_restaurante, id_familia, descricao_familia, aparecer_app from evrevo_evrevo.familia"))
     End Sub
 
+    ' A product found by name shows its printer port, NCM and online mark, as in the full list.
+    <Fact>
+    Public Sub Pesquisa_de_produto_por_nome_mostra_porta_e_ncm()
+        Env.Sql("insert into produto(id_produto, descricao, porta_saida, ncm) values ('000001', 'AGUA', 'LPT1', '22011000'), ('000002', 'SUCO', 'LPT2', '20098990')")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Forms.frm_cad_produto.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_produto
+        pesquisa.txt_pesquisa_produto.Text = "S"
+        Sair(pesquisa.txt_pesquisa_produto)
+
+        Dim linha = pesquisa.dbg_pesq_produto.Rows(0)
+        Assert.Equal({"SUCO", "LPT2", "20098990"}, {linha.Cells(1).Value, linha.Cells(7).Value, linha.Cells(8).Value})
+        Assert.IsAssignableFrom(Of Drawing.Image)(linha.Cells(9).Value)
+    End Sub
+
     ' Two products, one with a recipe of the other, published online with its photo (FTP stand-in);
     ' the product found by the search shows its fiscal and online settings and is listed among the
     ' online products; the other product's new cost reaches the recipe before it is deleted.
