@@ -45,6 +45,35 @@ Public Class RelatoriosTests
         Assert.False(Aberta(Of frm_rel_clientes)())
     End Sub
 
+    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
+    ' own message handling.
+    Private Shared Sub Teclar(ByVal caixa As Control, ByVal texto As String)
+        For Each c In texto
+            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            If Not caixa.PreProcessMessage(tecla) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Relacoes_de_clientes_e_fornecedores_aceitam_o_nome_final_digitado()
+        Env.Sql("insert into cliente(id_cliente, razao_social) values ('000001', 'Ana Souza'), ('000002', 'Zeca Lima')")
+        Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Atacado Norte'), ('000002', 'Bebidas Sul')")
+        Dim menu = Menu_do_Master()
+        menu.RelClienteToolStripMenuItem.PerformClick()
+        Forms.frm_rel_clientes.cmb_fornecedor_inicial.Text = "Ana Souza"
+        Teclar(Forms.frm_rel_clientes.cmb_fornecedor_final, "Zeca Lima")
+        Forms.frm_rel_clientes.bt_pesquisar.PerformClick()
+        Assert.Equal(Relatorio("rpt_clientes.rpt", "{cliente1.razao_social} >= 'Ana Souza' and {cliente1.razao_social} <= 'Zeca Lima'"),
+                     Visualizador(Forms.frm_rel_clientes_mostra))
+
+        menu.RelFornecedorToolStripMenuItem.PerformClick()
+        Forms.frm_rel_fornecedores.cmb_fornecedor_inicial.Text = "Atacado Norte"
+        Teclar(Forms.frm_rel_fornecedores.cmb_fornecedor_final, "Bebidas Sul")
+        Forms.frm_rel_fornecedores.bt_pesquisar.PerformClick()
+        Assert.Equal(Relatorio("rpt_rel_fornecedores.rpt", "{fornecedor1.razao_social} >= 'Atacado Norte' and {fornecedor1.razao_social} <= 'Bebidas Sul' and {empresa1.id_empresa} = '001'"),
+                     Visualizador(Forms.frm_rel_fornecedores_mostra))
+    End Sub
+
     <Fact>
     Public Sub Relacao_de_fornecedores_mostra_a_faixa_e_a_empresa()
         Env.Sql("insert into fornecedor(id_fornecedor, razao_social) values ('000001', 'Atacado Norte'), ('000002', 'Bebidas Sul')")
