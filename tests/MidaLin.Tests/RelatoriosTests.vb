@@ -169,6 +169,24 @@ Public Class RelatoriosTests
                      Visualizador(Forms.frm_rel_estoque_minimo_mostra))
     End Sub
 
+    ' Pesquisar lists in the grid the products with their sales of the last four weeks; blank family
+    ' boxes take every family, as the report does.
+    <Fact>
+    Public Sub Estoque_minimo_e_maximo_na_grade_sem_familias_lista_os_produtos_e_as_vendas_com_decimais()
+        Produtos()
+        Env.Sql("insert into comanda_b(id_produto, descricao_produto, id_familia, quantidade, data_emissao) values ('000001', 'Agua', '000001', 1.5, '" & Format(Now.AddDays(-2), "yyyy-MM-dd") & "')")
+        Menu_do_Master().RelEstoqueMinXMáxToolStripMenuItem.PerformClick()
+        Dim filtro = Forms.frm_rel_estoque_minimo_maximo
+        filtro.cmb_produto_inicial.Text = "Agua"
+        filtro.cmb_produto_final.Text = "Suco"
+        filtro.Button3.PerformClick()
+        filtro.Button3.PerformClick()
+
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal({"000001 1,5", "000002 0", "000003 0"},
+                     filtro.dbg_pesquisa.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(10).Value))
+    End Sub
+
     <Fact>
     Public Sub Lista_de_estoque_na_tela_so_com_estoque_acima_de_zero_quando_marcado()
         Produtos()
