@@ -670,6 +670,35 @@ Public Class EstoqueTests
         Assert.Matches("70,00\s+CERVEJA", String.Join("", paginas))
     End Sub
 
+    ' Relação de Preço printed on the default printer, in numeric order and by family: a list longer
+    ' than a page goes on to the next one, and by family only the families typed are printed.
+    <Fact>
+    Public Sub Lista_de_preco_impressa_em_varias_paginas_e_por_faixa_de_familias()
+        Env.Sql("insert into familia(id_familia, descricao_familia) values ('000001', 'LANCHES'), ('000002', 'BEBIDAS')")
+        Env.Sql("insert into produto(id_produto, descricao, id_familia, valor_venda) values ('000900', 'LANCHE X', '000001', 20), " &
+                String.Join(", ", Enumerable.Range(1, 80).Select(Function(i) "('" & i.ToString("000000") & "', 'PRODUTO " & i.ToString("000") & "', '000002', " & i & ")")))
+        Preparar_Impressora()
+        Menu_do_Master().RelPreçoToolStripMenuItem.PerformClick()
+        Dim lista = Forms.frm_rel_lista_preco
+        lista.cmb_produto_inicial.Text = "LANCHE X"
+        lista.cmb_produto_final.Text = "PRODUTO 080"
+        lista.opt_ordem_numerica.Checked = True
+        lista.bt_pesquisar.PerformClick()
+        lista.opt_produto_familia.Checked = True
+        lista.txt_familia_inicial.Text = "000002"
+        lista.txt_familia_final.Text = "000002"
+        lista.bt_pesquisar.PerformClick()
+
+        Dim impressos = Impressos_Na_Fila(2)
+        For Each paginas In impressos.Select(Function(t) t.Split(ChrW(12)))
+            Assert.True(paginas.Length > 1)
+            Assert.Contains("PRODUTO 080", paginas.Last())
+        Next
+        Assert.Contains("LANCHE X", impressos(0))
+        Assert.Contains("Familia BEBIDAS", impressos(1))
+        Assert.DoesNotContain("LANCHE", impressos(1))
+    End Sub
+
     ' The default printer's queue on the printer stand-in (made once a run), emptied.
     Private Shared FilaPronta As Boolean
     Private Sub Preparar_Impressora()
