@@ -110,4 +110,15 @@ Public Class ServicosTests
                                        "Falha na sequencia de numeracao", "50", "2", Util.TipoEmissao.Normal, "4.00", Util.NFeNFCE.NFCe))
         Assert.Equal("241", usada.Retorno.cStat)
     End Sub
+
+    <Fact>
+    Public Sub Recibo_desconhecido_volta_106_e_o_retorno_fica_na_pasta_dos_aprovados()
+        Dim nota = Nfce.NotaAssinada(pasta)
+        Dim resultado As New TELVARIX_RecepcaoRetorno
+
+        ' No reply folder: the reply goes to the authorised folder, given without the final backslash.
+        Assert.True(resultado.RetRecepcao("", pasta & "\Aprovados", nota.Arquivo, "500000000000999", "50", "2", Util.TipoEmissao.tpEmis_Normal, "4.00", Util.NFeNFCE.NFCe, 0), resultado.Retorno.xMotivo)
+        Assert.Equal("106", resultado.Retorno.cStat)
+        Assert.True(File.Exists(Path.Combine(pasta, "Aprovados", "500000000000999-InfRecERRO.xml")))
+    End Sub
 End Class
