@@ -71,4 +71,15 @@ Public Class RegrasTests
         Assert.Equal("999", envio.Retorno.cStat)
         Assert.Empty(Directory.GetFiles(Path.Combine(pasta, "caixadeentrada")))
     End Sub
+
+    <Fact>
+    Public Sub Data_e_hora_saem_em_24_horas_com_o_fuso_tambem_numa_maquina_de_AM_PM()
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Assert.Equal("2026-12-17T15:04:05-03:00", TELVARIX_DIVERSOS.FormataCampo("12/17/2026 3:04:05 PM", TELVARIX_DIVERSOS.FormatarEM.DataHora, "", TELVARIX_DIVERSOS.eTZD.HorarioDeBrasilia))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
 End Class
