@@ -123,4 +123,18 @@ Public Class SatTests
         Assert.Equal("", consulta.RETORNO.xml)
         Assert.False(File.Exists(Path.Combine(c.Pasta, "confirmados", "999-Confirmado.txt")))
     End Sub
+
+    <Fact>
+    Public Sub Nome_acentuado_do_emitente_fica_inteiro_no_XML_salvo()
+        Dim c As New Caixa
+        ' The emitter's name the SAT holds from its activation.
+        Environment.SetEnvironmentVariable("SAT_EMIT_XNOME", "PADARIA SÃO JOÃO")
+        Try
+            Dim sat = c.VendaAutorizada()
+            Dim salvo = XDocument.Load(Path.Combine(c.Pasta, "Aprovados", sat.RETORNO.chaveConsulta & ".xml"))
+            Assert.Equal("PADARIA SÃO JOÃO", salvo.Descendants("emit").Single().Element("xNome").Value)
+        Finally
+            Environment.SetEnvironmentVariable("SAT_EMIT_XNOME", Nothing)
+        End Try
+    End Sub
 End Class
