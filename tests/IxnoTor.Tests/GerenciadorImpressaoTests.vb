@@ -31,9 +31,10 @@ Public Class GerenciadorImpressaoTests
 
     ' An item queued as the cashier queues it: for table 0012 (or a delivery's phone), not printed yet.
     Private Shared Sub Item(ByVal saida As String, ByVal familia As Integer, ByVal produto As Integer, ByVal descricao As String,
-                            Optional ByVal observacao As String = "", Optional ByVal referencia As String = "0012")
+                            Optional ByVal observacao As String = "", Optional ByVal referencia As String = "0012",
+                            Optional ByVal usuario As String = "7")
         Env.Sql("insert into comanda_b_temp (id_referencia, id_usuario, quantidade, id_produto, observacao, impresso, descricao_produto, porta_saida, pedido_app, id_mesa, id_familia) " &
-                "values ('" & referencia & "', '7', 1, '" & produto & "', '" & observacao & "', 'Nao', '" & descricao & "', '" & saida & "', 'N', '33', '" & familia & "')")
+                "values ('" & referencia & "', '" & usuario & "', 1, '" & produto & "', '" & observacao & "', 'Nao', '" & descricao & "', '" & saida & "', 'N', '33', '" & familia & "')")
     End Sub
 
     ' The form as the program starts it: Load reads the run folder's files and empresa.
@@ -152,6 +153,21 @@ Public Class GerenciadorImpressaoTests
         Assert.Contains("MESA: 0012", bar(0))
         Assert.Contains("FILE (CHAPA)", bar(0))
         Assert.Contains("bem passado", bar(0))
+    End Sub
+
+    <Theory>
+    <InlineData("0")>
+    <InlineData("1")>
+    Public Sub DeliveryFromAnUnknownUserDoesNotPrintTheTableTicketsWaiter(ByVal juntar As String)
+        Env.Sql("update empresa set juntar_itens = '" & juntar & "'")
+        Env.Sql("insert into delivery (telefone, status_acompanhamento, horario_entrega) values ('11999990000', 'Aberto', '20:30')")
+        Item("BAR", 2, 2, "Cerveja")
+        Item("BAR", 2, 3, "Suco de laranja", referencia:="11999990000", usuario:="99")
+        Abrir()
+        Tick()
+        Dim entrega = Impressoras.Impressos("BAR").Single(Function(t) t.Contains("Suco de laranja"))
+        Assert.DoesNotContain("Joao", entrega)
+        Assert.Contains("COD.GARCOM: NE - CGE", entrega)
     End Sub
 
     <Theory>
