@@ -170,6 +170,18 @@ Public Class GerenciadorImpressaoTests
         Assert.Contains("COD.GARCOM: NE - CGE", entrega)
     End Sub
 
+    <Fact>
+    Public Sub ProductSlipCarriesALongNameOnWithoutLosingCharacters()
+        Const nome = "FILE A PARMEGIANA COM FRITAS E ARROZ"
+        Env.Sql("update produto set produto_imprimir_1 = '" & nome & "', impressora_produto_imprimir_1 = 'BAR' where id_produto = 1")
+        Item("COZINHA", 1, 1, "File a parmegiana")
+        Abrir()
+        Tick()
+        Dim linhas = Impressoras.Impressos("BAR").Single().Split(CChar(vbLf))
+        Assert.Contains("1 - " & Mid(nome, 1, 25), linhas)
+        Assert.Contains(Mid(nome, 26), linhas)
+    End Sub
+
     <Theory>
     <InlineData("0", "80mm")>
     <InlineData("0", "58mm")>
