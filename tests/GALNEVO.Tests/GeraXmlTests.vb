@@ -67,4 +67,25 @@ Public Class GeraXmlTests
             Assert.Equal(caso.Item3, proc.Root.Element(NS + "protNFe").Descendants(NS + "nProt").Single().Value)
         Next
     End Sub
+
+    ' The batch reply as TELVARIX_RecepcaoRetorno passes it: protocols of several notes, this note's first.
+    <Fact>
+    Public Sub ProcNFe_leva_o_protocolo_da_propria_nota_e_sem_ele_nao_e_gravado()
+        Dim chave = "50240311222333000181650010000001231123456787"
+        Dim arqNota = Path.Combine(pasta, "nota.xml")
+        File.WriteAllText(arqNota, "<NFe xmlns=""http://www.portalfiscal.inf.br/nfe""><infNFe versao=""4.00"" Id=""NFe" & chave & """><ide><tpAmb>2</tpAmb></ide></infNFe></NFe>")
+        Dim prot = "<protNFe versao=""4.00""><infProt><chNFe>{0}</chNFe><nProt>{1}</nProt><cStat>100</cStat></infProt></protNFe>"
+        Dim outra = String.Format(prot, "50240311222333000181650010000001241123456782", "150240000000009")
+        Dim resposta = "<retConsReciNFe xmlns=""http://www.portalfiscal.inf.br/nfe""><cStat>104</cStat>{0}</retConsReciNFe>"
+
+        Assert.True(New TELVARIX_GeraImpressao().CriarXmlDistNFe(arqNota, "", pasta, String.Format(resposta, String.Format(prot, chave, "150240000000001") & outra), 0))
+        Dim proc = XDocument.Load(Path.Combine(pasta, chave & "-procNFe.xml"))
+        Assert.Equal("150240000000001", proc.Root.Element(NS + "protNFe").Descendants(NS + "nProt").Single().Value)
+
+        File.Delete(Path.Combine(pasta, chave & "-procNFe.xml"))
+        Dim gera As New TELVARIX_GeraImpressao
+        Assert.False(gera.CriarXmlDistNFe(arqNota, "", pasta, String.Format(resposta, outra), 0))
+        Assert.Equal("999", gera.Retorno.cStat)
+        Assert.False(File.Exists(Path.Combine(pasta, chave & "-procNFe.xml")))
+    End Sub
 End Class
