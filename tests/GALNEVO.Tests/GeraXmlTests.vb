@@ -88,4 +88,21 @@ Public Class GeraXmlTests
         Assert.Equal("999", gera.Retorno.cStat)
         Assert.False(File.Exists(Path.Combine(pasta, chave & "-procNFe.xml")))
     End Sub
+
+    <Fact>
+    Public Sub Entrega_sem_complemento_nao_grava_xCpl_e_cartao_grava_a_bandeira_com_dois_digitos()
+        Dim gera As New TELVARIX_GERAXML
+        Assert.True(gera.TELVARIX_INICIA_XML(pasta, 50, "12345678", "VENDA", "65", "1", "123", "2024-03-15 10:00:00", "11222333000181", "5002704",
+                                              TELVARIX_DIVERSOS.eTipoAmbiente.TA_Homologacao))
+        Assert.True(gera.TELVARIX_Entrega("11222333000181", "RUA DAS FLORES", "10", "", "CENTRO", "5002704", "CAMPO GRANDE", "MS"))
+        gera.TELVARIX_FormaPagamentoAbre()
+        Assert.True(gera.TELVARIX_FormaPagamento(Util.cMP.cmpCartaoDeCredito, "10.00", Util.CartaoIntegrado.NaoIntegrado, "", Util.Bandeira.Mastercard))
+        gera.TELVARIX_FormaPagamentoFecha()
+        Assert.True(gera.TELVARIX_FECHA_XML())
+
+        Dim inf = XDocument.Load(Path.Combine(pasta, gera.ChaveGerada & "-nfe.xml")).Root.Element(NS + "infNFe")
+        Assert.Equal("CENTRO", inf.Element(NS + "entrega").Element(NS + "xBairro").Value)
+        Assert.Null(inf.Element(NS + "entrega").Element(NS + "xCpl"))
+        Assert.Equal("02", inf.Descendants(NS + "tBand").Single().Value)
+    End Sub
 End Class
