@@ -465,4 +465,24 @@ Public Class LorsaRioTests
         Assert.Equal({"Seu produto encontra-se com estoque baixo. Verifique"}, avisos)
         Assert.Equal("REFRIGERANTE", pdv.lbl_nome_produto.Text)
     End Sub
+
+    ' F2, as the Salvar [F2] button, notes the marked ingredients and closes the screen.
+    <Fact>
+    Public Sub F2OnTheRemoveScreenNotesTheMarkedIngredientsAndCloses()
+        Abrir_Pdv()
+        pdv.txt_id_produto.Text = "1"
+        pdv.Consultar_Produto_Geral()
+        Dim fechou As Boolean
+        Na_Tela(Of frm_remove_item)(
+            Sub(f)
+                Dim fechando As Boolean
+                AddHandler f.FormClosing, Sub() fechando = True
+                Digitar_Na_Celula(f.dbg_remover, 1, 0, "x")
+                Tecla(f, Keys.F2)
+                fechou = fechando
+            End Sub)
+        Clicar(pdv.bt_remove_item)
+        Assert.Equal(" Remover: PAO,", pdv.txt_observacao.Text)
+        Assert.True(fechou)
+    End Sub
 End Class
