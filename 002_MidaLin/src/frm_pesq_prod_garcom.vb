@@ -45,7 +45,7 @@ Public Class frm_pesq_prod_garcom
 
         For i = 0 To dbg_resultado.RowCount - 1
             On Error Resume Next
-            If dbg_resultado.Rows(i).Cells(3).Value > 0.5 Then
+            If dbg_resultado.Rows(i).Cells(6).Value > 0.5 Then
                 e.Graphics.DrawString((dbg_resultado.Rows(i).Cells(3).Value), vfont8, Brushes.Black, 0, pos_Y, New StringFormat())
                 e.Graphics.DrawString((dbg_resultado.Rows(i).Cells(6).Value), vfont8, Brushes.Black, 210, pos_Y, New StringFormat())
             End If
@@ -64,7 +64,7 @@ Public Class frm_pesq_prod_garcom
 
         For i = 0 To dbg_despesas_funcionarios.RowCount - 1
             On Error Resume Next
-            If dbg_despesas_funcionarios.Rows(i).Cells(3).Value > 0 Then
+            If dbg_despesas_funcionarios.Rows(i).Cells(1).Value > 0 Then
                 e.Graphics.DrawString((dbg_despesas_funcionarios.Rows(i).Cells(0).Value), vfont8, Brushes.Black, 0, pos_Y, New StringFormat())
                 e.Graphics.DrawString((dbg_despesas_funcionarios.Rows(i).Cells(1).Value), vfont8, Brushes.Black, 210, pos_Y, New StringFormat())
             End If
@@ -85,6 +85,10 @@ Public Class frm_pesq_prod_garcom
 
         ' The whole statement is drawn on one page. Lines below the page bottom are not printed.
         e.HasMorePages = False
+        vfont.Dispose()
+        vfont8.Dispose()
+        vfont10.Dispose()
+        lpCaneta.Dispose()
     End Sub
 
     Private Sub frm_pesq_prod_garcom_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -114,7 +118,9 @@ Public Class frm_pesq_prod_garcom
 
                 ' The query returns every comanda_b row for the user, so the period is applied
                 ' here, against the date pickers on frm_pesq_atend_garcom.
-                If TBPESQ.Fields("data_emissao").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_emissao").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy") Then
+                Dim vNoPeriodo As Boolean = False
+                vNoPeriodo = TBPESQ.Fields("data_emissao").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_emissao").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
 
                     vSoma_Quantidade = vSoma_Quantidade + TBPESQ.Fields("quantidade").value
                     vSoma_Valor = vSoma_Valor + TBPESQ.Fields("valor_total").value
@@ -138,6 +144,7 @@ Public Class frm_pesq_prod_garcom
                         ' empty.
                         linha8.Cells(6).Value = Format(CDbl(TBPESQ.Fields("quantidade").value) * CDbl(TBPESQ1.Fields("valor_custo").value), "#0.00")
                     End If
+                    TBPESQ1.Close()
 
 
                     ' Cell 5, under the header "Valor Total", holds the sale total. Cell 6, under
@@ -149,6 +156,8 @@ Public Class frm_pesq_prod_garcom
                 TBPESQ.MoveNext()
             Loop
         End If
+
+        TBPESQ.Close()
 
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -165,7 +174,9 @@ Public Class frm_pesq_prod_garcom
 
             Do While Not TBPESQ.EOF
 
-                If TBPESQ.Fields("data_lancamento").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_lancamento").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy") Then
+                Dim vNoPeriodo As Boolean = False
+                vNoPeriodo = TBPESQ.Fields("data_lancamento").value >= Format(frm_pesq_atend_garcom.dt_data_inicial.Value, "dd-MM-yyyy") And TBPESQ.Fields("data_lancamento").value <= Format(frm_pesq_atend_garcom.dt_data_final.Value, "dd-MM-yyyy")
+                If vNoPeriodo Then
 
                     Dim linha7 As New DataGridViewRow
 
@@ -183,6 +194,8 @@ Public Class frm_pesq_prod_garcom
                 TBPESQ.MoveNext()
             Loop
         End If
+
+        TBPESQ.Close()
 
         For i = 0 To dbg_resultado.RowCount - 1
             On Error Resume Next

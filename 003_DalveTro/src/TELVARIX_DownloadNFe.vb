@@ -67,14 +67,22 @@ Imports System.Text
             Servico.Timeout = 120000
             Servico.InitializeLifetimeService()
 
-            objRetorno = Servico.nfeDownloadNF(Util.StringTOXml(Retorno))
-            Servico.Dispose()
+            Try
+                objRetorno = Servico.nfeDownloadNF(Util.StringTOXml(Retorno))
+            Finally
+                Servico.Dispose()
+            End Try
             Servico = Nothing
             cabecalho = Nothing
 
 
             Retorno = ""
             Retorno = Convert.ToString(objRetorno.OuterXml)
+            ' SalvaRetorno is a folder, as in the other services: the invoice is saved as the key
+            ' plus "-downNFe.xml" there.
+            If Trim(SalvaRetorno) <> "" And Right(SalvaRetorno, 1) <> "\" Then SalvaRetorno &= "\"
+            Call Util.GravarXML(SalvaRetorno & ChaveNFe & "-downNFe.xml", Retorno)
+            Download = True
 
         Catch ex As Exception
             ' Errors are shown in a message box and not rethrown.

@@ -64,6 +64,21 @@ Public Class EstoqueTests
                      Env.Sql("select id_restaurante, id_familia, descricao_familia, aparecer_app from evrevo_evrevo.familia"))
     End Sub
 
+    ' A product found by name shows its printer port, NCM and online mark, as in the full list.
+    <Fact>
+    Public Sub Pesquisa_de_produto_por_nome_mostra_porta_e_ncm()
+        Env.Sql("insert into produto(id_produto, descricao, porta_saida, ncm) values ('000001', 'AGUA', 'LPT1', '22011000'), ('000002', 'SUCO', 'LPT2', '20098990')")
+        Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
+        Forms.frm_cad_produto.bt_pesquisar.PerformClick()
+        Dim pesquisa = Forms.frm_pesq_produto
+        pesquisa.txt_pesquisa_produto.Text = "S"
+        Sair(pesquisa.txt_pesquisa_produto)
+
+        Dim linha = pesquisa.dbg_pesq_produto.Rows(0)
+        Assert.Equal({"SUCO", "LPT2", "20098990"}, {linha.Cells(1).Value, linha.Cells(7).Value, linha.Cells(8).Value})
+        Assert.IsAssignableFrom(Of Drawing.Image)(linha.Cells(9).Value)
+    End Sub
+
     ' Two products, one with a recipe of the other, published online with its photo (FTP stand-in);
     ' the product found by the search shows its fiscal and online settings and is listed among the
     ' online products; the other product's new cost reaches the recipe before it is deleted.
@@ -592,6 +607,21 @@ Public Class EstoqueTests
         Assert.Equal({"30,00", "4,00"}, {kardex.lbl_valor_entrada.Text, kardex.lbl_valor_saida.Text})
     End Sub
 
+    ' F4 pressed while the product typed is still in its combo lists that product.
+    <Fact>
+    Public Sub Pesquisa_kardex_com_F4_sobre_o_produto_digitado()
+        Produtos_em_Estoque()
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, tipo_movimento) values (curdate(), '000001', 'CERVEJA', 24, 'E'), (curdate(), '000002', 'REFRIGERANTE', 6, 'E')")
+        Menu_do_Master().PesquisaKardexToolStripMenuItem.PerformClick()
+        Dim kardex = Forms.frm_pesq_kardex
+        kardex.cmb_status.Text = "Todos"
+        kardex.cmb_descricao_produto.Focus()
+        kardex.cmb_descricao_produto.Text = "CERVEJA"
+        Tecla(kardex, Keys.F4)
+
+        Assert.Equal({"CERVEJA"}, kardex.dbg_kardex.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+    End Sub
+
     ' Pesquisa Movimento Produto lists the movements of a range of products in a period and prints
     ' them on the default printer.
     <Fact>
@@ -618,6 +648,55 @@ Public Class EstoqueTests
         Assert.Contains("PRODUTOS LANÇADOS", relatorio)
         Assert.Matches("24,00\s+CERVEJA", relatorio)
         Assert.Matches("3,00\s+REFRIGERANTE", relatorio)
+    End Sub
+
+    ' A listing longer than a page goes on to the next page.
+    <Fact>
+    Public Sub Movimento_de_produtos_alem_de_uma_pagina_continua_na_seguinte()
+        Produtos_em_Estoque()
+        Env.Sql("insert into kardex(data, id_produto, descricao_produto, quantidade, tipo_movimento) values " &
+                String.Join(",", Enumerable.Range(1, 70).Select(Function(i) "(curdate(), '000001', 'CERVEJA', " & i & ", 'E')")))
+        Preparar_Impressora()
+        Menu_do_Master().PesquisaMovimentoProdutoToolStripMenuItem.PerformClick()
+        Dim movimento = Forms.frm_pesq_mov_produto
+        movimento.cmb_produto_inicial.Text = "CERVEJA"
+        movimento.cmb_produto_final.Text = "CERVEJA"
+        movimento.cmb_status.Text = "Entrada"
+        movimento.bt_pesquisar_familia.PerformClick()
+        movimento.bt_imprimir.PerformClick()
+
+        Dim paginas = Impressos_Na_Fila(1).Single().Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.Equal(2, paginas.Length)
+        Assert.Matches("70,00\s+CERVEJA", String.Join("", paginas))
+    End Sub
+
+    ' Relação de Preço printed on the default printer, in numeric order and by family: a list longer
+    ' than a page goes on to the next one, and by family only the families typed are printed.
+    <Fact>
+    Public Sub Lista_de_preco_impressa_em_varias_paginas_e_por_faixa_de_familias()
+        Env.Sql("insert into familia(id_familia, descricao_familia) values ('000001', 'LANCHES'), ('000002', 'BEBIDAS')")
+        Env.Sql("insert into produto(id_produto, descricao, id_familia, valor_venda) values ('000900', 'LANCHE X', '000001', 20), " &
+                String.Join(", ", Enumerable.Range(1, 80).Select(Function(i) "('" & i.ToString("000000") & "', 'PRODUTO " & i.ToString("000") & "', '000002', " & i & ")")))
+        Preparar_Impressora()
+        Menu_do_Master().RelPreçoToolStripMenuItem.PerformClick()
+        Dim lista = Forms.frm_rel_lista_preco
+        lista.cmb_produto_inicial.Text = "LANCHE X"
+        lista.cmb_produto_final.Text = "PRODUTO 080"
+        lista.opt_ordem_numerica.Checked = True
+        lista.bt_pesquisar.PerformClick()
+        lista.opt_produto_familia.Checked = True
+        lista.txt_familia_inicial.Text = "000002"
+        lista.txt_familia_final.Text = "000002"
+        lista.bt_pesquisar.PerformClick()
+
+        Dim impressos = Impressos_Na_Fila(2)
+        For Each paginas In impressos.Select(Function(t) t.Split(ChrW(12)))
+            Assert.True(paginas.Length > 1)
+            Assert.Contains("PRODUTO 080", paginas.Last())
+        Next
+        Assert.Contains("LANCHE X", impressos(0))
+        Assert.Contains("Familia BEBIDAS", impressos(1))
+        Assert.DoesNotContain("LANCHE", impressos(1))
     End Sub
 
     ' The default printer's queue on the printer stand-in (made once a run), emptied.

@@ -91,6 +91,19 @@ Public Class MeuNegocioTests
         Assert.False(painel.Visible)
     End Sub
 
+    ' A period from one month into the next takes in the register's bills of every day in it.
+    <Fact>
+    Public Sub Painel_gerencial_de_um_periodo_que_passa_de_um_mes_ao_outro_soma_os_cupons_do_caixa()
+        Dois_Dias_de_Vendas()
+        Menu_do_Master()
+        Dim painel = Forms.frm_pesq_gerencia
+        painel.dt_data_inicial.Value = New Date(2025, 2, 28)
+        painel.dt_data_final.Value = New Date(2025, 3, 11)
+        painel.bt_pesquisar.PerformClick()
+
+        Assert.Equal({"Emitidos: 55", "Não Emitidos: 72"}, Pontos(painel.cht_cupom))
+    End Sub
+
     <Fact>
     Public Sub Apuracao_de_caixa_lista_os_caixas_do_periodo_detalha_um_e_imprime_o_faturamento()
         Dois_Dias_de_Vendas()
@@ -157,6 +170,29 @@ Public Class MeuNegocioTests
         Assert.Contains("LASANHA", paginas(1))
     End Sub
 
+    ' F4 searches again from a zero total; F5 sends the second copy of the double-clicked tab, as a
+    ' text file, to the cashier's printer (the first path of c:\MidaLin\caixa.txt).
+    <Fact>
+    Public Sub Pesquisa_de_consumos_refeita_com_F4_e_segunda_via_com_F5()
+        Dois_Dias_de_Vendas()
+        File.Delete("c:/MidaLin/impressoras/caixa.txt")
+        Menu_do_Master().RelVendasToolStripMenuItem.PerformClick()
+        Dim consumos = Forms.frm_pesq_relacao_comandas
+
+        consumos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        consumos.dt_data_final.Value = New Date(2025, 3, 10)
+        consumos.bt_pesquisar.PerformClick()
+        Tecla(consumos, Keys.F4)
+        Assert.Equal("97,00", consumos.txt_total.Text)
+        Clicar(consumos.dbg_comandas, 0, 0, duasVezes:=True)
+        Tecla(consumos, Keys.F5)
+
+        Assert.Empty(Dialogs.Shown)
+        Dim segundaVia = File.ReadAllText("c:/MidaLin/impressoras/caixa.txt")
+        Assert.Contains("SEGUNDA VIA", segundaVia)
+        Assert.Contains("REFRIGERANTE", segundaVia)
+    End Sub
+
     <Fact>
     Public Sub Atendimento_do_garcom_soma_suas_vendas_e_detalha_itens_custo_e_adiantamentos()
         Dois_Dias_de_Vendas()
@@ -202,6 +238,25 @@ Public Class MeuNegocioTests
         Assert.DoesNotContain("REFRIGERANTE", pagina)
     End Sub
 
+    ' A list longer than a page goes on to the next page, which ends with the total.
+    <Fact>
+    Public Sub Itens_excluidos_alem_de_uma_pagina_continuam_na_seguinte_com_o_total()
+        Impressora_Padrao()
+        Env.Sql("insert into itens_excluidos (id_usuario,id_caixa,data_exclusao,hora_exclusao,quantidade,valor_unitario,valor_total,descricao_produto,id_referencia) values " &
+            String.Join(",", Enumerable.Range(1, 20).Select(Function(i) "('ANA','000000007','2025-03-10','20:05',1,'5.00','5.00','ITEM " & Format(i, "00") & "','0012')")))
+        Menu_do_Master().PesqItensExcluidosToolStripMenuItem.PerformClick()
+        Dim excluidos = Forms.frm_pesq_itens_excluidos
+        excluidos.dt_data_inicial.Value = New Date(2025, 3, 10)
+        excluidos.dt_data_final.Value = New Date(2025, 3, 10)
+        excluidos.bt_pesquisar.PerformClick()
+        excluidos.Button1.PerformClick()
+
+        Dim paginas = Assert.Single(Impressos()).Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.Equal(2, paginas.Length)
+        Assert.Contains("ITEM 20", paginas(1))
+        Assert.Contains("Total", paginas(1))
+    End Sub
+
     <Fact>
     Public Sub Resumo_de_produtos_vendidos_soma_quantidade_custo_venda_e_margem_por_produto_e_grupo()
         Dois_Dias_de_Vendas()
@@ -227,6 +282,54 @@ Public Class MeuNegocioTests
         Dim pagina = Assert.Single(Impressos())
         Assert.Contains("LASANHA", pagina)
         Assert.DoesNotContain("REFRIGERANTE", pagina)
+    End Sub
+
+    Private Shared Function Resumo_de_Marco() As frm_pesq_resumo_produtos_vendidos
+        Menu_do_Master().PesqResumoEProdutosVendidosToolStripMenuItem.PerformClick()
+        Dim resumo = Forms.frm_pesq_resumo_produtos_vendidos
+        resumo.dt_data_inicial.Value = New Date(2025, 3, 10)
+        resumo.dt_data_final.Value = New Date(2025, 3, 11)
+        Return resumo
+    End Function
+
+    ' A product sold that belongs to no group is listed too.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_lista_o_produto_sem_grupo()
+        Dois_Dias_de_Vendas()
+        Env.Sql("insert into produto (id_produto,descricao,um,produto_ativo,valor_custo,valor_venda) values ('000004','AGUA','UN','Sim','1.00','3.00');" &
+            "insert into comanda_b (id_referencia,quantidade,id_produto,data_emissao,pago,valor_unitario,valor_total,descricao_produto,id_comanda) values ('0005',1,'000004','2025-03-11','Sim','3.00','3.00','AGUA','000000103')")
+        Dim resumo = Resumo_de_Marco()
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Contains("AGUA", Coluna(resumo.dbg_pesquisa, 1))
+    End Sub
+
+    ' The group box emptied takes the group filter off again.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_sem_o_grupo_volta_a_todos_os_produtos()
+        Dois_Dias_de_Vendas()
+        Dim resumo = Resumo_de_Marco()
+        Digitar(resumo.cmb_nome_familia, "MASSAS")
+        resumo.bt_pesquisar.PerformClick()
+        Digitar(resumo.cmb_nome_familia, "")
+        resumo.bt_pesquisar.PerformClick()
+        Assert.Equal({"REFRIGERANTE", "PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
+    End Sub
+
+    ' Printed by group, sorted by product first: each group's name heads its products.
+    <Fact>
+    Public Sub Resumo_de_produtos_vendidos_impresso_por_grupo_mostra_os_grupos()
+        Dois_Dias_de_Vendas()
+        Impressora_Padrao()
+        Dim resumo = Resumo_de_Marco()
+        resumo.chk_imprimir_familia_x_produto.Checked = True
+        resumo.bt_pesquisar.PerformClick()
+        resumo.Button3.PerformClick()
+        resumo.Button1.PerformClick()
+
+        Dim pagina = Assert.Single(Impressos())
+        Assert.Contains("MASSAS", pagina)
+        Assert.Contains("BEBIDAS", pagina)
+        Assert.Contains("Qtde.: 7", pagina)
     End Sub
 
     <Fact>
@@ -380,6 +483,21 @@ Public Class MeuNegocioTests
         despesa.Button5.PerformClick()
         Assert.Equal({"GAS", "TOTAL"}, Coluna(despesa.dbg_itens, 1))
         Assert.Equal({"50,00", "50,00"}, Coluna(despesa.dbg_itens, 2))
+    End Sub
+
+    ' An amount typed with the thousands separator is recorded as typed: 1.500,00 is 1500.
+    <Fact>
+    Public Sub Despesa_com_separador_de_milhar_e_gravada_pelo_valor_digitado()
+        Impressora_Padrao()
+        Env.Sql("insert into tipo_despesa (desc_despesa) values ('GAS')")
+        Menu_do_Master().MovimentoDeDepesasToolStripMenuItem.PerformClick()
+        Dim despesa = Forms.frm_pesq_movimento_despesa
+
+        despesa.txt_valor_sangria.Text = "1.500,00"
+        despesa.cmb_motivo_sangria.Text = "GAS"
+        despesa.Button1.PerformClick()
+
+        Assert.Equal("1500.00", Env.Sql("select valor from movimento_despesa"))
     End Sub
 
     <Fact>
