@@ -743,13 +743,4 @@ Public Class EstoqueTests
         Sair(produto.txt_margem_venda)
     End Sub
 
-    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
-    ' own message handling, where it lands at the caret.
-    Private Shared Sub Teclar(ByVal caixa As TextBox, ByVal texto As String)
-        For Each c In texto
-            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
-            If Not caixa.PreProcessMessage(tecla) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
-        Next
-    End Sub
-
 End Class

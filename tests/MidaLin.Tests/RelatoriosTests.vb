@@ -45,15 +45,6 @@ Public Class RelatoriosTests
         Assert.False(Aberta(Of frm_rel_clientes)())
     End Sub
 
-    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
-    ' own message handling.
-    Private Shared Sub Teclar(ByVal caixa As Control, ByVal texto As String)
-        For Each c In texto
-            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
-            If Not caixa.PreProcessMessage(tecla) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caixa, {tecla})
-        Next
-    End Sub
-
     <Fact>
     Public Sub Relacoes_de_clientes_e_fornecedores_aceitam_o_nome_final_digitado()
         Env.Sql("insert into cliente(id_cliente, razao_social) values ('000001', 'Ana Souza'), ('000002', 'Zeca Lima')")

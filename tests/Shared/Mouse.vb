@@ -22,6 +22,15 @@ Public Module Mouse
         If Not caixa.PreProcessMessage(enter) Then WndProc.Invoke(caixa, {enter})
     End Sub
 
+    ' Typing key by key: each character goes as WM_CHAR through the key processing, then the box's
+    ' own message handling.
+    Public Sub Teclar(ByVal caixa As Control, ByVal texto As String)
+        For Each c In texto
+            Dim tecla = Message.Create(caixa.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            If Not caixa.PreProcessMessage(tecla) Then WndProc.Invoke(caixa, {tecla})
+        Next
+    End Sub
+
     ' A left click in the middle of a control (a tile, a button).
     Public Sub Clique_No_Controle(ByVal c As Control)
         For Each m In {&H201, &H202}
