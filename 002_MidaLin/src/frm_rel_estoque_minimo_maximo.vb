@@ -130,13 +130,7 @@ Public Class frm_rel_estoque_minimo_maximo
         sql = "update produto set semana_1 = '0',semana_2 = '0',semana_3 = '0', semana_4 = '0'"
         Conexao.Execute(sql)
 
-        ' Empty family bounds default to 000000–999999, which takes in every six-digit family.
-        If txt_familia_inicial.Text = "" Then
-            txt_familia_inicial.Text = "000000"
-        End If
-        If txt_familia_final.Text = "" Then
-            txt_familia_final.Text = "999999"
-        End If
+        Faixa_De_Familias_Padrao()
 
         Dim data_inicio, data_fim As Date
         ' Format drops the time of day, so the 28-day window starts at midnight and matches the
@@ -236,6 +230,16 @@ Public Class frm_rel_estoque_minimo_maximo
         frm_pesq_familia.Show()
     End Sub
 
+    ' Empty family bounds default to 000000–999999, which takes in every six-digit family.
+    Private Sub Faixa_De_Familias_Padrao()
+        If txt_familia_inicial.Text = "" Then
+            txt_familia_inicial.Text = "000000"
+        End If
+        If txt_familia_final.Text = "" Then
+            txt_familia_final.Text = "999999"
+        End If
+    End Sub
+
     ''' <summary>
     ''' Rebuilds the weekly sales totals with the same filters and then lists the matching products
     ''' in the grid.
@@ -245,12 +249,7 @@ Public Class frm_rel_estoque_minimo_maximo
         sql = "update produto set semana_1 = '0',semana_2 = '0',semana_3 = '0', semana_4 = '0'"
         Conexao.Execute(sql)
 
-        If txt_familia_inicial.Text = "" Then
-            txt_familia_inicial.Text = "000000"
-        End If
-        If txt_familia_final.Text = "" Then
-            txt_familia_final.Text = "999999"
-        End If
+        Faixa_De_Familias_Padrao()
 
         Dim data_inicio, data_fim As Date
         data_inicio = Format(Now.AddDays(-28), "dd/MM/yyyy")
