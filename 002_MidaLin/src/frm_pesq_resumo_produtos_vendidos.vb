@@ -107,15 +107,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 ' if it is positive) and reset. A heading with the first 30 characters of that
                 ' cell is then drawn. Rows group correctly only when equal values are adjacent.
                 If vFamilia <> dbg_pesquisa.Rows(vContador).Cells(12).Value Then
-                    If vValor_Parcial > 0 Then
-                        e.Graphics.DrawString("Total da familia", vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
-                        e.Graphics.DrawString("Qtde.: " & vQtde_Parcial, vFont10, Brushes.Black, 150, vLinha_imprimir, New StringFormat)
-                        e.Graphics.DrawString(Format(vValor_Parcial, "Currency"), vFont10, Brushes.Black, 225, vLinha_imprimir, New StringFormat)
-                        vQtde_Parcial = 0
-                        vValor_Parcial = 0
-                        ' 35 units leave a gap after a subtotal, before the next heading.
-                        vLinha_imprimir = vLinha_imprimir + 35
-                    End If
+                    Imprimir_Total_Familia(e.Graphics, vFont10, vLinha_imprimir)
                     e.Graphics.DrawString(Mid(dbg_pesquisa.Rows(vContador).Cells(12).Value, 1, 30), vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
                     vLinha_imprimir = vLinha_imprimir + 17
 
@@ -143,14 +135,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 vLinha_imprimir = vLinha_imprimir + 17
 
             Next
-            If vValor_Parcial > 0 Then
-                e.Graphics.DrawString("Total da familia", vFont10, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
-                e.Graphics.DrawString("Qtde.: " & vQtde_Parcial, vFont10, Brushes.Black, 150, vLinha_imprimir, New StringFormat)
-                e.Graphics.DrawString(Format(vValor_Parcial, "Currency"), vFont10, Brushes.Black, 225, vLinha_imprimir, New StringFormat)
-                vQtde_Parcial = 0
-                vValor_Parcial = 0
-                vLinha_imprimir = vLinha_imprimir + 35
-            End If
+            Imprimir_Total_Familia(e.Graphics, vFont10, vLinha_imprimir)
 
 
         End If
@@ -282,6 +267,19 @@ Public Class frm_pesq_resumo_produtos_vendidos
             End While
         End If
         TB.Close()
+    End Sub
+
+    ' The pending family subtotal, only if it is positive, then reset. 35 units leave a gap after it,
+    ' before the next heading.
+    Private Sub Imprimir_Total_Familia(ByVal g As Graphics, ByVal fonte As Font, ByRef vLinha_imprimir As Integer)
+        If vValor_Parcial > 0 Then
+            g.DrawString("Total da familia", fonte, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
+            g.DrawString("Qtde.: " & vQtde_Parcial, fonte, Brushes.Black, 150, vLinha_imprimir, New StringFormat)
+            g.DrawString(Format(vValor_Parcial, "Currency"), fonte, Brushes.Black, 225, vLinha_imprimir, New StringFormat)
+            vQtde_Parcial = 0
+            vValor_Parcial = 0
+            vLinha_imprimir = vLinha_imprimir + 35
+        End If
     End Sub
 
     Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
