@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' The menu's toolbar (issue 15) other than Caixa: delivery dispatch and its route sheet, finding and
+' The menu's toolbar other than Caixa: delivery dispatch and its route sheet, finding and
 ' linking tabs by name, delivery numbering, daily tabs, order complements, the call panel, table
 ' reservations, the greeting note; and today's launched items.
 Public Class BarraDeFerramentasTests
@@ -87,7 +87,7 @@ Public Class BarraDeFerramentasTests
         Assert.Equal(30.0, CDbl(entrega.LBL_TOTAL.Text))
     End Sub
 
-    ' A delivery not yet picked up (data_retirada left at the schema's default, issue 21) is listed when
+    ' A delivery not yet picked up (data_retirada left at the schema's default) is listed when
     ' the dispatch screen's date field is left, with its order time and date.
     <Fact>
     Public Sub Entrega_lista_pela_data_o_pedido_ainda_nao_retirado()

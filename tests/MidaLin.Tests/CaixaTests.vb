@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 Imports MidaLin
 
-' The cashier (issue 14): the toolbar's Caixa button (its licence check refuses, as its server is out
+' The cashier: the toolbar's Caixa button (its licence check refuses, as its server is out
 ' of reach, and the release-code screen it then shows is closed without a code), then the cashier's
 ' own buttons, keys and dialogs, as the cashier uses them. Printed pages are read back from the
 ' printer stand-ins; the e-mail from the mail stand-in.
@@ -532,7 +532,7 @@ Public Class CaixaTests
         Assert.Equal("0", Env.Sql("select count(*) from mesa where mesa_aberta = 'Sim'"))
     End Sub
 
-    ' A bill closed by card: the brand panel comes in front of the bill's grids and panels (issue 21), so
+    ' A bill closed by card: the brand panel comes in front of the bill's grids and panels, so
     ' the brand the cashier clicks on the screen is recorded with the sale.
     <Fact>
     Public Sub Venda_no_cartao_grava_a_bandeira_clicada_na_tela()

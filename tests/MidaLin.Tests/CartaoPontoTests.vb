@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' The employees' time card and the holidays (issue 13), opened from the user form.
+' The employees' time card and the holidays, opened from the user form.
 Public Class CartaoPontoTests
     Inherits TelaDeContas
 

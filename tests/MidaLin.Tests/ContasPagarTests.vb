@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' Contas à Pagar (issue 13): suppliers, payable titles and settling several at once.
+' Contas à Pagar: suppliers, payable titles and settling several at once.
 Public Class ContasPagarTests
     Inherits TelaDeContas
 

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' Contas à Receber (issue 13): customers, receivable titles and taking payment on a customer's account.
+' Contas à Receber: customers, receivable titles and taking payment on a customer's account.
 Public Class ContasReceberTests
     Inherits TelaDeContas
 
@@ -70,7 +70,7 @@ Public Class ContasReceberTests
         Assert.Equal("000001|RUA A" & vbLf & "000002|", Env.Sql("select concat(id_cliente, '|', coalesce(endereco, '')) from cliente order by id_cliente"))
     End Sub
 
-    ' A real double click on the search's row, as Mono delivers it, brings the customer back (issue 19).
+    ' A real double click on the search's row, as Mono delivers it, brings the customer back.
     <Fact>
     Public Sub Duplo_clique_do_mouse_na_pesquisa_de_cliente_traz_o_cliente_ao_cadastro()
         Cliente("000001", "MARIA SILVA", "11999990001")

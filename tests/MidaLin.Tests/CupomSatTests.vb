@@ -4,7 +4,7 @@ Imports Xunit
 Imports MidaLin
 Imports TelmeTo.TELVARIX_DIVERSOS
 
-' The SAT tools screen (issue 15, Fiscal > Ferramentas do Cupom when empresa.impfiscal is 'SAT'): the
+' The SAT tools screen (Fiscal > Ferramentas do Cupom when empresa.impfiscal is 'SAT'): the
 ' device's queries (stubs/SAT), reprinting a coupon from its XML on the installed SAT printer, and
 ' last month's XMLs zipped and e-mailed to the accountant (stubs/Smtp).
 Public Class CupomSatTests

@@ -3,7 +3,7 @@ Imports System.Text.RegularExpressions
 Imports Xunit
 Imports MidaLin
 
-' The Estoque menu (issue 12) and the online-ordering mirroring of its saves (issue 9): groups,
+' The Estoque menu and the online-ordering mirroring of its saves: groups,
 ' products with prices, stock limits, fiscal data, recipe and photo, option groups and add-ons, the
 ' price increase, group duplication, recipe from a group list, the tax import, NCM, manual stock
 ' adjustment with its ledger, slip and owner e-mail, the stock ledger and product movement.
@@ -380,8 +380,8 @@ Public Class EstoqueTests
         Assert.Equal("18.00", Env.Sql("select aliq_icms from produto where id_produto = '000001'"))
     End Sub
 
-    ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open
-    ' (issue 21): left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
+    ' Compor em lote and the F12 tax import are disposed when they close, while their owner is open:
+    ' left to Mono's finalizer, a dialog's Dispose laid out an owner whose font was gone
     ' and the program died. It goes on through a collection of its garbage and opens them again.
     <Fact>
     Public Sub Dialogos_do_produto_descartados_ao_fechar_e_o_programa_segue_apos_a_coleta()

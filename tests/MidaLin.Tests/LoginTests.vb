@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' The start of MidaLin (issue 8): the login form the program starts with (My.Forms.frm_cad_acesso),
+' The start of MidaLin: the login form the program starts with (My.Forms.frm_cad_acesso),
 ' the first-run company setup, the menu and what each user's permissions let them open.
 Public Class LoginTests
     Inherits TesteDoPrograma

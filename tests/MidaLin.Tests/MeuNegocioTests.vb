@@ -3,7 +3,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Imports Xunit
 Imports MidaLin
 
-' Meu Negócio (issue 13): the management searches over what the setup and the cashier wrote, and
+' Meu Negócio: the management searches over what the setup and the cashier wrote, and
 ' deleting a finished sale.
 Public Class MeuNegocioTests
     Inherits TelaDeContas

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 Imports MidaLin
 
-' The NFC-e tools (issue 15, Fiscal > Ferramentas do Cupom when empresa.impfiscal is not 'SAT'): send a
+' The NFC-e tools (Fiscal > Ferramentas do Cupom when empresa.impfiscal is not 'SAT'): send a
 ' signed NFC-e and fetch its result (printing its DANFE and keeping the coupon), the receipt query,
 ' cancelling an authorised NFC-e, voiding a number range, and the month's XMLs zipped and e-mailed to
 ' the accountant; against the tax authority's replacement (stubs/Sefaz) with the test certificate.

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' Purchase invoices (issue 15, Fiscal menu): entry with items and instalments, which raises stock and
+' Purchase invoices (Fiscal menu): entry with items and instalments, which raises stock and
 ' last cost and opens the payables; deleting one; the search with its items.
 Public Class NotaEntradaTests
     Inherits TelaFiscal

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' The NF-e form (issue 15, Fiscal > Nota Fiscal Eletrônica): the type of note picks the addressee's list
+' The NF-e form (Fiscal > Nota Fiscal Eletrônica): the type of note picks the addressee's list
 ' (customers for "1 - Saída", suppliers for "0 - Entrada"), the customer fills the addressee's fields and
 ' the products fill the items and totals. Its "Emitir" button is empty in the code.
 Public Class NotaFiscalEletronicaTests

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Xunit
 Imports MidaLin
 
-' The Parâmetros menu (issue 12): company setup with its tabs and output printers, the vendor account
+' The Parâmetros menu: company setup with its tabs and output printers, the vendor account
 ' link and billing upload (their server refuses), users and permissions, tables and tabs,
 ' neighbourhoods and delivery fees, exit; and the first-run database location the login opens.
 Public Class ParametrosTests
@@ -59,7 +59,7 @@ Public Class ParametrosTests
         Assert.Equal(2, Forms.frm_cad_empresa.dbg_impressora.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
     End Sub
 
-    ' The company's state lists its municipalities (table bacen, shipped with the schema, issue 21), in
+    ' The company's state lists its municipalities (table bacen, shipped with the schema), in
     ' place of another state's chosen before; the city chosen gets its IBGE code in that state (Bom
     ' Jesus is in PI too), which the company keeps for the SAT coupon and the NFC-e.
     <Fact>

@@ -1,7 +1,7 @@
 Imports Xunit
 Imports MidaLin
 
-' The report screens (issue 7): each filter form opened from the menu builds the report's selection
+' The report screens: each filter form opened from the menu builds the report's selection
 ' formula from what was typed, and its viewer (the Crystal Reports stand-in) shows the report's name
 ' and that selection.
 Public Class RelatoriosTests

@@ -5,7 +5,7 @@ Imports System.Threading
 Imports Xunit
 Imports MidaLin
 
-' The Sobre menu (issue 15): about, the licence contract's acceptance, the database backup (MySQL's
+' The Sobre menu: about, the licence contract's acceptance, the database backup (MySQL's
 ' mysqldump by its install path, which the run folder leads to MariaDB's), and the launches of outside
 ' programs and web pages, the print manager among them.
 Public Class SobreTests

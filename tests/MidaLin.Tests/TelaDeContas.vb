@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' Shared by the tests of the accounts, customers, suppliers and management jobs (issue 13): each test
+' Shared by the tests of the accounts, customers, suppliers and management jobs: each test
 ' starts from a fresh database and ends with every screen closed; a user's typing (focus leaves the
 ' field, so the code's LostFocus runs), clicks on grid cells, and the default printer, a queue of the
 ' printer stand-in (stubs/Printers) whose pages are read back as text.

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Text.RegularExpressions
 
-' What the fiscal, toolbar and Sobre tests share (issue 15): a user's typing and clicks, and the printers,
+' What the fiscal, toolbar and Sobre tests share: a user's typing and clicks, and the printers,
 ' queues of the printer stand-in (stubs/Printers) whose pages are read back as text.
 Public MustInherit Class TelaFiscal
     Inherits TesteDoPrograma

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Xunit
 Imports MidaLin
 
-' The online-ordering menu (issue 15, shown when empresa.usa_welriza is 'Sim'): its configuration, the
+' The online-ordering menu (shown when empresa.usa_welriza is 'Sim'): its configuration, the
 ' online sales and ratings searches and the products on the platform, against the online-ordering
 ' replacement (stubs/OnlineOrdering) that the menu opens as ConexaoK.
 Public Class VendaOnlineTests
@@ -107,7 +107,7 @@ Public Class VendaOnlineTests
         Assert.Equal({"2", "1", "0", "3"}, {avaliacao.lbl_cinco.Text, avaliacao.lbl_quatro.Text, avaliacao.lbl_uma.Text, avaliacao.lbl_total.Text})
     End Sub
 
-    ' The cashier closes an online order on the platform under its other name (welriza_welriza, issue 28):
+    ' The cashier closes an online order on the platform under its other name (welriza_welriza):
     ' the ratings list it as delivered, and Pesquisa Venda, reached through that name now, still lists both.
     <Fact>
     Public Sub Pedido_online_fechado_no_caixa_aparece_nas_avaliacoes_e_nas_vendas()
