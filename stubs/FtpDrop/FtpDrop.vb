@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Threading.Tasks
 
-' Stand-in for the server that keeps the product photos, reached by FTP (002 frm_cad_produto.4 sends
+' Stand-in for the server that keeps the product photos, reached by FTP (002 frm_cad_produto.SalvarProdutoEWelriza sends
 ' each photo with My.Computer.Network.UploadFile to ftp://ftp.servidor-imagens.example/produtos/...).
 ' The program's .config registers CriadorFtp for that address under <system.net><webRequestModules>,
 ' so WebRequest.Create hands such addresses to PedidoFtp instead of the FTP client. An upload (STOR)
