@@ -338,101 +338,101 @@ Partial Public Class frm_pesq_gerencia
         End If
 
         ' Strict greater-than keeps the earliest day, from Domingo to Sabado, when shares tie.
-        ' After this chain vNome_Pior holds the day with the highest share.
+        ' After this chain vNome_Melhor holds the day with the highest share.
         If vPercentual_domingo > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_domingo
-            vNome_Pior = "Domingo"
+            vNome_Melhor = "Domingo"
         End If
 
         If vPercentual_Segunda > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Segunda
-            vNome_Pior = "Segunda"
+            vNome_Melhor = "Segunda"
         End If
 
         If vPercentual_Terca > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Terca
-            vNome_Pior = "Terça"
+            vNome_Melhor = "Terça"
         End If
 
         If vPercentual_Quarta > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Quarta
-            vNome_Pior = "Quarta"
+            vNome_Melhor = "Quarta"
         End If
 
         If vPercentual_Quinta > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Quinta
-            vNome_Pior = "Quinta"
+            vNome_Melhor = "Quinta"
         End If
 
         If vPercentual_Sexta > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Sexta
-            vNome_Pior = "Sexta"
+            vNome_Melhor = "Sexta"
         End If
 
         If vPercentual_Sabado > vMelhor_Dia Then
             vMelhor_Dia = vPercentual_Sabado
-            vNome_Pior = "Sabado"
+            vNome_Melhor = "Sabado"
         End If
 
         ' The first check sets the Domingo share as the starting point, and the strict less-than
-        ' checks that follow move to any lower day. vNome_Melhor ends holding the lowest day, the
+        ' checks that follow move to any lower day. vNome_Pior ends holding the lowest day, the
         ' earliest one on ties. If Domingo's share is 0, no later day is below it, so Domingo
         ' stays the lowest and turns red.
         If vPior_Dia <= vPercentual_domingo Then
             vPior_Dia = vPercentual_domingo
-            vNome_Melhor = "Domingo"
+            vNome_Pior = "Domingo"
         End If
 
         If vPior_Dia > vPercentual_Segunda Then
             vPior_Dia = vPercentual_Segunda
-            vNome_Melhor = "Segunda"
+            vNome_Pior = "Segunda"
         End If
 
         If vPior_Dia > vPercentual_Terca Then
             vPior_Dia = vPercentual_Terca
-            vNome_Melhor = "Terça"
+            vNome_Pior = "Terça"
         End If
 
         If vPior_Dia > vPercentual_Quarta Then
             vPior_Dia = vPercentual_Quarta
-            vNome_Melhor = "Quarta"
+            vNome_Pior = "Quarta"
         End If
 
         If vPior_Dia > vPercentual_Quinta Then
             vPior_Dia = vPercentual_Quinta
-            vNome_Melhor = "Quinta"
+            vNome_Pior = "Quinta"
         End If
 
         If vPior_Dia > vPercentual_Sexta Then
             vPior_Dia = vPercentual_Sexta
-            vNome_Melhor = "Sexta"
+            vNome_Pior = "Sexta"
         End If
 
         If vPior_Dia > vPercentual_Sabado Then
             vPior_Dia = vPercentual_Sabado
-            vNome_Melhor = "Sabado"
+            vNome_Pior = "Sabado"
         End If
 
-        ' The day named in vNome_Pior, the highest share, is painted green.
-        If vNome_Pior = "Domingo" Then
+        ' The day named in vNome_Melhor, the highest share, is painted green.
+        If vNome_Melhor = "Domingo" Then
             lbl_domingo.BackColor = Color.Green
         Else
-            If vNome_Pior = "Segunda" Then
+            If vNome_Melhor = "Segunda" Then
                 lbl_segunda.BackColor = Color.Green
             Else
-                If vNome_Pior = "Terça" Then
+                If vNome_Melhor = "Terça" Then
                     lbl_terca.BackColor = Color.Green
                 Else
-                    If vNome_Pior = "Quarta" Then
+                    If vNome_Melhor = "Quarta" Then
                         lbl_quarta.BackColor = Color.Green
                     Else
-                        If vNome_Pior = "Quinta" Then
+                        If vNome_Melhor = "Quinta" Then
                             lbl_quinta.BackColor = Color.Green
                         Else
-                            If vNome_Pior = "Sexta" Then
+                            If vNome_Melhor = "Sexta" Then
                                 lbl_sexta.BackColor = Color.Green
                             Else
-                                If vNome_Pior = "Sabado" Then
+                                If vNome_Melhor = "Sabado" Then
                                     lbl_sabado.BackColor = Color.Green
                                 End If
                             End If
@@ -442,27 +442,27 @@ Partial Public Class frm_pesq_gerencia
             End If
         End If
 
-        ' The day named in vNome_Melhor, the lowest share, is painted red. This runs after the
+        ' The day named in vNome_Pior, the lowest share, is painted red. This runs after the
         ' green step, so if both names point to the same day, red wins.
-        If vNome_Melhor = "Domingo" Then
+        If vNome_Pior = "Domingo" Then
             lbl_domingo.BackColor = Color.Red
         Else
-            If vNome_Melhor = "Segunda" Then
+            If vNome_Pior = "Segunda" Then
                 lbl_segunda.BackColor = Color.Red
             Else
-                If vNome_Melhor = "Terça" Then
+                If vNome_Pior = "Terça" Then
                     lbl_terca.BackColor = Color.Red
                 Else
-                    If vNome_Melhor = "Quarta" Then
+                    If vNome_Pior = "Quarta" Then
                         lbl_quarta.BackColor = Color.Red
                     Else
-                        If vNome_Melhor = "Quinta" Then
+                        If vNome_Pior = "Quinta" Then
                             lbl_quinta.BackColor = Color.Red
                         Else
-                            If vNome_Melhor = "Sexta" Then
+                            If vNome_Pior = "Sexta" Then
                                 lbl_sexta.BackColor = Color.Red
                             Else
-                                If vNome_Melhor = "Sabado" Then
+                                If vNome_Pior = "Sabado" Then
                                     lbl_sabado.BackColor = Color.Red
                                 End If
                             End If
