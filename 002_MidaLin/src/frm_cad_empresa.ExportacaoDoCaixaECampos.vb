@@ -19,7 +19,7 @@ Partial Public Class frm_cad_empresa
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from caixa_af", Conexao, 2, 3)
+        TB.Open("Select * from caixa_af", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' When the table is empty, nothing is sent and no message is shown.
         If TB.RecordCount > 0 Then
@@ -231,7 +231,7 @@ Partial Public Class frm_cad_empresa
             vCmd.ActiveConnection = Conexao
             vCmd.CommandText = "Select * from produto where id_produto = ?"
             vCmd.Parameters.Append(vCmd.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_id_produto_couvert.Text)), txt_id_produto_couvert.Text))
-            TBPESQ.Open(vCmd, , 2, 3)
+            TBPESQ.Open(vCmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
@@ -263,7 +263,7 @@ Partial Public Class frm_cad_empresa
             ' field is cleared.
             vCmd.CommandText = "Select * from produto where descricao = ?"
             vCmd.Parameters.Append(vCmd.CreateParameter("descricao", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(cmb_desc_prod_balanca.Text)), cmb_desc_prod_balanca.Text))
-            TB.Open(vCmd, , 2, 3)
+            TB.Open(vCmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_cod_prod_balanca.Text = TB.Fields("id_produto").Value
