@@ -67,7 +67,7 @@ Public Class frm_cad_caixa_produto
         On Error Resume Next
         Carregar_Produtos_Pesquisa()
     End Sub
-    Private Sub dbg_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellDoubleClick
+    Private Sub dbg_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellDoubleClick
         Consulta_Produto_da_Lista()
     End Sub
     Private Sub Consulta_Produto_da_Lista()

@@ -80,7 +80,7 @@ Public Class frm_cad_caixa_produto_escolha
 
     End Sub
 
-    Private Sub dbg_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellDoubleClick
+    Private Sub dbg_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produto.CellDoubleClick
 
         Call Escolher_Produto()
 

@@ -324,7 +324,7 @@ Public Class frm_cad_controle_entrega
         Next
         Return cmd
     End Function
-    Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
+    Private Sub dbg_pesquisa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
         ' Column 16 is the hidden IdInterno, the key used for both branches below.
         vPesquisa = dbg_pesquisa.Item(16, dbg_pesquisa.CurrentRow.Index).Value 'chave primária
         ' Unchecked, the double-click only loads the row into the edit fields. Checked, it writes

@@ -294,7 +294,7 @@ Public Class frm_cad_ct_receber_baixa
 
     End Sub
 
-    Private Sub dbg_conta_cliente_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_conta_cliente.CellDoubleClick
+    Private Sub dbg_conta_cliente_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_conta_cliente.CellDoubleClick
         dbg_produto.Rows.Clear()
         ' Uses the current row rather than the clicked cell's row, reading the hidden id_comanda
         ' column.

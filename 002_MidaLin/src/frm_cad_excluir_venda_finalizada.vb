@@ -128,7 +128,7 @@ Public Class frm_cad_excluir_venda_finalizada
         End If
     End Sub
 
-    Private Sub dbg_pedidos_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pedidos.CellDoubleClick
+    Private Sub dbg_pedidos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pedidos.CellDoubleClick
         Rotina_Pesquisar_Venda()
     End Sub
 

@@ -303,7 +303,7 @@ Public Class frm_cad_usuario
 
     End Sub
 
-    Private Sub dbg_usuario_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_usuario.CellDoubleClick
+    Private Sub dbg_usuario_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_usuario.CellDoubleClick
 
         txt_id_usuario.Text = CStr(dbg_usuario.Item(0, dbg_usuario.CurrentRow.Index).Value)
         Call Pesquisar_Usuario()

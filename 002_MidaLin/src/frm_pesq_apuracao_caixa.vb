@@ -275,7 +275,7 @@ Public Class frm_pesq_apuracao_caixa
     End Sub
 
 
-    Private Sub dbg_apura_caixa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_apura_caixa.CellDoubleClick
+    Private Sub dbg_apura_caixa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_apura_caixa.CellDoubleClick
         vPesquisa = ""
         ' Column 0 holds id_caixa; an empty value opens no detail screen.
         vPesquisa = dbg_apura_caixa.Item(0, dbg_apura_caixa.CurrentRow.Index).Value

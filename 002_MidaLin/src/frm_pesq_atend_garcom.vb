@@ -145,7 +145,7 @@ Public Class frm_pesq_atend_garcom
 
     End Sub
 
-    Private Sub dbg_resultado_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_resultado.CellDoubleClick
+    Private Sub dbg_resultado_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_resultado.CellDoubleClick
 
         ' Takes the code from the current row's first column, whichever cell was double-clicked.
         vPesquisa = dbg_resultado.Item(0, dbg_resultado.CurrentRow.Index).Value

@@ -69,7 +69,7 @@ Public Class frm_pesq_bairro
 
     End Sub
 
-    Private Sub dbg_pesquisa_bairro_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_bairro.CellDoubleClick
+    Private Sub dbg_pesquisa_bairro_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_bairro.CellDoubleClick
 
         vPesquisa = dbg_pesquisa_bairro.Item(0, dbg_pesquisa_bairro.CurrentRow.Index).Value
 

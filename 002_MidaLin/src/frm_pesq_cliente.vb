@@ -93,7 +93,7 @@ Public Class frm_pesq_cliente
     ''' vOnde_Vou decides where the chosen customer id goes: the cashier global or the registration
     ''' form's id box.
     ''' </summary>
-    Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
+    Private Sub dbg_pesquisa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
         If dbg_pesquisa.CurrentRow Is Nothing Then Exit Sub
         If vOnde_Vou = "frm_cad_caixa" Then
             ' The cashier's request is answered once; the customer form's own search comes back to it.

@@ -142,7 +142,7 @@ Public Class frm_pesq_comanda_por_nome
         End If
     End Sub
 
-    Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
+    Private Sub dbg_pesquisa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
         If chk_procurar_por_cliente.Checked = True Then
             ' Mid is 1-based, so this keeps characters 3 to 6 of the client id as the tab number.
             ' For example, id 1234567 gives "3456", and an id under three digits gives "".

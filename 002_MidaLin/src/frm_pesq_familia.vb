@@ -103,7 +103,7 @@ Public Class frm_pesq_familia
 
     End Sub
 
-    Private Sub dbg_pesquisa_familia_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellDoubleClick
+    Private Sub dbg_pesquisa_familia_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellDoubleClick
         ' The code is always read from column 0, whichever cell was double-clicked.
         vPesquisa = dbg_pesquisa_familia.Item(0, dbg_pesquisa_familia.CurrentRow.Index).Value
         If vOnde_Vou Like "frm_rel_*" Then

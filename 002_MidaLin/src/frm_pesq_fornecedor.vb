@@ -69,7 +69,7 @@ Public Class frm_pesq_fornecedor
 
     End Sub
 
-    Private Sub dbg_pesq_fornecedor_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_fornecedor.CellDoubleClick
+    Private Sub dbg_pesq_fornecedor_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_fornecedor.CellDoubleClick
         vPesquisa = CStr(dbg_pesq_fornecedor.Item(0, dbg_pesq_fornecedor.CurrentRow.Index).Value)
         frm_cad_fornecedor.txt_id_fornecedor.Text = vPesquisa
         frm_cad_fornecedor.txt_id_fornecedor.Focus()

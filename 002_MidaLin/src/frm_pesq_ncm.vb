@@ -62,7 +62,7 @@ Public Class frm_pesq_ncm
 
     End Sub
 
-    Private Sub dbg_pesq_ncm_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_ncm.CellDoubleClick
+    Private Sub dbg_pesq_ncm_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_ncm.CellDoubleClick
 
         vPesquisa = CStr(dbg_pesq_ncm.Item(0, dbg_pesq_ncm.CurrentRow.Index).Value)
         frm_cad_produto.txt_ncm.Text = vPesquisa

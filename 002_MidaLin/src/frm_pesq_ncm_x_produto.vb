@@ -58,7 +58,7 @@ Public Class frm_pesq_ncm_x_produto
 
     End Sub
 
-    Private Sub dbg_pesq_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
+    Private Sub dbg_pesq_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
 
         vPesquisa = CStr(dbg_pesq_produto.Item(0, dbg_pesq_produto.CurrentRow.Index).Value)
         frm_cad_produto.txt_id_codigo.Text = vPesquisa

@@ -134,7 +134,7 @@ Public Class frm_pesq_nf_entrada
 
     End Sub
 
-    Private Sub dbg_pesquisa_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
+    Private Sub dbg_pesquisa_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa.CellDoubleClick
 
         ' Columns 2 and 3 hold the invoice number and the supplier code; both are set before the
         ' product form runs its query.

@@ -66,7 +66,7 @@ Public Class frm_pesq_prod_adicional
         dbg_pesq_produto.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
     End Sub
 
-    Private Sub dbg_pesq_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
+    Private Sub dbg_pesq_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
 
         ' Column 0 holds the code and column 3 the category. Both must be set before
         ' Pesquisar_Adicional runs.

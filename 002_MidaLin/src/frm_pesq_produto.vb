@@ -178,7 +178,7 @@ Public Class frm_pesq_produto
         End If
     End Sub
 
-    Private Sub dbg_pesq_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
+    Private Sub dbg_pesq_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
         ' Hands the first-column code to the registration form and focuses that field before this
         ' screen closes.
         vPesquisa = dbg_pesq_produto(0, dbg_pesq_produto.CurrentRow.Index).Value

@@ -260,7 +260,7 @@ Erro_Segunda_Via:
     ''' from the hidden DataHora column (hora_abertura). vValor comes from the value cell as text
     ''' already formatted "##0.00".
     ''' </summary>
-    Private Sub dbg_comandas_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_comandas.CellDoubleClick
+    Private Sub dbg_comandas_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_comandas.CellDoubleClick
 
         vPesquisa1 = dbg_comandas.Item(0, dbg_comandas.CurrentRow.Index).Value
         vPesquisa2 = dbg_comandas.Item(5, dbg_comandas.CurrentRow.Index).Value

@@ -35,7 +35,7 @@ Public Class frm_pesq_reservas
 
     End Sub
 
-    Private Sub dbg_pesquisa_bairro_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_bairro.CellDoubleClick
+    Private Sub dbg_pesquisa_bairro_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_bairro.CellDoubleClick
         ' Column 0 holds id_codigo, the key used to reload the full record.
         vPesquisa = dbg_pesquisa_bairro.Item(0, dbg_pesquisa_bairro.CurrentRow.Index).Value
         TB = New ADODB.Recordset

@@ -52,7 +52,7 @@ Public Class frm_pesq_tp_cartao
         '############################################
     End Sub
 
-    Private Sub dbg_pesquisa_familia_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellDoubleClick
+    Private Sub dbg_pesquisa_familia_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesquisa_familia.CellDoubleClick
 
         vPesquisa = CStr(dbg_pesquisa_familia.Item(0, dbg_pesquisa_familia.CurrentRow.Index).Value)
 
