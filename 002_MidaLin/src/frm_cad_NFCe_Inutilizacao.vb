@@ -37,7 +37,7 @@ Public Class frm_cad_NFCe_Inutilização
 
             End If
         Finally
-            If TB.State <> 0 Then TB.Close()
+            If TB.State <> ADODB.ObjectStateEnum.adStateClosed Then TB.Close()
         End Try
     End Sub
 
