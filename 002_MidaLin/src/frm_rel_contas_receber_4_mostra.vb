@@ -5,8 +5,8 @@ Public Class frm_rel_contas_receber_4_mostra
         ' client, the open ('Aberto') bills due in the date range, whatever the client and status
         ' boxes hold; the selection is that same one. Both dates are inclusive.
         rpt_contas_receber_11.RecordSelectionFormula = "{contas_receber1.status} = 'Aberto'" &
-            " and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString() &
-            ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd").ToString() & ")"
+            " and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd") &
+            ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
         relatorio.ReportSource = rpt_contas_receber_11
         relatorio.Refresh()
