@@ -134,7 +134,7 @@ Partial Public Class Frm_cad_nfe
                 ' For example, 5 becomes "5.00" (the decimal separator follows the current
                 ' culture). Setting this text fires TextChanged, which recalculates the line
                 ' total.
-                txt_vlr_unitario.Text = Format(TB.Fields("valor_venda").Value, "#0.00").ToString
+                txt_vlr_unitario.Text = Format(TB.Fields("valor_venda").Value, "#0.00")
                 txt_origem.Text = TB.Fields("id_origem_icms").Value
                 cmb_origem.Text = TB.Fields("descricao_origem_icms").Value
                 txt_cst.Text = TB.Fields("id_st").Value
