@@ -84,7 +84,7 @@ Partial Public Class frm_cad_nf_entrada
             txt_cod_prod.Text = TB.Fields.Item("id_produto").Value
             txt_barras.Text = TB.Fields.Item("codigo_barras").Value
             txt_um.Text = TB.Fields.Item("um").Value
-            txt_vlr_unitario.Text = Format(TB.Fields.Item("valor_base").Value, "#0.00").ToString
+            txt_vlr_unitario.Text = Format(TB.Fields.Item("valor_base").Value, "#0.00")
             ' Kept for the comparison made when the unit price box loses focus.
             vValorAntigoProduto = TB.Fields.Item("valor_base").Value
         Else
