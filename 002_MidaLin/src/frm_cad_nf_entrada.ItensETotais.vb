@@ -148,7 +148,7 @@ Partial Public Class frm_cad_nf_entrada
         If CDbl(txt_vlr_unitario.Text) <> vValorAntigoProduto Then
             vPesquisa0 = MsgBox("O valor que esta sendo lançado é  MAIOR do que o VALOR DE CUSTO informado no CADASTRO DO PRODUTO.", vbQuestion + vbYesNo, "Informação.")
             If vPesquisa0 = vbNo Then
-                txt_vlr_unitario.Text = CDbl(vValorAntigoProduto).ToString("#0.0000")
+                txt_vlr_unitario.Text = vValorAntigoProduto.ToString("#0.0000")
             End If
 
         End If
