@@ -32,9 +32,6 @@ Partial Public Class frm_cad_NFCe
             ' In the NF-e layout, tpAmb "2" is the test environment value, which matches the
             ' environment this handler targets.
             Dim tpAmb = "2"
-            ' Only ChaveGerada is read from this object, to build the two approved file names at
-            ' the end.
-            Dim GeraXMl As New GALNEVO.TELVARIX_GERAXML
             ' Sending is asynchronous, so the reply to Recepcao carries a receipt number rather
             ' than the final status. The status comes from RetRecepcao below.
             Dim lRecepcao As New DalveTro.TELVARIX_Recepcao
@@ -85,11 +82,11 @@ Partial Public Class frm_cad_NFCe
                 ' Printing comes before the save, so if Impressao throws, Salvar_Cupom_Fiscal is
                 ' never reached.
                 Dim Imprimir As New GALNEVO.TELVARIX_IMPRESSAOINSTALADA
-                ' The printed file is ChaveGerada plus "-procnfe.xml" in the Aprovados subfolder.
+                ' The printed file is chNFe plus "-procNFe.xml" in the Aprovados subfolder.
                 ' The printer comes from vImpressoraSAT, which is set outside this method.
                 Imprimir.Impressao("c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & xRecepcao.Retorno.chNFe & "-procNFe.xml", vImpressoraSAT)
                 ' The saved file differs from the printed one only in its suffix: "-nfe.xml"
-                ' instead of "-procnfe.xml". Salvar_Cupom_Fiscal is called with no arguments, so
+                ' instead of "-procNFe.xml". Salvar_Cupom_Fiscal is called with no arguments, so
                 ' any path it uses has to come from fields such as this one. Keep this assignment
                 ' ahead of the call.
                 vCaminhoCupom = "c:\MidaLin\nfe\Aprovados\" & vPasta & "\" & xRecepcao.Retorno.chNFe & "-nfe.xml"
