@@ -45,7 +45,7 @@ Partial Public Class frm_cad_NFCe
             ' nRec is the only link between the send and the fetch, and both RetRecepcao calls
             ' reuse it.
             Dim nRec = lRecepcao.Retorno.nRec
-            If String.IsNullOrEmpty(Convert.ToString(nRec)) Then
+            If String.IsNullOrEmpty(nRec) Then
                 MsgBox("O envio não retornou número de recibo. " & lRecepcao.Retorno.cStat & " " & lRecepcao.Retorno.xMotivo, MsgBoxStyle.Information, "Aviso")
                 Exit Sub
             End If
