@@ -118,7 +118,7 @@ Partial Public Class frm_cad_caixa_cupom_fiscal
                 Dim cmdProduto As New ADODB.Command
                 cmdProduto.ActiveConnection = Conexao
                 cmdProduto.CommandText = "Select * from produto where id_produto = ?"
-                cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, CStr(frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value & "")))
+                cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, frm_cad_caixa.dbg_itens.Rows(r).Cells(9).Value & ""))
 
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
