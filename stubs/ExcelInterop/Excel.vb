@@ -1,5 +1,5 @@
 ' Stand-in for Excel's COM library (Microsoft.Office.Interop.Excel): only the members 002_MidaLin calls
-' (frm_cad_caixa.20.vb): a new workbook with the sheet "Planilha1" (by name or position), cell values by
+' (frm_cad_caixa.PlanilhaExcel.vb): a new workbook with the sheet "Planilha1" (by name or position), cell values by
 ' address, SaveAs, Close and Quit. The workbook is kept in memory and SaveAs writes it as .xlsx through ClosedXML.
 Imports ClosedXML.Excel
 

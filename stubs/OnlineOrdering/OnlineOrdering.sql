@@ -1,6 +1,6 @@
 -- Stand-in for the online-ordering server (Evrevo / Welriza): the code reaches it through ConexaoK.
 -- frm_menu opens database evrevo_evrevo on host www.evrevo.example (user USUARIO_AQUI) when
--- empresa.usa_welriza is 'Sim'; the cashier (frm_cad_caixa.10 Conectar_ao_Welriza) reopens ConexaoK
+-- empresa.usa_welriza is 'Sim'; the cashier (frm_cad_caixa.ViasEPagamentoParcial.vb Conectar_ao_Welriza) reopens ConexaoK
 -- on database welriza_welriza at host www.portal-remoto.example (user usuario_banco). Both names
 -- reach one platform: evrevo_evrevo holds its tables, with exactly the columns the code reads and
 -- writes there, on the local MariaDB, and welriza_welriza holds only updatable views of them, so the
