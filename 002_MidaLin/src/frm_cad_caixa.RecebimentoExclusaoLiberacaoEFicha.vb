@@ -431,7 +431,7 @@ Partial Public Class frm_cad_caixa
 
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
+    Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
 
