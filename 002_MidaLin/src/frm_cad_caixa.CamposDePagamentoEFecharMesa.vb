@@ -9,10 +9,10 @@ Partial Public Class frm_cad_caixa
         txt_valor_cartao_debito.Text = Replace(txt_valor_cartao_debito.Text, ".", ",")
         If txt_valor_cartao_debito.Text <> "" Then
             Dim zero As Double
-            zero = CStr(txt_valor_cartao_debito.Text)
+            zero = txt_valor_cartao_debito.Text
             Me.txt_valor_cartao_debito.Text = zero.ToString("#0.00")
         Else
-            txt_valor_cartao_debito.Text = CStr("0,00")
+            txt_valor_cartao_debito.Text = "0,00"
         End If
 
         ' The card panel is only shown here, never hidden; Fechar_Mesa hides it after closing. It is
@@ -33,7 +33,7 @@ Partial Public Class frm_cad_caixa
         ' KeyPress fires before the key reaches the box, so the sum here reflects the text as it
         ' was before this keystroke.
         Calcular_Soma()
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         ' A zero from SoNumeros means the key is refused; setting Handled keeps the character out
         ' of the box.
@@ -47,10 +47,10 @@ Partial Public Class frm_cad_caixa
         txt_valor_cartao_credito.Text = Replace(txt_valor_cartao_credito.Text, ".", ",")
         If txt_valor_cartao_credito.Text <> "" Then
             Dim zero As Double
-            zero = CStr(txt_valor_cartao_credito.Text)
+            zero = txt_valor_cartao_credito.Text
             Me.txt_valor_cartao_credito.Text = zero.ToString("#0.00")
         Else
-            txt_valor_cartao_credito.Text = CStr("0,00")
+            txt_valor_cartao_credito.Text = "0,00"
         End If
 
         If CDbl(txt_valor_cartao_credito.Text) > 0 Then
@@ -66,7 +66,7 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_valor_ticket_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_ticket.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -77,10 +77,10 @@ Partial Public Class frm_cad_caixa
         txt_valor_ticket.Text = Replace(txt_valor_ticket.Text, ".", ",")
         If txt_valor_ticket.Text <> "" Then
             Dim zero As Double
-            zero = CStr(txt_valor_ticket.Text)
+            zero = txt_valor_ticket.Text
             Me.txt_valor_ticket.Text = zero.ToString("#0.00")
         Else
-            txt_valor_ticket.Text = CStr("0,00")
+            txt_valor_ticket.Text = "0,00"
         End If
 
         Calcular_Soma()
@@ -88,7 +88,7 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_valor_garcom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_garcom.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -99,10 +99,10 @@ Partial Public Class frm_cad_caixa
         txt_valor_garcom.Text = Replace(txt_valor_garcom.Text, ".", ",")
         If txt_valor_garcom.Text <> "" Then
             Dim zero As Double
-            zero = CStr(txt_valor_garcom.Text)
+            zero = txt_valor_garcom.Text
             Me.txt_valor_garcom.Text = zero.ToString("#0.00")
         Else
-            txt_valor_garcom.Text = CStr("0,00")
+            txt_valor_garcom.Text = "0,00"
         End If
 
         ' After the service fee, focus goes straight to the discount field.

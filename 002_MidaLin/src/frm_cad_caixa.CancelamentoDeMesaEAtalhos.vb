@@ -341,8 +341,8 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_quantidade_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_quantidade.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         ' SoNumeros returning 0 means the key is rejected, and marking it handled keeps it out of
         ' the box.
         If KeyAscii = 0 Then
@@ -419,8 +419,8 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_cpf_KeyPress(sender As Object, e As KeyPressEventArgs)
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
@@ -536,8 +536,8 @@ Partial Public Class frm_cad_caixa
     End Sub
 
     Private Sub txt_valor_unitario_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_unitario.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
