@@ -8,9 +8,9 @@ Partial Public Class frm_cad_caixa
         ' "12.5" becomes "12,5" and is shown as "12,50".
         txt_valor_cartao_debito.Text = Replace(txt_valor_cartao_debito.Text, ".", ",")
         If txt_valor_cartao_debito.Text <> "" Then
-            Dim zero As Double
-            zero = txt_valor_cartao_debito.Text
-            Me.txt_valor_cartao_debito.Text = zero.ToString("#0.00")
+            Dim CS As Double
+            CS = txt_valor_cartao_debito.Text
+            Me.txt_valor_cartao_debito.Text = CS.ToString("#0.00")
         Else
             txt_valor_cartao_debito.Text = "0,00"
         End If
@@ -46,9 +46,9 @@ Partial Public Class frm_cad_caixa
     Private Sub txt_valor_cartao_credito_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor_cartao_credito.LostFocus
         txt_valor_cartao_credito.Text = Replace(txt_valor_cartao_credito.Text, ".", ",")
         If txt_valor_cartao_credito.Text <> "" Then
-            Dim zero As Double
-            zero = txt_valor_cartao_credito.Text
-            Me.txt_valor_cartao_credito.Text = zero.ToString("#0.00")
+            Dim CS As Double
+            CS = txt_valor_cartao_credito.Text
+            Me.txt_valor_cartao_credito.Text = CS.ToString("#0.00")
         Else
             txt_valor_cartao_credito.Text = "0,00"
         End If
@@ -76,9 +76,9 @@ Partial Public Class frm_cad_caixa
     Private Sub txt_valor_ticket_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor_ticket.LostFocus
         txt_valor_ticket.Text = Replace(txt_valor_ticket.Text, ".", ",")
         If txt_valor_ticket.Text <> "" Then
-            Dim zero As Double
-            zero = txt_valor_ticket.Text
-            Me.txt_valor_ticket.Text = zero.ToString("#0.00")
+            Dim CS As Double
+            CS = txt_valor_ticket.Text
+            Me.txt_valor_ticket.Text = CS.ToString("#0.00")
         Else
             txt_valor_ticket.Text = "0,00"
         End If
@@ -98,9 +98,9 @@ Partial Public Class frm_cad_caixa
     Private Sub txt_valor_garcom_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor_garcom.LostFocus
         txt_valor_garcom.Text = Replace(txt_valor_garcom.Text, ".", ",")
         If txt_valor_garcom.Text <> "" Then
-            Dim zero As Double
-            zero = txt_valor_garcom.Text
-            Me.txt_valor_garcom.Text = zero.ToString("#0.00")
+            Dim CS As Double
+            CS = txt_valor_garcom.Text
+            Me.txt_valor_garcom.Text = CS.ToString("#0.00")
         Else
             txt_valor_garcom.Text = "0,00"
         End If
