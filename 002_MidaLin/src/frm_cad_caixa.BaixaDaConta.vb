@@ -136,8 +136,7 @@ Partial Public Class frm_cad_caixa
 
                         vPesquisa = MsgBox("Deseja imprimir via do cliente?", vbQuestion + vbYesNo, "Nova impressão.")
 
-                        ' 6 is vbYes.
-                        If vPesquisa = 6 Then
+                        If vPesquisa = vbYes Then
 
                             If vDados_Cliente_Conta = "Sim" Then
                                 vNomeDoCliente = ""
@@ -159,7 +158,7 @@ Partial Public Class frm_cad_caixa
 
                     vPesquisa = MsgBox("Imprimir fichas de consumo?", vbQuestion + vbYesNo, "Ficha de consumo.")
 
-                    If vPesquisa = 6 Then
+                    If vPesquisa = vbYes Then
 
                         Dim wControle_For As Integer
 

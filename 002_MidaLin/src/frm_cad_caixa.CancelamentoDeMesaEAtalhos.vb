@@ -9,8 +9,8 @@ Partial Public Class frm_cad_caixa
     Public Sub Rotina_Cancelar_Mesa()
         If txt_comanda.Text <> "" Then
             vPesquisa = MsgBox("Deseja realmente excluir os lançamentos desta mesa?", vbQuestion + vbYesNo, "Exclusão de Mesa.")
-            ' 7 is the value of vbNo, so answering No leaves everything untouched.
-            If vPesquisa = 7 Then Exit Sub
+            ' Answering No leaves everything untouched.
+            If vPesquisa = vbNo Then Exit Sub
 
             ' Printing comes before any read or delete. An exception thrown here leaves the
             ' database unchanged.
