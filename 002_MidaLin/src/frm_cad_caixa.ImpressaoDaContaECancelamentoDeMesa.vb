@@ -221,14 +221,14 @@ Partial Public Class frm_cad_caixa
             If vChavePix <> "" Then
                 e.Graphics.DrawString("CHAVE PIX: " & vChavePix, vFonte2, Brushes.Black, 0, vY, New StringFormat)
                 vY = vY + 20
-                Dim X = vY
-                Dim Y = 75
+                Dim Y = vY
+                Dim X = 75
                 Dim vImagemPix As Image = Image.FromFile("c:\midalin\qrpix.jpg")
-                e.Graphics.DrawImage(vImagemPix, Y, X)
+                e.Graphics.DrawImage(vImagemPix, X, Y)
                 vImagemPix.Dispose()
 
-                X = 240
-                Y = 300
+                Y = 240
+                X = 300
                 vY = vY + 150
             End If
 
