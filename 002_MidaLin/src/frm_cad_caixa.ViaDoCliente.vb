@@ -40,8 +40,8 @@ Partial Public Class frm_cad_caixa
         fontHead8 = New System.Drawing.Font("Arial", 8, FontStyle.Regular)
         Dim leftMargin As Single = e.MarginBounds.Left
         Dim rightMargin As Single = e.MarginBounds.Right
-        ' X is the vertical position on the page; each printed line moves it down.
-        Dim X As Integer = 20
+        ' Y is the vertical position on the page; each printed line moves it down.
+        Dim Y As Integer = 20
 
         Dim vComanda As String = txt_comanda.Text
         Dim vComanda1 As String = txt_comanda1.Text
@@ -107,109 +107,109 @@ Partial Public Class frm_cad_caixa
             TBPESQ1.Close()
             ' The header ends at 122. The name and tax number, when present, push the item list to
             ' 142 or 162.
-            X = 122
+            Y = 122
             If vNomeDoCliente <> "" Then
-                e.Graphics.DrawString("Cliente: " & (vNomeDoCliente), fontHead20, Brushes.Black, 0, X, New StringFormat)
-                X = 142
+                e.Graphics.DrawString("Cliente: " & (vNomeDoCliente), fontHead20, Brushes.Black, 0, Y, New StringFormat)
+                Y = 142
             End If
 
             If vCNPJdoCliente <> "" Then
-                e.Graphics.DrawString("CNPJ: " & (vCNPJdoCliente), fontHead20, Brushes.Black, 0, X, New StringFormat)
-                X = 162
+                e.Graphics.DrawString("CNPJ: " & (vCNPJdoCliente), fontHead20, Brushes.Black, 0, Y, New StringFormat)
+                Y = 162
 
             End If
 
-            e.Graphics.DrawString("", fontHead20, Brushes.Black, 0, X, New StringFormat)
-            X = X + 25
-            e.Graphics.DrawString("Qtde", fontHead8, Brushes.Black, 0, X, New StringFormat)
-            e.Graphics.DrawString("Produto", fontHead8, Brushes.Black, 30, X, New StringFormat)
-            e.Graphics.DrawString("Vlr.Unit", fontHead8, Brushes.Black, 175, X, New StringFormat)
-            e.Graphics.DrawString("Total", fontHead8, Brushes.Black, 220, X, New StringFormat)
-            X = X + 20
+            e.Graphics.DrawString("", fontHead20, Brushes.Black, 0, Y, New StringFormat)
+            Y = Y + 25
+            e.Graphics.DrawString("Qtde", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+            e.Graphics.DrawString("Produto", fontHead8, Brushes.Black, 30, Y, New StringFormat)
+            e.Graphics.DrawString("Vlr.Unit", fontHead8, Brushes.Black, 175, Y, New StringFormat)
+            e.Graphics.DrawString("Total", fontHead8, Brushes.Black, 220, Y, New StringFormat)
+            Y = Y + 20
             ' The cursor is still on the first row from MoveFirst. Each item takes 15 units, and
             ' rows past the page bottom are not continued on another page.
             While Not TB.EOF
-                e.Graphics.DrawString(TB.Fields("quantidade").Value.ToString.PadLeft(4, " "c), fontHead8, Brushes.Black, 0, X, New StringFormat)
+                e.Graphics.DrawString(TB.Fields("quantidade").Value.ToString.PadLeft(4, " "c), fontHead8, Brushes.Black, 0, Y, New StringFormat)
                 ' The description is cut to 20 characters and padded so the price columns line up.
-                e.Graphics.DrawString(Mid(TB.Fields("descricao_produto").Value, 1, 20).PadRight(20, " "c), fontHead8, Brushes.Black, 30, X, New StringFormat)
-                e.Graphics.DrawString(Format(TB.Fields("valor_unitario").Value, "##0.00"), fontHead8, Brushes.Black, 175, X, New StringFormat)
-                e.Graphics.DrawString(Format(TB.Fields("valor_total").Value, "##0.00"), fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString(Mid(TB.Fields("descricao_produto").Value, 1, 20).PadRight(20, " "c), fontHead8, Brushes.Black, 30, Y, New StringFormat)
+                e.Graphics.DrawString(Format(TB.Fields("valor_unitario").Value, "##0.00"), fontHead8, Brushes.Black, 175, Y, New StringFormat)
+                e.Graphics.DrawString(Format(TB.Fields("valor_total").Value, "##0.00"), fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
                 TB.MoveNext()
             End While
-            e.Graphics.DrawString("", fontHead8, Brushes.Black, 0, X, New StringFormat)
+            e.Graphics.DrawString("", fontHead8, Brushes.Black, 0, Y, New StringFormat)
 
-            X = X + 20
-            e.Graphics.DrawString("Subtotal....................................................", fontHead8, Brushes.Black, 0, X, New StringFormat)
-            e.Graphics.DrawString(txt_valor_sub_total.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-            X = X + 15
-            e.Graphics.DrawString("Taxa de servico (+).................................", fontHead8, Brushes.Black, 0, X, New StringFormat)
-            e.Graphics.DrawString(txt_valor_garcom.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
+            Y = Y + 20
+            e.Graphics.DrawString("Subtotal....................................................", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+            e.Graphics.DrawString(txt_valor_sub_total.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+            Y = Y + 15
+            e.Graphics.DrawString("Taxa de servico (+).................................", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+            e.Graphics.DrawString(txt_valor_garcom.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
 
-            X = X + 15
-            e.Graphics.DrawString("Valor Pagamento Parcial (-)...................", fontHead8, Brushes.Black, 0, X, New StringFormat)
-            e.Graphics.DrawString(txt_valor_pagamento_parcial.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
+            Y = Y + 15
+            e.Graphics.DrawString("Valor Pagamento Parcial (-)...................", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+            e.Graphics.DrawString(txt_valor_pagamento_parcial.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
 
-            X = X + 15
-            e.Graphics.DrawString("Valor Desconto (-)...................................", fontHead8, Brushes.Black, 0, X, New StringFormat)
-            e.Graphics.DrawString(txt_valor_desconto.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
+            Y = Y + 15
+            e.Graphics.DrawString("Valor Desconto (-)...................................", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+            e.Graphics.DrawString(txt_valor_desconto.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
 
-            X = X + 20
+            Y = Y + 20
             ' Each payment box is converted to a number for this comparison. Empty boxes are
             ' skipped; non-numeric text throws. Only methods above zero are listed.
             If txt_valor_dinheiro.Text <> "" AndAlso txt_valor_dinheiro.Text > 0 Then
-                e.Graphics.DrawString("Valor em dinheiro (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_dinheiro.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em dinheiro (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_dinheiro.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_cheque.Text <> "" AndAlso txt_valor_cheque.Text > 0 Then
-                e.Graphics.DrawString("Valor em cheque (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_cheque.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em cheque (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_cheque.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_cartao_debito.Text <> "" AndAlso txt_valor_cartao_debito.Text > 0 Then
-                e.Graphics.DrawString("Valor em cartão de debito (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_cartao_debito.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em cartão de debito (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_cartao_debito.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_cartao_credito.Text <> "" AndAlso txt_valor_cartao_credito.Text > 0 Then
-                e.Graphics.DrawString("Valor em cartão de crédito (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_cartao_credito.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em cartão de crédito (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_cartao_credito.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_ticket.Text <> "" AndAlso txt_valor_ticket.Text > 0 Then
-                e.Graphics.DrawString("Valor em ticket (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_ticket.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em ticket (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_ticket.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_assina.Text <> "" AndAlso txt_valor_assina.Text > 0 Then
-                e.Graphics.DrawString("Valor em assina (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_assina.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em assina (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_assina.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
 
             If txt_valor_app_delivery.Text <> "" AndAlso txt_valor_app_delivery.Text > 0 Then
-                e.Graphics.DrawString("Valor em APP (-)", fontHead8, Brushes.Black, 0, X, New StringFormat)
-                e.Graphics.DrawString(txt_valor_app_delivery.Text, fontHead8, Brushes.Black, 220, X, New StringFormat)
-                X = X + 15
+                e.Graphics.DrawString("Valor em APP (-)", fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                e.Graphics.DrawString(txt_valor_app_delivery.Text, fontHead8, Brushes.Black, 220, Y, New StringFormat)
+                Y = Y + 15
             End If
-            e.Graphics.DrawString("Total", fontHead20, Brushes.Black, 0, X, New StringFormat)
+            e.Graphics.DrawString("Total", fontHead20, Brushes.Black, 0, Y, New StringFormat)
             ' The total is subtotal plus service fee minus partial payment and discount. The
             ' payments listed above are not subtracted. For example, 100 + 10 − 20 − 5 prints
             ' 85.00. All four fields must hold numeric text.
-            e.Graphics.DrawString(Format((CDbl(txt_valor_sub_total.Text) + CDbl(txt_valor_garcom.Text)) - CDbl(txt_valor_pagamento_parcial.Text) - CDbl(txt_valor_desconto.Text), "#0.00"), fontHead20, Brushes.Black, 210, X, New StringFormat)
-            X = X + 40
+            e.Graphics.DrawString(Format((CDbl(txt_valor_sub_total.Text) + CDbl(txt_valor_garcom.Text)) - CDbl(txt_valor_pagamento_parcial.Text) - CDbl(txt_valor_desconto.Text), "#0.00"), fontHead20, Brushes.Black, 210, Y, New StringFormat)
+            Y = Y + 40
             If vObservacao <> "" Then
-                e.Graphics.DrawString(vObservacao, fontHead8, Brushes.Black, 0, X, New StringFormat)
-                X = X + 20
+                e.Graphics.DrawString(vObservacao, fontHead8, Brushes.Black, 0, Y, New StringFormat)
+                Y = Y + 20
             End If
-            X = X + 25
-            e.Graphics.DrawString("", fontHead8, Brushes.Black, 0, X, New StringFormat)
+            Y = Y + 25
+            e.Graphics.DrawString("", fontHead8, Brushes.Black, 0, Y, New StringFormat)
         End If
         TB.Close()
         fontHead20.Dispose()
