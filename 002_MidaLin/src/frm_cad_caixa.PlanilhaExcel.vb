@@ -124,24 +124,24 @@ Partial Public Class frm_cad_caixa
             vLinhaID += 1
             '===============================
             '==== BUSCAR SANGRIAS ===========
-            Dim A1 As New ADODB.Recordset
-            A1 = New ADODB.Recordset
-            A1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+            Dim TB_CAIXA As New ADODB.Recordset
+            TB_CAIXA = New ADODB.Recordset
+            TB_CAIXA.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Each row of caixa for this closing may hold a withdrawal, and only rows with a
             ' positive valor_sangria are listed.
-            A1.Open("Select * from caixa where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
-            If A1.RecordCount > 0 Then
-                A1.MoveFirst()
+            TB_CAIXA.Open("Select * from caixa where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+            If TB_CAIXA.RecordCount > 0 Then
+                TB_CAIXA.MoveFirst()
                 .Range("A" & vLinhaID).Value = "SANGRIAS EFETUADAS"
                 .Range("B" & vLinhaID).Value = ""
                 vLinhaID += 1
-                Do While A1.EOF = False
-                    If CDbl(A1.Fields("valor_sangria").Value) > 0 Then
-                        .Range("A" & vLinhaID).Value = Format(A1.Fields("valor_sangria").Value, "#0.00")
-                        .Range("B" & vLinhaID).Value = A1.Fields("observacao").Value
+                Do While TB_CAIXA.EOF = False
+                    If CDbl(TB_CAIXA.Fields("valor_sangria").Value) > 0 Then
+                        .Range("A" & vLinhaID).Value = Format(TB_CAIXA.Fields("valor_sangria").Value, "#0.00")
+                        .Range("B" & vLinhaID).Value = TB_CAIXA.Fields("observacao").Value
                         vLinhaID += 1
                     End If
-                    A1.MoveNext()
+                    TB_CAIXA.MoveNext()
                 Loop
             End If
             '===============================
