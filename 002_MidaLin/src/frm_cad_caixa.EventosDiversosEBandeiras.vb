@@ -316,7 +316,7 @@ Partial Public Class frm_cad_caixa
     ''' <summary>
     ''' Fills dbg_mesas with open tables first, then unpaid deliveries, all in one grid.
     ''' </summary>
-    Private Sub temp()
+    Private Sub Preencher_Grade_Mesas()
         Dim wConc As String
         Dim n, p As Date
         dbg_mesas.Rows.Clear()
