@@ -318,7 +318,7 @@ Partial Public Class frm_cad_caixa
     ''' </summary>
     Private Sub Preencher_Grade_Mesas()
         Dim wConc As String
-        Dim n, p As Date
+        Dim vHora_Inicio, vHora_Fim As Date
         dbg_mesas.Rows.Clear()
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
@@ -328,11 +328,11 @@ Partial Public Class frm_cad_caixa
             TB.MoveFirst()
 
             Do While Not TB.EOF
-                Dim ts As TimeSpan
+                Dim vConta As TimeSpan
                 On Error Resume Next
-                n = TB.Fields("hora_mesa_inicial").Value
-                p = TB.Fields("hora_ultimo_pedido").Value
-                ts = p.Subtract(n)
+                vHora_Inicio = TB.Fields("hora_mesa_inicial").Value
+                vHora_Fim = TB.Fields("hora_ultimo_pedido").Value
+                vConta = vHora_Fim.Subtract(vHora_Inicio)
 
                 Dim row = New DataGridViewRow
                 row.CreateCells(dbg_mesas)
