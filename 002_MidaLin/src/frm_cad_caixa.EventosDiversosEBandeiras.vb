@@ -183,7 +183,7 @@ Partial Public Class frm_cad_caixa
 
     End Sub
 
-    Private Sub dbg_itens_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_itens.CellDoubleClick
+    Private Sub dbg_itens_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_itens.CellDoubleClick
         ' Column 6 goes to the transfer form through vPesquisa. ShowDialog waits until that form
         ' closes.
         vPesquisa = dbg_itens.Item(6, dbg_itens.CurrentRow.Index).Value

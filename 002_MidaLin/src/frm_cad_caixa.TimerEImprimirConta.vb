@@ -354,7 +354,7 @@ Partial Public Class frm_cad_caixa
 
     End Sub
 
-    Private Sub dbg_mesas_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_mesas.CellDoubleClick
+    Private Sub dbg_mesas_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_mesas.CellDoubleClick
         ' Column 0 holds the table reference.
         vPesquisa = dbg_mesas.Item(0, dbg_mesas.CurrentRow.Index).Value
         txt_comanda.Text = vPesquisa

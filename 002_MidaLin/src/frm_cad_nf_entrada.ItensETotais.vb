@@ -442,7 +442,7 @@ Partial Public Class frm_cad_nf_entrada
     ''' Deletes the saved line of the current row, then reloads the grid so the totals drop that
     ''' line.
     ''' </summary>
-    Private Sub dbg_produtos_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produtos.CellDoubleClick
+    Private Sub dbg_produtos_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_produtos.CellDoubleClick
         ' The row comes from CurrentRow, not from the event's row index.
         vPesquisa0 = dbg_produtos.Item(7, dbg_produtos.CurrentRow.Index).Value
         ' CInt turns the cell value into an integer, so a non-numeric cell throws before the
