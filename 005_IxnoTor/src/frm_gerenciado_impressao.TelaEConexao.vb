@@ -54,8 +54,8 @@ Partial Public Class frm_gerenciado_impressao
         Try
 
             TB = New ADODB.Recordset
-            ' 3 is adUseClient. A client cursor makes RecordCount a real count rather than -1.
-            TB.CursorLocation = 3
+            ' A client cursor makes RecordCount a real count rather than -1.
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
             TB.Open("Select * from empresa", Conexao, 2, 3)
 
