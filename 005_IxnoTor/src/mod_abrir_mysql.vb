@@ -39,8 +39,7 @@ Module mod_abrir_mysql
 
         End With
 
-        ' 1 is adStateOpen.
-        If Conexao.State = 1 Then ' "Connected"
+        If Conexao.State = ADODB.ObjectStateEnum.adStateOpen Then ' "Connected"
             MyConex.bConex = True
             Conexao_Mysql = True
             MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & MyConex.Banco & "  No HOST : " & MyConex.Host

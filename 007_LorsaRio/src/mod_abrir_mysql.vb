@@ -38,8 +38,7 @@ Module mod_abrir_mysql
         End With
 
 
-        ' 1 is the ADO open state.
-        If Conexao.State = 1 Then 'se estiver conectado com o banco
+        If Conexao.State = ADODB.ObjectStateEnum.adStateOpen Then 'se estiver conectado com o banco
 
             MyConex.bConex = True
             Conexao_Mysql = True
