@@ -23,7 +23,7 @@ Public Class frm_cad_recebimento
     Private Sub txt_dinheiro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_dinheiro.KeyPress
 
         Dim Keyascii As Short = Asc(e.KeyChar)
-        Keyascii = CShort(SoNumeros(Keyascii))
+        Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
         End If
@@ -49,7 +49,7 @@ Public Class frm_cad_recebimento
 
     Private Sub txt_cheque_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_cheque.KeyPress
         Dim Keyascii As Short = Asc(e.KeyChar)
-        Keyascii = CShort(SoNumeros(Keyascii))
+        Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
         End If
@@ -75,7 +75,7 @@ Public Class frm_cad_recebimento
 
     Private Sub txt_debito_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_debito.KeyPress
         Dim Keyascii As Short = Asc(e.KeyChar)
-        Keyascii = CShort(SoNumeros(Keyascii))
+        Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
         End If
@@ -97,7 +97,7 @@ Public Class frm_cad_recebimento
 
     Private Sub txt_credito_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_credito.KeyPress
         Dim Keyascii As Short = Asc(e.KeyChar)
-        Keyascii = CShort(SoNumeros(Keyascii))
+        Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
         End If
