@@ -37,8 +37,8 @@ Public Class frm_remove_item
                 Dim cmdPesq As New ADODB.Command
                 cmdPesq.ActiveConnection = Conexao
                 cmdPesq.CommandText = "Select * from produto where id_produto = ?"
-                ' Appending "" turns a Null id into an empty string, so CStr does not fail.
-                cmdPesq.Parameters.Append(cmdPesq.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, CStr(TB.Fields("id_produto_comp").Value & "")))
+                ' Appending "" turns a Null id into an empty string.
+                cmdPesq.Parameters.Append(cmdPesq.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, TB.Fields("id_produto_comp").Value & ""))
                 TBPesq.Open(cmdPesq, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPesq.RecordCount > 0 Then
                     TBPesq.MoveFirst()
