@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frm_pesq_escolhe_produto
 
-    Private Sub frm_cad_caixa_produto_escolha_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm_pesq_escolhe_produto_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' ESC closes the picker and puts focus back on the sale screen's product id field.
         If e.KeyCode = Keys.Escape Then
             Close()
@@ -13,7 +13,7 @@ Public Class frm_pesq_escolhe_produto
         Exit Sub
     End Sub
 
-    Private Sub frm_cad_caixa_produto_escolha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_pesq_escolhe_produto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call Carregar_Familia()
     End Sub
 
