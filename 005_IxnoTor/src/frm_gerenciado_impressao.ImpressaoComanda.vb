@@ -14,8 +14,6 @@ Partial Public Class frm_gerenciado_impressao
         Dim vFont As Font = New Font("Arial", 10, FontStyle.Bold) ' arial
         Dim vFont_Cod_Sequencia As Font = New Font("Arial", 28, FontStyle.Bold) ' arial
 
-        Dim X As Single = e.MarginBounds.Left ' posição inicio impressão
-
 
         '##############################################################################
         '### DADOS MESA / GARCOM

@@ -11,7 +11,6 @@ Partial Class frm_gerenciado_impressao
 	Private Sub ImpComanda58mm_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpComanda58mm.PrintPage
 		Dim printFont = New System.Drawing.Font("Arial", 10, System.Drawing.FontStyle.Bold)
 		Dim printFont2 = New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Regular)
-		Dim lBase As Single = e.MarginBounds.Left
 
 		' This reads the first record before the loop, so TB3 must already be on a record. The
 		' ticket number comes from that first item only.

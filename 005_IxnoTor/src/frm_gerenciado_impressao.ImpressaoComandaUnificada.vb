@@ -19,8 +19,6 @@ Partial Public Class frm_gerenciado_impressao
         Dim wFonteTitulo02 As New Font("Arial", 10, FontStyle.Bold)
         Dim wFonteTitulo03 As New Font("Areial", 9, FontStyle.Bold)
 
-        Dim x As Single = e.MarginBounds.Left
-
         ' The table number comes from the first row only. All rows are printed under that one
         ' table.
         vPesquisa1 = TB3.Fields("id_mesa").Value

@@ -18,8 +18,6 @@ Partial Public Class frm_gerenciado_impressao
         Dim FonCab1 As New Font("Arial", 10.875, FontStyle.Bold)
         Dim FonItens As New Font("Arial", 8.7, FontStyle.Regular)
 
-        Dim xstart As Single = e.MarginBounds.Left
-
         ' TB3 must be open and on its first row here; reading a field at EOF raises an error. The
         ' loop below leaves TB3 at EOF, so TB3 must be reopened or moved back before this page is
         ' drawn again.

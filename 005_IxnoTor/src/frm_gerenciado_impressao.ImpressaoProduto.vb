@@ -16,8 +16,6 @@ Partial Public Class frm_gerenciado_impressao
         NOME_subgrupo1 = New Drawing.Font("Arial", 11, FontStyle.Bold)
         NOME_subgrupo = New Drawing.Font("Arial", 9, FontStyle.Regular)
 
-        Dim x As Single = e.MarginBounds.Left
-
         ' A reference of exactly 4 characters prints as a table number. Any other length,
         ' including empty, prints as a phone number, so a table code of another length would be
         ' labelled as a phone.

@@ -17,8 +17,6 @@ Partial Public Class frm_gerenciado_impressao
         Dim stringFont01 As New Font("Arial", 10.875, FontStyle.Bold)
         Dim stringFont02 As New Font("Arial", 8.7, FontStyle.Regular)
 
-        Dim x As Single = e.MarginBounds.Left
-
         ' A reference of exactly 4 characters is printed as a table. Any other length, including
         ' an empty reference, is printed as a telephone.
         If Len(vCODIGO_REFERENCIA) = 4 Then

@@ -128,7 +128,6 @@ Partial Public Class frm_gerenciado_impressao
         Dim fnt As New Drawing.Font("Arial", 11, Drawing.FontStyle.Bold)
         Dim fnt1 As New Drawing.Font("Arial", 9, Drawing.FontStyle.Regular)
         Dim sf As New StringFormat
-        Dim leftMargin As Single = e.MarginBounds.Left
         e.Graphics.DrawString("Mesa:" & vCODIGO_REFERENCIA, fnt, Brushes.Black, 0, 5, sf)
         e.Graphics.DrawString("Data:" & Format(lbl_data.Value, "dd/MM/yyyy") & " - " & Format(lbl_hora.Text, ""), fnt, Brushes.Black, 0, 30, sf)
         e.Graphics.DrawString("Qtde     Produto", fnt1, Brushes.Black, 0, 55, sf)
