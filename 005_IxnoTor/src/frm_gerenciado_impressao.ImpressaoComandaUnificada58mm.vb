@@ -257,9 +257,8 @@ Partial Public Class frm_gerenciado_impressao
             e.Graphics.DrawString("CLIENTE RETIRA", FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
         End If
 
-        ' vSalto_Final_Impressao adds a blank feed at the end. CInt rounds the sum to a whole
-        ' number.
-        vcontador_linha = CInt(vcontador_linha + vSalto_Final_Impressao)
+        ' vSalto_Final_Impressao adds a blank feed at the end.
+        vcontador_linha = vcontador_linha + vSalto_Final_Impressao
         ' The dot is drawn at the final position, so the blank feed above it becomes part of the
         ' printed output.
         e.Graphics.DrawString(".", FonItens, Brushes.Black, 0, vcontador_linha, New StringFormat)
