@@ -65,8 +65,8 @@ Public Class frm_pesq_mesa
                 Row.Cells(0).Value = TB.Fields!quantidade.Value
                 Row.Cells(1).Value = TB.Fields!id_produto.Value
                 Row.Cells(2).Value = TB.Fields!descricao_produto.Value
-                Row.Cells(3).Value = Format(TB.Fields!valor_unitario.Value, "#0.0000").ToString
-                Row.Cells(4).Value = Format(TB.Fields!valor_total.Value, "#0.0000").ToString
+                Row.Cells(3).Value = Format(TB.Fields!valor_unitario.Value, "#0.0000")
+                Row.Cells(4).Value = Format(TB.Fields!valor_total.Value, "#0.0000")
 
                 Row.Cells(5).Value = TB.Fields!observacao.Value
 
@@ -85,7 +85,7 @@ Public Class frm_pesq_mesa
             row_aux.CreateCells(dbg_itens)
 
             row_aux.Cells(2).Value = "Valor total"
-            row_aux.Cells(4).Value = Format(vSoma_Total, "##0.00").ToString
+            row_aux.Cells(4).Value = Format(vSoma_Total, "##0.00")
 
             dbg_itens.Rows.Add(row_aux)
 

@@ -31,7 +31,7 @@ Public Class frm_pesq_produtos_comprados
                     row.Cells(1).Value = TB.Fields("descricao_produto").Value
                     ' Shown as day/month/year text, so this column sorts as text rather than by
                     ' date.
-                    row.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString
+                    row.Cells(2).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
 
                     dbg_pesq_prod_comprados.Rows.Add(row)
                     TB.MoveNext()
