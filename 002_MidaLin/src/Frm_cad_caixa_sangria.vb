@@ -38,7 +38,7 @@ Public Class frm_cad_caixa_sangria
         cmb_motivo_sangria.Items.Clear()
         ' Cursor location 3 (client side) is what makes RecordCount a real count.
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from tipo_despesa order by desc_despesa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -52,7 +52,7 @@ Public Class frm_cad_caixa_sangria
     Private Sub Carregar_Fornecedor()
         cmb_motivo_sangria.Items.Clear()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from fornecedor order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -66,7 +66,7 @@ Public Class frm_cad_caixa_sangria
     Private Sub Carregar_Funcionario()
         cmb_motivo_sangria.Items.Clear()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only active employees are listed, but the lookup by name in Consultar_Tipo_Sangria does
         ' not filter on that flag.
         TB.Open("Select * from usuario where funcionario_ativo = 'Sim' order by nome", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -132,11 +132,11 @@ Public Class frm_cad_caixa_sangria
                 txt_valor_sangria.Text = ""
                 Me.Close()
             Else
-                MsgBox("Informe o motivo da sangria.", 16, "Erro.")
+                MsgBox("Informe o motivo da sangria.", MsgBoxStyle.Critical, "Erro.")
                 cmb_motivo_sangria.Focus()
             End If
         Else
-            MsgBox("Informe o valor para a sangria.", 16, "Erro.")
+            MsgBox("Informe o valor para a sangria.", MsgBoxStyle.Critical, "Erro.")
             txt_valor_sangria.Focus()
         End If
         ' Runs on every path, including after a failed check and after Close. The amount box is
@@ -227,7 +227,7 @@ Public Class frm_cad_caixa_sangria
 
     Private Sub Consultar_Tipo_Sangria()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         If wTipo_Despesa = "de" Then
             TB.Open("select * from tipo_despesa where desc_despesa = '" & Texto_Sql(cmb_motivo_sangria.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then

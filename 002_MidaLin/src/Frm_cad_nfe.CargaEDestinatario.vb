@@ -15,7 +15,7 @@ Partial Public Class Frm_cad_nfe
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' TB is a shared recordset that each loader replaces. Only the first company row supplies
         ' the model and series.
-        TB.Open("Select * from empresa", Conexao, 2, 3)
+        TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             txt_modelo.Text = TB.Fields("modelo_nfe").Value
@@ -149,7 +149,7 @@ Partial Public Class Frm_cad_nfe
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only active products are listed, sorted by description. The combo holds descriptions
         ' only, so any later match has to be made by description.
-        TB.Open("Select * from produto where produto_ativo = 'Sim' order by descricao", Conexao, 2, 3)
+        TB.Open("Select * from produto where produto_ativo = 'Sim' order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -163,7 +163,7 @@ Partial Public Class Frm_cad_nfe
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Rows are ordered by id, but only the description is shown.
-        TB.Open("Select * from cfop order by id_cfop", Conexao, 2, 3)
+        TB.Open("Select * from cfop order by id_cfop", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -187,7 +187,7 @@ Partial Public Class Frm_cad_nfe
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' The company name shown here is the same text that is later matched exactly to fetch the
         ' customer.
-        TB.Open("Select * from cliente order by razao_social", Conexao, 2, 3)
+        TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False
@@ -220,7 +220,7 @@ Partial Public Class Frm_cad_nfe
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' The command already carries the connection, so none is passed here. The
                 ' client-side cursor is what makes RecordCount usable.
-                TB.Open(Criar_Consulta("Select * from cliente where razao_social = ?", Me.cmb_cliente.Text), , 2, 3)
+                TB.Open(Criar_Consulta("Select * from cliente where razao_social = ?", Me.cmb_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     ' From here to the end of the procedure, any failing statement is skipped and
@@ -288,7 +288,7 @@ Partial Public Class Frm_cad_nfe
                     If Me.txt_municipio_cliente.Text <> "" And Me.cmb_uf_cliente.Text <> "" Then
                         TB1 = New ADODB.Recordset
                         TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TB1.Open(Criar_Consulta("Select * from bacen where municipio = ? and uf = ?", Me.txt_municipio_cliente.Text, Me.cmb_uf_cliente.Text), , 2, 3)
+                        TB1.Open(Criar_Consulta("Select * from bacen where municipio = ? and uf = ?", Me.txt_municipio_cliente.Text, Me.cmb_uf_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TB1.RecordCount > 0 Then
                             ' If several rows match, the first row of the freshly opened recordset
                             ' is used.
@@ -365,7 +365,7 @@ Partial Public Class Frm_cad_nfe
                 'FORNECEDOR
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open(Criar_Consulta("Select * from fornecedor where razao_social = ?", Me.cmb_cliente.Text), , 2, 3)
+                TB.Open(Criar_Consulta("Select * from fornecedor where razao_social = ?", Me.cmb_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                 End If
@@ -382,7 +382,7 @@ Partial Public Class Frm_cad_nfe
         If Me.txt_municipio_cliente.Text <> "" Then
             TB1 = New ADODB.Recordset
             TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB1.Open(Criar_Consulta("Select * from bacen where municipio = ? and uf = ?", Me.txt_municipio_cliente.Text, Me.cmb_uf_cliente.Text), , 2, 3)
+            TB1.Open(Criar_Consulta("Select * from bacen where municipio = ? and uf = ?", Me.txt_municipio_cliente.Text, Me.cmb_uf_cliente.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB1.RecordCount > 0 Then
                 vCodigoMunicipio = TB1.Fields("codigo").Value
             Else

@@ -41,7 +41,7 @@ Partial Public Class Frm_cad_nfe
     Private Sub Carregar_Fornecedores()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from fornecedor order by razao_social", Conexao, 2, 3)
+        TB.Open("Select * from fornecedor order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             While TB.EOF = False

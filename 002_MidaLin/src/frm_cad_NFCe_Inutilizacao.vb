@@ -8,10 +8,10 @@ Public Class frm_cad_NFCe_Inutilização
     Private Sub bt_cancelar_Click(sender As Object, e As EventArgs) Handles bt_cancelar.Click
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
         Try
-            TB.Open("Select * From empresa", Conexao, 2, 3)
+            TB.Open("Select * From empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Without an empresa row nothing is sent or shown; otherwise only the first row counts.
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()

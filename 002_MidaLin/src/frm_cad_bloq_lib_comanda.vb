@@ -29,33 +29,33 @@ Public Class frm_cad_bloq_lib_comanda
     End Sub
 
     Private Sub Bt_Liberar_Click(sender As Object, e As EventArgs) Handles Bt_Liberar.Click
-        ' An empty box acts on every card. 36 asks Yes/No with a question icon; 7 means No.
+        ' An empty box acts on every card.
         If txt_cod_comanda.Text = "" Then
-            vPergunta = MsgBox("Deseja liberar as comandas diárias já bloqueadas?", 36, "Informação.")
-            If vPergunta = 7 Then
+            vPergunta = MsgBox("Deseja liberar as comandas diárias já bloqueadas?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Informação.")
+            If vPergunta = vbNo Then
                 Exit Sub
             End If
             ' There is no where clause, so every row in mesa gets 'Nao'.
             Conexao.Execute("update mesa set cdb = 'Nao'")
-            MsgBox("Comandas liberadas.", 64, "Informação.")
+            MsgBox("Comandas liberadas.", MsgBoxStyle.Information, "Informação.")
             Exit Sub
         End If
         Executar_Comanda("update mesa set cdb = 'Nao' where id_mesa = ?", txt_cod_comanda.Text)
-        MsgBox("Comanda liberada.", 64, "Informação.")
+        MsgBox("Comanda liberada.", MsgBoxStyle.Information, "Informação.")
     End Sub
 
     Private Sub Bt_Bloquear_Click(sender As Object, e As EventArgs) Handles Bt_Bloquear.Click
         If txt_cod_comanda.Text = "" Then
-            vPergunta = MsgBox("Deseja bloquear todas as comandas na data de hoje?", 36, "Informação.")
-            If vPergunta = 7 Then
+            vPergunta = MsgBox("Deseja bloquear todas as comandas na data de hoje?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Informação.")
+            If vPergunta = vbNo Then
                 Exit Sub
             End If
             Conexao.Execute("update mesa set cdb = 'Sim'")
-            MsgBox("Comandas bloqueadas.", 64, "Informação.")
+            MsgBox("Comandas bloqueadas.", MsgBoxStyle.Information, "Informação.")
             Exit Sub
         End If
         Executar_Comanda("update mesa set cdb = 'Sim' where id_mesa = ?", txt_cod_comanda.Text)
-        MsgBox("Comanda bloqueada.", 64, "Informação.")
+        MsgBox("Comanda bloqueada.", MsgBoxStyle.Information, "Informação.")
 
     End Sub
 End Class

@@ -15,7 +15,7 @@ Partial Public Class frm_cad_caixa
                 cmdUsuario.ActiveConnection = Conexao
                 cmdUsuario.CommandText = "Select * from usuario where id_usuario = ?"
                 cmdUsuario.Parameters.Append(cmdUsuario.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_usuario.Text), txt_usuario.Text))
-                TB.Open(cmdUsuario, , 2, 3)
+                TB.Open(cmdUsuario, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
@@ -31,7 +31,7 @@ Partial Public Class frm_cad_caixa
                         cmdCaixa.ActiveConnection = Conexao
                         cmdCaixa.CommandText = "Select * from caixa_af where id_usuario = ? and status = 'Aberto'"
                         cmdCaixa.Parameters.Append(cmdCaixa.CreateParameter("id_usuario", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_usuario.Text), txt_usuario.Text))
-                        TB1.Open(cmdCaixa, , 2, 3)
+                        TB1.Open(cmdCaixa, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TB1.RecordCount = 0 Then
 
                             vValor = 0
@@ -44,14 +44,14 @@ Partial Public Class frm_cad_caixa
                                 'pergunta se o sistema zera o valor de entrega automaticamente
                                 TBPESQ = New ADODB.Recordset
                                 TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                                TBPESQ.Open("Select * from empresa", Conexao, 2, 3)
+                                TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                                 If TBPESQ.RecordCount > 0 Then
                                     TBPESQ.MoveFirst()
                                     If TBPESQ.Fields("zera_entrega_automatico").Value = "Sim" Then
 
                                         TBPESQ = New ADODB.Recordset
                                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                                        TBPESQ.Open("select * From caixa_af where status = 'Fechado'", Conexao, 2, 3)
+                                        TBPESQ.Open("select * From caixa_af where status = 'Fechado'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                                         If TBPESQ.RecordCount = 0 Then
                                             Conexao.Execute("update empresa set prox_entrega = 1")
                                         End If
@@ -62,7 +62,7 @@ Partial Public Class frm_cad_caixa
 
                                 TB2 = New ADODB.Recordset
                                 TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                                TB2.Open("Select * from empresa", Conexao, 2, 3)
+                                TB2.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                                 TB2.MoveFirst()
 
                                 lbl_prox_caixa.Text = TB2.Fields("proximo_caixa").Value
@@ -146,7 +146,7 @@ Partial Public Class frm_cad_caixa
         Fechar_Recordset(TB)
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             If TB.RecordCount <> vQuantidadeMesaAberta Then
@@ -176,7 +176,7 @@ Partial Public Class frm_cad_caixa
                         Fechar_Recordset(TBPESQ)
                         TBPESQ = New ADODB.Recordset
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, 2, 3)
+                        TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPESQ.RecordCount > 0 Then
                             TBPESQ.MoveFirst()
                             vPesquisa = ""
@@ -201,7 +201,7 @@ Partial Public Class frm_cad_caixa
                     Fechar_Recordset(TBPESQ)
                     TBPESQ = New ADODB.Recordset
                     TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TBPESQ.Open("Select * from usuario where id_usuario = '" & TB.Fields("garcom_abriu").Value & "'", Conexao, 2, 3)
+                    TBPESQ.Open("Select * from usuario where id_usuario = '" & TB.Fields("garcom_abriu").Value & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         ROW.Cells(5).Value = TBPESQ.Fields("nome").Value
                     End If
@@ -218,7 +218,7 @@ Partial Public Class frm_cad_caixa
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                TB.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
+                TB.Open("Select * from delivery where pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     Do While Not TB.EOF
@@ -249,14 +249,14 @@ Partial Public Class frm_cad_caixa
         Fechar_Recordset(TB)
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
+        TB.Open("Select * from delivery where pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             If TB.RecordCount <> vQuantidadeDeliveryAberto Then
                 dbg_mesas.Rows.Clear()
                 Fechar_Recordset(TB1)
                 TB1 = New ADODB.Recordset
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB1.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+                TB1.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB1.RecordCount > 0 Then
                     TB1.MoveFirst()
                     While Not TB1.EOF
@@ -280,7 +280,7 @@ Partial Public Class frm_cad_caixa
                             Fechar_Recordset(TBPESQ)
                             TBPESQ = New ADODB.Recordset
                             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                            TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB1.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, 2, 3)
+                            TBPESQ.Open("Select * from comanda_b_temp where id_referencia = '" & TB1.Fields("id_mesa").Value & "' and id_mesa <> '" & "" & "' and pago = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             If TBPESQ.RecordCount > 0 Then
                                 TBPESQ.MoveFirst()
                                 vPesquisa = ""

@@ -77,7 +77,7 @@ Partial Public Class frm_cad_caixa
                     TB2 = New ADODB.Recordset
                     TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                    TB2.Open("Select * from empresa", Conexao, 2, 3)
+                    TB2.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     TB2.MoveFirst()
 
@@ -97,7 +97,7 @@ Partial Public Class frm_cad_caixa
                     TB2 = New ADODB.Recordset
                     TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                    TB2.Open(Criar_Comando_Parametros(Conexao, "Select * from cliente where id_cliente = ?", vPesquisa_Cliente_Fiado), , 2, 3)
+                    TB2.Open(Criar_Comando_Parametros(Conexao, "Select * from cliente where id_cliente = ?", vPesquisa_Cliente_Fiado), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     TB2.MoveFirst()
 
@@ -226,7 +226,7 @@ Partial Public Class frm_cad_caixa
 
                 ' Reads the comanda id, opening time and pickup flag from the table row. They are
                 ' used later in the caixa and comanda_a inserts.
-                TB.Open(Criar_Comando_Parametros(Conexao, "Select * from mesa where id_mesa = ?", txt_comanda.Text), , 2, 3)
+                TB.Open(Criar_Comando_Parametros(Conexao, "Select * from mesa where id_mesa = ?", txt_comanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TB.RecordCount > 0 Then
 
@@ -256,7 +256,7 @@ Partial Public Class frm_cad_caixa
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , 2, 3)
+                TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 Dim wQtde_rel As Integer
 
@@ -290,9 +290,9 @@ Partial Public Class frm_cad_caixa
                 TBComanda.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                 If txt_comanda1.Text = "" Then
-                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , 2, 3)
+                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_comanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Else
-                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and pago = 'Nao'", txt_comanda.Text, txt_comanda1.Text), , 2, 3)
+                    TBComanda.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and pago = 'Nao'", txt_comanda.Text, txt_comanda1.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 End If
 
                 '' LANÇAR OS DADOS DA COMANDA NA TABELA COMANDA_B, SÒ DEPOIS IR PRO MOVIMENTO DE CAIXA E BAIXAR ESTOQUE
@@ -320,11 +320,11 @@ Partial Public Class frm_cad_caixa
 
                     ' Only items with baixa_estoque = 'Nao' lower stock. When txt_comanda1 is
                     ' filled, only the items of that id_mesa are affected.
-                    TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and baixa_estoque = 'Nao'", txt_comanda.Text), , 2, 3)
+                    TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and baixa_estoque = 'Nao'", txt_comanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 Else
 
-                    TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and  baixa_estoque = 'Nao'", txt_comanda.Text, txt_comanda1.Text), , 2, 3)
+                    TB.Open(Criar_Comando_Parametros(Conexao, "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and  baixa_estoque = 'Nao'", txt_comanda.Text, txt_comanda1.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 End If
 
@@ -339,7 +339,7 @@ Partial Public Class frm_cad_caixa
                         TBProd = New ADODB.Recordset
                         TBProd.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                        TBProd.Open(Criar_Comando_Parametros(Conexao, "Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , 2, 3)
+                        TBProd.Open(Criar_Comando_Parametros(Conexao, "Select * from produto where id_produto = ?", TB.Fields("id_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         If TBProd.RecordCount > 0 Then
 
@@ -366,7 +366,7 @@ Partial Public Class frm_cad_caixa
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
                         ' Lock type 4 is adLockBatchOptimistic. This recordset is only read.
-                        TBPESQ.Open(Criar_Comando_Parametros(Conexao, "Select * from composicao_produto where id_produto = ?", TB.Fields("id_produto").Value), , 2, 4)
+                        TBPESQ.Open(Criar_Comando_Parametros(Conexao, "Select * from composicao_produto where id_produto = ?", TB.Fields("id_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
 
                         If TBPESQ.RecordCount > 0 Then
 
@@ -388,7 +388,7 @@ Partial Public Class frm_cad_caixa
                                 TBProdCom = New ADODB.Recordset
                                 TBProdCom.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                                TBProdCom.Open(Criar_Comando_Parametros(Conexao, "Select * from produto where id_produto = ?", vCodigo_Produto), , 2, 3)
+                                TBProdCom.Open(Criar_Comando_Parametros(Conexao, "Select * from produto where id_produto = ?", vCodigo_Produto), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                 If TBProdCom.RecordCount > 0 Then
 
@@ -497,7 +497,7 @@ Partial Public Class frm_cad_caixa
 
                     ' vChave_Unica selects the order on ConexaoK. Its origem_pedido decides
                     ' whether cashback applies.
-                    TBK.Open(Criar_Comando_Parametros(ConexaoK, "select * from delivery_a where chave_unica = ?", vChave_Unica), , 2, 3)
+                    TBK.Open(Criar_Comando_Parametros(ConexaoK, "select * from delivery_a where chave_unica = ?", vChave_Unica), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     If TBK.RecordCount > 0 Then
                         TBK.MoveFirst()
@@ -525,7 +525,7 @@ Partial Public Class frm_cad_caixa
                         TB = New ADODB.Recordset
                         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                        TB.Open(Criar_Comando_Parametros(ConexaoK, "Select * from cliente where telefone_cliente = ?", wCliente_KK), , 2, 3)
+                        TB.Open(Criar_Comando_Parametros(ConexaoK, "Select * from cliente where telefone_cliente = ?", wCliente_KK), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         If TB.RecordCount > 0 Then
 

@@ -21,12 +21,12 @@ Partial Public Class frm_cad_caixa
             TB = New ADODB.Recordset
             ' A client-side cursor makes RecordCount return the real row count, which the check
             ' below relies on.
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             cmd = New ADODB.Command
             cmd.ActiveConnection = Conexao
             cmd.CommandText = "Select * from caixa_AF where id_caixa = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_caixa", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, lbl_prox_caixa.Text))
-            TB.Open(cmd, , 2, 3)
+            TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' With no opening row, vVALOR_ABERTURA and the opening label are set to zero.
             vVALOR_ABERTURA = 0
@@ -39,12 +39,12 @@ Partial Public Class frm_cad_caixa
             End If
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             cmd = New ADODB.Command
             cmd.ActiveConnection = Conexao
             cmd.CommandText = "Select * from caixa where id_caixa = ?"
             cmd.Parameters.Append(cmd.CreateParameter("id_caixa", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, lbl_prox_caixa.Text))
-            TB.Open(cmd, , 2, 3)
+            TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
                 n = 0

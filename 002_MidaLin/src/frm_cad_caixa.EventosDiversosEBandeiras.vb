@@ -25,9 +25,9 @@ Partial Public Class frm_cad_caixa
                     ' once.
                     cmdPesq.CommandText = "Select * from comanda_b_temp where id_referencia = ? and id_mesa <> '' and pago = 'Nao' order by id_mesa"
                     cmdPesq.Parameters.Append(cmdPesq.CreateParameter("id_referencia", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, txt_comanda.Text))
-                    ' With a client-side cursor, ADO gives a static cursor whatever type 2 asks
+                    ' With a client-side cursor, ADO gives a static cursor whatever type it asks
                     ' for, so RecordCount holds the real row count.
-                    TBPESQ.Open(cmdPesq, , 2, 3)
+                    TBPESQ.Open(cmdPesq, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
                         vPesquisa = ""
@@ -46,7 +46,7 @@ Partial Public Class frm_cad_caixa
                                 cmdPesq1.CommandText = "Select * from comanda_b_temp where id_referencia = ? and id_mesa = ? and pago = 'Nao'"
                                 cmdPesq1.Parameters.Append(cmdPesq1.CreateParameter("id_referencia", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, TBPESQ.Fields("id_referencia").Value))
                                 cmdPesq1.Parameters.Append(cmdPesq1.CreateParameter("id_mesa", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, TBPESQ.Fields("id_mesa").Value))
-                                TBPESQ1.Open(cmdPesq1, , 2, 3)
+                                TBPESQ1.Open(cmdPesq1, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                                 If TBPESQ1.RecordCount > 0 Then
                                     TBPESQ1.MoveFirst()
                                     ' The total is reset for each table, so one table's sum does
@@ -97,7 +97,7 @@ Partial Public Class frm_cad_caixa
         cmdPermissao.ActiveConnection = Conexao
         cmdPermissao.CommandText = "select * from permissao where id_usuario = ?"
         cmdPermissao.Parameters.Append(cmdPermissao.CreateParameter("id_usuario", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, txt_usuario.Text))
-        TB.Open(cmdPermissao, , 2, 3)
+        TB.Open(cmdPermissao, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             If TB.Fields("abre_caixa").Value = "0" Then
@@ -322,7 +322,7 @@ Partial Public Class frm_cad_caixa
         dbg_mesas.Rows.Clear()
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -353,7 +353,7 @@ Partial Public Class frm_cad_caixa
                     cmdMesa.ActiveConnection = Conexao
                     cmdMesa.CommandText = "Select * from comanda_b_temp where id_referencia = ? and id_mesa <> '' and pago = 'Nao' order by id_mesa"
                     cmdMesa.Parameters.Append(cmdMesa.CreateParameter("id_referencia", DataTypeEnum.adVarChar, ParameterDirectionEnum.adParamInput, 255, TB.Fields("id_mesa").Value))
-                    TBPESQ.Open(cmdMesa, , 2, 3)
+                    TBPESQ.Open(cmdMesa, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
                         vPesquisa = ""
@@ -391,7 +391,7 @@ Partial Public Class frm_cad_caixa
 
         TB = New Recordset
         TB.CursorLocation = CursorLocationEnum.adUseClient
-        TB.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
+        TB.Open("Select * from delivery where pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

@@ -94,7 +94,7 @@ Partial Public Class frm_cad_caixa
         txt_id_produto.Text = txt_id_produto.Text.PadLeft(6, "0")
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from produto where id_produto = '" & Texto_Sql(txt_id_produto.Text) & "' or codigo_barras = '" & Texto_Sql(txt_id_produto.Text) & "'", Conexao, 2, 3)
+        TB.Open("Select * from produto where id_produto = '" & Texto_Sql(txt_id_produto.Text) & "' or codigo_barras = '" & Texto_Sql(txt_id_produto.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             If TB.Fields("produto_ativo").Value = "Sim" Then
@@ -151,7 +151,7 @@ Partial Public Class frm_cad_caixa
         If Not txt_quantidade.Text = "" Then
             TBPESQ = New ADODB.Recordset
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPESQ.Open("select * from categoria_opcao_produto where id_produto = '" & Texto_Sql(txt_id_produto.Text) & "'", Conexao, 2, 3)
+            TBPESQ.Open("select * from categoria_opcao_produto where id_produto = '" & Texto_Sql(txt_id_produto.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPESQ.RecordCount > 0 Then
                 On Error Resume Next
 
@@ -196,7 +196,7 @@ Partial Public Class frm_cad_caixa
         If Not txt_id_produto.Text = "" And txt_quantidade.Text > 0 And Not lbl_nome_produto.Text = "" Then
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from mesa where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from mesa where id_mesa = '" & Texto_Sql(txt_comanda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 ' In daily-tab mode a tab flagged cdb is refused. The sub exits before any insert
@@ -219,7 +219,7 @@ Partial Public Class frm_cad_caixa
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         ' The client id is "00" followed by the four-digit tab, so tab "0012"
                         ' looks up client "000012".
-                        TBPESQ.Open("Select * from cliente where id_cliente = '00" & Texto_Sql(txt_comanda.Text) & "'", Conexao, 2, 3)
+                        TBPESQ.Open("Select * from cliente where id_cliente = '00" & Texto_Sql(txt_comanda.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPESQ.RecordCount > 0 Then
                             TBPESQ.MoveFirst()
                             vPesquisa3 = TBPESQ.Fields("razao_social").Value
@@ -238,7 +238,7 @@ Partial Public Class frm_cad_caixa
             If (Len(txt_comanda.Text) > 4) Then
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open("Select * from delivery where telefone = '" & Texto_Sql(txt_comanda.Text) & "' and pago = 'Nao'", Conexao, 2, 3)
+                TB.Open("Select * from delivery where telefone = '" & Texto_Sql(txt_comanda.Text) & "' and pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     Salvando_Produtos_TB()
                 Else

@@ -16,8 +16,8 @@ Partial Public Class frm_cad_caixa
 
         Fechar_Recordset(TB)
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim RS = TB.RecordCount
 
         Dim img As Image
@@ -101,9 +101,9 @@ Partial Public Class frm_cad_caixa
                 ' tables.
                 Fechar_Recordset(TBPESQ)
                 TBPESQ = New ADODB.Recordset
-                TBPESQ.CursorLocation = 3
+                TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                TBPESQ.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
+                TBPESQ.Open("Select * from delivery where pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TBPESQ.RecordCount > 0 Then
                     While Not TBPESQ.EOF
@@ -154,9 +154,9 @@ Partial Public Class frm_cad_caixa
 
         Fechar_Recordset(TBPESQ)
         TBPESQ = New ADODB.Recordset
-        TBPESQ.CursorLocation = 3
+        TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        TBPESQ.Open("Select * from delivery where pago = 'Nao'", Conexao, 2, 3)
+        TBPESQ.Open("Select * from delivery where pago = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         If TBPESQ.RecordCount > 0 Or TBPESQ.RecordCount <> vQuantidadeDeliveryAberto Then
@@ -171,8 +171,8 @@ Partial Public Class frm_cad_caixa
 
                 Fechar_Recordset(TB)
                 TB = New ADODB.Recordset
-                TB.CursorLocation = 3
-                TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+                TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+                TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 ' Tiles drawn here show the plain table image whatever the observacao and retira
                 ' values are, and "x" gets the white style.
@@ -326,8 +326,8 @@ Partial Public Class frm_cad_caixa
 
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("select * from cliente where id_cliente = '" & Texto_Sql(lbl.Name) & "'", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("select * from cliente where id_cliente = '" & Texto_Sql(lbl.Name) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             MsgBox("Nome do cliente")
@@ -464,9 +464,9 @@ Partial Public Class frm_cad_caixa
             Timer1.Enabled = True
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-            TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, 2, 3)
+            TB.Open("Select * from mesa where mesa_aberta = 'Sim'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' When no table is open, Carregar_Mesa_Aberta_1 leaves the panel alone. Clearing it
             ' here removes tiles for tables just closed, and the reload after it brings back
@@ -572,10 +572,10 @@ Partial Public Class frm_cad_caixa
         wMesaExc = txt_comanda.Text
 
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
 
-        TB.Open("Select * from comanda_b_temp where id_interno = '" & CInt(vItemAExcluir) & "'", Conexao, 2, 3)
+        TB.Open("Select * from comanda_b_temp where id_interno = '" & CInt(vItemAExcluir) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ' The exclusion record is written only if the item exists, but the delete below runs in
         ' every case.

@@ -34,7 +34,7 @@ Partial Public Class frm_cad_caixa
             TBPESQ2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Backslashes are doubled because MySQL treats them as escapes inside string literals,
             ' and single quotes are doubled so the id stays inside its quoted literal.
-            TBPESQ2.Open("Select * from caixa_af where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+            TBPESQ2.Open("Select * from caixa_af where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' With no opening row for this closing, rows A6 and B6 stay blank.
             If TBPESQ2.RecordCount > 0 Then
                 TBPESQ2.MoveFirst()
@@ -129,7 +129,7 @@ Partial Public Class frm_cad_caixa
             TB_CAIXA.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Each row of caixa for this closing may hold a withdrawal, and only rows with a
             ' positive valor_sangria are listed.
-            TB_CAIXA.Open("Select * from caixa where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+            TB_CAIXA.Open("Select * from caixa where id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB_CAIXA.RecordCount > 0 Then
                 TB_CAIXA.MoveFirst()
                 .Range("A" & vLinhaID).Value = "SANGRIAS EFETUADAS"
@@ -157,13 +157,13 @@ Partial Public Class frm_cad_caixa
                 vLinhaID += 1
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open("Select * from usuario", Conexao, 2, 3)
+                TB.Open("Select * from usuario", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount > 0 Then
                     TB.MoveFirst()
                     Do While TB.EOF = False
                         TBPESQ = New ADODB.Recordset
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TBPESQ.Open("Select * from comanda_b_temp where id_usuario = '" & Replace(Replace(TB.Fields("id_usuario").Value & "", "\", "\\"), "'", "''") & "' and id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+                        TBPESQ.Open("Select * from comanda_b_temp where id_usuario = '" & Replace(Replace(TB.Fields("id_usuario").Value & "", "\", "\\"), "'", "''") & "' and id_caixa = '" & Replace(Replace(lbl_prox_caixa.Text, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         ' This is reset per user so sums don't carry over from the previous
                         ' waiter.
                         vSoma_Valor = 0
@@ -197,7 +197,7 @@ Partial Public Class frm_cad_caixa
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' This query and the product queries below filter by vCODIGOCAIXA rather than the
             ' label text used above.
-            TBPESQ.Open("Select * from itens_excluidos where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+            TBPESQ.Open("Select * from itens_excluidos where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' This only flags that deleted items exist. They are listed further down only when
             ' vImprimirItensCancelados is "Sim".
             If TBPESQ.RecordCount > 0 Then
@@ -218,7 +218,7 @@ Partial Public Class frm_cad_caixa
 
             TBPESQ = New ADODB.Recordset
             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPESQ.Open("Select * from comanda_b_temp where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "' order by id_produto", Conexao, 2, 3)
+            TBPESQ.Open("Select * from comanda_b_temp where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "' order by id_produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' These are local and start at 0 on every call.
             Dim SRef4 As Double '=========== SOMA 4 DIGITOS
             Dim SRef5 As Double '=========== SOMA + DE 4 DIGITOS
@@ -271,7 +271,7 @@ Partial Public Class frm_cad_caixa
             If vImprimirItensCancelados = "Sim" Then '======= ITENS CANCELADOS
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TBPESQ.Open("Select * from itens_excluidos where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+                TBPESQ.Open("Select * from itens_excluidos where id_caixa = '" & Replace(Replace(vCODIGOCAIXA, "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
                     .Range(A & vLinhaID).Value = "***** ITENS EXCLUÍDOS *****"

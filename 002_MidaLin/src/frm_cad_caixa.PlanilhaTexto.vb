@@ -95,7 +95,7 @@ Partial Public Class frm_cad_caixa
 
         TB_CAIXA = New ADODB.Recordset : TB_CAIXA.CursorLocation = CursorLocationEnum.adUseClient
         ' CriarComando sends every value as text, so id_caixa is compared as a string.
-        TB_CAIXA.Open(CriarComando("Select * from caixa where id_caixa = ?", lbl_prox_caixa.Text), , 3, 3)
+        TB_CAIXA.Open(CriarComando("Select * from caixa where id_caixa = ?", lbl_prox_caixa.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB_CAIXA.RecordCount > 0 Then
             TB_CAIXA.MoveFirst()
 
@@ -117,13 +117,13 @@ Partial Public Class frm_cad_caixa
             arq.WriteLine("RESUMO DOS GARCONS")
 
             TB = New ADODB.Recordset : TB.CursorLocation = CursorLocationEnum.adUseClient
-            TB.Open("Select * from usuario", Conexao, 3, 3)
+            TB.Open("Select * from usuario", Conexao, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
 
                 While TB.EOF = False
                     TBPESQ = New ADODB.Recordset : TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
-                    TBPESQ.Open(CriarComando("Select * from comanda_b_temp where id_usuario = ? and id_caixa = ?", TB.Fields("id_usuario").Value, lbl_prox_caixa.Text), , 3, 3)
+                    TBPESQ.Open(CriarComando("Select * from comanda_b_temp where id_usuario = ? and id_caixa = ?", TB.Fields("id_usuario").Value, lbl_prox_caixa.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     ' The sum is reset for each user, and a waiter appears only when the total is
                     ' above zero.
                     vSoma_Valor = 0
@@ -152,7 +152,7 @@ Partial Public Class frm_cad_caixa
         ' Pesquisa se existir comandas canceladas
         arq.WriteLine("RESUMO DOS PRODUTOS")
         TBPESQ = New ADODB.Recordset : TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
-        TBPESQ.Open(CriarComando("Select * from itens_excluidos where id_caixa = ?", vCODIGOCAIXA), , 3, 3)
+        TBPESQ.Open(CriarComando("Select * from itens_excluidos where id_caixa = ?", vCODIGOCAIXA), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
         ' This only flags that deleted items exist. The detailed list is written later, and only
         ' when vImprimirItensCancelados is "Sim".
         If TBPESQ.RecordCount > 0 Then
@@ -171,7 +171,7 @@ Partial Public Class frm_cad_caixa
             TBPESQ = New ADODB.Recordset : TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
             ' The ordering is required because grouping compares each row with the next one.
             ' Unsorted rows would split a product over several lines.
-            TBPESQ.Open(CriarComando("Select * from comanda_b_temp where id_caixa = ? order by id_produto", vCODIGOCAIXA), , 3, 3)
+            TBPESQ.Open(CriarComando("Select * from comanda_b_temp where id_caixa = ? order by id_produto", vCODIGOCAIXA), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
 
@@ -235,7 +235,7 @@ Partial Public Class frm_cad_caixa
         ' Pesquisa se existir comandas canceladas
         If vImprimirItensCancelados = "Sim" Then
             TBPESQ = New ADODB.Recordset : TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
-            TBPESQ.Open(CriarComando("Select * from itens_excluidos where id_caixa = ?", vCODIGOCAIXA), , 3, 3)
+            TBPESQ.Open(CriarComando("Select * from itens_excluidos where id_caixa = ?", vCODIGOCAIXA), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
 

@@ -12,7 +12,7 @@ Public Class frm_cad_caixa_juncao
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' A client-side cursor is used so that RecordCount holds the real row count. A
                 ' server-side cursor can report -1, and the zero test below would then pass.
-                TB.Open(Comando("Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_mesa_origem.Text), , 3, 3)
+                TB.Open(Comando("Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_mesa_origem.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 'fim da pesquisa
                 If TB.RecordCount = 0 Then
                     MsgBox("Não existe itens nesta mesa para serem transferidos.", MsgBoxStyle.Information, "Informação.")
@@ -23,7 +23,7 @@ Public Class frm_cad_caixa_juncao
                 'VERIFICA SE É POSSIVEL FAZER A JUNÇÃO
                 TB = New ADODB.Recordset
                 TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB.Open(Comando("Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_mesa_destino.Text), , 3, 3)
+                TB.Open(Comando("Select * from comanda_b_temp where id_referencia = ? and pago = 'Nao'", txt_mesa_destino.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Unpaid items already on the destination mean a merge. No and Cancel both abandon
                 ' the merge, and the form still closes below.
                 If TB.RecordCount > 0 Then
@@ -31,7 +31,7 @@ Public Class frm_cad_caixa_juncao
                     If vPergunta = vbYes Then
                         TBPESQ = New ADODB.Recordset
                         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TBPESQ.Open(Comando("Select * from mesa where id_mesa = ?", txt_mesa_origem.Text), , 3, 3)
+                        TBPESQ.Open(Comando("Select * from mesa where id_mesa = ?", txt_mesa_origem.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TBPESQ.RecordCount > 0 Then
                             TBPESQ.MoveFirst()
                             Dim vmesa As String = ""
@@ -71,7 +71,7 @@ Public Class frm_cad_caixa_juncao
                 Else
                     TBPESQ = New ADODB.Recordset
                     TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TBPESQ.Open(Comando("Select * from mesa where id_mesa = ?", txt_mesa_origem.Text), , 3, 3)
+                    TBPESQ.Open(Comando("Select * from mesa where id_mesa = ?", txt_mesa_origem.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
                         ' From here to the end of the handler, any runtime error is skipped and

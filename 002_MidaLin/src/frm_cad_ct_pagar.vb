@@ -307,8 +307,7 @@ Public Class frm_cad_ct_pagar
     Private Sub Rotina_Excluir_CtPagar()
         If Not (txt_titulo.Text = "") And Not (txt_parcela.Text = "") And Not (txt_id_fornecedor.Text = "") Then
             vPergunta = MsgBox("Deseja realmente excluir?", vbCritical + vbYesNo, "Erro.")
-            ' 6 is the Yes answer of the Yes/No box.
-            If vPergunta = 6 Then
+            If vPergunta = vbYes Then
                 Call Criar_Comando("delete from contas_pagar where id_titulo = ? and id_parcela = ? and id_fornecedor = ?", txt_titulo.Text, txt_parcela.Text, txt_id_fornecedor.Text).Execute()
                 Call Limpar_Form_CtPag()
                 txt_titulo.Focus()

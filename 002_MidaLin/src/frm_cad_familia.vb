@@ -60,9 +60,9 @@ Public Class frm_cad_familia
             ' checkbox.
             If vWelrizaHabilitado = "1" Then
                 TBK = New ADODB.Recordset
-                ' A client-side cursor (3) makes RecordCount return the real row count, which the
+                ' A client-side cursor makes RecordCount return the real row count, which the
                 ' test below relies on.
-                TBK.CursorLocation = 3
+                TBK.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 TBK.Open("Select * from familia where id_restaurante = '" & SqlTexto(vCodigoEmpresa) & "' and id_familia = '" & SqlTexto(txt_id_familia.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 If TBK.RecordCount = 0 Then ''se nao achar, insere
@@ -114,18 +114,18 @@ Public Class frm_cad_familia
 
     Private Sub Rotina_Salvar_Familia()
         If cmb_aparecer_APP.Text = "" Then
-            MsgBox("Informe se esta familia deverá aparecer no APP.", 16, "Erro.")
+            MsgBox("Informe se esta familia deverá aparecer no APP.", MsgBoxStyle.Critical, "Erro.")
             cmb_aparecer_APP.Focus()
             Exit Sub
         End If
         If txt_descricao.Text = "" Then
-            MsgBox("Informe a descrição da familia.", 16, "Erro.")
+            MsgBox("Informe a descrição da familia.", MsgBoxStyle.Critical, "Erro.")
             txt_descricao.Focus()
             Exit Sub
         End If
         If txt_id_familia.Text = "" Then ''inclusao
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from familia order by id_familia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then ''se houver registros, buscar o ultimo
                 TB.MoveLast()
@@ -144,7 +144,7 @@ Public Class frm_cad_familia
             If chk_cadastrar_produto_welriza.Checked = True Then Call SalvarFamiliaWelriza()
         Else ''alteracao
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from familia where id_familia = '" & SqlTexto(txt_id_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount = 0 Then
                 Call Salvar_Familia()
@@ -174,7 +174,7 @@ Public Class frm_cad_familia
             txt_id_familia.Text = txt_id_familia.Text.PadLeft(6, "0")
 
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             TB.Open("Select * from familia where id_familia = '" & SqlTexto(txt_id_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()

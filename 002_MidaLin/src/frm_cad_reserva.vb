@@ -15,8 +15,8 @@ Public Class frm_cad_reserva
 
         TBPESQ = New ADODB.Recordset
         ' A client-side cursor is used so that RecordCount holds the real row count.
-        TBPESQ.CursorLocation = 3
-        TBPESQ.Open("Select * from empresa", Conexao, 2, 4)
+        TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         ' Only the first company row is used. If the table is empty, the slip prints without a
         ' business name.
         If TBPESQ.RecordCount > 0 Then

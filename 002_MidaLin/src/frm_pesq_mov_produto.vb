@@ -29,7 +29,7 @@ Public Class frm_pesq_mov_produto
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Both combos get the same list, sorted by description. The search filters on a
         ' description range, so this order matches the range the user picks.
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -64,13 +64,13 @@ Public Class frm_pesq_mov_produto
             If cmb_status.Text = "Todos" Then
                 ' Both the product range and the date range are inclusive. Descriptions are
                 ' compared as strings. Dates are sent as yyyy/MM/dd text.
-                TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "' and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' order by descricao_produto", Conexao, 2, 3)
+                TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "' and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' order by descricao_produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Else
                 If cmb_status.Text = "Entrada" Then
-                    TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "'  and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' and tipo_movimento = 'E' order by descricao_produto", Conexao, 2, 3)
+                    TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "'  and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' and tipo_movimento = 'E' order by descricao_produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 Else
                     If cmb_status.Text = "Saída" Then
-                        TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "'  and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' and tipo_movimento = 'S' order by descricao_produto", Conexao, 2, 3)
+                        TB.Open("Select * from kardex where descricao_produto >= '" & Texto_Sql(cmb_produto_inicial.Text) & "' and  descricao_produto <= '" & Texto_Sql(cmb_produto_final.Text) & "'  and data >= '" & Format$(dt_data_inicial.Value, "yyyy/MM/dd") & "' and data <= '" & Format$(dt_data_final.Value, "yyyy/MM/dd") & "' and tipo_movimento = 'S' order by descricao_produto", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     End If
                 End If
             End If
@@ -141,7 +141,7 @@ Falha_Pesquisa:
         TBPESQ = New ADODB.Recordset()
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only the first empresa row supplies the trade name.
-        TBPESQ.Open("Select * from empresa", Conexao, 2, 4)
+        TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
             e.Graphics.DrawString(TBPESQ.Fields("nome_fantasia").Value, fonte, Brushes.Black, 0, 0, New StringFormat)

@@ -34,7 +34,7 @@ Public Class frm_pesq_nf_entrada_produto
         ' Appending an empty string turns a Nothing value into an empty text parameter.
         cmd.Parameters.Append(cmd.CreateParameter("numero_nf", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, vPesquisa & ""))
         cmd.Parameters.Append(cmd.CreateParameter("id_fornecedor", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, vPesquisa1 & ""))
-        TB.Open(cmd, , 3, 3)
+        TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst

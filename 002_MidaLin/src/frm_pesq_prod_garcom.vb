@@ -26,7 +26,7 @@ Public Class frm_pesq_prod_garcom
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Only the first empresa row supplies the heading.
-        TBPESQ.Open("Select * from empresa", Conexao, 2, 4)
+        TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
             e.Graphics.DrawString(TBPESQ.Fields("razao_social").value, vfont, Brushes.Black, 3, 5, New StringFormat())
@@ -106,7 +106,7 @@ Public Class frm_pesq_prod_garcom
 
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TBPESQ.Open("Select * from comanda_b " + "where id_usuario = " + "'" + TextoSql(vPesquisa) + "'", Conexao, 2, 3)
+        TBPESQ.Open("Select * from comanda_b " + "where id_usuario = " + "'" + TextoSql(vPesquisa) + "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         vSoma_Quantidade = 0
         vSoma_Valor = 0
@@ -136,7 +136,7 @@ Public Class frm_pesq_prod_garcom
                     linha8.Cells(4).Value = Format(TBPESQ.Fields("quantidade").value, "##0.00").ToString
                     TBPESQ1 = New ADODB.Recordset
                     TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TBPESQ1.Open("Select * from produto " + "where id_produto = " + "'" + TextoSql(TBPESQ.Fields("id_produto").value) + "'", Conexao, 2, 3)
+                    TBPESQ1.Open("Select * from produto " + "where id_produto = " + "'" + TextoSql(TBPESQ.Fields("id_produto").value) + "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ1.RecordCount > 0 Then
                         TBPESQ1.MoveFirst()
                         ' Cost is quantity times the product's unit cost, for example 3 × 4.5 =
@@ -163,7 +163,7 @@ Public Class frm_pesq_prod_garcom
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Advances are expense rows whose id_despesa equals the same id used for
         ' comanda_b.id_usuario and whose tipo_despesa is 'fu'.
-        TBPESQ.Open("Select * from movimento_despesa " + "where id_despesa = " + "'" + TextoSql(vPesquisa) + "' and tipo_despesa = 'fu'", Conexao, 2, 3)
+        TBPESQ.Open("Select * from movimento_despesa " + "where id_despesa = " + "'" + TextoSql(vPesquisa) + "' and tipo_despesa = 'fu'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
 
         vSoma_Quantidade = 0

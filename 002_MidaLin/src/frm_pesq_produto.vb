@@ -75,10 +75,9 @@ Public Class frm_pesq_produto
     End Sub
     Private Sub Carregar_Familia()
         TB = New ADODB.Recordset
-        ' 3 is a client-side cursor, so RecordCount holds the real row count. The 2, 3 arguments
-        ' open a dynamic cursor with optimistic locking.
-        TB.CursorLocation = 3
-        TB.Open("Select * from familia order by descricao_familia", Conexao, 2, 3)
+        ' A client-side cursor, so RecordCount holds the real row count.
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from familia order by descricao_familia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -92,8 +91,8 @@ Public Class frm_pesq_produto
         Dim itemGer As DataGridViewRow
         dbg_pesq_produto.Rows.Clear()
         TB = New ADODB.Recordset
-        TB.CursorLocation = 3
-        TB.Open("Select * from produto order by descricao", Conexao, 2, 3)
+        TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
+        TB.Open("Select * from produto order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
@@ -148,10 +147,10 @@ Public Class frm_pesq_produto
             Dim itemGer As DataGridViewRow
             dbg_pesq_produto.Rows.Clear()
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Lists every product whose description sorts at or after the typed text, not only the
             ' ones that contain it. An empty box leaves the grid as it is.
-            TB.Open("Select * from produto where descricao >= '" & Texto_Sql(txt_pesquisa_produto.Text) & "' order by descricao", Conexao, 2, 3)
+            TB.Open("Select * from produto where descricao >= '" & Texto_Sql(txt_pesquisa_produto.Text) & "' order by descricao", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 Do While Not TB.EOF
                     itemGer = New DataGridViewRow
@@ -212,9 +211,9 @@ Public Class frm_pesq_produto
     Private Sub cmb_familia_LostFocus(sender As Object, e As EventArgs) Handles cmb_familia.LostFocus
         If cmb_familia.Text <> "" Then
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Needs an exact match on the group name. With no match the code box is cleared.
-            TB.Open("Select * from familia where descricao_familia = '" & Texto_Sql(cmb_familia.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from familia where descricao_familia = '" & Texto_Sql(cmb_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 txt_familia.Text = TB.Fields("id_familia").Value
@@ -230,10 +229,10 @@ Public Class frm_pesq_produto
         If cmb_familia.Text <> "" Then
             dbg_pesq_produto.Rows.Clear()
             TB = New ADODB.Recordset
-            TB.CursorLocation = 3
+            TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
             ' Filters by txt_familia, which is filled when the combo loses focus. Clicking this
             ' button takes focus from the combo, so that update runs before this one.
-            TB.Open("Select * from produto where id_familia = '" & Texto_Sql(txt_familia.Text) & "'", Conexao, 2, 3)
+            TB.Open("Select * from produto where id_familia = '" & Texto_Sql(txt_familia.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 Do While Not TB.EOF
                     itemGer = New DataGridViewRow

@@ -4,8 +4,8 @@ Module mod_Imprimir_SAT
     Sub IMPRIMIR_SAT1()
         vARQUIVOCUPOM = ""
         TB2 = New ADODB.Recordset
-        TB2.CursorLocation = 3 'adUseClient
-        TB2.Open("Select * from empresa", Conexao, 2, 3)
+        TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient 'adUseClient
+        TB2.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         TB2.MoveFirst()
         vPROX_CUPOM = TB2.Fields("prox_cupom").Value
         ' PadLeft only adds zeros and never cuts. For example "42" becomes "000042" and the file
@@ -33,12 +33,12 @@ Module mod_Imprimir_SAT
         ' Add item
         For i As Integer = 0 To frm_cad_caixa.dbg_itens.RowCount - 1
             TBPESQ = New ADODB.Recordset
-            TBPESQ.CursorLocation = 3 'adUseClient
+            TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient 'adUseClient
             Dim cmdProduto As New ADODB.Command
             cmdProduto.ActiveConnection = Conexao
             cmdProduto.CommandText = "Select * from produto where id_produto = ?"
             cmdProduto.Parameters.Append(cmdProduto.CreateParameter("id_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, "" & frm_cad_caixa.dbg_itens.Rows(i).Cells(9).Value))
-            TBPESQ.Open(cmdProduto, , 2, 3)
+            TBPESQ.Open(cmdProduto, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' A grid row whose id is not in produto is left out of the receipt.
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
@@ -46,12 +46,12 @@ Module mod_Imprimir_SAT
                 ' over. If there is no tbl_ncm row it stays 0.
                 vVALOR_APROX_PRODUTO = 0
                 TBPESQ1 = New ADODB.Recordset
-                TBPESQ1.CursorLocation = 3 'adUseClient
+                TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient 'adUseClient
                 Dim cmdNcm As New ADODB.Command
                 cmdNcm.ActiveConnection = Conexao
                 cmdNcm.CommandText = "Select * from tbl_ncm where ncm = ?"
                 cmdNcm.Parameters.Append(cmdNcm.CreateParameter("ncm", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, "" & TBPESQ.Fields("ncm").Value))
-                TBPESQ1.Open(cmdNcm, , 2, 3)
+                TBPESQ1.Open(cmdNcm, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TBPESQ1.RecordCount > 0 Then
                     TBPESQ1.MoveFirst()
                     ' The rate is the federal and state percentages added together, for example

@@ -83,8 +83,7 @@ Module mod_abrir_mysql
             Debug.Print(Replace(MyConex.STRCom, "PWD=" & MyConex.Senha & ";", "PWD=***;"))
         End With
 
-        ' In ADO, a State of 1 means the connection is open.
-        If Conexao.State = 1 Then
+        If Conexao.State = ADODB.ObjectStateEnum.adStateOpen Then
             MyConex.bConex = True
             Conexao_Mysql = True
             MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & _
@@ -132,7 +131,7 @@ Erro_:
             Debug.Print(Replace(MyConex.STRCom1, "PWD=" & MyConex.Senha1 & ";", "PWD=***;"))
         End With
 
-        If Conexao1.State = 1 Then
+        If Conexao1.State = ADODB.ObjectStateEnum.adStateOpen Then
             MyConex.bConex1 = True
             Conexao_Mysql1 = True
             MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & _
@@ -178,7 +177,7 @@ Erro_:
             Debug.Print(Replace(MyConex.STRComK, "PWD=" & MyConex.SenhaK & ";", "PWD=***;"))
         End With
 
-        If ConexaoK.State = 1 Then
+        If ConexaoK.State = ADODB.ObjectStateEnum.adStateOpen Then
             MyConex.bConexK = True
             Conexao_MysqlK = True
             MyConex.MensConex = "Conectado com Sucesso ao Server: MySQL  Banco :" & _

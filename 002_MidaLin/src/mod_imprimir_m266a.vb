@@ -4,7 +4,7 @@ Module mod_imprimir_m266a
         ' Each printer call overwrites iREtorno, so only the last call's return survives.
         iREtorno = InterfaceEpson.EPSON_Serial_Abrir_Porta(115200, 1)
         TBPESQ = New ADODB.Recordset
-        TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ.Open("Select * from empresa", Conexao, 2, 3)
+        TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Only the first company row is used. With an empty table no receipt is opened here.
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
@@ -33,12 +33,12 @@ Module mod_imprimir_m266a
             TBPESQ = New ADODB.Recordset
             ' Backslashes and single quotes are doubled so the value stays inside the SQL literal,
             ' e.g. O'B becomes O''B. Appending "" turns Nothing into an empty string.
-            TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ.Open("Select * from produto where id_produto = '" & Replace(Replace(frm_cad_caixa.dbg_itens.Rows(iA).Cells(9).Value & "", "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+            TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ.Open("Select * from produto where id_produto = '" & Replace(Replace(frm_cad_caixa.dbg_itens.Rows(iA).Cells(9).Value & "", "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             ' Rows whose product is not found are neither sold nor added to the tax total.
             If TBPESQ.RecordCount > 0 Then
                 TBPESQ.MoveFirst()
                 TBPESQ1 = New ADODB.Recordset
-                TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ1.Open("Select * from tbl_ncm where ncm = '" & Replace(Replace(TBPESQ.Fields("ncm").Value & "", "\", "\\"), "'", "''") & "'", Conexao, 2, 3)
+                TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient : TBPESQ1.Open("Select * from tbl_ncm where ncm = '" & Replace(Replace(TBPESQ.Fields("ncm").Value & "", "\", "\\"), "'", "''") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 ' Reset per item, so a failed read under Resume Next yields 0 instead of the
                 ' previous item's value.
                 vValor_Aprox_Produto = 0

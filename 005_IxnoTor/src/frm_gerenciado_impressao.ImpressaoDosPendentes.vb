@@ -42,7 +42,7 @@ Partial Public Class frm_gerenciado_impressao
         ' on that to skip empty results.
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' Blocked tables are left out here, unlike in Imprimir_Separar_Por_Impressora.
-        TB.Open("Select * from mesa where mesa_aberta = '" & "Sim" & "' and comanda_bloqueada = '" & "Nao" & "'", Conexao, 2, 3)
+        TB.Open("Select * from mesa where mesa_aberta = '" & "Sim" & "' and comanda_bloqueada = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()
@@ -84,7 +84,7 @@ Partial Public Class frm_gerenciado_impressao
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                 ' The printer list is re-read for every table, so each table is checked against
                 ' every configured printer.
-                TB1.Open("Select * from impressora", Conexao, 2, 3)
+                TB1.Open("Select * from impressora", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB1.RecordCount > 0 Then
 
                     TB1.MoveFirst()
@@ -98,7 +98,7 @@ Partial Public Class frm_gerenciado_impressao
                         ' Pending items are split by product family. Each family with unprinted
                         ' rows for this table and printer gets its own Print call. Rows whose
                         ' id_familia is not in familia are never matched in this pass.
-                        TB2.Open("Select * from familia", Conexao, 2, 3)
+                        TB2.Open("Select * from familia", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         If TB2.RecordCount > 0 Then
 
                             TB2.MoveFirst()
@@ -107,7 +107,7 @@ Partial Public Class frm_gerenciado_impressao
 
                                 TB3 = New ADODB.Recordset
                                 TB3.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                                TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and id_familia = '" & Escapar_Sql(TB2.Fields("id_familia").Value) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, 2, 3)
+                                TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and id_familia = '" & Escapar_Sql(TB2.Fields("id_familia").Value) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                 If TB3.RecordCount > 0 Then
 
@@ -120,11 +120,11 @@ Partial Public Class frm_gerenciado_impressao
 
                                     If TB3.Fields("pedido_app").Value = "S" Then
 
-                                        TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                                        TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                     Else
 
-                                        TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                                        TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                                     End If
 
@@ -213,7 +213,7 @@ Partial Public Class frm_gerenciado_impressao
         ' TB is reused for the delivery pass once the table pass has fully finished.
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from delivery where status_acompanhamento = '" & "Aberto" & "'", Conexao, 2, 3)
+        TB.Open("Select * from delivery where status_acompanhamento = '" & "Aberto" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()
@@ -228,7 +228,7 @@ Partial Public Class frm_gerenciado_impressao
 
                 TB1 = New ADODB.Recordset
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB1.Open("Select * from impressora", Conexao, 2, 3)
+                TB1.Open("Select * from impressora", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB1.RecordCount > 0 Then
 
                     TB1.MoveFirst()
@@ -241,7 +241,7 @@ Partial Public Class frm_gerenciado_impressao
                         TB3.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                         ' Delivery tickets are not split by family. One Print covers every pending
                         ' item for this phone and printer.
-                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, 2, 3)
+                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         If TB3.RecordCount > 0 Then
 
@@ -252,7 +252,7 @@ Partial Public Class frm_gerenciado_impressao
 
                             ' When no user matches, the same placeholder as the table pass is
                             ' used for vCodigoGarcom and vNomeGarcom.
-                            TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                            TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                             If TBPESQ.RecordCount > 0 Then
 
@@ -333,7 +333,7 @@ Partial Public Class frm_gerenciado_impressao
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         ' All open tables are included here, blocked or not.
-        TB.Open("Select * from mesa where mesa_aberta = '" & "Sim" & "'", Conexao, 2, 3)
+        TB.Open("Select * from mesa where mesa_aberta = '" & "Sim" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             TB.MoveFirst()
@@ -381,7 +381,7 @@ Partial Public Class frm_gerenciado_impressao
 
                 TB1 = New ADODB.Recordset
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB1.Open("Select * from impressora", Conexao, 2, 3)
+                TB1.Open("Select * from impressora", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB1.RecordCount > 0 Then
 
                     TB1.MoveFirst()
@@ -392,7 +392,7 @@ Partial Public Class frm_gerenciado_impressao
 
                         TB3 = New ADODB.Recordset
                         TB3.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, 2, 3)
+                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         If TB3.RecordCount > 0 Then
 
@@ -403,11 +403,11 @@ Partial Public Class frm_gerenciado_impressao
 
                             If TB3.Fields("pedido_app").Value = "S" Then
 
-                                TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                                TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                             Else
 
-                                TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                                TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                             End If
 
@@ -499,7 +499,7 @@ Partial Public Class frm_gerenciado_impressao
 
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from delivery where status_acompanhamento = '" & "Aberto" & "'", Conexao, 2, 3)
+        TB.Open("Select * from delivery where status_acompanhamento = '" & "Aberto" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
 
             ' The client name is cleared once for the whole delivery pass and is not set per
@@ -527,7 +527,7 @@ Partial Public Class frm_gerenciado_impressao
 
                 TB1 = New ADODB.Recordset
                 TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                TB1.Open("Select * from impressora", Conexao, 2, 3)
+                TB1.Open("Select * from impressora", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 If TB1.RecordCount > 0 Then
 
                     TB1.MoveFirst()
@@ -538,7 +538,7 @@ Partial Public Class frm_gerenciado_impressao
 
                         TB3 = New ADODB.Recordset
                         TB3.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, 2, 3)
+                        TB3.Open("Select * from comanda_b_temp where id_referencia = '" & Escapar_Sql(vCODIGO_REFERENCIA) & "' and porta_saida = '" & Escapar_Sql(vCODIGO_IMPRESSORA) & "' and impresso = '" & "Nao" & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                         If TB3.RecordCount > 0 Then
 
@@ -547,7 +547,7 @@ Partial Public Class frm_gerenciado_impressao
                             TBPESQ = New ADODB.Recordset
                             TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-                            TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, 2, 3)
+                            TBPESQ.Open("Select * from usuario where id_usuario = '" & Escapar_Sql(TB3.Fields("id_usuario").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                             If TBPESQ.RecordCount > 0 Then
 

@@ -57,7 +57,7 @@ Partial Public Class frm_gerenciado_impressao
             ' A client cursor makes RecordCount a real count rather than -1.
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-            TB.Open("Select * from empresa", Conexao, 2, 3)
+            TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Only the first empresa row is used. With no rows, the settings keep their prior
             ' values.

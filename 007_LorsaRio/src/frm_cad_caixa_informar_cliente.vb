@@ -37,7 +37,7 @@ Public Class frm_cad_caixa_informar_cliente
             Cmd.CommandText = "Select * from cliente where id_cliente = ?"
             Cmd.Parameters.Append(Cmd.CreateParameter("id_cliente", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 6, txt_id_cliente.Text))
 
-            TB.Open(Cmd, , 3, 3)
+            TB.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
             If TB.RecordCount > 0 Then
 

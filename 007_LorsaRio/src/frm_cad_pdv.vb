@@ -53,7 +53,7 @@ Public Class frm_cad_pdv
         Try
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TB.Open("Select * from empresa", Conexao, 2, 3)
+            TB.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 vRazao_Social_Emitente = TB.Fields("razao_social").Value & ""
@@ -82,7 +82,7 @@ Public Class frm_cad_pdv
         vTurno = ""
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open("Select * from caixa_af where status = 'Aberto' order by id_caixa", Conexao, 2, 3)
+        TB.Open("Select * from caixa_af where status = 'Aberto' order by id_caixa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveLast()
             vCodigoCaixa = TB.Fields("id_caixa").Value & ""
@@ -132,7 +132,7 @@ Public Class frm_cad_pdv
         txt_id_produto.Text = txt_id_produto.Text.PadLeft(6, "0")
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open(Comando("Select * from produto where id_produto = ? or codigo_barras = ?", txt_id_produto.Text, txt_id_produto.Text), , 2, 3)
+        TB.Open(Comando("Select * from produto where id_produto = ? or codigo_barras = ?", txt_id_produto.Text, txt_id_produto.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             If TB.Fields("produto_ativo").Value & "" = "Sim" Then
@@ -270,7 +270,7 @@ Public Class frm_cad_pdv
         End If
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open(Comando("Select * from mesa where id_mesa = ?", txt_id_comanda.Text), , 2, 3)
+        TB.Open(Comando("Select * from mesa where id_mesa = ?", txt_id_comanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount = 0 Then
             MsgBox("Comanda/Mesa não encontrada", MsgBoxStyle.Information, "Informação.")
             txt_id_comanda.Enabled = True
@@ -298,7 +298,7 @@ Public Class frm_cad_pdv
     Public Sub Gerar_Numero_Sequencial_Comanda()
         TB1 = New ADODB.Recordset
         TB1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB1.Open("Select * from empresa", Conexao, 2, 3)
+        TB1.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB1.RecordCount > 0 Then
             TB1.MoveLast()
             txt_id_ncomanda.Text = TB1.Fields("proxima_comanda").Value
@@ -375,13 +375,13 @@ Public Class frm_cad_pdv
     Private Sub Baixar_Estoque()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-        TB.Open(Comando("Select * from comanda_b where id_comanda = ? and baixa_estoque = 'Nao'", txt_id_ncomanda.Text), , 2, 3)
+        TB.Open(Comando("Select * from comanda_b where id_comanda = ? and baixa_estoque = 'Nao'", txt_id_ncomanda.Text), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Do While TB.EOF = False
             Comando("update produto set quantidade_estoque = quantidade_estoque - ? where id_produto = ?", Replace(CDbl(TB.Fields("quantidade").Value), ",", "."), TB.Fields("id_produto").Value).Execute()
 
             TBPesq = New ADODB.Recordset
             TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            TBPesq.Open(Comando("Select * from composicao_produto where id_produto = ?", TB.Fields("id_produto").Value), , 2, 3)
+            TBPesq.Open(Comando("Select * from composicao_produto where id_produto = ?", TB.Fields("id_produto").Value), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Do While TBPesq.EOF = False
                 Comando("update produto set quantidade_estoque = quantidade_estoque - ? where id_produto = ?", Replace(CDbl(TBPesq.Fields("quantidade").Value) * CDbl(TB.Fields("quantidade").Value), ",", "."), TBPesq.Fields("id_produto_comp").Value).Execute()
                 TBPesq.MoveNext()

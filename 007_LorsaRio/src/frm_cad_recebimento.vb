@@ -182,14 +182,14 @@ Public Class frm_cad_recebimento
             ' Without an order id, TB stays closed, and the State check below skips the stock
             ' pass.
             If frm_cad_pdv.txt_id_comanda.Text <> "" Then
-                TB.Open("Select * from comanda_b where id_referencia = '" & Sql_Texto(frm_cad_pdv.txt_id_comanda.Text) & "' and baixa_estoque = 'Nao'", Conexao, 2, 3)
+                TB.Open("Select * from comanda_b where id_referencia = '" & Sql_Texto(frm_cad_pdv.txt_id_comanda.Text) & "' and baixa_estoque = 'Nao'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
             If TB.State = ADODB.ObjectStateEnum.adStateOpen AndAlso TB.RecordCount > 0 Then
                 TB.MoveFirst()
                 Do While TB.EOF = False
                     TBPROD = New ADODB.Recordset
                     TBPROD.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TBPROD.Open("Select * from produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, 2, 3)
+                    TBPROD.Open("Select * from produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPROD.RecordCount > 0 Then
                         TBPROD.MoveFirst()
                         ' The product's own stock is read and then written back as a value. For
@@ -202,7 +202,7 @@ Public Class frm_cad_recebimento
 
                     TBPesq = New ADODB.Recordset
                     TBPesq.CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    TBPesq.Open("Select * from composicao_produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, 2, 4)
+                    TBPesq.Open("Select * from composicao_produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
                     If TBPesq.RecordCount > 0 Then
                         TBPesq.MoveFirst()
                         Do While TBPesq.EOF = False
