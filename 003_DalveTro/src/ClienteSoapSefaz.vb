@@ -87,7 +87,7 @@ Namespace NfeAutorizacao
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeAutorizacao4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeAutorizacao4")>
-    Public Class c
+    Public Class NfeAutorizacao
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeAutorizacaoLote(ByVal nfeDadosMsg As XmlNode) As XmlNode

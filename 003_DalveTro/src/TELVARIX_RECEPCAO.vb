@@ -103,7 +103,7 @@ Imports System.Web.Services.Protocols
                                 ' State 41 uses a different generated client. Both branches are
                                 ' otherwise identical and must be changed together.
                                 If CodigoEstado <> 41 Then
-                                    Dim NfeServ As New NfeAutorizacao.c
+                                    Dim NfeServ As New NfeAutorizacao.NfeAutorizacao
                                     xUrlNfeRecepcao = URL.BuscaURL(Convert.ToString(CodigoEstado), CType(Ambiente, Integer), CType(Contigencia, Byte)).UrlNfeRecepcao
 
                                     NfeServ.Url = xUrlNfeRecepcao
