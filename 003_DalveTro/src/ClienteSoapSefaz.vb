@@ -101,7 +101,7 @@ Namespace NfeAutorizacao3
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeAutorizacao4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeAutorizacao4")>
-    Public Class d
+    Public Class NfeAutorizacao
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeAutorizacaoLote(ByVal nfeDadosMsg As XmlNode) As XmlNode

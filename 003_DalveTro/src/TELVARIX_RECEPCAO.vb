@@ -149,7 +149,7 @@ Imports System.Web.Services.Protocols
                                         Me.Retorno.cStat = "999"
                                     End If
                                 Else
-                                    Dim NfeServ As New NfeAutorizacao3.d
+                                    Dim NfeServ As New NfeAutorizacao3.NfeAutorizacao
                                     xUrlNfeRecepcao = URL.BuscaURL(Convert.ToString(CodigoEstado), CType(Ambiente, Integer), CType(Contigencia, Byte)).UrlNfeRecepcao
 
                                     NfeServ.Url = xUrlNfeRecepcao
