@@ -143,7 +143,7 @@ Namespace RecepcaoEvento
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeRecepcaoEvento4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeRecepcaoEvento4")>
-    Public Class j
+    Public Class NfeRecepcaoEvento
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeRecepcaoEvento(ByVal nfeDadosMsg As XmlNode) As XmlNode

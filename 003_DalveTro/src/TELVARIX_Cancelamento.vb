@@ -137,7 +137,7 @@ Public Class TELVARIX_Cancelamento
             TELVARIX_LoteNFe.GerarLoteNfe(PastaArqTemporario + _chaveEvento + "-Eventocan.xml", Util.eLote.LoteCan, PastaArqTemporario, "1.00", SalvarAutorizado_XML_Em, False)
             Dim eXmlEnv As String = Util.XmlToString(TELVARIX_LoteNFe.xSalvarLoteEm)
             Try
-                Dim oWSRecepcao As New RecepcaoEvento.j
+                Dim oWSRecepcao As New RecepcaoEvento.NfeRecepcaoEvento
                 ' The proxy is only applied when an IP is set.
                 If Not (Trim(Me.Proxy.IP) = "") Then
                     DalveTro.Proxy.InicializaServicoProxy(oWSRecepcao, Me.Proxy)
