@@ -160,14 +160,14 @@ Public Class TELVARIX_IMPRESSAO
         ' qrdata variable contains the qr data
         Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
         Dim lenQR As Integer = CInt(qrdata.Length + 3)
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte(lenQR And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte(lenQR And &HFF)
+        ph = CByte(CInt(lenQR >> 8) And &HFF)
         Dim selQRCode As Byte() = {&H1D, &H28, &H6B, &H4, &H0, &H31, &H41, &H32, &H0}
         Dim setQrModule As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H43, &H3}
         Dim setQrErrorLevel As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H45, &H31}
-        Dim saveQRTmp As Byte() = {&H1D, &H28, &H6B, pHAX, pHAX1, &H31, &H50, &H30}
+        Dim saveQRTmp As Byte() = {&H1D, &H28, &H6B, pl, ph, &H31, &H50, &H30}
         Dim printQR As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H51, &H30}
 
         comPort.Write(selQRCode, 0, selQRCode.Length)
@@ -186,11 +186,11 @@ Public Class TELVARIX_IMPRESSAO
         ' qrdata variable contains the qr data
         Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
         Dim lenQR As Integer = CInt(qrdata.Length + 2)
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte(lenQR And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
-        Dim QrCmd As Byte() = {&H1D, &H6B, &H51, &H0, &H8, &H8, &H1, pHAX, pHAX1, &H3, &H5}
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte(lenQR And &HFF)
+        ph = CByte(CInt(lenQR >> 8) And &HFF)
+        Dim QrCmd As Byte() = {&H1D, &H6B, &H51, &H0, &H8, &H8, &H1, pl, ph, &H3, &H5}
 
 
         comPort.Write(QrCmd, 0, QrCmd.Length)
@@ -206,11 +206,11 @@ Public Class TELVARIX_IMPRESSAO
         Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
 
         Dim lenQR As Integer = qrdata.Length
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte((lenQR + 2) And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
-        Dim QrCmd As Byte() = {&H1B, &H81, pHAX, pHAX1, &H3, &H5}
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte((lenQR + 2) And &HFF)
+        ph = CByte(CInt(lenQR >> 8) And &HFF)
+        Dim QrCmd As Byte() = {&H1B, &H81, pl, ph, &H3, &H5}
 
         comPort.Write(QrCmd, 0, QrCmd.Length)
         Dim encoding As New System.Text.ASCIIEncoding()
