@@ -159,11 +159,11 @@ Public Class TELVARIX_IMPRESSAO
     Private Sub QrCodeSweda(tmpStatus As Integer, qrdata As String)
         ' qrdata variable contains the qr data
         Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
-        Dim lenQR As Integer = CInt(qrdata.Length + 3)
+        Dim lenQR As Integer = qrdata.Length + 3
         Dim pl As Byte = 0
         Dim ph As Byte = 0
         pl = CByte(lenQR And &HFF)
-        ph = CByte(CInt(lenQR >> 8) And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
         Dim selQRCode As Byte() = {&H1D, &H28, &H6B, &H4, &H0, &H31, &H41, &H32, &H0}
         Dim setQrModule As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H43, &H3}
         Dim setQrErrorLevel As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H45, &H31}
@@ -185,11 +185,11 @@ Public Class TELVARIX_IMPRESSAO
     Private Sub QrEpson(qrdata As String)
         ' qrdata variable contains the qr data
         Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
-        Dim lenQR As Integer = CInt(qrdata.Length + 2)
+        Dim lenQR As Integer = qrdata.Length + 2
         Dim pl As Byte = 0
         Dim ph As Byte = 0
         pl = CByte(lenQR And &HFF)
-        ph = CByte(CInt(lenQR >> 8) And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
         Dim QrCmd As Byte() = {&H1D, &H6B, &H51, &H0, &H8, &H8, &H1, pl, ph, &H3, &H5}
 
 
@@ -209,7 +209,7 @@ Public Class TELVARIX_IMPRESSAO
         Dim pl As Byte = 0
         Dim ph As Byte = 0
         pl = CByte((lenQR + 2) And &HFF)
-        ph = CByte(CInt(lenQR >> 8) And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
         Dim QrCmd As Byte() = {&H1B, &H81, pl, ph, &H3, &H5}
 
         comPort.Write(QrCmd, 0, QrCmd.Length)
