@@ -274,8 +274,8 @@ Public Class TELVARIX_IMPRESSAO
                 ElseIf (elem.Name = "CFeCanc") Then
                     lem = CType(elem, XmlElement)
                     If (InStr(lem.InnerXml, "chCanc") > 0) Then
-                        tChaveCanc = Mid(CStr(elem.InnerXml), InStr(elem.InnerXml, "chCanc") + 11, 44)
-                        tChave = Mid(CStr(elem.InnerXml), InStr(elem.InnerXml, "id=") + 16, 44)
+                        tChaveCanc = Mid(elem.InnerXml, InStr(elem.InnerXml, "chCanc") + 11, 44)
+                        tChave = Mid(elem.InnerXml, InStr(elem.InnerXml, "id=") + 16, 44)
                     End If
                 End If
             Next
