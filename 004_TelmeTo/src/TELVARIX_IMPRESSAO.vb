@@ -266,14 +266,12 @@ Public Class TELVARIX_IMPRESSAO
 
             Dim elemCanc As XmlNodeList = xDoc.GetElementsByTagName("CFeCanc")
             Dim elem As XmlElement
-            Dim lem As XmlElement
             Dim tChaveCanc As String = ""
             For Each elem In elemCanc
                 If (elem.Name = "infCFe") Then
                     tChave = Mid(elem.InnerXml, InStr(elem.InnerXml, "id") + 11, 44)
                 ElseIf (elem.Name = "CFeCanc") Then
-                    lem = CType(elem, XmlElement)
-                    If (InStr(lem.InnerXml, "chCanc") > 0) Then
+                    If (InStr(elem.InnerXml, "chCanc") > 0) Then
                         tChaveCanc = Mid(elem.InnerXml, InStr(elem.InnerXml, "chCanc") + 11, 44)
                         tChave = Mid(elem.InnerXml, InStr(elem.InnerXml, "id=") + 16, 44)
                     End If
