@@ -160,7 +160,7 @@ Public Class TELVARIX_Cancelamento
                 End Try
                 oWSRecepcao = Nothing
                 oCabec = Nothing
-                eXmlEnv = Convert.ToString(oRetorno.OuterXml)
+                eXmlEnv = oRetorno.OuterXml
                 ' _Retorno is replaced by the parsed reply, so ChaveEvento has to be set after
                 ' this line.
                 _Retorno = Util.RetornoEvento(eXmlEnv)

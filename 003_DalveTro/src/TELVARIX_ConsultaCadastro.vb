@@ -103,7 +103,7 @@
                 ws = Nothing
                 wsHeader3 = Nothing
 
-                Dados = "" : Dados = Convert.ToString(_Retorno.OuterXml)
+                Dados = "" : Dados = _Retorno.OuterXml
 
                 Retorno = Util.LerReciboConsulta(Dados)
 
@@ -146,7 +146,7 @@
                 ws = Nothing
                 wsHeader = Nothing
 
-                Dados = "" : Dados = Convert.ToString(_Retorno.OuterXml)
+                Dados = "" : Dados = _Retorno.OuterXml
 
                 Retorno = Util.LerReciboConsulta(Dados)
 

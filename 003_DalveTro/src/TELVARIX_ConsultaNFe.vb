@@ -88,7 +88,7 @@
                 ws = Nothing
                 wsHeader3 = Nothing
 
-                Dados = Convert.ToString(_Retorno.OuterXml)
+                Dados = _Retorno.OuterXml
 
                 Retorno = Util.RetornoConsulta(Dados)
 
@@ -127,7 +127,7 @@
                 ws = Nothing
                 wsHeader = Nothing
 
-                Dados = Convert.ToString(_Retorno.OuterXml)
+                Dados = _Retorno.OuterXml
 
                 Retorno = Util.RetornoConsulta(Dados)
 

@@ -77,7 +77,7 @@ Imports System.Text
 
 
             Retorno = ""
-            Retorno = Convert.ToString(objRetorno.OuterXml)
+            Retorno = objRetorno.OuterXml
             ' SalvaRetorno is a folder, as in the other services: the invoice is saved as the key
             ' plus "-downNFe.xml" there.
             If Trim(SalvaRetorno) <> "" And Right(SalvaRetorno, 1) <> "\" Then SalvaRetorno &= "\"

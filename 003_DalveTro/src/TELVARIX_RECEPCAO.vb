@@ -130,7 +130,7 @@ Imports System.Web.Services.Protocols
                                     System.Threading.Thread.Sleep(50)
 
 
-                                    LoteNFe = Convert.ToString(xmlRetorno.OuterXml)
+                                    LoteNFe = xmlRetorno.OuterXml
                                     System.Threading.Thread.Sleep(50)
                                     'Grava o Retorno com Numero do Lote
                                     If Trim(LoteNFe & "") <> "" Then
@@ -173,7 +173,7 @@ Imports System.Web.Services.Protocols
                                     System.Threading.Thread.Sleep(50)
 
 
-                                    LoteNFe = Convert.ToString(xmlRetorno.OuterXml)
+                                    LoteNFe = xmlRetorno.OuterXml
                                     System.Threading.Thread.Sleep(50)
                                     'Grava o Retorno com Numero do Lote
                                     If Trim(LoteNFe & "") <> "" Then

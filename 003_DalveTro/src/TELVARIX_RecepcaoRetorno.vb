@@ -195,7 +195,7 @@ Public Class TELVARIX_RecepcaoRetorno
 
                 ' From here TextoXML holds the reply instead of the request, and everything below
                 ' uses the reply.
-                TextoXML = Convert.ToString(oiRec.OuterXml)
+                TextoXML = oiRec.OuterXml
 
                 If (Trim(TextoXML) <> "") Then
                     RetornoOD = True
@@ -264,7 +264,7 @@ Public Class TELVARIX_RecepcaoRetorno
 
                 System.Threading.Thread.Sleep(100)
 
-                TextoXML = Convert.ToString(oiRec.OuterXml)
+                TextoXML = oiRec.OuterXml
 
                 If (Trim(TextoXML) <> "") Then
                     RetornoOD = True
