@@ -254,7 +254,7 @@ Public Class TELVARIX_IMPRESSAO
         Dim Stream As System.IO.StreamReader = Nothing
 
         Dim TextoStr As String = ""
-        Dim TextoStr2 As String = ""
+        Dim DataHoraTexto As String = ""
         Dim TextoStr6 As String = ""
         Dim vCFeTxt As String = ""
         Dim nSat As String = ""
@@ -348,8 +348,8 @@ Public Class TELVARIX_IMPRESSAO
                 hEmi = IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText
 
                 'Data e Hora de Emissão
-                TextoStr2 = Right(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 5, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 1, 4)
-                TextoStr2 = TextoStr2 & " - " & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 1, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 3, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 5, 2)
+                DataHoraTexto = Right(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 5, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 1, 4)
+                DataHoraTexto = DataHoraTexto & " - " & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 1, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 3, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 5, 2)
 
                 TextoStr = _
                     cCmdFonteNormal & _
@@ -626,7 +626,7 @@ Public Class TELVARIX_IMPRESSAO
                 "SAT No. " & String.Format(nSat, "###.###.###")
             Escreve(TextoStr)
 
-            TextoStr = TextoStr2 & cCmdImpFimNegrito
+            TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
             Escreve(TextoStr)
             Dim TextoStr8 As String = ""
@@ -682,7 +682,7 @@ Public Class TELVARIX_IMPRESSAO
                     "SAT No. " & String.Format(nSat, "###.###.###")
                 Escreve(TextoStr)
 
-                TextoStr = TextoStr2 & cCmdImpFimNegrito
+                TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
                 Escreve(TextoStr)
                 Dim TextoStr4 As String = ""
