@@ -395,17 +395,17 @@ Public Class TELVARIX_IMPRESSAO
                 RiscaLinha()
             End If
             Dim i As Byte
-            Dim TextoStr5 As String
+            Dim vItem12741 As String
             Dim j As Long
             If Trim(chaveAcessoCanc) = "" Then
-                TextoStr5 = ""
+                vItem12741 = ""
                 j = 1
 
                 Prod = xmlDoc.GetElementsByTagName("det")
                 For Each Det As Xml.XmlElement In Prod
                     If Det("vItem12741") Is Nothing Then
-                        TextoStr5 = Det.GetElementsByTagName("vItem12741").Item(0).InnerText.Replace(".", ",")
-                        vProd12741 += CDbl(TextoStr5)
+                        vItem12741 = Det.GetElementsByTagName("vItem12741").Item(0).InnerText.Replace(".", ",")
+                        vProd12741 += CDbl(vItem12741)
                     End If
                     EscreveSemPularLinha(cCmdImpZera)
                     EscreveSemPularLinha(cCmdFontePequena)
@@ -421,7 +421,7 @@ Public Class TELVARIX_IMPRESSAO
                             Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                             "x" & " " &
                             Det.GetElementsByTagName("vUnCom").Item(0).InnerText & " " &
-                            "(" & TextoStr5 & ")* = " &
+                            "(" & vItem12741 & ")* = " &
                             Det.GetElementsByTagName("vItem").Item(0).InnerText
 
                         Escreve(cCmdFontePequena & cCmdAlinhadoDireita & TextoStr.PadLeft(10))
@@ -453,7 +453,7 @@ Public Class TELVARIX_IMPRESSAO
                                 Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                                 "x" & " " &
                                 Det.GetElementsByTagName("vUnCom").Item(0).InnerText & " " &
-                                "(" & TextoStr5 & ")* = " &
+                                "(" & vItem12741 & ")* = " &
                                 Det.GetElementsByTagName("vItem").Item(0).InnerText
 
                             Escreve(cCmdFontePequena & TextoStr.PadLeft(50) & cCmdEspacoLinha75)
