@@ -255,7 +255,7 @@ Public Class TELVARIX_IMPRESSAO
 
         Dim TextoStr As String = ""
         Dim DataHoraTexto As String = ""
-        Dim TextoStr6 As String = ""
+        Dim GravaLinha As String = ""
         Dim vCFeTxt As String = ""
         Dim nSat As String = ""
         Dim sqrdata As String = ""
@@ -460,7 +460,7 @@ Public Class TELVARIX_IMPRESSAO
 
                             EscreveSemPularLinha(cCmdEspacoLinha20)
                         Else
-                            TextoStr6 = Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
+                            GravaLinha = Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
                                 Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                                 "X" & " " &
                                 Det.GetElementsByTagName("vUnCom").Item(0).InnerText & "=" &
@@ -468,7 +468,7 @@ Public Class TELVARIX_IMPRESSAO
 
                             TextoStr = cCmdFonteNormal & cCmdAlinhadoEsquerda & Format(j, "000") & " " &
                                Det.GetElementsByTagName("cProd").Item(0).InnerText & " " &
-                               Det.GetElementsByTagName("xProd").Item(0).InnerText & TextoStr6.PadLeft(35)
+                               Det.GetElementsByTagName("xProd").Item(0).InnerText & GravaLinha.PadLeft(35)
 
                             Escreve(TextoStr)
                             EscreveSemPularLinha(cCmdEspacoLinha20)
