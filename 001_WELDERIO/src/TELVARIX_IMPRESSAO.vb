@@ -427,9 +427,9 @@ Public Class TELVARIX_IMPRESSAO
                         Escreve(cCmdFontePequena & cCmdAlinhadoDireita & TextoStr.PadLeft(10))
                     Else
                         ' Utilizado espaçamento de linha 20
-                        Dim i5 As Int32
+                        Dim Tamanho As Int32
 
-                        i5 = Len(Format(j, "000") & " " &
+                        Tamanho = Len(Format(j, "000") & " " &
                                  Det.GetElementsByTagName("cProd").Item(0).InnerText & " " &
                                  Det.GetElementsByTagName("xProd").Item(0).InnerText &
                                  Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
@@ -437,7 +437,7 @@ Public Class TELVARIX_IMPRESSAO
                                  Det.GetElementsByTagName("vUnCom").Item(0).InnerText & "=" &
                                  Det.GetElementsByTagName("vItem").Item(0).InnerText)
 
-                        If i5 > 50 Then
+                        If Tamanho > 50 Then
                             TextoStr = _
                                 cCmdFontePequena & _
                                 cCmdAlinhadoEsquerda & _
