@@ -629,21 +629,21 @@ Public Class TELVARIX_IMPRESSAO
             TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
             Escreve(TextoStr)
-            Dim TextoStr8 As String = ""
-            Dim TextoStr9 As Integer = 0
+            Dim ChaveText As String = ""
+            Dim cont1 As Integer = 0
             For y As Int16 = 0 To chaveAcesso.Length - 1
-                TextoStr9 = TextoStr9 + 1
-                TextoStr8 = TextoStr8 & chaveAcesso.Substring(y, 1)
+                cont1 = cont1 + 1
+                ChaveText = ChaveText & chaveAcesso.Substring(y, 1)
 
 
-                If TextoStr9 = 4 Then
-                    TextoStr9 = 0
-                    TextoStr8 = TextoStr8 & " "
+                If cont1 = 4 Then
+                    cont1 = 0
+                    ChaveText = ChaveText & " "
                 End If
 
             Next
             ResetaImpressora()
-            Escreve(cCmdFontePequena & TextoStr8)
+            Escreve(cCmdFontePequena & ChaveText)
 
             If Modimpr = eImpressora.Sweda Or Modimpr = eImpressora.Epson_TM_T120 Then
                 ' Código de Barra Sweda
@@ -685,20 +685,20 @@ Public Class TELVARIX_IMPRESSAO
                 TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
                 Escreve(TextoStr)
-                Dim TextoStr4 As String = ""
-                Dim TextoStr3 As Integer = 0
+                Dim ChaveTextC As String = ""
+                Dim contC As Integer = 0
                 For y As Int16 = 0 To chaveAcessoCanc.Length - 1
-                    TextoStr3 = TextoStr3 + 1
-                    TextoStr4 = TextoStr4 & chaveAcessoCanc.Substring(y, 1)
+                    contC = contC + 1
+                    ChaveTextC = ChaveTextC & chaveAcessoCanc.Substring(y, 1)
 
 
-                    If TextoStr3 = 4 Then
-                        TextoStr3 = 0
-                        TextoStr4 = TextoStr4 & " "
+                    If contC = 4 Then
+                        contC = 0
+                        ChaveTextC = ChaveTextC & " "
                     End If
                 Next
                 ResetaImpressora()
-                Escreve(cCmdFontePequena & TextoStr4)
+                Escreve(cCmdFontePequena & ChaveTextC)
 
 
                 PulaLinha()
