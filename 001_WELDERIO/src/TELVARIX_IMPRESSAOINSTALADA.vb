@@ -584,14 +584,14 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
                         Escreve(str, 1, False, 8)
 
                     Else
-                        Dim xx As Integer = Len(Format(vIt, "000") & " " &
+                        Dim Tamanho As Integer = Len(Format(vIt, "000") & " " &
                            node.GetElementsByTagName("cProd")(0).InnerText & " " & node.GetElementsByTagName("xProd")(0).InnerText &
                             node.GetElementsByTagName("qCom")(0).InnerText & " " &
                           node.GetElementsByTagName("uCom")(0).InnerText & " X " & node.GetElementsByTagName("vUnCom")(0).InnerText & "=" & node.GetElementsByTagName("vItem")(0).InnerText)
 
                         ' Lines over 50 characters are split in two. Shorter ones keep the item
                         ' and its total on one line, with the total padded to 35.
-                        If xx > 50 Then
+                        If Tamanho > 50 Then
                             str = Format(vIt, "000") & " " &
                                node.GetElementsByTagName("cProd")(0).InnerText & " " & node.GetElementsByTagName("xProd")(0).InnerText
                             Escreve(str, 2, False, 8)
