@@ -601,10 +601,10 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
 
                             Escreve(str.PadLeft(50), 2, False, 8)
                         Else
-                            Dim xxTotal As String = node.GetElementsByTagName("qCom")(0).InnerText & " " &
+                            Dim GravaLinha As String = node.GetElementsByTagName("qCom")(0).InnerText & " " &
                           node.GetElementsByTagName("uCom")(0).InnerText & " X " & node.GetElementsByTagName("vUnCom")(0).InnerText & "=" & node.GetElementsByTagName("vItem")(0).InnerText
                             str = Format(vIt, "000") & " " &
-                               node.GetElementsByTagName("cProd")(0).InnerText & " " & node.GetElementsByTagName("xProd")(0).InnerText & xxTotal.PadLeft(35)
+                               node.GetElementsByTagName("cProd")(0).InnerText & " " & node.GetElementsByTagName("xProd")(0).InnerText & GravaLinha.PadLeft(35)
 
                             Escreve(str, 2, False, 8)
                         End If
