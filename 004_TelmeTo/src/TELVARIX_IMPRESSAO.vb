@@ -300,21 +300,21 @@ Public Class TELVARIX_IMPRESSAO
             ResetaImpressora()
             EscreveSemPularLinha(cCmdEspacoLinha)
             Dim elemList1 As XmlNodeList = xDoc.GetElementsByTagName("emit")
-            For Each nTeto As XmlElement In elemList1
-                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & nTeto.GetElementsByTagName("xNome")(0).InnerText, False)
-                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & nTeto.GetElementsByTagName("xLgr")(0).InnerText & ", " & nTeto.GetElementsByTagName("nro")(0).InnerText & " - " & nTeto.GetElementsByTagName("xMun")(0).InnerText, False)
-                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & "CNPJ: " & nTeto.GetElementsByTagName("CNPJ")(0).InnerText & "   IE: " & nTeto.GetElementsByTagName("IE")(0).InnerText, False)
+            For Each Emit As XmlElement In elemList1
+                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & Emit.GetElementsByTagName("xNome")(0).InnerText, False)
+                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & Emit.GetElementsByTagName("xLgr")(0).InnerText & ", " & Emit.GetElementsByTagName("nro")(0).InnerText & " - " & Emit.GetElementsByTagName("xMun")(0).InnerText, False)
+                Escreve(cCmdFontePequena & cCmdAlinhadoCentro & "CNPJ: " & Emit.GetElementsByTagName("CNPJ")(0).InnerText & "   IE: " & Emit.GetElementsByTagName("IE")(0).InnerText, False)
                 RiscaLinha()
             Next
             elemList1 = xDoc.GetElementsByTagName("ide")
-            For Each nTeto As XmlElement In elemList1
-                NumeroSerie = nTeto.GetElementsByTagName("nserieSAT")(0).InnerText
-                tAssinatura = nTeto.GetElementsByTagName("assinaturaQRCODE")(0).InnerText
-                Id = nTeto.GetElementsByTagName("dEmi")(0).InnerText
-                vCFe = nTeto.GetElementsByTagName("hEmi")(0).InnerText
-                DataHoraTexto = Right(nTeto.GetElementsByTagName("dEmi")(0).InnerText, 2) + "/" + Mid(nTeto.GetElementsByTagName("dEmi")(0).InnerText, 5, 2) + "/" + Mid(nTeto.GetElementsByTagName("dEmi")(0).InnerText, 1, 4)
-                DataHoraTexto = DataHoraTexto & " - " & Mid(nTeto.GetElementsByTagName("hEmi")(0).InnerText, 1, 2) + ":" + Mid(nTeto.GetElementsByTagName("hEmi")(0).InnerText, 3, 2) + ":" + Mid(nTeto.GetElementsByTagName("hEmi")(0).InnerText, 5, 2)
-                Texto = cCmdFonteNormal & cCmdAlinhadoCentro & cCmdImpNegrito & "Extrato No. " & nTeto.GetElementsByTagName("nCFe")(0).InnerText
+            For Each IdeNFe As XmlElement In elemList1
+                NumeroSerie = IdeNFe.GetElementsByTagName("nserieSAT")(0).InnerText
+                tAssinatura = IdeNFe.GetElementsByTagName("assinaturaQRCODE")(0).InnerText
+                Id = IdeNFe.GetElementsByTagName("dEmi")(0).InnerText
+                vCFe = IdeNFe.GetElementsByTagName("hEmi")(0).InnerText
+                DataHoraTexto = Right(IdeNFe.GetElementsByTagName("dEmi")(0).InnerText, 2) + "/" + Mid(IdeNFe.GetElementsByTagName("dEmi")(0).InnerText, 5, 2) + "/" + Mid(IdeNFe.GetElementsByTagName("dEmi")(0).InnerText, 1, 4)
+                DataHoraTexto = DataHoraTexto & " - " & Mid(IdeNFe.GetElementsByTagName("hEmi")(0).InnerText, 1, 2) + ":" + Mid(IdeNFe.GetElementsByTagName("hEmi")(0).InnerText, 3, 2) + ":" + Mid(IdeNFe.GetElementsByTagName("hEmi")(0).InnerText, 5, 2)
+                Texto = cCmdFonteNormal & cCmdAlinhadoCentro & cCmdImpNegrito & "Extrato No. " & IdeNFe.GetElementsByTagName("nCFe")(0).InnerText
                 Escreve(Texto, False)
                 Texto = "CUPOM FISCAL ELETRONICO - SAT" & cCmdImpFimNegrito
                 Escreve(Texto, False)
@@ -324,12 +324,12 @@ Public Class TELVARIX_IMPRESSAO
                 RiscaLinha()
             Next
             elemList1 = xDoc.GetElementsByTagName("dest")
-            For Each nTeto As XmlElement In elemList1
+            For Each Dest As XmlElement In elemList1
                 Dim tDocDestinatario As String = ""
-                If (Not (nTeto("CNPJ") Is Nothing)) Then
-                    tDocDestinatario = nTeto.GetElementsByTagName("CNPJ")(0).InnerText
-                ElseIf (Not (nTeto("CPF") Is Nothing)) Then
-                    tDocDestinatario = nTeto.GetElementsByTagName("CPF")(0).InnerText
+                If (Not (Dest("CNPJ") Is Nothing)) Then
+                    tDocDestinatario = Dest.GetElementsByTagName("CNPJ")(0).InnerText
+                ElseIf (Not (Dest("CPF") Is Nothing)) Then
+                    tDocDestinatario = Dest.GetElementsByTagName("CPF")(0).InnerText
                 End If
                 tCpfConsumidor = tDocDestinatario
                 If (Not tCpfConsumidor.Trim = "") Then
@@ -350,44 +350,44 @@ Public Class TELVARIX_IMPRESSAO
                 Dim vItem12741 As String = ""
                 Dim cont As Long = 1
                 elemList1 = xDoc.GetElementsByTagName("det")
-                For Each nTeto As XmlElement In elemList1
+                For Each Det As XmlElement In elemList1
                     EscreveSemPularLinha(cCmdEspacoNormal)
-                    If (nTeto("vItem12741")) Is Nothing Then
-                        vItem12741 = nTeto.GetElementsByTagName("vItem12741")(0).InnerText
+                    If (Det("vItem12741")) Is Nothing Then
+                        vItem12741 = Det.GetElementsByTagName("vItem12741")(0).InnerText
                         vItem12741 = vItem12741.Replace(".", ",")
                         vCFeLei12741_ItensDet += vItem12741
                     End If
                     If (False = bAjustaLinha) Then
-                        Texto = cCmdFontePequena & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & nTeto.GetElementsByTagName("cProd")(0).InnerText & " " & nTeto.GetElementsByTagName("xProd")(0).InnerText
+                        Texto = cCmdFontePequena & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & Det.GetElementsByTagName("cProd")(0).InnerText & " " & Det.GetElementsByTagName("xProd")(0).InnerText
                         Escreve(Texto, False)
                         EscreveSemPularLinha(cCmdEspacoLinha20)
-                        Texto = "" & nTeto.GetElementsByTagName("qCom")(0).InnerText & " " & nTeto.GetElementsByTagName("uCom")(0).InnerText & _
-                        " x " & nTeto.GetElementsByTagName("vUnCom")(0).InnerText & " (" & vItem12741 & ")* = " & nTeto.GetElementsByTagName("vItem")(0).InnerText
+                        Texto = "" & Det.GetElementsByTagName("qCom")(0).InnerText & " " & Det.GetElementsByTagName("uCom")(0).InnerText & _
+                        " x " & Det.GetElementsByTagName("vUnCom")(0).InnerText & " (" & vItem12741 & ")* = " & Det.GetElementsByTagName("vItem")(0).InnerText
                         Escreve(cCmdFontePequena & Texto.PadLeft(50) & cCmdEspacoLinha75, False)
                     Else 'ajusta a linha
-                        Dim Tamanho As Integer = Len(Format(cont, "000") & " " & nTeto.GetElementsByTagName("cProd")(0).InnerText & " " & nTeto.GetElementsByTagName("xProd")(0).InnerText & _
-                        "" & nTeto.GetElementsByTagName("qCom")(0).InnerText & " " & nTeto.GetElementsByTagName("uCom")(0).InnerText & _
-         " X " & nTeto.GetElementsByTagName("vUnCom")(0).InnerText & "=" & nTeto.GetElementsByTagName("vItem")(0).InnerText)
+                        Dim Tamanho As Integer = Len(Format(cont, "000") & " " & Det.GetElementsByTagName("cProd")(0).InnerText & " " & Det.GetElementsByTagName("xProd")(0).InnerText & _
+                        "" & Det.GetElementsByTagName("qCom")(0).InnerText & " " & Det.GetElementsByTagName("uCom")(0).InnerText & _
+         " X " & Det.GetElementsByTagName("vUnCom")(0).InnerText & "=" & Det.GetElementsByTagName("vItem")(0).InnerText)
                         If (Tamanho > 50) Then
-                            Texto = cCmdFontePequena & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & nTeto.GetElementsByTagName("cProd")(0).InnerText & " " & nTeto.GetElementsByTagName("xProd")(0).InnerText
+                            Texto = cCmdFontePequena & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & Det.GetElementsByTagName("cProd")(0).InnerText & " " & Det.GetElementsByTagName("xProd")(0).InnerText
                             Escreve(Texto, False)
                             EscreveSemPularLinha(cCmdEspacoLinha20)
-                            Texto = "" & nTeto.GetElementsByTagName("qCom")(0).InnerText & " " & nTeto.GetElementsByTagName("uCom")(0).InnerText & _
-                 " x " & nTeto.GetElementsByTagName("vUnCom")(0).InnerText & " (" & vItem12741 & ")* = " & nTeto.GetElementsByTagName("vItem")(0).InnerText
+                            Texto = "" & Det.GetElementsByTagName("qCom")(0).InnerText & " " & Det.GetElementsByTagName("uCom")(0).InnerText & _
+                 " x " & Det.GetElementsByTagName("vUnCom")(0).InnerText & " (" & vItem12741 & ")* = " & Det.GetElementsByTagName("vItem")(0).InnerText
                             Escreve(cCmdFontePequena & Texto.PadLeft(50) & cCmdEspacoLinha75, False)
                         Else
-                            GravaLinha = "" & nTeto.GetElementsByTagName("qCom")(0).InnerText & " " & nTeto.GetElementsByTagName("uCom")(0).InnerText & _
-                 " X " & nTeto.GetElementsByTagName("vUnCom")(0).InnerText & "=" & nTeto.GetElementsByTagName("vItem")(0).InnerText
-                            Texto = cCmdFonteNormal & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & nTeto.GetElementsByTagName("cProd")(0).InnerText & " " & nTeto.GetElementsByTagName("xProd")(0).InnerText & _
+                            GravaLinha = "" & Det.GetElementsByTagName("qCom")(0).InnerText & " " & Det.GetElementsByTagName("uCom")(0).InnerText & _
+                 " X " & Det.GetElementsByTagName("vUnCom")(0).InnerText & "=" & Det.GetElementsByTagName("vItem")(0).InnerText
+                            Texto = cCmdFonteNormal & cCmdAlinhadoEsquerda & Format(cont, "000") & " " & Det.GetElementsByTagName("cProd")(0).InnerText & " " & Det.GetElementsByTagName("xProd")(0).InnerText & _
                             GravaLinha.PadLeft(35)
                             Escreve(Texto, False)
                             EscreveSemPularLinha(cCmdEspacoLinha20)
                         End If
                     End If
-                    Dim ObsFiscoDet As XmlNodeList = nTeto.GetElementsByTagName("obsFiscoDet")
+                    Dim ObsFiscoDet As XmlNodeList = Det.GetElementsByTagName("obsFiscoDet")
                     Texto = ""
-                    For Each nTetp As XmlNode In ObsFiscoDet
-                        Texto = nTetp.Attributes("xCampoDet").Value & " :" & nTetp.InnerText
+                    For Each Txt As XmlNode In ObsFiscoDet
+                        Texto = Txt.Attributes("xCampoDet").Value & " :" & Txt.InnerText
                     Next
                     If Not Trim(Texto) = "" Then
                         Escreve(cCmdFontePequena & Texto, False)
@@ -399,28 +399,28 @@ Public Class TELVARIX_IMPRESSAO
             End If
             PadraoEspacoLinha()
             elemList1 = xDoc.GetElementsByTagName("total")
-            For Each nTeto As XmlElement In elemList1
+            For Each Total As XmlElement In elemList1
                 If (Trim(tChaveCanc) = "") Then
-                    If (nTeto("vCFeLei12741") Is Nothing) Then
+                    If (Total("vCFeLei12741") Is Nothing) Then
                         vCFeLei12741 = CStr(vCFeLei12741_ItensDet)
                     Else
-                        vCFeLei12741 = nTeto.GetElementsByTagName("vCFeLei12741")(0).InnerText
+                        vCFeLei12741 = Total.GetElementsByTagName("vCFeLei12741")(0).InnerText
                     End If
-                    If (CDbl(nTeto.GetElementsByTagName("vDesc")(0).InnerText) > 0) Then
-                        Texto = "Subtotal".PadRight(20) & nTeto.GetElementsByTagName("vProd")(0).InnerText.PadLeft(35)
+                    If (CDbl(Total.GetElementsByTagName("vDesc")(0).InnerText) > 0) Then
+                        Texto = "Subtotal".PadRight(20) & Total.GetElementsByTagName("vProd")(0).InnerText.PadLeft(35)
                         Escreve(Texto, False)
-                        Texto = "Desconto".PadRight(20) & nTeto.GetElementsByTagName("vDesc")(0).InnerText.PadLeft(35)
+                        Texto = "Desconto".PadRight(20) & Total.GetElementsByTagName("vDesc")(0).InnerText.PadLeft(35)
                         Escreve(Texto, False)
-                        Texto = "Total".PadRight(20) & nTeto.GetElementsByTagName("vCFe")(0).InnerText.PadLeft(35)
+                        Texto = "Total".PadRight(20) & Total.GetElementsByTagName("vCFe")(0).InnerText.PadLeft(35)
                         Escreve(Texto, False)
                     Else
-                        Texto = "Total".PadRight(20) & nTeto.GetElementsByTagName("vCFe")(0).InnerText.PadLeft(35)
+                        Texto = "Total".PadRight(20) & Total.GetElementsByTagName("vCFe")(0).InnerText.PadLeft(35)
                         Escreve(cCmdAlinhadoEsquerda & cCmdImpNegrito & Texto & cCmdImpFimNegrito, False)
                     End If
-                    tVlrTotal = nTeto.GetElementsByTagName("vCFe")(0).InnerText
+                    tVlrTotal = Total.GetElementsByTagName("vCFe")(0).InnerText
                 Else 'cancelamento
                     ' VALOR DO CUPOM
-                    tVlrTotal = nTeto.GetElementsByTagName("vCFe")(0).InnerText
+                    tVlrTotal = Total.GetElementsByTagName("vCFe")(0).InnerText
                 End If
                 If (Trim(tChaveCanc) <> "") Then
                     Escreve(cCmdFontePequena & cCmdAlinhadoEsquerda & cCmdImpNegrito & "DADOS DO CUPOM FISCAL ELETRONICO CANCELADO TOTAL R$ " & tVlrTotal & cCmdImpFimNegrito, False)
@@ -428,62 +428,62 @@ Public Class TELVARIX_IMPRESSAO
             Next
 
             elemList1 = xDoc.GetElementsByTagName("MP")
-            For Each nTeto As XmlElement In elemList1
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "01") Then
-                    Texto = "Dinheiro".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+            For Each Pgto As XmlElement In elemList1
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "01") Then
+                    Texto = "Dinheiro".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "02") Then
-                    Texto = "Cheque".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "02") Then
+                    Texto = "Cheque".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "03") Then
-                    Texto = "Cartao de Credito".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "03") Then
+                    Texto = "Cartao de Credito".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "04") Then
-                    Texto = "Cartao de Debito".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "04") Then
+                    Texto = "Cartao de Debito".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "05") Then
-                    Texto = "Credito Loja".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "05") Then
+                    Texto = "Credito Loja".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "10") Then
-                    Texto = "Vale Alimentacao".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "10") Then
+                    Texto = "Vale Alimentacao".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "11") Then
-                    Texto = "Vale Refeicao".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "11") Then
+                    Texto = "Vale Refeicao".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "12") Then
-                    Texto = "Vale Presente".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "12") Then
+                    Texto = "Vale Presente".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "13") Then
-                    Texto = "Vale Combustivel".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "13") Then
+                    Texto = "Vale Combustivel".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
-                If (nTeto.GetElementsByTagName("cMP")(0).InnerText = "99") Then
-                    Texto = "Outros".PadRight(20) & nTeto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
+                If (Pgto.GetElementsByTagName("cMP")(0).InnerText = "99") Then
+                    Texto = "Outros".PadRight(20) & Pgto.GetElementsByTagName("vMP")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
             Next
             elemList1 = xDoc.GetElementsByTagName("pgto")
-            For Each nTeto As XmlElement In elemList1
-                If (Not (nTeto("vTroco") Is Nothing)) Then
-                    Texto = "Troco".PadRight(20) & nTeto.GetElementsByTagName("vTroco")(0).InnerText.PadLeft(35)
+            For Each Pgto As XmlElement In elemList1
+                If (Not (Pgto("vTroco") Is Nothing)) Then
+                    Texto = "Troco".PadRight(20) & Pgto.GetElementsByTagName("vTroco")(0).InnerText.PadLeft(35)
                     Escreve(Texto, False)
                 End If
             Next
             RiscaLinha()
             Escreve(cCmdEspacoLinha & cCmdFontePequena & cCmdAlinhadoEsquerda & cCmdImpNegrito & "OBSERVACAO DO CONTRIBUINTE" & cCmdImpFimNegrito, False)
             elemList1 = xDoc.GetElementsByTagName("infAdic")
-            For Each nTeto As XmlElement In elemList1
-                If (Not (nTeto("infCpl") Is Nothing)) Then
-                    Escreve(nTeto.GetElementsByTagName("infCpl")(0).InnerText, False)
-                    If (InStr(TELVARIX_DIVERSOS.TiraPonto(nTeto.GetElementsByTagName("infCpl")(0).InnerText), "1274112") > 0) Then
+            For Each infAdic As XmlElement In elemList1
+                If (Not (infAdic("infCpl") Is Nothing)) Then
+                    Escreve(infAdic.GetElementsByTagName("infCpl")(0).InnerText, False)
+                    If (InStr(TELVARIX_DIVERSOS.TiraPonto(infAdic.GetElementsByTagName("infCpl")(0).InnerText), "1274112") > 0) Then
                         vCFeLei12741 = CStr(0)
                     End If
                 End If
