@@ -158,7 +158,6 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrCodeSweda(tmpStatus As Integer, qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
         Dim lenQR As Integer = qrdata.Length + 3
         Dim pl As Byte = 0
         Dim ph As Byte = 0
@@ -184,7 +183,6 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrEpson(qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
         Dim lenQR As Integer = qrdata.Length + 2
         Dim pl As Byte = 0
         Dim ph As Byte = 0
@@ -203,7 +201,6 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrCodeDaruma(tmpStatus As Integer, qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
 
         Dim lenQR As Integer = qrdata.Length
         Dim pl As Byte = 0
