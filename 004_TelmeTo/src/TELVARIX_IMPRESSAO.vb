@@ -159,7 +159,6 @@ Public Class TELVARIX_IMPRESSAO
     End Sub
 
     Private Sub QrCodeSweda(ByVal tmpStatus As Integer, ByVal qrdata As String)
-        Dim ascii As Encoding = Encoding.ASCII
         Dim _lenQrcodeDados As Integer = qrdata.Length() + 3
         Dim pl As Byte = 0
         Dim ph As Byte = 0
@@ -183,7 +182,6 @@ Public Class TELVARIX_IMPRESSAO
     End Sub
 
     Private Sub QrCodeDaruma(ByVal tmpStatus As Integer, ByVal qrdata As String)
-        Dim ascii As Encoding = Encoding.ASCII
         Dim _lenQrcodeDados As Integer = qrdata.Length()
         Dim pl As Byte = 0
         Dim ph As Byte = 0
