@@ -280,7 +280,6 @@ Public Class TELVARIX_IMPRESSAO
                 Dim nodL As XmlNodeList = xDoc.GetElementsByTagName("infCFe")
                 Dim node As XmlNode
                 For Each node In nodL
-                    Dim eleML As XmlElement = node
                     If (node.Name = "infCFe") Then
                         tChave = Mid(node.OuterXml, 16, 44)
                     End If
@@ -289,7 +288,6 @@ Public Class TELVARIX_IMPRESSAO
                 Dim nodL As XmlNodeList = xDoc.GetElementsByTagName("infCFe")
                 Dim node As XmlNode
                 For Each node In nodL
-                    Dim eleML As XmlElement = node
                     If (node.Name = "infCFe") Then
                         tChave = Mid(node.OuterXml, InStr(node.OuterXml, "Id=") + 7, 44)
                     End If
