@@ -189,7 +189,6 @@ Partial Public Class TELVARIX_DIVERSOS
 
         Dim utf8Encoding As Encoding = Encoding.UTF8
         Dim bytesText() As Byte = utf8Encoding.GetBytes(testo)
-        Dim textBase64 As String = Convert.ToBase64String(bytesText)
 
         Dim signer As New RSACryptoServiceProvider
         Dim sha As SHA256Managed = New SHA256Managed()
