@@ -376,7 +376,6 @@ Public Class TELVARIX_RecepcaoRetorno
 
                         For Each Node1 As XmlNode In nodeLote
                             elLote = CType(Node1, XmlElement)
-                            Dim teste As String = elLote.OuterXml
                             nodeProtNFe = elLote.GetElementsByTagName("infProt")
                             For Each Node2 As XmlNode In nodeProtNFe
                                 elProtNFe = CType(Node2, XmlElement)
