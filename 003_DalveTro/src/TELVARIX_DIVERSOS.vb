@@ -285,7 +285,7 @@ Imports System.Security.Cryptography
     ''' Campo is not a date.
     ''' </summary>
     Public Shared Function FormataCampo(Campo As String, Tipo As FormatarEM, Tamanho As String, Optional TZD As eTZD = eTZD.TZD_Brasilia) As String
-        Dim strValores, strData As String
+        Dim strValores As String
 
         Campo = Trim(Campo)
 
@@ -315,8 +315,8 @@ Imports System.Security.Cryptography
     ''' </summary>
     Public Shared Function TiraAcentos(sTexto As String) As String
         Dim sPermitidos As String, sSubstituidos As String, iQuant As Integer
-        Dim nPosic As String, nPosic2 As String
-        Dim sTexto1 As String, sTexto2 As String
+        Dim nPosic As String
+        Dim sTexto1 As String
 
         sTexto1 = ""
         sTexto = Trim(sTexto)
@@ -404,8 +404,8 @@ Imports System.Security.Cryptography
     ''' </summary>
     Public Shared Function TiraBranco(sTexto As String) As String
         Dim sPermitidos As String, sSubstituidos As String, iQuant As Integer
-        Dim nPosic As String, nPosic2 As String
-        Dim sTexto1 As String, sTexto2 As String
+        Dim nPosic As String
+        Dim sTexto1 As String
 
         sTexto1 = ""
         sTexto = Trim(sTexto)
