@@ -22,7 +22,7 @@ Imports System.Text
         'Ambiente 1 =producao, 2=homologao
 
 
-        Dim Retorno, TipoFuncionalidade As String
+        Dim Retorno As String
 
         Retorno = ""
         ' Versao goes into the versao attribute here and into versaoDados below, so the two
