@@ -64,7 +64,7 @@ Module URL
         '
         ' contigencia: 1 - SVRS
         '
-        If ContigenciaURL = 1 Then
+        If ContigenciaURL = Util.TipoEmissao.NORMAL Then
             ' The branches that use the shared svrs.rs.gov.br hosts are identical apart from
             ' CodigoUF. A change to one of those addresses must be repeated in each of them and in
             ' the mode 7 block. Otherwise the states and the contingency mode will point at
@@ -698,7 +698,7 @@ Module URL
             ' Reached for every ContigenciaURL other than 1. Only 6 and 7 are handled here. Values
             ' such as 0, 2 to 5 or 8 and above fall through both tests, so only the national
             ' fields are filled and every service field, plus CodigoUF, is Nothing.
-            If ContigenciaURL = 6 Then
+            If ContigenciaURL = Util.TipoEmissao.SVC_AN Then
                 ' Mode 6 ignores Sigla and never sets CodigoUF. Cancellation, disablement and
                 ' registry lookups get empty strings in both environments, so those operations
                 ' have no address while this mode is selected.
@@ -726,7 +726,7 @@ Module URL
                 '
                 ' contigencia: 7 - SVC
                 '
-            ElseIf ContigenciaURL = 7 Then
+            ElseIf ContigenciaURL = Util.TipoEmissao.SVC_RS Then
                 ' Mode 7 returns the same svrs.rs.gov.br service addresses as the per-state
                 ' branches, without looking at Sigla. UrlNfeConsultaCadastro is an empty string
                 ' here, whereas the per-state branches give cad.svrs.rs.gov.br. CodigoUF is never
