@@ -52,7 +52,7 @@ Imports System.Text
         Try
 
             Dim Servico As New DownloadNFe.NfeDownloadNF
-            Servico.Url = URL.BuscaURL("", Ambiente, 1).DownloadNFe ' "https://homnfe.sefaz.rs.gov.br/ws/DownloadNfe/DownloadNfe.asmx"
+            Servico.Url = URL.BuscaURL("", Ambiente, Util.TipoEmissao.NORMAL).DownloadNFe ' "https://homnfe.sefaz.rs.gov.br/ws/DownloadNfe/DownloadNfe.asmx"
 
 
             Dim cabecalho As New DownloadNFe.nfeCabecMsg
