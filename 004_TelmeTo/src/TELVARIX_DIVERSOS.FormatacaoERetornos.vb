@@ -227,10 +227,10 @@ Partial Public Class TELVARIX_DIVERSOS
     Public Shared Function Base64ToString(ByVal base64 As String) As String
         ' The bytes are decoded as UTF-8. Base64 that is not valid throws
         ' FormatException.
-        Dim asciiEncoding As New System.Text.UTF8Encoding()
+        Dim utf8Encoding As New System.Text.UTF8Encoding()
         Dim bytes() As Byte
         bytes = System.Convert.FromBase64String(base64)
-        Base64ToString = asciiEncoding.GetString(bytes)
+        Base64ToString = utf8Encoding.GetString(bytes)
         Return Base64ToString
 
     End Function
