@@ -237,9 +237,7 @@ Partial Public Class TELVARIX_DIVERSOS
 
     Public Shared Function Base64ToStringConvert(ByVal base64 As String) As Byte()
         Dim bytes() As Byte
-        Dim asciiEncoding As New System.Text.ASCIIEncoding()
         bytes = System.Convert.FromBase64String(base64)
-        base64 = asciiEncoding.GetString(bytes)
         Return bytes
 
     End Function
