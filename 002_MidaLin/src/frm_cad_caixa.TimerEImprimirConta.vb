@@ -292,7 +292,7 @@ Partial Public Class frm_cad_caixa
         frm_pesq_apuracao_caixa_detalhado.ShowDialog()
     End Sub
 
-    Private Sub txt_assina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_assina.KeyPress
+    Private Sub txt_valor_assina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_assina.KeyPress
         Dim Tecla As Short = Asc(e.KeyChar)
         ' A key that SoNumeros maps to 0 is discarded.
         Tecla = SoNumeros(Tecla)

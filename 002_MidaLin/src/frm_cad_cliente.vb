@@ -145,7 +145,7 @@ Public Class frm_cad_cliente
         End If
     End Sub
 
-    Private Sub TextBox12_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefone_2.KeyPress
+    Private Sub txt_telefone_2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefone_2.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         KeyAscii = CShort(SoNumeros(KeyAscii))
         If KeyAscii = 0 Then

@@ -99,7 +99,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
+    Private Sub bt_sair_Click(sender As Object, e As EventArgs) Handles bt_sair.Click
         Me.Close()
     End Sub
 

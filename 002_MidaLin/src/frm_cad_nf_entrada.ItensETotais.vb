@@ -155,7 +155,7 @@ Partial Public Class frm_cad_nf_entrada
         Calcular_Total_Produto()
     End Sub
 
-    Private Sub txt_icms_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_vlr_icms.KeyPress
+    Private Sub txt_vlr_icms_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_vlr_icms.KeyPress
         Dim vKeyAscii As Short
         vKeyAscii = Asc(e.KeyChar)
         vKeyAscii = SoNumeros(vKeyAscii)
@@ -164,7 +164,7 @@ Partial Public Class frm_cad_nf_entrada
         End If
     End Sub
 
-    Private Sub txt_icms_LostFocus(sender As Object, e As EventArgs) Handles txt_vlr_icms.LostFocus
+    Private Sub txt_vlr_icms_LostFocus(sender As Object, e As EventArgs) Handles txt_vlr_icms.LostFocus
         Dim num As Double
         If txt_vlr_icms.Text <> "" Then
             num = CDbl(txt_vlr_icms.Text)

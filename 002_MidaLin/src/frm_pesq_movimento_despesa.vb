@@ -11,11 +11,11 @@ Public Class frm_pesq_movimento_despesa
         Me.Close()
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txt_valor_sangria.TextChanged
+    Private Sub txt_valor_sangria_TextChanged(sender As Object, e As EventArgs) Handles txt_valor_sangria.TextChanged
 
     End Sub
 
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_sangria.KeyPress
+    Private Sub txt_valor_sangria_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_sangria.KeyPress
         Dim f As Short
 
         f = Asc(e.KeyChar)

@@ -120,7 +120,7 @@ Public Class frm_pesq_nf_entrada
 
     End Sub
 
-    Private Sub DateTimePicker2_ValueChanged(sender As Object, e As EventArgs) Handles dt_data_final.ValueChanged
+    Private Sub dt_data_final_ValueChanged(sender As Object, e As EventArgs) Handles dt_data_final.ValueChanged
 
     End Sub
 
