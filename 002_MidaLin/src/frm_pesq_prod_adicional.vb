@@ -53,7 +53,7 @@ Public Class frm_pesq_prod_adicional
         Me.Close()
     End Sub
 
-    Private Sub frm_pesq_prod_welriza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_pesq_prod_adicional_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         dbg_pesq_produto.EnableHeadersVisualStyles = False
         dbg_pesq_produto.Columns(0).HeaderCell.Style.BackColor = Color.SteelBlue

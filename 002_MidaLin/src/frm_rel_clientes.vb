@@ -8,7 +8,7 @@ Public Class frm_rel_clientes
 
 #Region "KEY DOWN"
 
-    Private Sub frm_rel_fornecedores_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm_rel_clientes_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F4 Then
 
@@ -45,7 +45,7 @@ Public Class frm_rel_clientes
 
 #Region "KEY PRESS"
 
-    Private Sub frm_rel_fornecedores_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub frm_rel_clientes_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
 
         ' Enter acts as Tab; marking it handled stops the default key processing.
         If e.KeyChar = Convert.ToChar(Keys.Return) Then
@@ -59,7 +59,7 @@ Public Class frm_rel_clientes
 
 #Region "LOAD"
 
-    Private Sub frm_rel_fornecedores_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rel_clientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Carregar_Fornecedor()
 

@@ -3,7 +3,7 @@ Public Class frm_rel_contas_receber_1
     Private WithEvents ImpRel1 As Printing.PrintDocument
 
 
-    Private Sub frm_rel_contas_pagar_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_rel_contas_receber_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F4 Then
             Rotina_Gerar_Relatorio()
         ElseIf e.KeyCode = Keys.F5 Then
@@ -94,7 +94,7 @@ Public Class frm_rel_contas_receber_1
         e.HasMorePages = False
     End Sub
 
-    Private Sub frm_rel_contas_pagar_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frm_rel_contas_receber_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves focus to the next control, like Tab.
         If e.KeyChar = Convert.ToChar(13) Then
             e.Handled = True
@@ -102,7 +102,7 @@ Public Class frm_rel_contas_receber_1
         End If
     End Sub
 
-    Private Sub frm_rel_contas_pagar_1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_rel_contas_receber_1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Carregar_Fornecedor()
         cmb_impressora.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\caixa.txt", ",")
     End Sub

@@ -21,7 +21,7 @@ Public Class frm_rel_estoque_minimo_maximo
     ''' <summary>
     ''' The form has KeyPreview on, so F4, F5 and Esc work while any control has focus.
     ''' </summary>
-    Private Sub frm_rel_lista_preco_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_rel_estoque_minimo_maximo_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F4 Then
             Call Rotina_Gerar_Relatorio()
         ElseIf e.KeyCode = Keys.F5 Then
@@ -30,7 +30,7 @@ Public Class frm_rel_estoque_minimo_maximo
             Close()
         End If
     End Sub
-    Private Sub frm_rel_lista_preco_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frm_rel_estoque_minimo_maximo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab and moves to the next field. Marking it handled stops the default beep
         ' or button press.
         If e.KeyChar = Convert.ToChar(Keys.Return) Then
@@ -39,7 +39,7 @@ Public Class frm_rel_estoque_minimo_maximo
         End If
     End Sub
 
-    Private Sub frm_rel_lista_preco_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm_rel_estoque_minimo_maximo_Load(sender As Object, e As EventArgs) Handles Me.Load
         sql = "update produto set semana_1 = '0',semana_2 = '0',semana_3 = '0', semana_4 = '0'"
         Conexao.Execute(sql)
 

@@ -113,7 +113,7 @@ Public Class frm_rel_lista_estoque
         txt_familia_final.Text = ""
     End Sub
 
-    Private Sub frm_rel_lista_preco_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_rel_lista_estoque_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview lets the form see F4, F5 and Esc before the focused control does. F4 skips
         ' the output-choice check in bt_pesquisar_Click, so with neither option checked it prints.
         If e.KeyCode = Keys.F4 Then
@@ -125,7 +125,7 @@ Public Class frm_rel_lista_estoque
         End If
     End Sub
 
-    Private Sub frm_rel_lista_preco_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frm_rel_lista_estoque_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves focus on like Tab. Setting Handled keeps the key from reaching the control.
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             e.Handled = True
@@ -133,7 +133,7 @@ Public Class frm_rel_lista_estoque
         End If
     End Sub
 
-    Private Sub frm_rel_lista_preco_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rel_lista_estoque_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call Carregar_Produtos()
     End Sub
 
