@@ -158,16 +158,15 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrCodeSweda(tmpStatus As Integer, qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
-        Dim lenQR As Integer = CInt(qrdata.Length + 3)
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte(lenQR And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
+        Dim lenQR As Integer = qrdata.Length + 3
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte(lenQR And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
         Dim selQRCode As Byte() = {&H1D, &H28, &H6B, &H4, &H0, &H31, &H41, &H32, &H0}
         Dim setQrModule As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H43, &H3}
         Dim setQrErrorLevel As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H45, &H31}
-        Dim saveQRTmp As Byte() = {&H1D, &H28, &H6B, pHAX, pHAX1, &H31, &H50, &H30}
+        Dim saveQRTmp As Byte() = {&H1D, &H28, &H6B, pl, ph, &H31, &H50, &H30}
         Dim printQR As Byte() = {&H1D, &H28, &H6B, &H3, &H0, &H31, &H51, &H30}
 
         comPort.Write(selQRCode, 0, selQRCode.Length)
@@ -184,13 +183,12 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrEpson(qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
-        Dim lenQR As Integer = CInt(qrdata.Length + 2)
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte(lenQR And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
-        Dim QrCmd As Byte() = {&H1D, &H6B, &H51, &H0, &H8, &H8, &H1, pHAX, pHAX1, &H3, &H5}
+        Dim lenQR As Integer = qrdata.Length + 2
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte(lenQR And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
+        Dim QrCmd As Byte() = {&H1D, &H6B, &H51, &H0, &H8, &H8, &H1, pl, ph, &H3, &H5}
 
 
         comPort.Write(QrCmd, 0, QrCmd.Length)
@@ -203,14 +201,13 @@ Public Class TELVARIX_IMPRESSAO
 
     Private Sub QrCodeDaruma(tmpStatus As Integer, qrdata As String)
         ' qrdata variable contains the qr data
-        Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
 
         Dim lenQR As Integer = qrdata.Length
-        Dim pHAX As Byte = 0
-        Dim pHAX1 As Byte = 0
-        pHAX = CByte((lenQR + 2) And &HFF)
-        pHAX1 = CByte(CInt(lenQR >> 8) And &HFF)
-        Dim QrCmd As Byte() = {&H1B, &H81, pHAX, pHAX1, &H3, &H5}
+        Dim pl As Byte = 0
+        Dim ph As Byte = 0
+        pl = CByte((lenQR + 2) And &HFF)
+        ph = CByte((lenQR >> 8) And &HFF)
+        Dim QrCmd As Byte() = {&H1B, &H81, pl, ph, &H3, &H5}
 
         comPort.Write(QrCmd, 0, QrCmd.Length)
         Dim encoding As New System.Text.ASCIIEncoding()
@@ -254,8 +251,8 @@ Public Class TELVARIX_IMPRESSAO
         Dim Stream As System.IO.StreamReader = Nothing
 
         Dim TextoStr As String = ""
-        Dim TextoStr2 As String = ""
-        Dim TextoStr6 As String = ""
+        Dim DataHoraTexto As String = ""
+        Dim GravaLinha As String = ""
         Dim vCFeTxt As String = ""
         Dim nSat As String = ""
         Dim sqrdata As String = ""
@@ -348,8 +345,8 @@ Public Class TELVARIX_IMPRESSAO
                 hEmi = IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText
 
                 'Data e Hora de Emissão
-                TextoStr2 = Right(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 5, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 1, 4)
-                TextoStr2 = TextoStr2 & " - " & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 1, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 3, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 5, 2)
+                DataHoraTexto = Right(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 5, 2) & "/" & Mid(IdeNFe.GetElementsByTagName("dEmi").Item(0).InnerText, 1, 4)
+                DataHoraTexto = DataHoraTexto & " - " & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 1, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 3, 2) & ":" & Mid(IdeNFe.GetElementsByTagName("hEmi").Item(0).InnerText, 5, 2)
 
                 TextoStr = _
                     cCmdFonteNormal & _
@@ -395,17 +392,17 @@ Public Class TELVARIX_IMPRESSAO
                 RiscaLinha()
             End If
             Dim i As Byte
-            Dim TextoStr5 As String
+            Dim vItem12741 As String
             Dim j As Long
             If Trim(chaveAcessoCanc) = "" Then
-                TextoStr5 = ""
+                vItem12741 = ""
                 j = 1
 
                 Prod = xmlDoc.GetElementsByTagName("det")
                 For Each Det As Xml.XmlElement In Prod
                     If Det("vItem12741") Is Nothing Then
-                        TextoStr5 = Det.GetElementsByTagName("vItem12741").Item(0).InnerText.Replace(".", ",")
-                        vProd12741 += CDbl(TextoStr5)
+                        vItem12741 = Det.GetElementsByTagName("vItem12741").Item(0).InnerText.Replace(".", ",")
+                        vProd12741 += CDbl(vItem12741)
                     End If
                     EscreveSemPularLinha(cCmdImpZera)
                     EscreveSemPularLinha(cCmdFontePequena)
@@ -421,15 +418,15 @@ Public Class TELVARIX_IMPRESSAO
                             Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                             "x" & " " &
                             Det.GetElementsByTagName("vUnCom").Item(0).InnerText & " " &
-                            "(" & TextoStr5 & ")* = " &
+                            "(" & vItem12741 & ")* = " &
                             Det.GetElementsByTagName("vItem").Item(0).InnerText
 
                         Escreve(cCmdFontePequena & cCmdAlinhadoDireita & TextoStr.PadLeft(10))
                     Else
                         ' Utilizado espaçamento de linha 20
-                        Dim i5 As Int32
+                        Dim Tamanho As Int32
 
-                        i5 = Len(Format(j, "000") & " " &
+                        Tamanho = Len(Format(j, "000") & " " &
                                  Det.GetElementsByTagName("cProd").Item(0).InnerText & " " &
                                  Det.GetElementsByTagName("xProd").Item(0).InnerText &
                                  Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
@@ -437,7 +434,7 @@ Public Class TELVARIX_IMPRESSAO
                                  Det.GetElementsByTagName("vUnCom").Item(0).InnerText & "=" &
                                  Det.GetElementsByTagName("vItem").Item(0).InnerText)
 
-                        If i5 > 50 Then
+                        If Tamanho > 50 Then
                             TextoStr = _
                                 cCmdFontePequena & _
                                 cCmdAlinhadoEsquerda & _
@@ -453,14 +450,14 @@ Public Class TELVARIX_IMPRESSAO
                                 Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                                 "x" & " " &
                                 Det.GetElementsByTagName("vUnCom").Item(0).InnerText & " " &
-                                "(" & TextoStr5 & ")* = " &
+                                "(" & vItem12741 & ")* = " &
                                 Det.GetElementsByTagName("vItem").Item(0).InnerText
 
                             Escreve(cCmdFontePequena & TextoStr.PadLeft(50) & cCmdEspacoLinha75)
 
                             EscreveSemPularLinha(cCmdEspacoLinha20)
                         Else
-                            TextoStr6 = Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
+                            GravaLinha = Det.GetElementsByTagName("qCom").Item(0).InnerText & " " &
                                 Det.GetElementsByTagName("uCom").Item(0).InnerText & " " &
                                 "X" & " " &
                                 Det.GetElementsByTagName("vUnCom").Item(0).InnerText & "=" &
@@ -468,7 +465,7 @@ Public Class TELVARIX_IMPRESSAO
 
                             TextoStr = cCmdFonteNormal & cCmdAlinhadoEsquerda & Format(j, "000") & " " &
                                Det.GetElementsByTagName("cProd").Item(0).InnerText & " " &
-                               Det.GetElementsByTagName("xProd").Item(0).InnerText & TextoStr6.PadLeft(35)
+                               Det.GetElementsByTagName("xProd").Item(0).InnerText & GravaLinha.PadLeft(35)
 
                             Escreve(TextoStr)
                             EscreveSemPularLinha(cCmdEspacoLinha20)
@@ -626,24 +623,24 @@ Public Class TELVARIX_IMPRESSAO
                 "SAT No. " & String.Format(nSat, "###.###.###")
             Escreve(TextoStr)
 
-            TextoStr = TextoStr2 & cCmdImpFimNegrito
+            TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
             Escreve(TextoStr)
-            Dim TextoStr8 As String = ""
-            Dim TextoStr9 As Integer = 0
+            Dim ChaveText As String = ""
+            Dim cont1 As Integer = 0
             For y As Int16 = 0 To chaveAcesso.Length - 1
-                TextoStr9 = TextoStr9 + 1
-                TextoStr8 = TextoStr8 & chaveAcesso.Substring(y, 1)
+                cont1 = cont1 + 1
+                ChaveText = ChaveText & chaveAcesso.Substring(y, 1)
 
 
-                If TextoStr9 = 4 Then
-                    TextoStr9 = 0
-                    TextoStr8 = TextoStr8 & " "
+                If cont1 = 4 Then
+                    cont1 = 0
+                    ChaveText = ChaveText & " "
                 End If
 
             Next
             ResetaImpressora()
-            Escreve(cCmdFontePequena & TextoStr8)
+            Escreve(cCmdFontePequena & ChaveText)
 
             If Modimpr = eImpressora.Sweda Or Modimpr = eImpressora.Epson_TM_T120 Then
                 ' Código de Barra Sweda
@@ -682,23 +679,23 @@ Public Class TELVARIX_IMPRESSAO
                     "SAT No. " & String.Format(nSat, "###.###.###")
                 Escreve(TextoStr)
 
-                TextoStr = TextoStr2 & cCmdImpFimNegrito
+                TextoStr = DataHoraTexto & cCmdImpFimNegrito
 
                 Escreve(TextoStr)
-                Dim TextoStr4 As String = ""
-                Dim TextoStr3 As Integer = 0
+                Dim ChaveTextC As String = ""
+                Dim contC As Integer = 0
                 For y As Int16 = 0 To chaveAcessoCanc.Length - 1
-                    TextoStr3 = TextoStr3 + 1
-                    TextoStr4 = TextoStr4 & chaveAcessoCanc.Substring(y, 1)
+                    contC = contC + 1
+                    ChaveTextC = ChaveTextC & chaveAcessoCanc.Substring(y, 1)
 
 
-                    If TextoStr3 = 4 Then
-                        TextoStr3 = 0
-                        TextoStr4 = TextoStr4 & " "
+                    If contC = 4 Then
+                        contC = 0
+                        ChaveTextC = ChaveTextC & " "
                     End If
                 Next
                 ResetaImpressora()
-                Escreve(cCmdFontePequena & TextoStr4)
+                Escreve(cCmdFontePequena & ChaveTextC)
 
 
                 PulaLinha()

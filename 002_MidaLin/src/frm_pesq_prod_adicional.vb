@@ -53,7 +53,7 @@ Public Class frm_pesq_prod_adicional
         Me.Close()
     End Sub
 
-    Private Sub frm_pesq_prod_welriza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_pesq_prod_adicional_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         dbg_pesq_produto.EnableHeadersVisualStyles = False
         dbg_pesq_produto.Columns(0).HeaderCell.Style.BackColor = Color.SteelBlue
@@ -66,7 +66,7 @@ Public Class frm_pesq_prod_adicional
         dbg_pesq_produto.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
     End Sub
 
-    Private Sub dbg_pesq_produto_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
+    Private Sub dbg_pesq_produto_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pesq_produto.CellDoubleClick
 
         ' Column 0 holds the code and column 3 the category. Both must be set before
         ' Pesquisar_Adicional runs.

@@ -87,7 +87,7 @@ Namespace NfeAutorizacao
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeAutorizacao4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeAutorizacao4")>
-    Public Class c
+    Public Class NfeAutorizacao
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeAutorizacaoLote(ByVal nfeDadosMsg As XmlNode) As XmlNode
@@ -101,7 +101,7 @@ Namespace NfeAutorizacao3
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeAutorizacao4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeAutorizacao4")>
-    Public Class d
+    Public Class NfeAutorizacao
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeAutorizacaoLote(ByVal nfeDadosMsg As XmlNode) As XmlNode
@@ -143,7 +143,7 @@ Namespace RecepcaoEvento
         Inherits CabecalhoSefaz
     End Class
     <System.Web.Services.WebServiceBinding(Name:="NFeRecepcaoEvento4Soap12", [Namespace]:="http://www.portalfiscal.inf.br/nfe/wsdl/NFeRecepcaoEvento4")>
-    Public Class j
+    Public Class NfeRecepcaoEvento
         Inherits ClienteSoapSefaz
         Public nfeCabecMsgValue As nfeCabecMsg
         Public Function nfeRecepcaoEvento(ByVal nfeDadosMsg As XmlNode) As XmlNode

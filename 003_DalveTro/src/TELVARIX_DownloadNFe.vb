@@ -22,7 +22,7 @@ Imports System.Text
         'Ambiente 1 =producao, 2=homologao
 
 
-        Dim Retorno, TipoFuncionalidade As String
+        Dim Retorno As String
 
         Retorno = ""
         ' Versao goes into the versao attribute here and into versaoDados below, so the two
@@ -52,7 +52,7 @@ Imports System.Text
         Try
 
             Dim Servico As New DownloadNFe.NfeDownloadNF
-            Servico.Url = URL.BuscaURL("", Ambiente, 1).DownloadNFe ' "https://homnfe.sefaz.rs.gov.br/ws/DownloadNfe/DownloadNfe.asmx"
+            Servico.Url = URL.BuscaURL("", Ambiente, Util.TipoEmissao.NORMAL).DownloadNFe ' "https://homnfe.sefaz.rs.gov.br/ws/DownloadNfe/DownloadNfe.asmx"
 
 
             Dim cabecalho As New DownloadNFe.nfeCabecMsg
@@ -77,7 +77,7 @@ Imports System.Text
 
 
             Retorno = ""
-            Retorno = Convert.ToString(objRetorno.OuterXml)
+            Retorno = objRetorno.OuterXml
             ' SalvaRetorno is a folder, as in the other services: the invoice is saved as the key
             ' plus "-downNFe.xml" there.
             If Trim(SalvaRetorno) <> "" And Right(SalvaRetorno, 1) <> "\" Then SalvaRetorno &= "\"

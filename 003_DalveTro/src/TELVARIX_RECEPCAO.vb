@@ -103,7 +103,7 @@ Imports System.Web.Services.Protocols
                                 ' State 41 uses a different generated client. Both branches are
                                 ' otherwise identical and must be changed together.
                                 If CodigoEstado <> 41 Then
-                                    Dim NfeServ As New NfeAutorizacao.c
+                                    Dim NfeServ As New NfeAutorizacao.NfeAutorizacao
                                     xUrlNfeRecepcao = URL.BuscaURL(Convert.ToString(CodigoEstado), CType(Ambiente, Integer), CType(Contigencia, Byte)).UrlNfeRecepcao
 
                                     NfeServ.Url = xUrlNfeRecepcao
@@ -130,7 +130,7 @@ Imports System.Web.Services.Protocols
                                     System.Threading.Thread.Sleep(50)
 
 
-                                    LoteNFe = Convert.ToString(xmlRetorno.OuterXml)
+                                    LoteNFe = xmlRetorno.OuterXml
                                     System.Threading.Thread.Sleep(50)
                                     'Grava o Retorno com Numero do Lote
                                     If Trim(LoteNFe & "") <> "" Then
@@ -149,7 +149,7 @@ Imports System.Web.Services.Protocols
                                         Me.Retorno.cStat = "999"
                                     End If
                                 Else
-                                    Dim NfeServ As New NfeAutorizacao3.d
+                                    Dim NfeServ As New NfeAutorizacao3.NfeAutorizacao
                                     xUrlNfeRecepcao = URL.BuscaURL(Convert.ToString(CodigoEstado), CType(Ambiente, Integer), CType(Contigencia, Byte)).UrlNfeRecepcao
 
                                     NfeServ.Url = xUrlNfeRecepcao
@@ -173,7 +173,7 @@ Imports System.Web.Services.Protocols
                                     System.Threading.Thread.Sleep(50)
 
 
-                                    LoteNFe = Convert.ToString(xmlRetorno.OuterXml)
+                                    LoteNFe = xmlRetorno.OuterXml
                                     System.Threading.Thread.Sleep(50)
                                     'Grava o Retorno com Numero do Lote
                                     If Trim(LoteNFe & "") <> "" Then
