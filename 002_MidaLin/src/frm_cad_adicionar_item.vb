@@ -59,7 +59,7 @@ Public Class frm_cad_adicionar_item
                 Rows.CreateCells(dbg_adicionar)
 
                 Rows.Cells(1).Value = TBPESQ.Fields("descricao").Value
-                Rows.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00").ToString
+                Rows.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00")
 
                 dbg_adicionar.Rows.Add(Rows)
 

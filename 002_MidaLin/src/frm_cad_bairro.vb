@@ -221,7 +221,7 @@ Public Class frm_cad_bairro
     End Sub
     Private Sub Rotina_Atualizar_Formulário()
         txt_nome.Text = TB.Fields("nome_bairro").Value
-        txt_taxa.Text = Format(TB.Fields("taxa_entrega").Value, "#0.00").ToString
+        txt_taxa.Text = Format(TB.Fields("taxa_entrega").Value, "#0.00")
     End Sub
 
     Private Sub frm_cad_bairro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -111,19 +111,19 @@ Partial Public Class frm_cad_caixa
                 ' When the user must type the closing amount, the review screen gets zeros instead
                 ' of the computed totals.
                 If vSolicitar_Valor_Fechamento_Caixa = "Nao" Then
-                    frm_pesq_conferir_caixa.lbl_valor_dinheiro.Text = Format(VVALOR_DINHEIRO, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_cheque.Text = Format(vVALOR_CHEQUE, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_cartao_debito.Text = Format(vVALOR_CARTAO_DEBITO, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_cartao_credito.Text = Format(vVALOR_CARTAO_CREDITO, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_ticket.Text = Format(vVALOR_TICKET, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_sangria.Text = Format(vVALOR_SANGRIA, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_entrada.Text = Format(vVALOR_ENTRADA, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_total.Text = Format(vValor, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_descontos_concedidos.Text = Format(vValor_Desconto, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_outras_entradas.Text = Format(vVALOR_GARCOM, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_entregas.Text = Format(vVALOR_ENTREGA, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_fiado.Text = Format(vVALOR_FIADO, "##0.00").ToString
-                    frm_pesq_conferir_caixa.lbl_valor_app_delivery.Text = Format(vVALOR_APP_DELIVERY, "#0.00").ToString
+                    frm_pesq_conferir_caixa.lbl_valor_dinheiro.Text = Format(VVALOR_DINHEIRO, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_cheque.Text = Format(vVALOR_CHEQUE, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_cartao_debito.Text = Format(vVALOR_CARTAO_DEBITO, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_cartao_credito.Text = Format(vVALOR_CARTAO_CREDITO, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_ticket.Text = Format(vVALOR_TICKET, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_sangria.Text = Format(vVALOR_SANGRIA, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_entrada.Text = Format(vVALOR_ENTRADA, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_total.Text = Format(vValor, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_descontos_concedidos.Text = Format(vValor_Desconto, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_outras_entradas.Text = Format(vVALOR_GARCOM, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_entregas.Text = Format(vVALOR_ENTREGA, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_fiado.Text = Format(vVALOR_FIADO, "##0.00")
+                    frm_pesq_conferir_caixa.lbl_valor_app_delivery.Text = Format(vVALOR_APP_DELIVERY, "#0.00")
                     frm_pesq_conferir_caixa.lblQuantidadeRecebimento.Text = n
                     ' The opening amount is read back from the label set earlier, so it must still
                     ' hold a number in the current culture's format.
@@ -139,7 +139,7 @@ Partial Public Class frm_cad_caixa
                     frm_pesq_conferir_caixa.lbl_valor_total.Text = "0,00"
                     frm_pesq_conferir_caixa.lbl_valor_descontos_concedidos.Text = "0,00"
                     frm_pesq_conferir_caixa.lbl_valor_outras_entradas.Text = "0,00"
-                    frm_pesq_conferir_caixa.lbl_valor_entregas.Text = Format(vVALOR_ENTREGA, "##0.00").ToString
+                    frm_pesq_conferir_caixa.lbl_valor_entregas.Text = Format(vVALOR_ENTREGA, "##0.00")
                     frm_pesq_conferir_caixa.lbl_valor_fiado.Text = "0,00"
                     frm_pesq_conferir_caixa.lbl_valor_app_delivery.Text = "0,00"
                     frm_pesq_conferir_caixa.lblQuantidadeRecebimento.Text = "0,00"

@@ -118,8 +118,8 @@ Partial Public Class frm_cad_caixa
                         row.CreateCells(dbg_itens)
                         row.Cells(0).Value = TBPESQ.Fields("quantidade").Value
                         row.Cells(1).Value = TBPESQ.Fields("descricao_produto").Value
-                        row.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00").ToString
-                        row.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00").ToString
+                        row.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00")
+                        row.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00")
                         row.Cells(4).Value = TBPESQ.Fields("pedido_app").Value
                         row.Cells(6).Value = TBPESQ.Fields("id_interno").Value
                         row.Cells(7).Value = TBPESQ.Fields("horario_lcto").Value
@@ -232,8 +232,8 @@ Partial Public Class frm_cad_caixa
                             row.CreateCells(dbg_itens)
                             row.Cells(0).Value = TBPESQ.Fields("quantidade").Value
                             row.Cells(1).Value = TBPESQ.Fields("descricao_produto").Value
-                            row.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00").ToString
-                            row.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00").ToString
+                            row.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00")
+                            row.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00")
                             row.Cells(4).Value = TBPESQ.Fields("pedido_app").Value
                             row.Cells(6).Value = TBPESQ.Fields("id_interno").Value
                             row.Cells(7).Value = TBPESQ.Fields("horario_lcto").Value

@@ -183,8 +183,8 @@ Partial Public Class frm_cad_caixa
             If vImprimir_Divisao_Conta = "Sim" Then
                 e.Graphics.DrawString("DIVISAO DA CONTA", fonteNormal, Brushes.Black, 0, linha, New StringFormat)
                 linha = linha + 20
-                Dim linhaDivisao1 As String = "2P = " & Format(CDbl(txt_valor_falta.Text) / 2, "0.00").ToString().PadLeft(6, " "c) & " 3P = " & Format(CDbl(txt_valor_falta.Text) / 3, "0.00").ToString().PadLeft(6, " "c) & " 4P = " & Format(CDbl(txt_valor_falta.Text) / 4, "0.00").ToString().PadLeft(6, " "c)
-                Dim linhaDivisao2 As String = "5P = " & Format(CDbl(txt_valor_falta.Text) / 5, "0.00").ToString().PadLeft(6, " "c) & " 6P = " & Format(CDbl(txt_valor_falta.Text) / 6, "0.00").ToString().PadLeft(6, " "c) & " 7P = " & Format(CDbl(txt_valor_falta.Text) / 7, "0.00").ToString().PadLeft(6, " "c)
+                Dim linhaDivisao1 As String = "2P = " & Format(CDbl(txt_valor_falta.Text) / 2, "0.00").PadLeft(6, " "c) & " 3P = " & Format(CDbl(txt_valor_falta.Text) / 3, "0.00").PadLeft(6, " "c) & " 4P = " & Format(CDbl(txt_valor_falta.Text) / 4, "0.00").PadLeft(6, " "c)
+                Dim linhaDivisao2 As String = "5P = " & Format(CDbl(txt_valor_falta.Text) / 5, "0.00").PadLeft(6, " "c) & " 6P = " & Format(CDbl(txt_valor_falta.Text) / 6, "0.00").PadLeft(6, " "c) & " 7P = " & Format(CDbl(txt_valor_falta.Text) / 7, "0.00").PadLeft(6, " "c)
                 e.Graphics.DrawString(linhaDivisao1, fonteNormal, Brushes.Black, 0, linha, New StringFormat)
                 linha = linha + 20
                 e.Graphics.DrawString(linhaDivisao2, fonteNormal, Brushes.Black, 0, linha, New StringFormat)

@@ -240,8 +240,8 @@ Partial Public Class frm_cad_caixa
                 ' The split amounts divide the remaining total shown on the form by 2 to 7 people.
                 ' For example, 100.00 gives 2P = 50.00, 3P = 33.33 and 7P = 14.29. Padding to 6
                 ' characters keeps amounts up to 999.99 aligned.
-                Dim vDivisao_Imp_2 = "2P = " & Format(CDbl(txt_valor_falta.Text) / 2, "0.00").ToString.PadLeft(6, " ") & " 3P = " & Format(CDbl(txt_valor_falta.Text) / 3, "0.00").ToString.PadLeft(6, " ") & " 4P = " & Format(CDbl(txt_valor_falta.Text) / 4, "0.00").ToString.PadLeft(6, " ")
-                Dim vDivisao_Imp_3 = "5P = " & Format(CDbl(txt_valor_falta.Text) / 5, "0.00").ToString.PadLeft(6, " ") & " 6P = " & Format(CDbl(txt_valor_falta.Text) / 6, "0.00").ToString.PadLeft(6, " ") & " 7P = " & Format(CDbl(txt_valor_falta.Text) / 7, "0.00").ToString.PadLeft(6, " ")
+                Dim vDivisao_Imp_2 = "2P = " & Format(CDbl(txt_valor_falta.Text) / 2, "0.00").PadLeft(6, " ") & " 3P = " & Format(CDbl(txt_valor_falta.Text) / 3, "0.00").PadLeft(6, " ") & " 4P = " & Format(CDbl(txt_valor_falta.Text) / 4, "0.00").PadLeft(6, " ")
+                Dim vDivisao_Imp_3 = "5P = " & Format(CDbl(txt_valor_falta.Text) / 5, "0.00").PadLeft(6, " ") & " 6P = " & Format(CDbl(txt_valor_falta.Text) / 6, "0.00").PadLeft(6, " ") & " 7P = " & Format(CDbl(txt_valor_falta.Text) / 7, "0.00").PadLeft(6, " ")
 
                 e.Graphics.DrawString(vDivisao_Imp_2, vFonteItens, Brushes.Black, 0, vY, New StringFormat)
                 vY = vY + 20

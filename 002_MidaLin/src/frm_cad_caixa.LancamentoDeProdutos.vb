@@ -99,14 +99,14 @@ Partial Public Class frm_cad_caixa
             TB.MoveFirst()
             If TB.Fields("produto_ativo").Value = "Sim" Then
                 lbl_nome_produto.Text = TB.Fields("descricao").Value
-                txt_valor_unitario.Text = Format((TB.Fields("valor_venda").Value), "##0.00").ToString
+                txt_valor_unitario.Text = Format((TB.Fields("valor_venda").Value), "##0.00")
                 ' Quantities use a comma decimal, so the empty default "0,00" becomes one unit.
                 If txt_quantidade.Text = "0,00" Then
                     txt_quantidade.Text = "1,00"
                 End If
                 ' The total starts as one unit. It is recomputed from the quantity when the
                 ' quantity field loses focus.
-                txt_valor_total_produto.Text = Format((TB.Fields("valor_venda").Value), "##0.00").ToString
+                txt_valor_total_produto.Text = Format((TB.Fields("valor_venda").Value), "##0.00")
                 ' Replaces a scanned barcode with the stored product id, so the later inserts and
                 ' the option lookup use the id.
                 txt_id_produto.Text = TB.Fields("id_produto").Value
@@ -171,7 +171,7 @@ Partial Public Class frm_cad_caixa
         ' value.
         On Error Resume Next
         ' For example, "2,00" times "12,50" gives "25,00".
-        txt_valor_total_produto.Text = Format(CDbl(txt_quantidade.Text) * CDbl(txt_valor_unitario.Text), "##0.00").ToString
+        txt_valor_total_produto.Text = Format(CDbl(txt_quantidade.Text) * CDbl(txt_valor_unitario.Text), "##0.00")
     End Sub
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         Limpar_Form_Lancamento()

@@ -227,12 +227,12 @@ Partial Public Class frm_cad_caixa
                     regFile.WriteLine("DIVISAO DA CONTA")
                     ' Even shares of the amount due for 2 to 7 people. For example, 90,00 shows 3P
                     ' = 30,00 and 6P = 15,00.
-                    regFile.WriteLine("2P = " & Format((txt_valor_falta.Text / 2), "0.00").ToString.PadLeft(6, " ") & _
-                                     " 3P = " & Format((txt_valor_falta.Text / 3), "0.00").ToString.PadLeft(6, " ") & _
-                                     " 4P = " & Format((txt_valor_falta.Text / 4), "0.00").ToString.PadLeft(6, " "))
-                    regFile.WriteLine("5P = " & Format((txt_valor_falta.Text / 5), "0.00").ToString.PadLeft(6, " ") & _
-                                     " 6P = " & Format((txt_valor_falta.Text / 6), "0.00").ToString.PadLeft(6, " ") & _
-                                     " 7P = " & Format((txt_valor_falta.Text / 7), "0.00").ToString.PadLeft(6, " "))
+                    regFile.WriteLine("2P = " & Format((txt_valor_falta.Text / 2), "0.00").PadLeft(6, " ") & _
+                                     " 3P = " & Format((txt_valor_falta.Text / 3), "0.00").PadLeft(6, " ") & _
+                                     " 4P = " & Format((txt_valor_falta.Text / 4), "0.00").PadLeft(6, " "))
+                    regFile.WriteLine("5P = " & Format((txt_valor_falta.Text / 5), "0.00").PadLeft(6, " ") & _
+                                     " 6P = " & Format((txt_valor_falta.Text / 6), "0.00").PadLeft(6, " ") & _
+                                     " 7P = " & Format((txt_valor_falta.Text / 7), "0.00").PadLeft(6, " "))
                     regFile.WriteLine()
                     regFile.WriteLine("Garcom: " & vGarcomDaMesa)
                     regFile.WriteLine()

@@ -29,8 +29,8 @@ Public Class frm_cad_ct_pagar_baixa_varios_titulos
                 dbg.Cells(2).Value = TB.Fields("id_fornecedor").Value
                 dbg.Cells(3).Value = TB.Fields("razao_social").Value
                 ' Two decimals and no thousands separator, e.g. 1234.5 becomes "1234.50".
-                dbg.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00").ToString
-                dbg.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy").ToString
+                dbg.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
+                dbg.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
                 dbg.Cells(6).Value = TB.Fields("status").Value
 
                 dbg_cp.Rows.Add(dbg)

@@ -310,8 +310,8 @@ Public Class frm_cad_ct_receber_baixa
                 Linha.CreateCells(dbg_produto)
                 Linha.Cells(0).Value = TBPESQ.Fields("quantidade").Value
                 Linha.Cells(1).Value = TBPESQ.Fields("descricao_produto").Value
-                Linha.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00").ToString
-                Linha.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00").ToString
+                Linha.Cells(2).Value = Format(TBPESQ.Fields("valor_unitario").Value, "##0.00")
+                Linha.Cells(3).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00")
 
                 dbg_produto.Rows.Add(Linha)
                 TBPESQ.MoveNext()
@@ -344,7 +344,7 @@ Public Class frm_cad_ct_receber_baixa
                 novalinha.Cells(0).Value = TB.Fields("id_titulo").Value
                 novalinha.Cells(1).Value = TB.Fields("id_parcela").Value
                 novalinha.Cells(2).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
-                novalinha.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "##0.00").ToString
+                novalinha.Cells(3).Value = Format(TB.Fields("valor_principal").Value, "##0.00")
                 ' Column 6 is the hidden id_comanda that the double-click uses to list the order
                 ' items.
                 novalinha.Cells(6).Value = TB.Fields("id_comanda").Value

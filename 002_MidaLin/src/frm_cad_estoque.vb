@@ -294,7 +294,7 @@ Public Class frm_cad_estoque
                 txt_id_produto.Text = TB.Fields("id_produto").Value
                 ' These use the current culture's decimal mark, the same as the "0,00" defaults,
                 ' so CDbl can read the values back.
-                txt_estoque_atual.Text = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
+                txt_estoque_atual.Text = Format(TB.Fields("quantidade_estoque").Value, "##0.00")
                 txt_custo_atual.Text = Format(TB.Fields("valor_custo").Value, "#0.00")
                 lbl_um.Text = TB.Fields("um").Value
                 ' The unit value starts out as the product's valor_venda. That is also the figure

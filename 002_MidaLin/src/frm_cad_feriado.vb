@@ -68,7 +68,7 @@ Public Class frm_cad_feriado
                 itens = New DataGridViewRow
                 itens.CreateCells(dbg_feriados)
                 On Error Resume Next
-                itens.Cells(0).Value = Format(TB.Fields("data_feriado").Value, "dd/MM/yyyy").ToString
+                itens.Cells(0).Value = Format(TB.Fields("data_feriado").Value, "dd/MM/yyyy")
                 itens.Cells(1).Value = TB.Fields("motivo_feriado").Value
                 dbg_feriados.Rows.Add(itens)
                 TB.MoveNext()

@@ -122,9 +122,9 @@ Partial Public Class frm_cad_produto
                 row.Cells(0).Value = TB.Fields("id_produto").Value
                 row.Cells(1).Value = TB.Fields("id_produto_comp").Value
                 row.Cells(2).Value = TB.Fields("descricao").Value
-                row.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.0000").ToString
-                row.Cells(4).Value = Format(TB.Fields("valor_unitario").Value, "#0.00").ToString
-                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "#0.00").ToString
+                row.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.0000")
+                row.Cells(4).Value = Format(TB.Fields("valor_unitario").Value, "#0.00")
+                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "#0.00")
 
                 dbg_produto_composicao.Rows.Add(row)
                 ' The running total is parsed back from the label each time, so the label must

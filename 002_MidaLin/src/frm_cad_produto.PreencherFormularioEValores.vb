@@ -18,14 +18,14 @@ Partial Public Class frm_cad_produto
         cmb_desc_cfop.Text = TB.Fields("descricao_cfop").Value
         cmb_produto_ativo.Text = TB.Fields("produto_ativo").Value
         txt_id_familia.Text = TB.Fields("id_familia").Value
-        txt_valor_custo.Text = Format(TB.Fields("valor_custo").Value, "##0.00").ToString()
-        txt_margem_venda.Text = Format(TB.Fields("margem_venda").Value, "##0.00").ToString()
-        txt_valor_venda.Text = Format(TB.Fields("valor_venda").Value, "##0.00").ToString()
-        txt_quantidade_estoque.Text = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString()
-        txt_estoque_minimo.Text = Format(TB.Fields("estoque_minimo").Value, "##0.00").ToString()
-        txt_estoque_maximo.Text = Format(TB.Fields("estoque_maximo").Value, "##0.00").ToString()
+        txt_valor_custo.Text = Format(TB.Fields("valor_custo").Value, "##0.00")
+        txt_margem_venda.Text = Format(TB.Fields("margem_venda").Value, "##0.00")
+        txt_valor_venda.Text = Format(TB.Fields("valor_venda").Value, "##0.00")
+        txt_quantidade_estoque.Text = Format(TB.Fields("quantidade_estoque").Value, "##0.00")
+        txt_estoque_minimo.Text = Format(TB.Fields("estoque_minimo").Value, "##0.00")
+        txt_estoque_maximo.Text = Format(TB.Fields("estoque_maximo").Value, "##0.00")
         txt_ultimo_fornecedor.Text = TB.Fields("ultimo_fornecedor").Value
-        txt_ultima_quantidade_comprada.Text = Format(TB.Fields("ultima_quantidade_comprada").Value, "##0.00").ToString()
+        txt_ultima_quantidade_comprada.Text = Format(TB.Fields("ultima_quantidade_comprada").Value, "##0.00")
         cmb_porta_saida.Text = TB.Fields("porta_saida").Value
         cmb_remover_produto.Text = TB.Fields("remover_produto").Value
         cmb_adicionar_produto.Text = TB.Fields("adicionar_produto").Value
@@ -38,7 +38,7 @@ Partial Public Class frm_cad_produto
         txt_letra_aliquota.Text = TB.Fields("letra_aliquota").Value
         txt_descricao_completa.Text = TB.Fields("descricao_completa").Value
         cmb_produto_comodato.Text = TB.Fields("produto_comodato").Value
-        txt_valor_comodato.Text = Format(TB.Fields("valor_comodato").Value, "#0.00").ToString()
+        txt_valor_comodato.Text = Format(TB.Fields("valor_comodato").Value, "#0.00")
         txt_produto_imprimir_1.Text = TB.Fields("produto_imprimir_1").Value
         txt_produto_imprimir_2.Text = TB.Fields("produto_imprimir_2").Value
         cmb_impressora_produto_imprimir_1.Text = TB.Fields("impressora_produto_imprimir_1").Value
@@ -261,7 +261,7 @@ Partial Public Class frm_cad_produto
 
 
         ' Example: cost 10,00 with margin 25,00 gives 10 * 1,25 = 12,50.
-        txt_valor_venda.Text = Format(txt_valor_custo.Text * ((txt_margem_venda.Text / 100) + 1), "##0.00").ToString()
+        txt_valor_venda.Text = Format(txt_valor_custo.Text * ((txt_margem_venda.Text / 100) + 1), "##0.00")
         ' When vAdicionarTaxaPreco is zero the welriza price equals the sale price. Otherwise 12,50
         ' becomes 12,50 * 1,0639 = 13,30.
         If vAdicionarTaxaPreco = 0 Then

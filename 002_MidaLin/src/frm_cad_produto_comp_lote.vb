@@ -143,7 +143,7 @@ Public Class frm_cad_produto_comp_lote
                     NovaLinha.Cells(1).Value = TB.Fields("id_produto").Value
                     NovaLinha.Cells(2).Value = TB.Fields("descricao").Value
                     NovaLinha.Cells(3).Value = "0,00"
-                    NovaLinha.Cells(4).Value = Format(TB.Fields("valor_venda").Value, "#0.00").ToString
+                    NovaLinha.Cells(4).Value = Format(TB.Fields("valor_venda").Value, "#0.00")
                     NovaLinha.Cells(5).Value = "0,00"
                     dbg_produto_composicao.Rows.Add(NovaLinha)
                     TB.MoveNext()

@@ -160,21 +160,21 @@ Public Class frm_pesq_apuracao_caixa
                 ' positions 1-4, the month at 6-7 and the day at 9-10, and shows it as dd/mm/yyyy.
                 row.Cells(2).Value = Mid(TB.Fields("data_abertura").Value, 9, 2) & "/" & Mid(TB.Fields("data_abertura").Value, 6, 2) & "/" & Mid(TB.Fields("data_abertura").Value, 1, 4)
                 row.Cells(3).Value = TB.Fields("hora_abertura").Value
-                row.Cells(4).Value = Format(TB.Fields("valor_abertura").Value, "##0.00").ToString
-                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "##0.00").ToString
-                row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "##0.00").ToString
-                row.Cells(7).Value = Format(TB.Fields("valor_dinheiro").Value, "##0.00").ToString
-                row.Cells(8).Value = Format(TB.Fields("valor_cheque").Value, "##0.00").ToString
-                row.Cells(9).Value = Format(TB.Fields("valor_cartao_debito").Value, "##0.00").ToString
-                row.Cells(10).Value = Format(TB.Fields("valor_cartao_credito").Value, "##0.00").ToString
-                row.Cells(11).Value = Format(TB.Fields("valor_ticket").Value, "##0.00").ToString
-                row.Cells(12).Value = Format(TB.Fields("valor_app_delivery").Value, "##0.00").ToString
-                row.Cells(13).Value = Format(TB.Fields("valor_sangria").Value, "##0.00").ToString
-                row.Cells(14).Value = Format(TB.Fields("valor_entrada").Value, "##0.00").ToString
-                row.Cells(15).Value = Format(TB.Fields("valor_garcom").Value, "##0.00").ToString
-                row.Cells(16).Value = Format(TB.Fields("valor_entrega").Value, "##0.00").ToString
-                row.Cells(17).Value = Format(TB.Fields("valor_fiado").Value, "##0.00").ToString
-                row.Cells(18).Value = Format(TB.Fields("valor_fechamento").Value, "##0.00").ToString
+                row.Cells(4).Value = Format(TB.Fields("valor_abertura").Value, "##0.00")
+                row.Cells(5).Value = Format(TB.Fields("valor_total").Value, "##0.00")
+                row.Cells(6).Value = Format(TB.Fields("valor_desconto").Value, "##0.00")
+                row.Cells(7).Value = Format(TB.Fields("valor_dinheiro").Value, "##0.00")
+                row.Cells(8).Value = Format(TB.Fields("valor_cheque").Value, "##0.00")
+                row.Cells(9).Value = Format(TB.Fields("valor_cartao_debito").Value, "##0.00")
+                row.Cells(10).Value = Format(TB.Fields("valor_cartao_credito").Value, "##0.00")
+                row.Cells(11).Value = Format(TB.Fields("valor_ticket").Value, "##0.00")
+                row.Cells(12).Value = Format(TB.Fields("valor_app_delivery").Value, "##0.00")
+                row.Cells(13).Value = Format(TB.Fields("valor_sangria").Value, "##0.00")
+                row.Cells(14).Value = Format(TB.Fields("valor_entrada").Value, "##0.00")
+                row.Cells(15).Value = Format(TB.Fields("valor_garcom").Value, "##0.00")
+                row.Cells(16).Value = Format(TB.Fields("valor_entrega").Value, "##0.00")
+                row.Cells(17).Value = Format(TB.Fields("valor_fiado").Value, "##0.00")
+                row.Cells(18).Value = Format(TB.Fields("valor_fechamento").Value, "##0.00")
                 row.Cells(19).Value = TB.Fields("status").Value
                 row.Cells(20).Value = TB.Fields("data_fechamento").Value
                 row.Cells(22).Value = TB.Fields("turno").Value
@@ -207,23 +207,23 @@ Public Class frm_pesq_apuracao_caixa
             Dim row1 = New DataGridViewRow()
             row1.CreateCells(dbg_apura_caixa)
 
-            row1.Cells(5).Value = Format(t_total, "##0.00").ToString
-            row1.Cells(6).Value = Format(t_desconto, "##0.00").ToString
-            row1.Cells(7).Value = Format(t_dinheiro, "##0.00").ToString
-            row1.Cells(8).Value = Format(t_cheque, "##0.00").ToString
-            row1.Cells(9).Value = Format(t_debito, "##0.00").ToString
-            row1.Cells(10).Value = Format(t_credito, "##0.00").ToString
-            row1.Cells(11).Value = Format(t_ticket, "##0.00").ToString
-            row1.Cells(18).Value = Format(t_valor_fec, "##0.00").ToString
+            row1.Cells(5).Value = Format(t_total, "##0.00")
+            row1.Cells(6).Value = Format(t_desconto, "##0.00")
+            row1.Cells(7).Value = Format(t_dinheiro, "##0.00")
+            row1.Cells(8).Value = Format(t_cheque, "##0.00")
+            row1.Cells(9).Value = Format(t_debito, "##0.00")
+            row1.Cells(10).Value = Format(t_credito, "##0.00")
+            row1.Cells(11).Value = Format(t_ticket, "##0.00")
+            row1.Cells(18).Value = Format(t_valor_fec, "##0.00")
             ' Cell 12 is the Vlr APPD column, even though the running total is named t_cartao.
-            row1.Cells(12).Value = Format(t_cartao, "##0.00").ToString
-            row1.Cells(13).Value = Format(t_sangria, "##0.00").ToString
-            row1.Cells(14).Value = Format(t_refor, "##0.00").ToString
-            row1.Cells(15).Value = Format(t_garcom, "##0.00").ToString
-            row1.Cells(16).Value = Format(t_entrega, "##0.00").ToString
-            row1.Cells(17).Value = Format(t_fiado, "##0.00").ToString
+            row1.Cells(12).Value = Format(t_cartao, "##0.00")
+            row1.Cells(13).Value = Format(t_sangria, "##0.00")
+            row1.Cells(14).Value = Format(t_refor, "##0.00")
+            row1.Cells(15).Value = Format(t_garcom, "##0.00")
+            row1.Cells(16).Value = Format(t_entrega, "##0.00")
+            row1.Cells(17).Value = Format(t_fiado, "##0.00")
             ' The people count is shown with two decimals like the amounts.
-            row1.Cells(23).Value = Format(t_qtde_pessoas, "#0.00").ToString
+            row1.Cells(23).Value = Format(t_qtde_pessoas, "#0.00")
 
             dbg_apura_caixa.Rows.Add(row1)
 

@@ -151,20 +151,20 @@ Public Class frm_pesq_apuracao_caixa_detalhado
                     ' The cell indexes here must match the designer column order; cell 8 is APPD
                     ' even though its field is read last in the totals.
                     row.Cells(0).Value = TBPESQ.Fields("id_referencia").Value
-                    row.Cells(1).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00").ToString
-                    row.Cells(2).Value = Format(TBPESQ.Fields("valor_desconto").Value, "##0.00").ToString
-                    row.Cells(3).Value = Format(TBPESQ.Fields("valor_dinheiro").Value, "##0.00").ToString
-                    row.Cells(4).Value = Format(TBPESQ.Fields("valor_cheque").Value, "##0.00").ToString
-                    row.Cells(5).Value = Format(TBPESQ.Fields("valor_cartao_debito").Value, "##0.00").ToString
-                    row.Cells(6).Value = Format(TBPESQ.Fields("valor_cartao_credito").Value, "##0.00").ToString
-                    row.Cells(7).Value = Format(TBPESQ.Fields("valor_ticket").Value, "##0.00").ToString
-                    row.Cells(8).Value = Format(TBPESQ.Fields("valor_app_delivery").Value, "##0.00").ToString
-                    row.Cells(9).Value = Format(TBPESQ.Fields("valor_sangria").Value, "##0.00").ToString
-                    row.Cells(10).Value = Format(TBPESQ.Fields("valor_entrada").Value, "##0.00").ToString
-                    row.Cells(11).Value = Format(TBPESQ.Fields("valor_garcom").Value, "##0.00").ToString
-                    row.Cells(12).Value = Format(TBPESQ.Fields("valor_entrega").Value, "##0.00").ToString
-                    row.Cells(13).Value = Format(TBPESQ.Fields("valor_fiado").Value, "##0.00").ToString
-                    row.Cells(14).Value = Format(TBPESQ.Fields("valor_troco").Value, "##0.00").ToString
+                    row.Cells(1).Value = Format(TBPESQ.Fields("valor_total").Value, "##0.00")
+                    row.Cells(2).Value = Format(TBPESQ.Fields("valor_desconto").Value, "##0.00")
+                    row.Cells(3).Value = Format(TBPESQ.Fields("valor_dinheiro").Value, "##0.00")
+                    row.Cells(4).Value = Format(TBPESQ.Fields("valor_cheque").Value, "##0.00")
+                    row.Cells(5).Value = Format(TBPESQ.Fields("valor_cartao_debito").Value, "##0.00")
+                    row.Cells(6).Value = Format(TBPESQ.Fields("valor_cartao_credito").Value, "##0.00")
+                    row.Cells(7).Value = Format(TBPESQ.Fields("valor_ticket").Value, "##0.00")
+                    row.Cells(8).Value = Format(TBPESQ.Fields("valor_app_delivery").Value, "##0.00")
+                    row.Cells(9).Value = Format(TBPESQ.Fields("valor_sangria").Value, "##0.00")
+                    row.Cells(10).Value = Format(TBPESQ.Fields("valor_entrada").Value, "##0.00")
+                    row.Cells(11).Value = Format(TBPESQ.Fields("valor_garcom").Value, "##0.00")
+                    row.Cells(12).Value = Format(TBPESQ.Fields("valor_entrega").Value, "##0.00")
+                    row.Cells(13).Value = Format(TBPESQ.Fields("valor_fiado").Value, "##0.00")
+                    row.Cells(14).Value = Format(TBPESQ.Fields("valor_troco").Value, "##0.00")
                     ' This takes characters 12 to 19 of the text, so a value shaped like
                     ' "dd/mm/yyyy hh:mm:ss" shows only "hh:mm:ss". It depends on the date part
                     ' being 10 characters followed by one space.

@@ -65,10 +65,10 @@ Public Class frm_pesq_atend_garcom
                 row.Cells(0).Value = TB.Fields("id_usuario").Value
                 row.Cells(1).Value = TB.Fields("nome").Value
                 row.Cells(2).Value = vSoma_Quantidade
-                row.Cells(3).Value = Format(vSoma_Valor, "##0.00").ToString
+                row.Cells(3).Value = Format(vSoma_Valor, "##0.00")
                 ' Guards the division. Example: a total of 150.00 over 6 gives 25.00.
                 If vSoma_Valor > 0 And vSoma_Quantidade > 0 Then
-                    row.Cells(4).Value = Format(vSoma_Valor / vSoma_Quantidade, "##0.00").ToString
+                    row.Cells(4).Value = Format(vSoma_Valor / vSoma_Quantidade, "##0.00")
                 Else
                     row.Cells(4).Value = "0,00"
                 End If

@@ -53,7 +53,7 @@ Public Class frm_pesq_bairro
                         row.Cells(1).Value = TB.Fields("nome_bairro").Value
                         ' Always two decimals: 5 shows as "5.00", or "5,00" under a comma-decimal
                         ' culture.
-                        row.Cells(2).Value = Format(TB.Fields("taxa_entrega").Value, "##0.00").ToString
+                        row.Cells(2).Value = Format(TB.Fields("taxa_entrega").Value, "##0.00")
                         dbg_pesquisa_bairro.Rows.Add(row)
 
                     End With
@@ -107,7 +107,7 @@ Public Class frm_pesq_bairro
                         row.CreateCells(dbg_pesquisa_bairro)
                         row.Cells(0).Value = TB.Fields("id_bairro").Value
                         row.Cells(1).Value = TB.Fields("nome_bairro").Value
-                        row.Cells(2).Value = Format(TB.Fields("taxa_entrega").Value, "##0.00").ToString
+                        row.Cells(2).Value = Format(TB.Fields("taxa_entrega").Value, "##0.00")
                         dbg_pesquisa_bairro.Rows.Add(row)
 
                     End With

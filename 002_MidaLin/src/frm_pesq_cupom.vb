@@ -47,8 +47,8 @@ Public Class frm_pesq_cupom
                     Dim x As New DataGridViewRow
                     x.CreateCells(dbg_cupom)
                     x.Cells(0).Value = .Fields("codigo_cupom").Value
-                    x.Cells(1).Value = Format(.Fields("data").Value, "dd/MM/yyyy").ToString
-                    x.Cells(2).Value = Format(.Fields("valor").Value, "#0.00").ToString
+                    x.Cells(1).Value = Format(.Fields("data").Value, "dd/MM/yyyy")
+                    x.Cells(2).Value = Format(.Fields("valor").Value, "#0.00")
                     x.Cells(3).Value = .Fields("cpf").Value
                     x.Cells(4).Value = .Fields("caminho").Value
                     dbg_cupom.Rows.Add(x)

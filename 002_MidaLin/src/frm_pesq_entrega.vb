@@ -248,8 +248,8 @@ Public Class frm_pesq_entrega
                     NovaLinha.Cells(0).Value = Format(TB.Fields("data_entrega").Value, "dd/MM/yyyy")
                     NovaLinha.Cells(1).Value = TB.Fields("telefone").Value
                     NovaLinha.Cells(2).Value = TB.Fields("nome_cliente").Value
-                    NovaLinha.Cells(3).Value = Format(TB.Fields("valor_taxa").Value, "#0.00").ToString
-                    NovaLinha.Cells(4).Value = Format(TB.Fields("valor").Value, "0.00").ToString
+                    NovaLinha.Cells(3).Value = Format(TB.Fields("valor_taxa").Value, "#0.00")
+                    NovaLinha.Cells(4).Value = Format(TB.Fields("valor").Value, "0.00")
                     NovaLinha.Cells(5).Value = TB.Fields("forma_pgto").Value
                     dbg_pesquisa.Rows.Add(NovaLinha)
 

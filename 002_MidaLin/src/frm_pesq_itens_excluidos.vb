@@ -135,8 +135,8 @@ Public Class frm_pesq_itens_excluidos
                     NewRow.Cells(2).Value = Format(TB.Fields("data_exclusao").Value, "dd/MM/yyyy")
                     NewRow.Cells(3).Value = TB.Fields("quantidade").Value
                     NewRow.Cells(4).Value = TB.Fields("descricao_produto").Value
-                    NewRow.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "##0.00").ToString
-                    NewRow.Cells(6).Value = Format(TB.Fields("valor_total").Value, "##0.00").ToString
+                    NewRow.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "##0.00")
+                    NewRow.Cells(6).Value = Format(TB.Fields("valor_total").Value, "##0.00")
                     NewRow.Cells(7).Value = TB.Fields("hora_exclusao").Value
                     NewRow.Cells(8).Value = TB.Fields("id_referencia").Value
                     NewRow.Cells(9).Value = TB.Fields("turno").Value
@@ -230,7 +230,7 @@ Public Class frm_pesq_itens_excluidos
             vSoma_Valor = vSoma_Valor + CDbl(Me.dbg_itens_excluidos.Rows(X).Cells(6).Value)
         Next
         Arq2.WriteLine("-----------------------------------------")
-        Arq2.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").ToString.PadLeft(8, " "c))
+        Arq2.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").PadLeft(8, " "c))
         Arq2.WriteLine()
         Arq2.WriteLine()
         Arq2.WriteLine()

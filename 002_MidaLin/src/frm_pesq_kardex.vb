@@ -173,10 +173,10 @@ Public Class frm_pesq_kardex
                     Linha.CreateCells(Me.dbg_kardex)
                     Linha.Cells(0).Value = Format(TB.Fields("data").Value, "dd/MM/yyyy")
                     Linha.Cells(1).Value = TB.Fields("descricao_produto").Value
-                    Linha.Cells(2).Value = Format(TB.Fields("estoque_anterior").Value, "#0.00").ToString
-                    Linha.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.00").ToString
-                    Linha.Cells(4).Value = Format(TB.Fields("estoque_atual").Value, "#0.00").ToString
-                    Linha.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "#0.00").ToString
+                    Linha.Cells(2).Value = Format(TB.Fields("estoque_anterior").Value, "#0.00")
+                    Linha.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.00")
+                    Linha.Cells(4).Value = Format(TB.Fields("estoque_atual").Value, "#0.00")
+                    Linha.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "#0.00")
                     Linha.Cells(6).Value = TB.Fields("tipo_movimento").Value
                     Linha.Cells(7).Value = TB.Fields("nome_fornecedor").Value
                     Linha.Cells(8).Value = TB.Fields("id_cliente").Value

@@ -86,7 +86,7 @@ Public Class frm_pesq_mov_produto
                     row.Cells(2).Value = TB.Fields("descricao_produto").Value
                     ' The quantity is stored as formatted text, for example 5 becomes 5.00.
                     ' Printing reads this text back from Cells(3).
-                    row.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.00").ToString
+                    row.Cells(3).Value = Format(TB.Fields("quantidade").Value, "#0.00")
                     dbg_pesq_produto.Rows.Add(row)
                     TB.MoveNext()
                 End While

@@ -197,7 +197,7 @@ Public Class frm_pesq_movimento_despesa
         Dim aRow As New DataGridViewRow
         aRow.CreateCells(dbg_itens)
         aRow.Cells(1).Value = "TOTAL"
-        aRow.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00").ToString()
+        aRow.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00")
         dbg_itens.Rows.Add(aRow)
 
         Dim i As Integer
@@ -277,7 +277,7 @@ Public Class frm_pesq_movimento_despesa
         Dim aRow As New DataGridViewRow
         aRow.CreateCells(dbg_itens)
         aRow.Cells(1).Value = "TOTAL"
-        aRow.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00").ToString()
+        aRow.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00")
         dbg_itens.Rows.Add(aRow)
 
         Dim i As Integer
@@ -326,7 +326,7 @@ Public Class frm_pesq_movimento_despesa
                 ' rows.
                 aRow.Cells(0).Value = Format(TB.Fields("data_lancamento").Value, "dd/MM/yyyy")
                 aRow.Cells(1).Value = TB.Fields("desc_despesa").Value
-                aRow.Cells(2).Value = Format(TB.Fields("valor").Value, "##0.00").ToString()
+                aRow.Cells(2).Value = Format(TB.Fields("valor").Value, "##0.00")
                 vVALOR_TOTAL = vVALOR_TOTAL + TB.Fields("valor").Value
                 aRow.Cells(3).Value = TB.Fields("cod_usuario").Value
                 dbg_itens.Rows.Add(aRow)
@@ -338,7 +338,7 @@ Public Class frm_pesq_movimento_despesa
         Dim aRowT As New DataGridViewRow
         aRowT.CreateCells(dbg_itens)
         aRowT.Cells(1).Value = "TOTAL"
-        aRowT.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00").ToString()
+        aRowT.Cells(2).Value = Format(vVALOR_TOTAL, "##0.00")
         dbg_itens.Rows.Add(aRowT)
 
         Dim i As Integer

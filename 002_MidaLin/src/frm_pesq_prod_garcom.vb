@@ -129,11 +129,11 @@ Public Class frm_pesq_prod_garcom
 
                     On Error Resume Next
                     linha8.CreateCells(dbg_resultado)
-                    linha8.Cells(0).Value = Format(TBPESQ.Fields("data_emissao").value, "dd/MM/yyyy").ToString
+                    linha8.Cells(0).Value = Format(TBPESQ.Fields("data_emissao").value, "dd/MM/yyyy")
                     linha8.Cells(1).Value = TBPESQ.Fields("id_referencia").value
                     linha8.Cells(2).Value = TBPESQ.Fields("id_produto").value
                     linha8.Cells(3).Value = TBPESQ.Fields("descricao_produto").value
-                    linha8.Cells(4).Value = Format(TBPESQ.Fields("quantidade").value, "##0.00").ToString
+                    linha8.Cells(4).Value = Format(TBPESQ.Fields("quantidade").value, "##0.00")
                     TBPESQ1 = New ADODB.Recordset
                     TBPESQ1.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TBPESQ1.Open("Select * from produto " + "where id_produto = " + "'" + TextoSql(TBPESQ.Fields("id_produto").value) + "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -150,7 +150,7 @@ Public Class frm_pesq_prod_garcom
                     ' Cell 5, under the header "Valor Total", holds the sale total. Cell 6, under
                     ' "Valor Custo", holds the cost. Totals and printing read these cells by
                     ' index.
-                    linha8.Cells(5).Value = Format(TBPESQ.Fields("valor_total").value, "##0.00").ToString
+                    linha8.Cells(5).Value = Format(TBPESQ.Fields("valor_total").value, "##0.00")
                     Me.dbg_resultado.Rows.Add(linha8)
                 End If
                 TBPESQ.MoveNext()
@@ -182,7 +182,7 @@ Public Class frm_pesq_prod_garcom
 
                     On Error Resume Next
                     linha7.CreateCells(dbg_despesas_funcionarios)
-                    linha7.Cells(0).Value = Format(TBPESQ.Fields("data_lancamento").value, "dd/MM/yyyy").ToString
+                    linha7.Cells(0).Value = Format(TBPESQ.Fields("data_lancamento").value, "dd/MM/yyyy")
                     linha7.Cells(1).Value = Format(TBPESQ.Fields("valor").value, "#0.00")
                     linha7.Cells(2).Value = TBPESQ.Fields("desc_despesa").value
                     Me.dbg_despesas_funcionarios.Rows.Add(linha7)

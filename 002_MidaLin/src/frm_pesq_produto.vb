@@ -107,8 +107,8 @@ Public Class frm_pesq_produto
                 itemGer.Cells(2).Value = TB.Fields("um").Value
                 ' "##0.00" always gives two decimals and at least one integer digit. Example: 5
                 ' shows as "5,00" under a comma culture.
-                itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00").ToString
-                itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
+                itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00")
+                itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00")
                 itemGer.Cells(5).Value = TB.Fields("id_familia").Value
                 itemGer.Cells(7).Value = TB.Fields("porta_saida").Value
                 itemGer.Cells(8).Value = TB.Fields("ncm").Value
@@ -159,8 +159,8 @@ Public Class frm_pesq_produto
                     itemGer.Cells(0).Value = TB.Fields("id_PRODUTO").Value
                     itemGer.Cells(1).Value = TB.Fields("descricao").Value
                     itemGer.Cells(2).Value = TB.Fields("um").Value
-                    itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00").ToString
-                    itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
+                    itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00")
+                    itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00")
                     itemGer.Cells(5).Value = TB.Fields("id_familia").Value
                     itemGer.Cells(6).Value = TB.Fields("descricao_familia").Value
                     itemGer.Cells(7).Value = TB.Fields("porta_saida").Value
@@ -241,8 +241,8 @@ Public Class frm_pesq_produto
                     itemGer.Cells(0).Value = TB.Fields("id_PRODUTO").Value
                     itemGer.Cells(1).Value = TB.Fields("descricao").Value
                     itemGer.Cells(2).Value = TB.Fields("um").Value
-                    itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00").ToString
-                    itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00").ToString
+                    itemGer.Cells(3).Value = Format(TB.Fields("valor_venda").Value, "##0.00")
+                    itemGer.Cells(4).Value = Format(TB.Fields("quantidade_estoque").Value, "##0.00")
                     itemGer.Cells(5).Value = TB.Fields("id_familia").Value
                     itemGer.Cells(6).Value = TB.Fields("descricao_familia").Value
                     itemGer.Cells(7).Value = TB.Fields("porta_saida").Value

@@ -48,9 +48,9 @@ Public Class frm_pesq_relacao_comandas
                     Dim row As New DataGridViewRow()
                     row.CreateCells(dbg_comandas)
                     row.Cells(0).Value = (TB.Fields("id_referencia").Value)
-                    row.Cells(1).Value = (Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy").ToString())
+                    row.Cells(1).Value = (Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy"))
 
-                    row.Cells(2).Value = (Format(TB.Fields("valor").Value, "##0.00").ToString())
+                    row.Cells(2).Value = (Format(TB.Fields("valor").Value, "##0.00"))
                     ' The running total is read back from the text box on each row, so the start
                     ' value set by the Pesquisar button must parse as a Double. For example, 12.50
                     ' plus 7.50 shows 20.00 with the culture's decimal separator.
@@ -77,7 +77,7 @@ Public Class frm_pesq_relacao_comandas
             Loop
             ' Only runs when comanda_a has rows; with an empty table both totals keep their
             ' previous text.
-            txt_valor_total.Text = Format(CType(vSoma_Mesa, Double), "##0.00").ToString()
+            txt_valor_total.Text = Format(CType(vSoma_Mesa, Double), "##0.00")
         End If
 
     End Sub
@@ -178,12 +178,12 @@ Public Class frm_pesq_relacao_comandas
                 Next
 
                 arquivocomanda.WriteLine("-----------------------------------------")
-                arquivocomanda.WriteLine("Subtotal........................." & Format(vSoma_Valor, "##0.00").ToString().PadLeft(8, " "))
+                arquivocomanda.WriteLine("Subtotal........................." & Format(vSoma_Valor, "##0.00").PadLeft(8, " "))
                 ' The "Garcom" line is whatever the ticket value from the grid exceeds the item
                 ' sum by. For example, a ticket of 55.00 with items totalling 50.00 prints 5.00.
                 ' ImpRel3 prints the same difference as "Taxa de Entrega".
-                arquivocomanda.WriteLine("Garcom..........................." & Format(CType(vValor - vSoma_Valor, Double), "##0.00").ToString().PadLeft(8, " "))
-                arquivocomanda.WriteLine("Total............................" & Format(CType(vValor, Double), "##0.00").ToString().PadLeft(8, " "))
+                arquivocomanda.WriteLine("Garcom..........................." & Format(CType(vValor - vSoma_Valor, Double), "##0.00").PadLeft(8, " "))
+                arquivocomanda.WriteLine("Total............................" & Format(CType(vValor, Double), "##0.00").PadLeft(8, " "))
                 arquivocomanda.WriteLine()
                 arquivocomanda.WriteLine()
                 arquivocomanda.WriteLine()

@@ -239,7 +239,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             vSoma_Valor = vSoma_Valor + dbg_pesquisa.Rows(vContador).Cells(4).Value
         Next
         vArq_Fisico.WriteLine("-----------------------------------------")
-        vArq_Fisico.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").ToString.PadLeft(8, " "))
+        vArq_Fisico.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").PadLeft(8, " "))
         vArq_Fisico.WriteLine()
         vArq_Fisico.WriteLine()
         vArq_Fisico.WriteLine()

@@ -49,12 +49,12 @@ Public Class frm_pesq_venda_welriza
                 DataGrid.CreateCells(dbg_pesquisa)
                 DataGrid.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 DataGrid.Cells(1).Value = TB.Fields("nome_cliente").Value
-                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00").ToString
-                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00").ToString
-                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00").ToString
+                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
+                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
+                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
                 ' The net value is the subtotal less 6%, without the delivery fee. For example, a
                 ' subtotal of 100.00 gives 94.00.
-                DataGrid.Cells(5).Value = Format((CDbl(TB.Fields("subtotal_pedido").Value) * 0.94), "##0.00").ToString
+                DataGrid.Cells(5).Value = Format((CDbl(TB.Fields("subtotal_pedido").Value) * 0.94), "##0.00")
                 DataGrid.Cells(6).Value = TB.Fields("status_pagamento").Value
                 DataGrid.Cells(7).Value = TB.Fields("chave_unica").Value
                 dbg_pesquisa.Rows.Add(DataGrid)
@@ -124,9 +124,9 @@ Public Class frm_pesq_venda_welriza
                 DataGrid.CreateCells(dbg_pesquisa)
                 DataGrid.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
                 DataGrid.Cells(1).Value = TB.Fields("nome_cliente").Value
-                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00").ToString
-                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00").ToString
-                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00").ToString
+                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
+                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
+                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
                 ' Link rows always show 0,00 as their net value. The footer net label below is
                 ' still summed as 94% of each subtotal.
                 DataGrid.Cells(5).Value = "0,00"

@@ -9,8 +9,8 @@ Public Class frm_rel_contas_pagar_1_mostra
             ' date(year,month,day) argument order.
             Me.rpt_contas_pagar_11.RecordSelectionFormula = "{contas_pagar1.razao_social} >= '" & frm_rel_contas_pagar_1.cmb_fornecedor_inicial.Text.Replace("'", "''") & "'" &
                                                        " and {contas_pagar1.razao_social} <= '" & frm_rel_contas_pagar_1.cmb_fornecedor_final.Text.Replace("'", "''") & "'" &
-                                                       " and {contas_pagar1.data_vencimento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" &
-                                                       " and {contas_pagar1.data_vencimento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+                                                       " and {contas_pagar1.data_vencimento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd") & ")" &
+                                                       " and {contas_pagar1.data_vencimento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
 
         Else
@@ -19,8 +19,8 @@ Public Class frm_rel_contas_pagar_1_mostra
                 Me.rpt_contas_pagar_11.RecordSelectionFormula = "{contas_pagar1.razao_social} >= '" & frm_rel_contas_pagar_1.cmb_fornecedor_inicial.Text.Replace("'", "''") & "'" &
                                                        " and {contas_pagar1.razao_social} <= '" & frm_rel_contas_pagar_1.cmb_fornecedor_final.Text.Replace("'", "''") & "'" &
                                                        " and {contas_pagar1.status} = '" & frm_rel_contas_pagar_1.cmb_status.Text.Replace("'", "''") & "'" &
-                                                       " and {contas_pagar1.data_vencimento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ")" &
-                                                       " and {contas_pagar1.data_vencimento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+                                                       " and {contas_pagar1.data_vencimento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd") & ")" &
+                                                       " and {contas_pagar1.data_vencimento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
 
             End If

@@ -8,8 +8,8 @@ Public Class frm_rel_contas_pagar_1_mostra_pagos
         rpt_contas_pagar_titulos_pagos1.RecordSelectionFormula = "{contas_pagar1.razao_social} >= '" & Replace(frm_rel_contas_pagar_1.cmb_fornecedor_inicial.Text, "'", "''") _
             & "' and {contas_pagar1.razao_social} <= '" & Replace(frm_rel_contas_pagar_1.cmb_fornecedor_final.Text, "'", "''") _
             & "' and {contas_pagar1.status} = '" & Replace(frm_rel_contas_pagar_1.cmb_status.Text, "'", "''") _
-            & "' and {contas_pagar1.data_pagamento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString _
-            & ") and {contas_pagar1.data_pagamento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+            & "' and {contas_pagar1.data_pagamento} >= date(" & Format(frm_rel_contas_pagar_1.dt_data_inicial.Value, "yyyy,MM,dd") _
+            & ") and {contas_pagar1.data_pagamento} <= date(" & Format(frm_rel_contas_pagar_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
 
         cry_relatorio.ReportSource = rpt_contas_pagar_titulos_pagos1

@@ -5,12 +5,12 @@ Public Class frm_rel_contas_receber_1_mostra
 
             ' Apostrophes are doubled so a name stays inside its quoted literal; dates become
             ' date(year,month,day) arguments, and both ranges include their ends.
-            rpt_contas_receber_11.RecordSelectionFormula = "{contas_receber1.razao_social} >= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_inicial.Text, "'", "''") & "' and {contas_receber1.razao_social} <= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_final.Text, "'", "''") & "' and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString() & ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd").ToString() & ")"
+            rpt_contas_receber_11.RecordSelectionFormula = "{contas_receber1.razao_social} >= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_inicial.Text, "'", "''") & "' and {contas_receber1.razao_social} <= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_final.Text, "'", "''") & "' and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
 
         ElseIf frm_rel_contas_receber_1.cmb_status.Text <> "Todos" Then
 
-            rpt_contas_receber_11.RecordSelectionFormula = "{contas_receber1.razao_social} >= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_inicial.Text, "'", "''") & "' and {contas_receber1.razao_social} <= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_final.Text, "'", "''") & "' and {contas_receber1.status} = '" & Replace(frm_rel_contas_receber_1.cmb_status.Text, "'", "''") & "' and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd").ToString() & ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd").ToString() & ")"
+            rpt_contas_receber_11.RecordSelectionFormula = "{contas_receber1.razao_social} >= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_inicial.Text, "'", "''") & "' and {contas_receber1.razao_social} <= '" & Replace(frm_rel_contas_receber_1.cmb_fornecedor_final.Text, "'", "''") & "' and {contas_receber1.status} = '" & Replace(frm_rel_contas_receber_1.cmb_status.Text, "'", "''") & "' and {contas_receber1.data_vencimento} >= date(" & Format(frm_rel_contas_receber_1.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {contas_receber1.data_vencimento} <= date(" & Format(frm_rel_contas_receber_1.dt_data_final.Value, "yyyy,MM,dd") & ")"
 
         End If
 

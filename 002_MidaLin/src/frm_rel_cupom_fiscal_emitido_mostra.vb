@@ -6,7 +6,7 @@ Public Class frm_rel_cupom_fiscal_emitido_mostra
 
         ' Year,month,day fills the report's date() arguments; both bounds are inclusive and are
         ' read from frm_pesq_cupom's pickers when this form loads.
-        rpt_cupom_fiscal_emitido1.RecordSelectionFormula = "{cupom_fiscal1.data} >= date(" & Format(frm_pesq_cupom.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") and {cupom_fiscal1.data} <= date(" & Format(frm_pesq_cupom.dt_data_final.Value, "yyyy,MM,dd").ToString & ")"
+        rpt_cupom_fiscal_emitido1.RecordSelectionFormula = "{cupom_fiscal1.data} >= date(" & Format(frm_pesq_cupom.dt_data_inicial.Value, "yyyy,MM,dd") & ") and {cupom_fiscal1.data} <= date(" & Format(frm_pesq_cupom.dt_data_final.Value, "yyyy,MM,dd") & ")"
         rpt_relatorio.ReportSource = rpt_cupom_fiscal_emitido1
 
         ' Reload so the viewer applies the new selection formula.

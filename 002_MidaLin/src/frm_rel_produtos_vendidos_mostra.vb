@@ -5,8 +5,8 @@ Public Class frm_rel_produtos_vendidos_mostra
         ' Reads the filter form's controls, so it must run before that form is closed below. Dates
         ' go in as date(yyyy,MM,dd), quotes in names are doubled (a'b becomes a''b), and both
         ' bounds are inclusive.
-        rpt_produtos_vendidos1.RecordSelectionFormula = "{comanda_b1.data_emissao} >= date(" & Format(frm_rel_produtos_vendidos.dt_data_inicial.Value, "yyyy,MM,dd").ToString _
-                                                   & ") and {comanda_b1.data_emissao} <= date(" & Format(frm_rel_produtos_vendidos.dt_data_final.Value, "yyyy,MM,dd").ToString & ") and {comanda_b1.descricao_produto} >= '" _
+        rpt_produtos_vendidos1.RecordSelectionFormula = "{comanda_b1.data_emissao} >= date(" & Format(frm_rel_produtos_vendidos.dt_data_inicial.Value, "yyyy,MM,dd") _
+                                                   & ") and {comanda_b1.data_emissao} <= date(" & Format(frm_rel_produtos_vendidos.dt_data_final.Value, "yyyy,MM,dd") & ") and {comanda_b1.descricao_produto} >= '" _
                                                    & Replace(frm_rel_produtos_vendidos.cmb_produto_inicial.Text, "'", "''") & "' " & " and {comanda_b1.descricao_produto} <= '" & Replace(frm_rel_produtos_vendidos.cmb_produto_final.Text, "'", "''") & "'"
 
         rpt_relatorio.ReportSource = rpt_produtos_vendidos1
