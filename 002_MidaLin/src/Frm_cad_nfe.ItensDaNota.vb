@@ -148,7 +148,7 @@ Partial Public Class Frm_cad_nfe
 
     Private Sub txt_quantidade_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_quantidade.KeyPress
         'SÓ ACEITAR INTEIRO
-        Dim Keyascii As Short = CShort(Asc(e.KeyChar))
+        Dim Keyascii As Short = Asc(e.KeyChar)
         Keyascii = SoNumeros(Keyascii)
         ' A zero from SoNumeros means the key is rejected and discarded.
         If Keyascii = 0 Then
@@ -173,7 +173,7 @@ Partial Public Class Frm_cad_nfe
 
     Private Sub txt_vlr_unitario_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_vlr_unitario.KeyPress
         'SÓ ACEITAR INTEIRO
-        Dim Keyascii As Short = CShort(Asc(e.KeyChar))
+        Dim Keyascii As Short = Asc(e.KeyChar)
         Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True
@@ -186,7 +186,7 @@ Partial Public Class Frm_cad_nfe
 
     Private Sub txt_vlr_total_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_vlr_total.KeyPress
         'SÓ ACEITAR INTEIRO
-        Dim Keyascii As Short = CShort(Asc(e.KeyChar))
+        Dim Keyascii As Short = Asc(e.KeyChar)
         Keyascii = SoNumeros(Keyascii)
         If Keyascii = 0 Then
             e.Handled = True

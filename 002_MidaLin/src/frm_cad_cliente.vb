@@ -114,48 +114,48 @@ Public Class frm_cad_cliente
 
     Private Sub txt_numero_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_numero.KeyPress
         ' A zero from SoNumeros rejects the keystroke.
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txt_cep_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cep.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txt_telefone_1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefone_1.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txt_cpf_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cpf.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txt_telefone_2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefone_2.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub txt_celular_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_celular.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
@@ -227,8 +227,8 @@ Public Class frm_cad_cliente
     End Sub
 
     Private Sub txt_taxa_entrega_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_taxa_entrega.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If
@@ -507,8 +507,8 @@ Public Class frm_cad_cliente
     End Sub
 
     Private Sub txt_desconto_cliente_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_desconto_cliente.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        KeyAscii = CShort(SoNumeros(KeyAscii))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
+        KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
         End If

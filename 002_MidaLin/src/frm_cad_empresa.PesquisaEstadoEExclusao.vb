@@ -121,7 +121,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_prox_comanda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_prox_comanda.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         ' A result of 0 marks the key as rejected. Setting Handled stops that character from
         ' reaching the box.
         KeyAscii = SoNumeros(KeyAscii)
@@ -137,7 +137,7 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_prox_caixa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_prox_caixa.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub
@@ -178,26 +178,26 @@ Partial Public Class frm_cad_empresa
     End Sub
 
     Private Sub txt_cnpj_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cnpj.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub
 
     Private Sub txt_cep_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cep.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub
 
     Private Sub txt_numero_predio_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_numero_predio.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub
 
 
     Private Sub txt_percentual_garcom_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_percentual_garcom.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then e.Handled = True
     End Sub

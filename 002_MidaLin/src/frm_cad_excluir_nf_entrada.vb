@@ -142,7 +142,7 @@ Public Class frm_cad_excluir_nf_entrada
     End Sub
 
     Private Sub txt_n_nota_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_n_nota.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         ' A zero from SoNumeros means the key is rejected, so it never reaches the box.
         If KeyAscii = 0 Then

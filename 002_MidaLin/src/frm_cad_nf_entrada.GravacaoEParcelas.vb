@@ -209,7 +209,7 @@ Partial Public Class frm_cad_nf_entrada
     Private Sub txt_valor_desconto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_desconto.KeyPress
         ' A zero from SoNumeros marks the key as rejected, and Handled stops it from reaching the
         ' box.
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -273,7 +273,7 @@ Partial Public Class frm_cad_nf_entrada
         End If
     End Sub
     Private Sub txt_valor_titulo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_titulo.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True

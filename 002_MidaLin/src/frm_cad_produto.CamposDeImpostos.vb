@@ -90,7 +90,7 @@ Partial Public Class frm_cad_produto
     Private Sub txt_perc_iva_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_perc_iva.KeyPress
         ' Asc maps the character through the current ANSI code page. The result is narrowed to
         ' Short for the helper.
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SoNumeros(KeyAscii)
         ' A zero from SoNumeros means the key is rejected. Marking the event handled keeps the
         ' character out of the box.
@@ -100,7 +100,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_perc_red_icms_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_perc_red_icms.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -108,7 +108,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_perc_ipi_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_perc_ipi.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -116,7 +116,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_perc_pis_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_perc_pis.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -124,7 +124,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_perc_cofins_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_perc_cofins.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -148,7 +148,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_id_codigo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_id_codigo.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         ' The code fields use the same zero-means-reject rule, but through SomenteNumeros instead
         ' of SoNumeros.
         KeyAscii = mod_rotinas_diversas.SomenteNumeros(KeyAscii)
@@ -158,7 +158,7 @@ Partial Public Class frm_cad_produto
     End Sub
 
     Private Sub txt_tempo_de_preparo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_tempo_de_preparo.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = mod_rotinas_diversas.SomenteNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
