@@ -332,7 +332,6 @@ Falha:
 
         Dim rc As DialogResult = OpenFileDialog.ShowDialog
 
-        Dim Lendo As StreamReader
 
         txt_local_backup.Text = Nothing
 

@@ -174,7 +174,6 @@ Partial Public Class frm_cad_nf_entrada
         ' On cancel the dialog's FileName keeps its preset text, and that text is then put in the
         ' box. The file itself is not read here, only its path is kept.
         Dim Resposta As DialogResult = Dialogo_Abrir.ShowDialog
-        Dim FS As StreamReader
         Dim vArquivo As String = Dialogo_Abrir.FileName
         txt_arquivo_xml.Text = vArquivo
     End Sub

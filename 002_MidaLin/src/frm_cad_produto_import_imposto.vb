@@ -63,7 +63,6 @@ Public Class frm_cad_produto_import_imposto
         CaXL.FileName = "Nome do arquivo"
         Dim resultado As DialogResult = CaXL.ShowDialog()
         If resultado <> DialogResult.OK Then Exit Sub
-        Dim arquivo As StreamReader
         Dim arq As String = CaXL.FileName
         Me.txt_arquivo.Text = arq
 

@@ -325,8 +325,6 @@ Public Class frm_pesq_apuracao_caixa
         End If
 
 
-        Dim arq As StreamReader
-        Dim linha As String
 
     End Sub
 
