@@ -4,7 +4,7 @@ Public Class frm_rel_produtos_vendidos
     ''' This fires for keys pressed in any control because KeyPreview is on, so F4, F5 and Esc work
     ''' like the buttons.
     ''' </summary>
-    Private Sub frm_pesq_rel_produtos_vendidos_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frm_rel_produtos_vendidos_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F4 Then 'Botão pesquisar
             Call Rotina_Gerar_Relatorio()
         ElseIf e.KeyCode = Keys.F5 Then 'Botão limpar
@@ -14,7 +14,7 @@ Public Class frm_rel_produtos_vendidos
         End If 'Fim do botões de funções 
     End Sub
 
-    Private Sub frm_pesq_rel_produtos_vendidos_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm_rel_produtos_vendidos_Load(sender As Object, e As EventArgs) Handles Me.Load
         Call Carregar_Produtos()
         Call Rotina_Limpar_Relatorio()
     End Sub

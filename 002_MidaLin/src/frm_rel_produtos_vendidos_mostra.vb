@@ -1,6 +1,6 @@
 Public Class frm_rel_produtos_vendidos_mostra
 
-    Private Sub frm_pesq_produtos_vendidos_mostra_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rel_produtos_vendidos_mostra_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Reads the filter form's controls, so it must run before that form is closed below. Dates
         ' go in as date(yyyy,MM,dd), quotes in names are doubled (a'b becomes a''b), and both
