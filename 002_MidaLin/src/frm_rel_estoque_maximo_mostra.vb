@@ -1,7 +1,7 @@
 Public Class frm_rel_estoque_maximo_mostra
 
 
-    Private Sub frm_rel_estoque_maximo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rel_estoque_maximo_mostra_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Family ids are compared as quoted text, so "10" sorts before "9"; doubled apostrophes
         ' keep names inside their literals.
