@@ -30,7 +30,7 @@ Public Class frm_rel_lista_preco
         Dim fr As Font
         fr = New Font("Arial", 8, FontStyle.Regular) 'fonte secundária
 
-        Dim y As Single = e.MarginBounds.Left
+        Dim x As Single = e.MarginBounds.Left
         Dim pontoX As Single = 0.0F ' Ponto inicial no eixo X
         Dim pontoY As Single = 0.0F ' Ponto inicial no eixo Y
         Dim largura As Single = 280.0F ' Largura do retângulo
@@ -103,7 +103,7 @@ Public Class frm_rel_lista_preco
         Dim ffr As Font
         ffr = New Font("Arial", 8, FontStyle.Bold) 'fonte secundária
 
-        Dim y As Single = e.MarginBounds.Left
+        Dim x As Single = e.MarginBounds.Left
         Dim pontoX As Single = 0.0F ' Ponto inicial no eixo X
         Dim pontoY As Single = 0.0F ' Ponto inicial no eixo Y
         Dim largura As Single = 280.0F ' Largura do retângulo
