@@ -19,8 +19,8 @@ Public Module Nfce
     ' A new empty folder with the caixadeentrada, assinado and Aprovados folders the program uses.
     Public Function NovaPasta() As String
         Dim pasta = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "nfe", Guid.NewGuid().ToString("N"))
-        For Each sub_ In {"caixadeentrada", "assinado", "Aprovados"}
-            Directory.CreateDirectory(Path.Combine(pasta, sub_))
+        For Each subpasta In {"caixadeentrada", "assinado", "Aprovados"}
+            Directory.CreateDirectory(Path.Combine(pasta, subpasta))
         Next
         Return pasta
     End Function
