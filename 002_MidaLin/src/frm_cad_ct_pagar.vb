@@ -66,12 +66,10 @@ Public Class frm_cad_ct_pagar
     Private Sub txt_valor_principal_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_principal.LostFocus
         If Not (txt_valor_principal.Text = "") Then
             Dim tot As Double
-            Dim detalhe As Double
             ' A non-numeric entry makes CDbl throw. An empty box becomes "0,00" so the total can
             ' still be computed.
             tot = CDbl(txt_valor_principal.Text)
-            detalhe = tot
-            txt_valor_principal.Text = detalhe.ToString("#0.00")
+            txt_valor_principal.Text = tot.ToString("#0.00")
         Else
             txt_valor_principal.Text = "0,00"
         End If
@@ -87,10 +85,8 @@ Public Class frm_cad_ct_pagar
     Private Sub txt_valor_juros_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_juros.LostFocus
         If Not (txt_valor_juros.Text = "") Then
             Dim tot As Double
-            Dim detalhe As Double
             tot = CDbl(txt_valor_juros.Text)
-            detalhe = tot
-            txt_valor_juros.Text = detalhe.ToString("#0.00")
+            txt_valor_juros.Text = tot.ToString("#0.00")
         Else
             txt_valor_juros.Text = "0,00"
         End If
@@ -123,10 +119,8 @@ Public Class frm_cad_ct_pagar
     Private Sub txt_valor_multa_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_multa.LostFocus
         If Not (txt_valor_multa.Text = "") Then
             Dim tot As Double
-            Dim detalhe As Double
             tot = CDbl(txt_valor_multa.Text)
-            detalhe = tot
-            txt_valor_multa.Text = detalhe.ToString("#0.00")
+            txt_valor_multa.Text = tot.ToString("#0.00")
         Else
             txt_valor_multa.Text = "0,00"
         End If
@@ -136,10 +130,8 @@ Public Class frm_cad_ct_pagar
     Private Sub txt_valor_desconto_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_desconto.LostFocus
         If Not (txt_valor_desconto.Text = "") Then
             Dim tot As Double
-            Dim detalhe As Double
             tot = CDbl(txt_valor_desconto.Text)
-            detalhe = tot
-            txt_valor_desconto.Text = detalhe.ToString("#0.00")
+            txt_valor_desconto.Text = tot.ToString("#0.00")
         Else
             txt_valor_desconto.Text = "0,00"
         End If
