@@ -61,10 +61,9 @@ Public Class frm_cad_reserva
         cmd.ActiveConnection = Conexao
         cmd.CommandText = vSql
         For Each vValor As String In vValores
-            Dim vTexto As String = CStr(vValor)
             ' An empty value still gets a parameter size of 1, because ADO rejects a
             ' variable-length parameter declared with size zero.
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vTexto)), vTexto))
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vValor)), vValor))
         Next
         cmd.Execute()
     End Sub
