@@ -85,8 +85,6 @@ Public Class frm_cad_cupom_sat
         Dim fontTitulo As New Font("Arial", 12, FontStyle.Bold)
         Dim fontBody As New Font("Arial", 12, FontStyle.Bold)
         Dim StatusPrinter As New Font("Arial", 8, FontStyle.Regular)
-        Dim fFim As Single = e.MarginBounds.Left
-        Dim marginRight As Single = e.MarginBounds.Right
         Dim y As Integer
         e.Graphics.DrawString("", StatusPrinter, Brushes.Black, 0, y, New StringFormat())
         e.HasMorePages = False

@@ -9,9 +9,6 @@ Public Class frm_cad_reserva
     Private Sub ImpReserva_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpReserva.PrintPage
         Dim fFonteCab As New Font("Arial", 12, FontStyle.Bold)
         Dim fFonteDet As New Font("Arial", 8, FontStyle.Regular)
-        Dim vCabec As Single
-
-        vCabec = e.MarginBounds.Left
 
         TBPESQ = New ADODB.Recordset
         ' A client-side cursor is used so that RecordCount holds the real row count.
