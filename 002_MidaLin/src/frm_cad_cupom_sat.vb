@@ -139,23 +139,23 @@ Public Class frm_cad_cupom_sat
         ' returns False.
         On Error Resume Next
 
-        Dim y As Integer
-        Dim x As Integer
+        Dim ano As Integer
+        Dim mes As Integer
 
-        ' The folder is for the previous month. With month x=1 and year Y, x becomes 12 and y
+        ' The folder is for the previous month. With month mes=1 and year Y, mes becomes 12 and ano
         ' becomes Y-1, giving the folder (Y-1)&"12". Any other month just drops by one, so month
         ' 07 gives Y&"06".
-        y = Format(Now, "yyyy")
-        x = Format(Now, "MM")
-        If x = 1 Then
-            x = 12
-            y = y - 1
+        ano = Format(Now, "yyyy")
+        mes = Format(Now, "MM")
+        If mes = 1 Then
+            mes = 12
+            ano = ano - 1
             ' This overwrites the current-month value set in Load, so Button3 opens the previous
             ' month's folder after a send.
-            vCaminhoPasta = Format(y, "0000") & Format(x, "00")
+            vCaminhoPasta = Format(ano, "0000") & Format(mes, "00")
         Else
-            x = x - 1
-            vCaminhoPasta = Format(y, "0000") & Format(x, "00")
+            mes = mes - 1
+            vCaminhoPasta = Format(ano, "0000") & Format(mes, "00")
         End If
 
         ' The zip is made beside the folder it compresses, then moved into it, so the GetFiles call
@@ -173,12 +173,12 @@ Public Class frm_cad_cupom_sat
         Dim lista() As String
         lista = Directory.GetFiles("C:\midalin\sat\aprovados\" & vCaminhoPasta & "\")
 
-        For Each pasta As String In lista
+        For Each arquivo As String In lista
 
             ' The list is never cleared, so each send appends its paths after those of earlier
             ' sends.
-            lstAnexos.Items.Add(New String(pasta))
-            mail.Attachments.Add(New System.Net.Mail.Attachment(pasta))
+            lstAnexos.Items.Add(New String(arquivo))
+            mail.Attachments.Add(New System.Net.Mail.Attachment(arquivo))
         Next
 
         smtp.Credentials = New System.Net.NetworkCredential("clientes@empresa.example", "<SENHA_EMAIL>")
