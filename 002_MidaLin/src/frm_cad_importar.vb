@@ -305,7 +305,7 @@ Public Class frm_cad_importar
 
         ' New family ids start at 000001 whatever ids already exist in familia. The counter only
         ' moves when a family is actually inserted.
-        Dim cod_barra As String = "000001"
+        Dim cod_familia As String = "000001"
         For i As Integer = 0 To dt.Rows.Count - 1
             If dbg_dados.Rows(i).Cells(6).Value <> "" Then
                 TB = New Recordset
@@ -314,17 +314,17 @@ Public Class frm_cad_importar
                 ' familia row.
                 TB.Open("Select * from familia where descricao_familia = '" & Texto_Sql(dbg_dados.Rows(i).Cells(6).Value) & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If TB.RecordCount = 0 Then
-                    sql = "insert into familia(id_familia,descricao_familia,porta_saida,aparecer_app) values ('" & cod_barra & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(6).Value) & "','" & "" & "', '" & "Nao" & "')"
+                    sql = "insert into familia(id_familia,descricao_familia,porta_saida,aparecer_app) values ('" & cod_familia & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(6).Value) & "','" & "" & "', '" & "Nao" & "')"
                     Conexao.Execute(sql)
 
-                    cod_barra = CInt(cod_barra) + 1
-                    cod_barra = cod_barra.PadLeft(6, "0")
+                    cod_familia = CInt(cod_familia) + 1
+                    cod_familia = cod_familia.PadLeft(6, "0")
                 End If
             End If
 
         Next
 
-        Dim gd As String = "000001"
+        Dim cod_produto As String = "000001"
 
         For i As Integer = 0 To dt.Rows.Count - 1
             ' The empty check on the name skips blank lines.
@@ -334,9 +334,9 @@ Public Class frm_cad_importar
                 Dim valor As String = Replace(dbg_dados.Rows(i).Cells(3).Value, "R$", "")
                 ' The description is cut to 50 characters. Column 6, the family name, is stored in
                 ' descricao_completa as the link key.
-                Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_base,margem_venda,valor_venda,ncm,descricao_completa) values ('" & gd & "', '" & Texto_Sql(dbg_dados.Rows(i).Cells(0).Value) & "','" & Texto_Sql(Mid(dbg_dados.Rows(i).Cells(1).Value, 1, 50)) & "','" & "UM" & "','" & "0" & "','" & Texto_Sql(Replace(valor, ",", ".")) & "', " & "'" & "0" & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(4).Value, ",", ".")) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(5).Value) & "', '" & Texto_Sql(dbg_dados.Rows(i).Cells(6).Value) & "')")
-                gd = CInt(gd) + 1
-                gd = gd.PadLeft(6, "0")
+                Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_base,margem_venda,valor_venda,ncm,descricao_completa) values ('" & cod_produto & "', '" & Texto_Sql(dbg_dados.Rows(i).Cells(0).Value) & "','" & Texto_Sql(Mid(dbg_dados.Rows(i).Cells(1).Value, 1, 50)) & "','" & "UM" & "','" & "0" & "','" & Texto_Sql(Replace(valor, ",", ".")) & "', " & "'" & "0" & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(4).Value, ",", ".")) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(5).Value) & "', '" & Texto_Sql(dbg_dados.Rows(i).Cells(6).Value) & "')")
+                cod_produto = CInt(cod_produto) + 1
+                cod_produto = cod_produto.PadLeft(6, "0")
             End If
         Next
 
@@ -443,17 +443,17 @@ Public Class frm_cad_importar
 
     Private Sub Gravar_Produtos_1()
 
-        Dim cod_barra As String = "000001"
+        Dim cod_produto As String = "000001"
         For i As Integer = 0 To dt.Rows.Count - 1
             On Error Resume Next
             ' Column 4 goes into caminho_imagem, which is matched later against family names.
-            Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_custo,margem_venda,valor_venda,ncm,produto_ativo,caminho_imagem,taxa_servico,id_cfop,descricao_cfop,imprimir_no_cupom_fiscal) values ('" & cod_barra.PadLeft(6, "0") & "', '" & _
+            Conexao.Execute("insert into produto (id_produto,codigo_barras,descricao,um,quantidade_estoque,valor_custo,margem_venda,valor_venda,ncm,produto_ativo,caminho_imagem,taxa_servico,id_cfop,descricao_cfop,imprimir_no_cupom_fiscal) values ('" & cod_produto.PadLeft(6, "0") & "', '" & _
                                 "','" & Texto_Sql(Mid(dbg_dados.Rows(i).Cells(2).Value, 1, 50)) & "','" & "UN" & "','" & "0" & "','" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(7).Value, ",", ".")) & "' ,'" & _
                                     Texto_Sql(Replace(dbg_dados.Rows(i).Cells(8).Value, ",", ".")) & "', '" & Texto_Sql(Replace(dbg_dados.Rows(i).Cells(9).Value, ",", ".")) & "','" & "','Sim','" & Texto_Sql(dbg_dados.Rows(i).Cells(4).Value) & _
                                        "','" & "Sim" & "', " & "'" & "" & "','" & "" & "','" & "Sim" & "')")
 
-            cod_barra = CInt(cod_barra) + 1
-            cod_barra = cod_barra.PadLeft(6, "0")
+            cod_produto = CInt(cod_produto) + 1
+            cod_produto = cod_produto.PadLeft(6, "0")
         Next
 
         TB = New Recordset
@@ -481,13 +481,13 @@ Public Class frm_cad_importar
 
             ' Parentheses, slashes and hyphens are stripped from column 3 before it is stored as
             ' telefone_1. Spaces stay, so "(11) 1234-5678" becomes "11 12345678".
-            Dim cpf_cnpj = Replace(dbg_dados.Rows(i).Cells(3).Value, "(", "")
-            cpf_cnpj = Replace(cpf_cnpj, ")", "")
-            cpf_cnpj = Replace(cpf_cnpj, "/", "")
-            cpf_cnpj = Replace(cpf_cnpj, "-", "")
+            Dim telefone = Replace(dbg_dados.Rows(i).Cells(3).Value, "(", "")
+            telefone = Replace(telefone, ")", "")
+            telefone = Replace(telefone, "/", "")
+            telefone = Replace(telefone, "-", "")
 
             ' The client id comes from column 0 padded to six digits.
-            Conexao.Execute("insert into cliente (id_cliente,razao_social,telefone_1) values ('" & Texto_Sql(dbg_dados.Rows(i).Cells(0).Value.ToString.PadLeft(6, "0")) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(1).Value) & "','" & Texto_Sql(cpf_cnpj) & "')")
+            Conexao.Execute("insert into cliente (id_cliente,razao_social,telefone_1) values ('" & Texto_Sql(dbg_dados.Rows(i).Cells(0).Value.ToString.PadLeft(6, "0")) & "','" & Texto_Sql(dbg_dados.Rows(i).Cells(1).Value) & "','" & Texto_Sql(telefone) & "')")
             cod = CInt(cod) + 1
             cod = cod.PadLeft(6, "0")
 
