@@ -18,7 +18,7 @@ Public Class frm_cad_importar
     Dim dt As New DataTable
     Dim row As DataRow
     Dim linhaTexto As String = ""
-    Dim arrrayDeLinhas() As String
+    Dim camposDaLinha() As String
     Dim nomeArquivo As String = ""
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -80,10 +80,10 @@ Public Class frm_cad_importar
             linhaTexto = lerArquivo.ReadLine
             ' Split does not honour quotes, so a semicolon inside a field shifts every later field
             ' one column to the right.
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
             ' Setting ItemArray throws if the line has more fields than the table has columns.
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
 
             dt.Rows.Add(row)
         End While
@@ -110,9 +110,9 @@ Public Class frm_cad_importar
         Dim lerArquivo As New StreamReader(txt_arquivo.Text)
         While lerArquivo.Peek <> -1
             linhaTexto = lerArquivo.ReadLine
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
 
             dt.Rows.Add(row)
         End While
@@ -139,9 +139,9 @@ Public Class frm_cad_importar
         Dim lerArquivo As New StreamReader(txt_arquivo.Text)
         While lerArquivo.Peek <> -1
             linhaTexto = lerArquivo.ReadLine
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
 
             dt.Rows.Add(row)
         End While
@@ -167,9 +167,9 @@ Public Class frm_cad_importar
         Dim lerArquivo As New StreamReader(txt_arquivo.Text)
         While lerArquivo.Peek <> -1
             linhaTexto = lerArquivo.ReadLine
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
 
             dt.Rows.Add(row)
         End While
@@ -195,9 +195,9 @@ Public Class frm_cad_importar
         Dim lerArquivo As New StreamReader(txt_arquivo.Text)
         While lerArquivo.Peek <> -1
             linhaTexto = lerArquivo.ReadLine
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
 
             dt.Rows.Add(row)
         End While

@@ -11,7 +11,7 @@ Public Class frm_cad_produto_import_imposto
     Dim dt As New DataTable
     Dim row As DataRow
     Dim linhaTexto As String = ""
-    Dim arrrayDeLinhas() As String
+    Dim camposDaLinha() As String
     Private nomeArquivo As String = ""
 
 
@@ -40,11 +40,11 @@ Public Class frm_cad_produto_import_imposto
         ' Peek returns -1 at end of file, so an empty file gives an empty grid.
         Do Until sr.Peek() = -1
             linhaTexto = sr.ReadLine()
-            arrrayDeLinhas = Split(linhaTexto, ";")
+            camposDaLinha = Split(linhaTexto, ";")
             row = dt.NewRow
             ' Each line must have at most four fields, since more than the table's column count
             ' throws; missing trailing fields stay empty.
-            row.ItemArray = arrrayDeLinhas
+            row.ItemArray = camposDaLinha
             dt.Rows.Add(row)
 
         Loop
