@@ -47,7 +47,7 @@ Public Class frm_pesq_compara_periodo
 
         ' The start picker doubles as the day cursor for the loop below, so its shown date is
         ' saved here and put back after the loop.
-        vData_Agora = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy").ToString
+        vData_Agora = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy")
         ' Both ends are inclusive (their dates are compared, not the pickers' times); if the start
         ' is after the end, the loop never runs and the total stays 0.
         While dt_data_inicial_p1.Value.Date <= dt_data_final_p1.Value.Date
@@ -68,10 +68,10 @@ Public Class frm_pesq_compara_periodo
                 End While
                 Dim y As New DataGridViewRow
                 y.CreateCells(dbg_p1)
-                y.Cells(0).Value = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy").ToString
+                y.Cells(0).Value = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy")
                 ' Formats with two decimals and no thousands separator, e.g. 1234.5 becomes
                 ' "1234.50", so the text can be read back by CDbl.
-                y.Cells(1).Value = Format$(vValor, "##0.00").ToString
+                y.Cells(1).Value = Format$(vValor, "##0.00")
                 ' Column 2 is left empty and only the hidden column 3 gets "0".
                 y.Cells(3).Value = "0"
                 dbg_p1.Rows.Add(y)
@@ -83,12 +83,12 @@ Public Class frm_pesq_compara_periodo
             dt_data_inicial_p1.Value = dt_data_inicial_p1.Value.AddDays(1)
         End While
         dt_data_inicial_p1.Value = vData_Agora
-        txt_total_p1.Text = Format$(vSOMA_TOTAL, "##0.00").ToString
+        txt_total_p1.Text = Format$(vSOMA_TOTAL, "##0.00")
 
         'dt_data_inicial_p2
         dbg_p2.Rows.Clear()
         vSOMA_TOTAL = 0
-        vData_Agora = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
+        vData_Agora = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy")
         While dt_data_inicial_p2.Value.Date <= dt_data_final_p2.Value.Date
             TB = New ADODB.Recordset
             TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -105,8 +105,8 @@ Public Class frm_pesq_compara_periodo
                 End While
                 Dim y As New DataGridViewRow
                 y.CreateCells(dbg_p2)
-                y.Cells(0).Value = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy").ToString
-                y.Cells(1).Value = Format$(vValor, "##0.00").ToString
+                y.Cells(0).Value = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy")
+                y.Cells(1).Value = Format$(vValor, "##0.00")
                 y.Cells(3).Value = "0"
                 dbg_p2.Rows.Add(y)
                 vSOMA_TOTAL = vSOMA_TOTAL + vValor
@@ -117,7 +117,7 @@ Public Class frm_pesq_compara_periodo
         dt_data_inicial_p2.Value = vData_Agora
         ' The difference is computed from these two texts: totals of 200.00 and 250.00 give (250 /
         ' 200 - 1) * 100 = 25.00. A first total of zero leaves the percentage empty.
-        txt_total_p2.Text = Format$(vSOMA_TOTAL, "##0.00").ToString
+        txt_total_p2.Text = Format$(vSOMA_TOTAL, "##0.00")
 
         'Formula da Diferença em %
         If CDbl(txt_total_p1.Text) <> 0 Then lbl_diferença.Text = Format((CDbl(txt_total_p2.Text) / CDbl(txt_total_p1.Text) - 1) * 100, "#0.00") Else lbl_diferença.Text = ""
