@@ -66,15 +66,15 @@ Public Class frm_pesq_compara_periodo
                     End If
                     TB.MoveNext()
                 End While
-                Dim y As New DataGridViewRow
-                y.CreateCells(dbg_p1)
-                y.Cells(0).Value = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy")
+                Dim linha As New DataGridViewRow
+                linha.CreateCells(dbg_p1)
+                linha.Cells(0).Value = Format$(dt_data_inicial_p1.Value, "dd/MM/yyyy")
                 ' Formats with two decimals and no thousands separator, e.g. 1234.5 becomes
                 ' "1234.50", so the text can be read back by CDbl.
-                y.Cells(1).Value = Format$(vValor, "##0.00")
+                linha.Cells(1).Value = Format$(vValor, "##0.00")
                 ' Column 2 is left empty and only the hidden column 3 gets "0".
-                y.Cells(3).Value = "0"
-                dbg_p1.Rows.Add(y)
+                linha.Cells(3).Value = "0"
+                dbg_p1.Rows.Add(linha)
                 vSOMA_TOTAL = vSOMA_TOTAL + vValor
             End If
             TB.Close()
@@ -103,12 +103,12 @@ Public Class frm_pesq_compara_periodo
                     End If
                     TB.MoveNext()
                 End While
-                Dim y As New DataGridViewRow
-                y.CreateCells(dbg_p2)
-                y.Cells(0).Value = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy")
-                y.Cells(1).Value = Format$(vValor, "##0.00")
-                y.Cells(3).Value = "0"
-                dbg_p2.Rows.Add(y)
+                Dim linha As New DataGridViewRow
+                linha.CreateCells(dbg_p2)
+                linha.Cells(0).Value = Format$(dt_data_inicial_p2.Value, "dd/MM/yyyy")
+                linha.Cells(1).Value = Format$(vValor, "##0.00")
+                linha.Cells(3).Value = "0"
+                dbg_p2.Rows.Add(linha)
                 vSOMA_TOTAL = vSOMA_TOTAL + vValor
             End If
             TB.Close()

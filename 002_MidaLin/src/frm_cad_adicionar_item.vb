@@ -55,13 +55,13 @@ Public Class frm_cad_adicionar_item
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
             While Not TBPESQ.EOF
-                Dim Rows As DataGridViewRow = New DataGridViewRow
-                Rows.CreateCells(dbg_adicionar)
+                Dim Linha As DataGridViewRow = New DataGridViewRow
+                Linha.CreateCells(dbg_adicionar)
 
-                Rows.Cells(1).Value = TBPESQ.Fields("descricao").Value
-                Rows.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00")
+                Linha.Cells(1).Value = TBPESQ.Fields("descricao").Value
+                Linha.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00")
 
-                dbg_adicionar.Rows.Add(Rows)
+                dbg_adicionar.Rows.Add(Linha)
 
                 TBPESQ.MoveNext()
             End While
@@ -95,16 +95,16 @@ Public Class frm_cad_adicionar_item
                 If TBPESQ1.RecordCount > 0 Then
                     TBPESQ1.MoveFirst()
                     While Not TBPESQ1.EOF
-                        Dim Rows As DataGridViewRow = New DataGridViewRow
-                        Rows.CreateCells(dbg_adicionar)
+                        Dim Linha As DataGridViewRow = New DataGridViewRow
+                        Linha.CreateCells(dbg_adicionar)
 
                             ' Rows start at quantity 1 but unticked; only ticked rows count on
                             ' save.
-                            Rows.Cells(0).Value = "1"
-                            Rows.Cells(2).Value = TBPESQ1.Fields("descricao_adicional").Value
-                            Rows.Cells(3).Value = Format(TBPESQ1.Fields("valor_adicional").Value, "#0.00")
+                            Linha.Cells(0).Value = "1"
+                            Linha.Cells(2).Value = TBPESQ1.Fields("descricao_adicional").Value
+                            Linha.Cells(3).Value = Format(TBPESQ1.Fields("valor_adicional").Value, "#0.00")
 
-                            dbg_adicionar.Rows.Add(Rows)
+                            dbg_adicionar.Rows.Add(Linha)
 
                         TBPESQ1.MoveNext()
                     End While

@@ -16,24 +16,24 @@ Public Class frm_cad_ct_pagar_baixa_varios_titulos
 
         ' The grid is cleared on both branches, so a search with no matches leaves an empty list.
         If TB.RecordCount > 0 Then
-            Dim dbg As DataGridViewRow
+            Dim linha As DataGridViewRow
             dbg_cp.Rows.Clear()
             Do While TB.EOF = False
-                dbg = New DataGridViewRow
-                dbg.CreateCells(dbg_cp)
+                linha = New DataGridViewRow
+                linha.CreateCells(dbg_cp)
 
                 ' Cell indexes follow the designer column order: 0 titulo to 6 status. Column 7 is
                 ' the baixa image column, so it gets no value.
-                dbg.Cells(0).Value = TB.Fields("id_titulo").Value
-                dbg.Cells(1).Value = TB.Fields("id_parcela").Value
-                dbg.Cells(2).Value = TB.Fields("id_fornecedor").Value
-                dbg.Cells(3).Value = TB.Fields("razao_social").Value
+                linha.Cells(0).Value = TB.Fields("id_titulo").Value
+                linha.Cells(1).Value = TB.Fields("id_parcela").Value
+                linha.Cells(2).Value = TB.Fields("id_fornecedor").Value
+                linha.Cells(3).Value = TB.Fields("razao_social").Value
                 ' Two decimals and no thousands separator, e.g. 1234.5 becomes "1234.50".
-                dbg.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
-                dbg.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
-                dbg.Cells(6).Value = TB.Fields("status").Value
+                linha.Cells(4).Value = Format(TB.Fields("valor_total").Value, "####0.00")
+                linha.Cells(5).Value = Format(TB.Fields("data_vencimento").Value, "dd/MM/yyyy")
+                linha.Cells(6).Value = TB.Fields("status").Value
 
-                dbg_cp.Rows.Add(dbg)
+                dbg_cp.Rows.Add(linha)
                 TB.MoveNext()
             Loop
         Else
