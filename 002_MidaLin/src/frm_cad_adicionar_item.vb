@@ -2,7 +2,7 @@ Imports ADODB
 
 Public Class frm_cad_adicionar_item
 
-    Private Sub frm_adicionar_item_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_cad_adicionar_item_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             Montar_String_Mistura()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -37,7 +37,7 @@ Public Class frm_cad_adicionar_item
         Me.Close()
     End Sub
 
-    Private Sub frm_adicionar_item_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_cad_adicionar_item_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.KeyPreview = True
 

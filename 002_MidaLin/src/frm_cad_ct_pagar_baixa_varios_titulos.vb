@@ -59,7 +59,7 @@ Public Class frm_cad_ct_pagar_baixa_varios_titulos
         End If
     End Sub
 
-    Private Sub frm_cad_baixa_varios_titulos_cp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_cad_ct_pagar_baixa_varios_titulos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Without this, the header colours set below are ignored while visual styles are on.
         dbg_cp.EnableHeadersVisualStyles = False
