@@ -95,9 +95,9 @@ Public Class frm_cad_ct_receber
         If txt_valor_principal.Text <> "" Then
             ' The text is converted with the current culture, and text that is not a number throws
             ' here. An empty box is set to "0,00" instead, so the total can still be calculated.
-            Dim vTexto As Double = txt_valor_principal.Text
+            Dim Valor As Double = txt_valor_principal.Text
 
-            txt_valor_principal.Text = vTexto.ToString("#0.00")
+            txt_valor_principal.Text = Valor.ToString("#0.00")
 
         Else
             txt_valor_principal.Text = "0,00"
@@ -118,9 +118,9 @@ Public Class frm_cad_ct_receber
 
     Private Sub txt_valor_juros_LostFocus(sender As Object, e As System.EventArgs) Handles txt_valor_juros.LostFocus
         If txt_valor_juros.Text <> "" Then
-            Dim vTexto As Double = txt_valor_juros.Text
+            Dim Valor As Double = txt_valor_juros.Text
 
-            txt_valor_juros.Text = vTexto.ToString("#0.00")
+            txt_valor_juros.Text = Valor.ToString("#0.00")
 
         Else
             txt_valor_juros.Text = "0,00"
@@ -150,9 +150,9 @@ Public Class frm_cad_ct_receber
 
     Private Sub txt_valor_multa_LostFocus(sender As Object, e As System.EventArgs) Handles txt_valor_multa.LostFocus
         If txt_valor_multa.Text <> "" Then
-            Dim vTexto As Double = txt_valor_multa.Text
+            Dim Valor As Double = txt_valor_multa.Text
 
-            txt_valor_multa.Text = vTexto.ToString("#0.00")
+            txt_valor_multa.Text = Valor.ToString("#0.00")
 
         Else
             txt_valor_multa.Text = "0,00"
@@ -162,9 +162,9 @@ Public Class frm_cad_ct_receber
 
     Private Sub txt_valor_desconto_LostFocus(sender As Object, e As System.EventArgs) Handles txt_valor_desconto.LostFocus
         If txt_valor_desconto.Text <> "" Then
-            Dim vTexto As Double = txt_valor_desconto.Text
+            Dim Valor As Double = txt_valor_desconto.Text
 
-            txt_valor_desconto.Text = vTexto.ToString("#0.00")
+            txt_valor_desconto.Text = Valor.ToString("#0.00")
 
         Else
             txt_valor_desconto.Text = "0,00"
@@ -223,7 +223,7 @@ Public Class frm_cad_ct_receber
         TB.Open(Comando_Parametros("Select * from contas_Receber where id_titulo = ? and id_parcela = ?", txt_titulo.Text, txt_parcela.Text), , ADODB.CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
-            Rotina_Atualizar_CtPag()
+            Rotina_Atualizar_CtReceber()
         End If
 
     End Sub
@@ -232,7 +232,7 @@ Public Class frm_cad_ct_receber
     ''' Reads from TB, so it must run right after Rotina_Consultar_Titulo has opened the matching
     ''' row.
     ''' </summary>
-    Private Sub Rotina_Atualizar_CtPag()
+    Private Sub Rotina_Atualizar_CtReceber()
         ' A field that cannot be read or assigned keeps the default set below, and the remaining
         ' fields still load.
         On Error Resume Next
