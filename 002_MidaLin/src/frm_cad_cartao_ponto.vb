@@ -342,7 +342,7 @@ Public Class frm_cad_cartao_ponto
             Do While TBPESQ.EOF = False
 
                 Dim vUsuario As String = TBPESQ.Fields("id_usuario").Value
-                Dim vVezes As New TimeSpan
+                Dim vHoraAcumulada As New TimeSpan
 
                 vHNSegunda = TBPESQ.Fields("hora_total_segunda").Value
                 vHNTerca = TBPESQ.Fields("hora_total_terca").Value
@@ -389,7 +389,7 @@ Public Class frm_cad_cartao_ponto
 
                         Dim dTotal As TimeSpan = tPeriodo01.Add(tPeriodo02)
 
-                        vVezes = vVezes.Add(dTotal)
+                        vHoraAcumulada = vHoraAcumulada.Add(dTotal)
 
                         dthoratrabalhadatotal.Text = dTotal.ToString
 
@@ -428,7 +428,7 @@ Public Class frm_cad_cartao_ponto
                         TB.MoveNext()
                     Loop
 
-                    lbl_hora_acumulada.Text = vVezes.ToString
+                    lbl_hora_acumulada.Text = vHoraAcumulada.ToString
 
                     ' The running total is written to every card row of this employee, not only
                     ' the rows of the selected month.
