@@ -58,13 +58,12 @@ Public Class frm_cad_produto_import_imposto
     Private Sub bt_procurar_Click(sender As Object, e As EventArgs) Handles bt_procurar.Click
 
 
-        Dim CaXL As New OpenFileDialog()
-        CaXL.Title = "Abrir como"
-        CaXL.FileName = "Nome do arquivo"
-        Dim resultado As DialogResult = CaXL.ShowDialog()
+        Dim arquivo As New OpenFileDialog()
+        arquivo.Title = "Abrir como"
+        arquivo.FileName = "Nome do arquivo"
+        Dim resultado As DialogResult = arquivo.ShowDialog()
         If resultado <> DialogResult.OK Then Exit Sub
-        Dim arq As String = CaXL.FileName
-        Me.txt_arquivo.Text = arq
+        Me.txt_arquivo.Text = arquivo.FileName
 
     End Sub
 
