@@ -21,10 +21,10 @@ Public Class frm_cad_caixa_cobrar_couvert
     ''' Não.
     ''' </summary>
     Private Sub frm_cad_caixa_cobrar_couvert_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = 113 Then
+        If e.KeyCode = Keys.F2 Then
             Call frm_cad_caixa.Cobrar_Couvert_Artistico()
             Me.Close()
-        ElseIf e.KeyCode = 27 Then
+        ElseIf e.KeyCode = Keys.Escape Then
             frm_cad_caixa.txt_valor_desconto.Focus()
             Me.Close()
         End If
