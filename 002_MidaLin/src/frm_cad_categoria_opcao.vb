@@ -22,7 +22,7 @@ Public Class frm_cad_categoria_opcao
         TB = New Recordset
         With TB
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open("Select * from categoria_opcao where  id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", ConexaoK, 2, 3, -1)
+            .Open("Select * from categoria_opcao where  id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1)
             If .RecordCount = 0 Then
                 sql = "insert into categoria_opcao (id_categoria,descricao_categoria) values ('" & Sql_Texto(txt_id_categoria.Text) & "','" & Sql_Texto(txt_descricao.Text) & "')"
                 Conexao.Execute(sql)
@@ -37,7 +37,7 @@ Public Class frm_cad_categoria_opcao
                 With TB
                     .CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     ' The online table is keyed by restaurant and code together.
-                    .Open("Select * from categoria_opcao where id_restaurante = '" & vCodigoEmpresa & "' and id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", ConexaoK, 2, 3, -1)
+                    .Open("Select * from categoria_opcao where id_restaurante = '" & vCodigoEmpresa & "' and id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", ConexaoK, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1)
                     If .RecordCount = 0 Then
                         sql = "insert into categoria_opcao (id_restaurante,id_categoria,descricao_categoria) values ('" & vCodigoEmpresa & "','" & Sql_Texto(txt_id_categoria.Text) & "','" & Sql_Texto(txt_descricao.Text) & "')"
                         ConexaoK.Execute(sql)
@@ -93,7 +93,7 @@ Public Class frm_cad_categoria_opcao
                 TB = New Recordset
                 With TB
                     .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                    .Open("Select * from categoria_opcao order by id_categoria", Conexao, 2, 3, -1)
+                    .Open("Select * from categoria_opcao order by id_categoria", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1)
                     If .RecordCount > 0 Then
                         .MoveLast()
                         ' The last row is read as text and incremented by late binding, then
@@ -153,7 +153,7 @@ Public Class frm_cad_categoria_opcao
             TB = New Recordset
             With TB
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                .Open("Select * from categoria_opcao where Id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", Conexao, 2, 3, -1)
+                .Open("Select * from categoria_opcao where Id_categoria = '" & Sql_Texto(txt_id_categoria.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1)
                 If .RecordCount > 0 Then
                     .MoveFirst()
                     Rotina_Atualizar_Categoria()
