@@ -60,7 +60,7 @@ Public Class frm_cad_mesa
     End Sub
     Private Sub frm_cad_mesa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts as Tab between fields. This works because the form has KeyPreview enabled.
-        If e.KeyChar = Convert.ToChar(Keys.Return) Then
+        If e.KeyChar = Convert.ToChar(13) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

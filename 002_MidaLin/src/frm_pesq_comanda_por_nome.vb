@@ -5,9 +5,8 @@ Public Class frm_pesq_comanda_por_nome
         Me.Close()
     End Sub
     Private Sub frm_pesq_comanda_por_nome_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        ' 27 is the Esc key code. KeyPreview lets the form see it even when the text box or grid
-        ' has focus.
-        If (e.KeyCode = 27) Then Me.Close()
+        ' KeyPreview lets the form see Esc even when the text box or grid has focus.
+        If (e.KeyCode = Keys.Escape) Then Me.Close()
     End Sub
     Private Sub txt_nome_TextChanged(sender As Object, e As EventArgs) Handles txt_nome.TextChanged
 

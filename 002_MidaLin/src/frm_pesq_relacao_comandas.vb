@@ -83,14 +83,13 @@ Public Class frm_pesq_relacao_comandas
     End Sub
 
     Private Sub frm_pesq_relacao_comandas_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        ' 115 is F4 and 116 is F5 in the Keys enumeration. F5 here produces the text-file reprint,
-        ' while the Imprimir button goes through PrintDocument.
-        If e.KeyCode = 115 Then
+        ' F5 here produces the text-file reprint, while the Imprimir button goes through PrintDocument.
+        If e.KeyCode = Keys.F4 Then
 
             txt_total.Text = "0,00"
             Rotina_Pesquisa_Comandas()
 
-        ElseIf e.KeyCode = 116 Then
+        ElseIf e.KeyCode = Keys.F5 Then
 
             Imprimir_Segunda_Via_Comanda()
 
