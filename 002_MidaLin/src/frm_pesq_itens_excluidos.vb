@@ -9,7 +9,7 @@ Public Class frm_pesq_itens_excluidos
     Private WithEvents ImpRel1 As PrintDocument
     Private vLinhaImp As Integer
 
-    Private Sub ImRel1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
         Dim fonte3 As New Font("Arial", 12, FontStyle.Bold)
         Dim fonte As New Font("Arial", 8, FontStyle.Regular)
         Dim yByte As Single
@@ -246,7 +246,7 @@ Public Class frm_pesq_itens_excluidos
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Assigning a WithEvents field attaches the Handles ImpRel1.PrintPage handler, so Print
-        ' runs ImRel1_PrintPage.
+        ' runs ImpRel1_PrintPage.
         ImpRel1 = New PrintDocument
         vLinhaImp = 0
         ImpRel1.Print()

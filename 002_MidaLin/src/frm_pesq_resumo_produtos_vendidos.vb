@@ -11,7 +11,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
     Public Property PaperSize As PaperSize
     ''' <summary>
     ''' Running value and quantity of the family group being printed. They live on the form so they
-    ''' persist from row to row in ImRel1_PrintPage.
+    ''' persist from row to row in ImpRel1_PrintPage.
     ''' </summary>
     Dim vValor_Parcial As Double
     Dim vQtde_Parcial As Double
@@ -21,7 +21,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
     ''' the total and the average. HasMorePages is always False, so rows below the page bottom are
     ''' not carried to another page.
     ''' </summary>
-    Private Sub ImRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
         ' Reset so the first group heading prints no subtotal.
         vValor_Parcial = 0
         vQtde_Parcial = 0
@@ -680,7 +680,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        ' Assigning the WithEvents field attaches ImRel1_PrintPage to the new document. With
+        ' Assigning the WithEvents field attaches ImpRel1_PrintPage to the new document. With
         ' default settings it prints to the system default printer.
         ImpRel1 = New PrintDocument()
 

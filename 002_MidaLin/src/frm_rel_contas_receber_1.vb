@@ -27,7 +27,7 @@ Public Class frm_rel_contas_receber_1
     ''' with duplicate names the first row wins, and with no match txt_id_cliente keeps whatever it
     ''' held.
     ''' </summary>
-    Private Sub ImRel1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TBPESQ.Open("Select * from cliente where razao_social = '" & Escapar_Sql(cmb_fornecedor_inicial.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -157,7 +157,7 @@ Public Class frm_rel_contas_receber_1
             frm_rel_contas_receber_2_mostra.Show()
         ElseIf chk_termica.Checked = True Then
             ' A new document is created on each print. Because the field is WithEvents, assigning
-            ' it re-attaches ImRel1_PrintPage. No printer is set, so the system default printer is
+            ' it re-attaches ImpRel1_PrintPage. No printer is set, so the system default printer is
             ' used.
             ImpRel1 = New Printing.PrintDocument
             ImpRel1.Print()
