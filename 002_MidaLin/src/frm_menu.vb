@@ -905,7 +905,7 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
         frm_cad_ct_pagar_baixa_varios_titulos.Show()
     End Sub
 
-    Private Sub BaixarContaDeClienteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles cad_baixa_contas_receber.Click
+    Private Sub cad_baixa_contas_receber_Click(sender As Object, e As EventArgs) Handles cad_baixa_contas_receber.Click
         frm_cad_ct_receber_baixa.MdiParent = Me
         frm_cad_ct_receber_baixa.Show()
     End Sub
