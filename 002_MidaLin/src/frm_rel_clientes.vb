@@ -61,7 +61,7 @@ Public Class frm_rel_clientes
 
     Private Sub frm_rel_clientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Carregar_Fornecedor()
+        Carregar_Clientes()
 
     End Sub
 
@@ -69,7 +69,7 @@ Public Class frm_rel_clientes
 
 #Region "CARREGANDO CLIENTES"
 
-    Private Sub Carregar_Fornecedor()
+    Private Sub Carregar_Clientes()
 
         TB = New Recordset
 

@@ -103,7 +103,7 @@ Public Class frm_rel_contas_receber_1
     End Sub
 
     Private Sub frm_rel_contas_receber_1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Carregar_Fornecedor()
+        Carregar_Clientes()
         cmb_impressora.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\caixa.txt", ",")
     End Sub
 
@@ -111,7 +111,7 @@ Public Class frm_rel_contas_receber_1
     ''' Both client boxes get the same names in the same order. The lists are not cleared first, so
     ''' a second call would add duplicates.
     ''' </summary>
-    Private Sub Carregar_Fornecedor()
+    Private Sub Carregar_Clientes()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
