@@ -392,8 +392,8 @@ Public Class frm_pesq_resumo_produtos_vendidos
         Dim vProduto_Atual As String
         Dim vProduto_Ativo As String
         Dim vValor_Custo As Double
+        Dim vValor_Venda_Parcial As Double
         Dim vValor_Custo_Parcial As Double
-        Dim vValor_Lucro_Parcial As Double
         Dim vValor_Qtde_Parcial As Double
         ' With no matching rows the grid stays empty and the labels show zero.
         If TB.RecordCount > 0 Then
@@ -428,13 +428,12 @@ Public Class frm_pesq_resumo_produtos_vendidos
                             TBPESQ1.MoveFirst()
                             vProduto_Ativo = TBPESQ1("produto_ativo").Value
                             vValor_Custo = TBPESQ1("valor_custo").Value
-                            ' These two go by the code, not the names: vValor_Custo_Parcial
-                            ' collects sales (valor_total) and vValor_Lucro_Parcial collects cost
-                            ' (quantity × valor_custo). They only grow when the product row is
+                            ' vValor_Venda_Parcial collects sales (valor_total) and vValor_Custo_Parcial collects
+                            ' cost (quantity × valor_custo). They only grow when the product row is
                             ' found. They are added before the active check, so they also count
                             ' products the grid leaves out when chk_incluir_inativos is off.
-                            vValor_Custo_Parcial = vValor_Custo_Parcial + vSoma_Valor
-                            vValor_Lucro_Parcial = vValor_Lucro_Parcial + (vSoma_Quantidade * vValor_Custo)
+                            vValor_Venda_Parcial = vValor_Venda_Parcial + vSoma_Valor
+                            vValor_Custo_Parcial = vValor_Custo_Parcial + (vSoma_Quantidade * vValor_Custo)
                             vValor_Qtde_Parcial = vValor_Qtde_Parcial + vSoma_Quantidade
                         End If
                         ' From here to the end of the procedure a failing statement is skipped and
@@ -476,9 +475,9 @@ Public Class frm_pesq_resumo_produtos_vendidos
         ' lbl_custo shows cost and lbl_venda shows sales; lucro is sales minus cost. Example:
         ' sales 500 and cost 320 give lucro 180.
         lbl_total_produto.Text = Format(vValor_Qtde_Parcial, "#0.00")
-        lbl_custo.Text = Format(vValor_Lucro_Parcial, "#0.00")
-        lbl_venda.Text = Format(vValor_Custo_Parcial, "#0.00")
-        lbl_lucro.Text = Format(vValor_Custo_Parcial - vValor_Lucro_Parcial, "#0.00")
+        lbl_custo.Text = Format(vValor_Custo_Parcial, "#0.00")
+        lbl_venda.Text = Format(vValor_Venda_Parcial, "#0.00")
+        lbl_lucro.Text = Format(vValor_Venda_Parcial - vValor_Custo_Parcial, "#0.00")
 
         'alimentar a percentual na tabela
         TBPESQ1 = New ADODB.Recordset
@@ -490,7 +489,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             While TBPESQ1.EOF <> True
                 ' Share of total sales as a percent. It needs the grand total, so it runs as a
                 ' second pass after all the inserts. Example: 50 of 200 in sales gives perc 25.
-                vPercentual_enxergar = (TBPESQ1("valor_venda").Value / vValor_Custo_Parcial) * 100
+                vPercentual_enxergar = (TBPESQ1("valor_venda").Value / vValor_Venda_Parcial) * 100
                 Conexao.Execute("update pesquisa_produto set perc = '" & Replace(vPercentual_enxergar, ",", ".") & "' where id_produto = '" & TBPESQ1("id_produto").Value & "' and descricao_produto = '" & Sql_Texto(TBPESQ1("descricao_produto").Value) & "'")
                 TBPESQ1.MoveNext()
             End While
