@@ -600,9 +600,9 @@ Public Class frm_pesq_resumo_produtos_vendidos
                     End While
                     If vSoma_Quantidade > 0 Then
 
-                        vSoma_Valor_Parcial = vSoma_Valor_Parcial + (vSoma_Quantidade * vValor_Custo)
-                        vSoma_Custo_Parcial = vSoma_Custo_Parcial + vSoma_Valor
-                        vSoma_Lucro_Parcial = vSoma_Custo_Parcial - vSoma_Valor_Parcial
+                        vSoma_Custo_Parcial = vSoma_Custo_Parcial + (vSoma_Quantidade * vValor_Custo)
+                        vSoma_Valor_Parcial = vSoma_Valor_Parcial + vSoma_Valor
+                        vSoma_Lucro_Parcial = vSoma_Valor_Parcial - vSoma_Custo_Parcial
                         vSoma_Qtde_Parcial = vSoma_Qtde_Parcial + vSoma_Quantidade
 
                     End If
@@ -610,8 +610,8 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 TB.MoveNext()
 
             End While
-            lbl_custo.Text = Format(vSoma_Valor_Parcial, "#0.00")
-            lbl_venda.Text = Format(vSoma_Custo_Parcial, "#0.00")
+            lbl_custo.Text = Format(vSoma_Custo_Parcial, "#0.00")
+            lbl_venda.Text = Format(vSoma_Valor_Parcial, "#0.00")
             lbl_lucro.Text = Format(vSoma_Lucro_Parcial, "#0.00")
             lbl_total_produto.Text = Format(vSoma_Qtde_Parcial, "#0.00")
             lbl_mensagem.Text = "Aguarde .... Gerando Pesquisa."
