@@ -326,7 +326,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
     ''' <summary>
     ''' Counts comanda_a rows in range by the length of id_referencia. Exactly 4 characters goes to
-    ''' vQtde_Delivery and longer goes to vQtde_Mesa; shorter is not counted. With no rows the label
+    ''' vQtde_Mesa and longer goes to vQtde_Delivery; shorter is not counted. With no rows the label
     ''' keeps its previous value.
     ''' </summary>
     Private Sub Somar_Quantidade_Atendimento()
@@ -341,10 +341,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
             While TB.EOF = False
                 If Len(TB("id_referencia").Value) = 4 Then
-                    vQtde_Delivery = vQtde_Delivery + 1
+                    vQtde_Mesa = vQtde_Mesa + 1
                 Else
                     If Len(TB("id_referencia").Value) > 4 Then
-                        vQtde_Mesa = vQtde_Mesa + 1
+                        vQtde_Delivery = vQtde_Delivery + 1
                     End If
                 End If
                 TB.MoveNext()
