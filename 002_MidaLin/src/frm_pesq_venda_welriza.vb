@@ -32,13 +32,13 @@ Public Class frm_pesq_venda_welriza
         Comando.Parameters.Append(Comando.CreateParameter("data_final", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Format(dt_data_final.Value, "yyyy/MM/dd")))
         Comando.Parameters.Append(Comando.CreateParameter("id_restaurante", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, CStr(vCodigoEmpresa)))
         TB.Open(Comando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        Dim vTotal_pedido_pesq As Double
+        Dim vSubtotal_pedido_pesq As Double
         Dim vTaxa_entrega_pesq As Double
-        Dim vTotal_Liq_pesq As Double
+        Dim vTotal_pedido_pesq As Double
         Dim vTotal_Dinheiro_pesq As Double
         Dim vTotal_Cartao_pesq As Double
         Dim vTotal_Online_pesq As Double
-        Dim vTotal_seis_pesq As Double
+        Dim vTotal_Liq_pesq As Double
         Dim DataGrid As System.Windows.Forms.DataGridViewRow
         ' With a client-side cursor the record count is known up front. On zero rows the loop is
         ' skipped, and every footer label shows 0.00.
@@ -59,12 +59,12 @@ Public Class frm_pesq_venda_welriza
                 DataGrid.Cells(7).Value = TB.Fields("chave_unica").Value
                 dbg_pesquisa.Rows.Add(DataGrid)
 
-                vTotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
+                vSubtotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
                 vTaxa_entrega_pesq += TB.Fields("valor_taxa_entrega").Value
-                ' Despite its name, this sums total_pedido and feeds lbl_Total_K. The 94% sum goes
+                ' This sums total_pedido and feeds lbl_Total_K. The 94% sum goes
                 ' to lbl_Total_Liquido_K.
-                vTotal_Liq_pesq += TB.Fields("total_pedido").Value
-                vTotal_seis_pesq += (CDbl(TB.Fields("subtotal_pedido").Value) * 0.94)
+                vTotal_pedido_pesq += TB.Fields("total_pedido").Value
+                vTotal_Liq_pesq += (CDbl(TB.Fields("subtotal_pedido").Value) * 0.94)
                 ' Codes "0", "1" and "2" feed the cash, card and online labels. Any other code
                 ' still counts in the column totals but in no payment total. Payment totals use
                 ' total_pedido, so they include delivery fees.
@@ -83,17 +83,17 @@ Public Class frm_pesq_venda_welriza
             Loop
 
         End If
-        lbl_sub_total_k.Text = Format(vTotal_pedido_pesq, "#0.00")
+        lbl_sub_total_k.Text = Format(vSubtotal_pedido_pesq, "#0.00")
         lbl_taxa_entrega_k.Text = Format(vTaxa_entrega_pesq, "#0.00")
-        lbl_Total_K.Text = Format(vTotal_Liq_pesq, "#0.00")
-        lbl_Total_Liquido_K.Text = Format(vTotal_seis_pesq, "#0.00")
+        lbl_Total_K.Text = Format(vTotal_pedido_pesq, "#0.00")
+        lbl_Total_Liquido_K.Text = Format(vTotal_Liq_pesq, "#0.00")
 
         lbl_total_dinheiro.Text = Format(vTotal_Dinheiro_pesq, "#0.00")
         lbl_total_cartao.Text = Format(vTotal_Cartao_pesq, "#0.00")
         lbl_total_online.Text = Format(vTotal_Online_pesq, "#0.00")
         ' This is 6% of the summed subtotals, so it and the net label add back to the subtotal
         ' label. For example, 250.00 gives 15.00 here and 235.00 as net.
-        lbl_seis_porcento.Text = Format(vTotal_pedido_pesq * 0.06, "#0.00")
+        lbl_seis_porcento.Text = Format(vSubtotal_pedido_pesq * 0.06, "#0.00")
         TB.Close()
     End Sub
     Private Sub Rotina_Pesquisar_link()
@@ -109,13 +109,13 @@ Public Class frm_pesq_venda_welriza
         Comando.Parameters.Append(Comando.CreateParameter("data_final", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 10, Format(dt_data_final.Value, "yyyy/MM/dd")))
         Comando.Parameters.Append(Comando.CreateParameter("id_restaurante", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, CStr(vCodigoEmpresa)))
         TB.Open(Comando, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        Dim vTotal_pedido_pesq As Double
+        Dim vSubtotal_pedido_pesq As Double
         Dim vTaxa_entrega_pesq As Double
-        Dim vTotal_Liq_pesq As Double
+        Dim vTotal_pedido_pesq As Double
         Dim vTotal_Dinheiro_pesq As Double
         Dim vTotal_Cartao_pesq As Double
         Dim vTotal_Online_pesq As Double
-        Dim vTotal_seis_pesq As Double
+        Dim vTotal_Liq_pesq As Double
         Dim DataGrid As System.Windows.Forms.DataGridViewRow
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
@@ -134,10 +134,10 @@ Public Class frm_pesq_venda_welriza
                 DataGrid.Cells(7).Value = TB.Fields("chave_unica").Value
                 dbg_pesquisa.Rows.Add(DataGrid)
 
-                vTotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
+                vSubtotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
                 vTaxa_entrega_pesq += TB.Fields("valor_taxa_entrega").Value
-                vTotal_Liq_pesq += TB.Fields("total_pedido").Value
-                vTotal_seis_pesq += (CDbl(TB.Fields("subtotal_pedido").Value) * 0.94)
+                vTotal_pedido_pesq += TB.Fields("total_pedido").Value
+                vTotal_Liq_pesq += (CDbl(TB.Fields("subtotal_pedido").Value) * 0.94)
                 If TB.Fields("status_pagamento").Value = "0" Then
                     vTotal_Dinheiro_pesq += TB.Fields("total_pedido").Value
                 Else
@@ -153,10 +153,10 @@ Public Class frm_pesq_venda_welriza
             Loop
 
         End If
-        lbl_sub_total_k.Text = Format(vTotal_pedido_pesq, "#0.00")
+        lbl_sub_total_k.Text = Format(vSubtotal_pedido_pesq, "#0.00")
         lbl_taxa_entrega_k.Text = Format(vTaxa_entrega_pesq, "#0.00")
-        lbl_Total_K.Text = Format(vTotal_Liq_pesq, "#0.00")
-        lbl_Total_Liquido_K.Text = Format(vTotal_seis_pesq, "#0.00")
+        lbl_Total_K.Text = Format(vTotal_pedido_pesq, "#0.00")
+        lbl_Total_Liquido_K.Text = Format(vTotal_Liq_pesq, "#0.00")
 
         lbl_total_dinheiro.Text = Format(vTotal_Dinheiro_pesq, "#0.00")
         lbl_total_cartao.Text = Format(vTotal_Cartao_pesq, "#0.00")
