@@ -39,25 +39,25 @@ Public Class frm_pesq_venda_welriza
         Dim vTotal_Cartao_pesq As Double
         Dim vTotal_Online_pesq As Double
         Dim vTotal_Liq_pesq As Double
-        Dim DataGrid As System.Windows.Forms.DataGridViewRow
+        Dim Linha As System.Windows.Forms.DataGridViewRow
         ' With a client-side cursor the record count is known up front. On zero rows the loop is
         ' skipped, and every footer label shows 0.00.
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
-                DataGrid = New DataGridViewRow()
-                DataGrid.CreateCells(dbg_pesquisa)
-                DataGrid.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
-                DataGrid.Cells(1).Value = TB.Fields("nome_cliente").Value
-                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
-                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
-                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
+                Linha = New DataGridViewRow()
+                Linha.CreateCells(dbg_pesquisa)
+                Linha.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
+                Linha.Cells(1).Value = TB.Fields("nome_cliente").Value
+                Linha.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
+                Linha.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
+                Linha.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
                 ' The net value is the subtotal less 6%, without the delivery fee. For example, a
                 ' subtotal of 100.00 gives 94.00.
-                DataGrid.Cells(5).Value = Format((CDbl(TB.Fields("subtotal_pedido").Value) * 0.94), "##0.00")
-                DataGrid.Cells(6).Value = TB.Fields("status_pagamento").Value
-                DataGrid.Cells(7).Value = TB.Fields("chave_unica").Value
-                dbg_pesquisa.Rows.Add(DataGrid)
+                Linha.Cells(5).Value = Format((CDbl(TB.Fields("subtotal_pedido").Value) * 0.94), "##0.00")
+                Linha.Cells(6).Value = TB.Fields("status_pagamento").Value
+                Linha.Cells(7).Value = TB.Fields("chave_unica").Value
+                dbg_pesquisa.Rows.Add(Linha)
 
                 vSubtotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
                 vTaxa_entrega_pesq += TB.Fields("valor_taxa_entrega").Value
@@ -116,23 +116,23 @@ Public Class frm_pesq_venda_welriza
         Dim vTotal_Cartao_pesq As Double
         Dim vTotal_Online_pesq As Double
         Dim vTotal_Liq_pesq As Double
-        Dim DataGrid As System.Windows.Forms.DataGridViewRow
+        Dim Linha As System.Windows.Forms.DataGridViewRow
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
             Do While Not TB.EOF
-                DataGrid = New DataGridViewRow()
-                DataGrid.CreateCells(dbg_pesquisa)
-                DataGrid.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
-                DataGrid.Cells(1).Value = TB.Fields("nome_cliente").Value
-                DataGrid.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
-                DataGrid.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
-                DataGrid.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
+                Linha = New DataGridViewRow()
+                Linha.CreateCells(dbg_pesquisa)
+                Linha.Cells(0).Value = Format(TB.Fields("data_emissao").Value, "dd/MM/yyyy")
+                Linha.Cells(1).Value = TB.Fields("nome_cliente").Value
+                Linha.Cells(2).Value = Format(TB.Fields("subtotal_pedido").Value, "##0.00")
+                Linha.Cells(3).Value = Format(TB.Fields("valor_taxa_entrega").Value, "##0.00")
+                Linha.Cells(4).Value = Format(TB.Fields("total_pedido").Value, "##0.00")
                 ' Link rows always show 0,00 as their net value. The footer net label below is
                 ' still summed as 94% of each subtotal.
-                DataGrid.Cells(5).Value = "0,00"
-                DataGrid.Cells(6).Value = TB.Fields("status_pagamento").Value
-                DataGrid.Cells(7).Value = TB.Fields("chave_unica").Value
-                dbg_pesquisa.Rows.Add(DataGrid)
+                Linha.Cells(5).Value = "0,00"
+                Linha.Cells(6).Value = TB.Fields("status_pagamento").Value
+                Linha.Cells(7).Value = TB.Fields("chave_unica").Value
+                dbg_pesquisa.Rows.Add(Linha)
 
                 vSubtotal_pedido_pesq += TB.Fields("subtotal_pedido").Value
                 vTaxa_entrega_pesq += TB.Fields("valor_taxa_entrega").Value
