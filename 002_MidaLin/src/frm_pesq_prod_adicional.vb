@@ -17,16 +17,16 @@ Public Class frm_pesq_prod_adicional
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False
 
-                Dim dgv_grid As New DataGridViewRow
-                dgv_grid.CreateCells(dbg_pesq_produto)
+                Dim Linha As New DataGridViewRow
+                Linha.CreateCells(dbg_pesq_produto)
 
                 ' From here on, a failed field read is skipped, so the row is still added with
                 ' that cell empty.
                 On Error Resume Next
 
-                dgv_grid.Cells(0).Value = TB.Fields("id_adicional").Value
-                dgv_grid.Cells(1).Value = TB.Fields("descricao_adicional").Value
-                dgv_grid.Cells(2).Value = Format(TB.Fields("valor_adicional").Value, "#0.00")
+                Linha.Cells(0).Value = TB.Fields("id_adicional").Value
+                Linha.Cells(1).Value = TB.Fields("descricao_adicional").Value
+                Linha.Cells(2).Value = Format(TB.Fields("valor_adicional").Value, "#0.00")
 
                 TBPESQ = New ADODB.Recordset
                 TBPESQ.CursorLocation = CursorLocationEnum.adUseClient
@@ -35,13 +35,13 @@ Public Class frm_pesq_prod_adicional
 
                 If TBPESQ.RecordCount > 0 Then
                     TBPESQ.MoveFirst()
-                    dgv_grid.Cells(3).Value = TBPESQ.Fields("descricao_categoria").Value
+                    Linha.Cells(3).Value = TBPESQ.Fields("descricao_categoria").Value
                 End If
                 TBPESQ.Close()
                 ' The column named NCM shows the paused-sale flag.
-                dgv_grid.Cells(4).Value = TB.Fields("venda_pausada").Value
+                Linha.Cells(4).Value = TB.Fields("venda_pausada").Value
 
-                dbg_pesq_produto.Rows.Add(dgv_grid)
+                dbg_pesq_produto.Rows.Add(Linha)
                 TB.MoveNext()
             Loop
 
