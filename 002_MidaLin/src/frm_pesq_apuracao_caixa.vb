@@ -91,7 +91,7 @@ Public Class frm_pesq_apuracao_caixa
 
 
 
-        Dim t_desconto, t_dinheiro, t_cheque, t_debito, t_credito, t_abertura, t_cartao, t_total, t_ticket, t_fiado,
+        Dim t_desconto, t_dinheiro, t_cheque, t_debito, t_credito, t_abertura, t_app_delivery, t_total, t_ticket, t_fiado,
             t_sangria, t_refor, t_garcom, t_valor_fec, t_entrega, t_qtde_pessoas As Double
         ' Cleared before validation, so a rejected search leaves an empty grid and 0,00.
         lbl_valor_total.Text = "0,00"
@@ -197,7 +197,7 @@ Public Class frm_pesq_apuracao_caixa
                 t_garcom = t_garcom + TB.Fields("valor_garcom").Value
                 t_entrega = t_entrega + TB.Fields("valor_entrega").Value
                 t_fiado = t_fiado + TB.Fields("valor_fiado").Value
-                t_cartao = t_cartao + TB.Fields("valor_app_delivery").Value
+                t_app_delivery = t_app_delivery + TB.Fields("valor_app_delivery").Value
                 t_qtde_pessoas = t_qtde_pessoas + TB.Fields("qtde_pessoa").Value
                 TB.MoveNext()
             End While
@@ -215,8 +215,8 @@ Public Class frm_pesq_apuracao_caixa
             row1.Cells(10).Value = Format(t_credito, "##0.00")
             row1.Cells(11).Value = Format(t_ticket, "##0.00")
             row1.Cells(18).Value = Format(t_valor_fec, "##0.00")
-            ' Cell 12 is the Vlr APPD column, even though the running total is named t_cartao.
-            row1.Cells(12).Value = Format(t_cartao, "##0.00")
+            ' Cell 12 is the Vlr APPD column.
+            row1.Cells(12).Value = Format(t_app_delivery, "##0.00")
             row1.Cells(13).Value = Format(t_sangria, "##0.00")
             row1.Cells(14).Value = Format(t_refor, "##0.00")
             row1.Cells(15).Value = Format(t_garcom, "##0.00")
