@@ -20,18 +20,17 @@ Public Class frm_pesq_itens_excluidos
         Dim ByteStart As Single
         Dim ByteCaneta As Pen
 
-        xByte = e.MarginBounds.Left
+        ByteStart = e.MarginBounds.Left
+        xByte = 0
         yByte = 0
-        ByteLargura = 0
-        ByteStart = 280
+        ByteLargura = 280
         ByteAltura = 125
 
-        ' In argument order these are x = 0, y = 0, width 280 and height 125, whatever the
-        ' variable names say.
-        ByteArea = New RectangleF(yByte, ByteLargura, ByteStart, ByteAltura)
+        ' In argument order these are x = 0, y = 0, width 280 and height 125.
+        ByteArea = New RectangleF(xByte, yByte, ByteLargura, ByteAltura)
         ByteCaneta = New Pen(Color.Black)
 
-        e.Graphics.DrawRectangle(ByteCaneta, yByte, ByteLargura, ByteStart, ByteAltura)
+        e.Graphics.DrawRectangle(ByteCaneta, xByte, yByte, ByteLargura, ByteAltura)
 
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
