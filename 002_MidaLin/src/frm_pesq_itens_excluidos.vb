@@ -197,8 +197,8 @@ Public Class frm_pesq_itens_excluidos
         Dim Arq2 As StreamWriter
         ' The name is the current time to the second plus a suffix. File.CreateText overwrites an
         ' existing file with the same name.
-        Dim MyString2 As Object = Format(Now, "ddMMyyyyhhmmss") & "ITENSEXCLU.txt"
-        Arq2 = File.CreateText("c:\MidaLin\Comandas\" & MyString2)
+        Dim VNomeArq As Object = Format(Now, "ddMMyyyyhhmmss") & "ITENSEXCLU.txt"
+        Arq2 = File.CreateText("c:\MidaLin\Comandas\" & VNomeArq)
         Arq2.WriteLine()
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -240,7 +240,7 @@ Public Class frm_pesq_itens_excluidos
         Arq2.Close()
         ' The finished file is copied to the path held in cmb_impressora, whose list
         ' Carregar_Caixa loads from caixa.txt. An existing file there is overwritten.
-        File.Copy("c:\MidaLin\Comandas\" & MyString2, cmb_impressora.Text, True)
+        File.Copy("c:\MidaLin\Comandas\" & VNomeArq, cmb_impressora.Text, True)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
