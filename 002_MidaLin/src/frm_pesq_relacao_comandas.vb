@@ -661,9 +661,9 @@ Erro_Segunda_Via:
 
             vSoma_Valor = 0
 
-            ' Col5 is the y coordinate of the next item line. It starts at 155, below the column
+            ' yPosicao is the y coordinate of the next item line. It starts at 155, below the column
             ' headings drawn at 130.
-            Dim Col5 As Integer = 155
+            Dim yPosicao As Integer = 155
 
             For Linha As Integer = 0 To dbg_itens_comanda.RowCount - 1
 
@@ -672,26 +672,26 @@ Erro_Segunda_Via:
                 Dim Col3 As String = dbg_itens_comanda.Rows(Linha).Cells(2).Value 'Vlr.Unit
                 Dim Col4 As String = dbg_itens_comanda.Rows(Linha).Cells(3).Value 'Vlr.Total
 
-                e.Graphics.DrawString(Col1, Fonte2, Brushes.Black, 3, Col5, New StringFormat)
+                e.Graphics.DrawString(Col1, Fonte2, Brushes.Black, 3, yPosicao, New StringFormat)
 
                 If Len(Col2) <= 25 Then
 
-                    e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
+                    e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, yPosicao, New StringFormat)
 
                 Else
 
                     If Len(Col2) >= 26 And Len(Col2) <= 50 Then
 
-                        e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(30, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
-                        Col5 = Col5 + 15
-                        e.Graphics.DrawString(Mid(Col2, 26, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, Col5, New StringFormat)
+                        e.Graphics.DrawString(Mid(Col2, 1, 25).PadRight(30, " "), Fonte2, Brushes.Black, 42, yPosicao, New StringFormat)
+                        yPosicao = yPosicao + 15
+                        e.Graphics.DrawString(Mid(Col2, 26, 25).PadRight(25, " "), Fonte2, Brushes.Black, 42, yPosicao, New StringFormat)
 
                     End If
 
                 End If
 
-                e.Graphics.DrawString(Col3, Fonte2, Brushes.Black, 200, Col5, New StringFormat)
-                e.Graphics.DrawString(Col4, Fonte2, Brushes.Black, 235, Col5, New StringFormat)
+                e.Graphics.DrawString(Col3, Fonte2, Brushes.Black, 200, yPosicao, New StringFormat)
+                e.Graphics.DrawString(Col4, Fonte2, Brushes.Black, 235, yPosicao, New StringFormat)
 
                 vSoma_Valor = vSoma_Valor + Col4
 
@@ -700,20 +700,20 @@ Erro_Segunda_Via:
                 Col3 = ""
                 Col4 = ""
 
-                Col5 = Col5 + 15
+                yPosicao = yPosicao + 15
             Next
 
-            Col5 = Col5 + 50
-            e.Graphics.DrawString("Subtotal", Fonte2, Brushes.Black, 73, Col5, New StringFormat)
-            e.Graphics.DrawString(Format(vSoma_Valor, "##0.00"), Fonte2, Brushes.Black, 235, Col5, New StringFormat)
+            yPosicao = yPosicao + 50
+            e.Graphics.DrawString("Subtotal", Fonte2, Brushes.Black, 73, yPosicao, New StringFormat)
+            e.Graphics.DrawString(Format(vSoma_Valor, "##0.00"), Fonte2, Brushes.Black, 235, yPosicao, New StringFormat)
 
-            Col5 = Col5 + 25
-            e.Graphics.DrawString("Garcom", Fonte2, Brushes.Black, 73, Col5, New StringFormat)
-            e.Graphics.DrawString(Format(CType(vValor - vSoma_Valor, Double), "##0.00"), Fonte2, Brushes.Black, 235, Col5, New StringFormat)
+            yPosicao = yPosicao + 25
+            e.Graphics.DrawString("Garcom", Fonte2, Brushes.Black, 73, yPosicao, New StringFormat)
+            e.Graphics.DrawString(Format(CType(vValor - vSoma_Valor, Double), "##0.00"), Fonte2, Brushes.Black, 235, yPosicao, New StringFormat)
 
-            Col5 = Col5 + 25
-            e.Graphics.DrawString("Total", Fonte2, Brushes.Black, 73, Col5, New StringFormat)
-            e.Graphics.DrawString(Format(CType(vValor, Double), "##0.00"), Fonte2, Brushes.Black, 235, Col5, New StringFormat)
+            yPosicao = yPosicao + 25
+            e.Graphics.DrawString("Total", Fonte2, Brushes.Black, 73, yPosicao, New StringFormat)
+            e.Graphics.DrawString(Format(CType(vValor, Double), "##0.00"), Fonte2, Brushes.Black, 235, yPosicao, New StringFormat)
 
             e.HasMorePages = False
 
@@ -771,7 +771,7 @@ Erro_Segunda_Via:
         e.Graphics.DrawString("Emissao", Fonte2, Brushes.Black, 70, 130, New StringFormat)
         e.Graphics.DrawString("Valor", Fonte2, Brushes.Black, 150, 130, New StringFormat)
 
-        Dim Col5 As Integer = 155
+        Dim yPosicao As Integer = 155
 
         vSoma_Mesa = 0
 
@@ -781,21 +781,21 @@ Erro_Segunda_Via:
             ' sum unchanged and drawing continues.
             On Error Resume Next
 
-            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(0).Value, Fonte2, Brushes.Black, 3, Col5, New StringFormat)
-            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(1).Value, Fonte2, Brushes.Black, 70, Col5, New StringFormat)
-            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(2).Value, Fonte2, Brushes.Black, 150, Col5, New StringFormat)
+            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(0).Value, Fonte2, Brushes.Black, 3, yPosicao, New StringFormat)
+            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(1).Value, Fonte2, Brushes.Black, 70, yPosicao, New StringFormat)
+            e.Graphics.DrawString(dbg_comandas.Rows(Linha).Cells(2).Value, Fonte2, Brushes.Black, 150, yPosicao, New StringFormat)
 
             ' The sum is rebuilt from the grid's formatted value cells, not from the database.
             vSoma_Mesa = vSoma_Mesa + dbg_comandas.Rows(Linha).Cells(2).Value
 
-            Col5 = Col5 + 25
+            yPosicao = yPosicao + 25
 
         Next
 
-        Col5 = Col5 + 25
-        e.Graphics.DrawString("Total", Fonte2, Brushes.Black, 70, Col5, New StringFormat)
-        e.Graphics.DrawString(Format(vSoma_Mesa, "##0.00"), Fonte2, Brushes.Black, 150, Col5, New StringFormat)
-        Col5 = Col5 + 25
+        yPosicao = yPosicao + 25
+        e.Graphics.DrawString("Total", Fonte2, Brushes.Black, 70, yPosicao, New StringFormat)
+        e.Graphics.DrawString(Format(vSoma_Mesa, "##0.00"), Fonte2, Brushes.Black, 150, yPosicao, New StringFormat)
+        yPosicao = yPosicao + 25
 
         e.HasMorePages = False
 
