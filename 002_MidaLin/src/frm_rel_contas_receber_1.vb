@@ -48,8 +48,8 @@ Public Class frm_rel_contas_receber_1
         larguraX = 280
         alturaX = 50
         Dim Area As New System.Drawing.RectangleF(X, Y, larguraX, alturaX)
-        Dim RetanguloX As New Pen(Color.Black)
-        e.Graphics.DrawRectangle(RetanguloX, X, Y, larguraX, alturaX)
+        Dim CanetaX As New Pen(Color.Black)
+        e.Graphics.DrawRectangle(CanetaX, X, Y, larguraX, alturaX)
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
