@@ -143,7 +143,7 @@ Public Class frm_pesq_apuracao_caixa
         For Each valor As String In valores
             cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, valor.Length), valor))
         Next
-        ' Client-side cursor, set at 851, so RecordCount is known before the loop.
+        ' Client-side cursor, set above, so RecordCount is known before the loop.
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             TB.MoveFirst()

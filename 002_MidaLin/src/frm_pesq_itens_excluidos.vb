@@ -78,7 +78,7 @@ Public Class frm_pesq_itens_excluidos
             vMaisPaginas = True
         End If
         If Not vMaisPaginas Then
-            ' The printed total is the text box value. The text report at 569 sums column 6 again
+            ' The printed total is the text box value. The text report (Imprimir_Itens_Excluidos) sums column 6 again
             ' instead.
             e.Graphics.DrawString("Total............................" & txt_valor_cancelado.Text, fonte3, Brushes.Black, 3, pl, New StringFormat())
             vLinhaImp = 0
@@ -225,7 +225,7 @@ Public Class frm_pesq_itens_excluidos
             Arq2.WriteLine(Mid(Me.dbg_itens_excluidos.Rows(X).Cells(2).Value, 1, 10).ToString.PadRight(10, " "c) & " " & Me.dbg_itens_excluidos.Rows(X).Cells(7).Value.ToString.PadLeft(5, " "c) _
              & " " & Me.dbg_itens_excluidos.Rows(X).Cells(1).Value.ToString.PadLeft(6, " "c) & " " & Me.dbg_itens_excluidos.Rows(X).Cells(0).Value.ToString.PadLeft(6, " "c))
             Arq2.WriteLine()
-            ' Column 6 holds text formatted as "##0.00" at 486, and CDbl reads it back here.
+            ' Column 6 holds text formatted as "##0.00" by Rotina_Atualizar_Grid, and CDbl reads it back here.
             vSoma_Valor = vSoma_Valor + CDbl(Me.dbg_itens_excluidos.Rows(X).Cells(6).Value)
         Next
         Arq2.WriteLine("-----------------------------------------")

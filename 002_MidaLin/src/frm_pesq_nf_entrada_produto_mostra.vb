@@ -8,8 +8,8 @@ Public Class frm_pesq_nf_entrada_produto_mostra
 
         ' Both ranges are inclusive and read from the frm_pesq_nf_entrada form; supplier names
         ' compare as text, so that range follows alphabetical order.
-        rel_nf_entrada1.RecordSelectionFormula = "{nf_compra_a1.data_lancamento} >= date(" & Format$(frm_pesq_nf_entrada.dt_data_inicial.Value, "yyyy,MM,dd").ToString & ") " & _
-                                                "and {nf_compra_a1.data_lancamento} <= date(" & Format$(frm_pesq_nf_entrada.dt_data_final.Value, "yyyy,MM,dd").ToString & ") " & _
+        rel_nf_entrada1.RecordSelectionFormula = "{nf_compra_a1.data_lancamento} >= date(" & Format$(frm_pesq_nf_entrada.dt_data_inicial.Value, "yyyy,MM,dd") & ") " & _
+                                                "and {nf_compra_a1.data_lancamento} <= date(" & Format$(frm_pesq_nf_entrada.dt_data_final.Value, "yyyy,MM,dd") & ") " & _
                                                 "And {nf_compra_a1.razao_social} >= '" & frm_pesq_nf_entrada.cmb_fornecedor_inicial.Text.Replace("'", "''") & _
                                                 "' and {nf_compra_a1.razao_social} <= '" & frm_pesq_nf_entrada.cmb_fornecedor_final.Text.Replace("'", "''") & "'"
 
