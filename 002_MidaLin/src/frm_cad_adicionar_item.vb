@@ -2,7 +2,7 @@ Imports ADODB
 
 Public Class frm_cad_adicionar_item
 
-    Private Sub frm_adicionar_item_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_cad_adicionar_item_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
             Montar_String_Mistura()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -37,7 +37,7 @@ Public Class frm_cad_adicionar_item
         Me.Close()
     End Sub
 
-    Private Sub frm_adicionar_item_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_cad_adicionar_item_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.KeyPreview = True
 
@@ -55,13 +55,13 @@ Public Class frm_cad_adicionar_item
         If TBPESQ.RecordCount > 0 Then
             TBPESQ.MoveFirst()
             While Not TBPESQ.EOF
-                Dim Rows As DataGridViewRow = New DataGridViewRow
-                Rows.CreateCells(dbg_adicionar)
+                Dim Linha As DataGridViewRow = New DataGridViewRow
+                Linha.CreateCells(dbg_adicionar)
 
-                Rows.Cells(1).Value = TBPESQ.Fields("descricao").Value
-                Rows.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00").ToString
+                Linha.Cells(1).Value = TBPESQ.Fields("descricao").Value
+                Linha.Cells(2).Value = Format(TBPESQ.Fields("valor_venda").Value, "##0.00")
 
-                dbg_adicionar.Rows.Add(Rows)
+                dbg_adicionar.Rows.Add(Linha)
 
                 TBPESQ.MoveNext()
             End While
@@ -95,16 +95,16 @@ Public Class frm_cad_adicionar_item
                 If TBPESQ1.RecordCount > 0 Then
                     TBPESQ1.MoveFirst()
                     While Not TBPESQ1.EOF
-                        Dim Rows As DataGridViewRow = New DataGridViewRow
-                        Rows.CreateCells(dbg_adicionar)
+                        Dim Linha As DataGridViewRow = New DataGridViewRow
+                        Linha.CreateCells(dbg_adicionar)
 
                             ' Rows start at quantity 1 but unticked; only ticked rows count on
                             ' save.
-                            Rows.Cells(0).Value = "1"
-                            Rows.Cells(2).Value = TBPESQ1.Fields("descricao_adicional").Value
-                            Rows.Cells(3).Value = Format(TBPESQ1.Fields("valor_adicional").Value, "#0.00")
+                            Linha.Cells(0).Value = "1"
+                            Linha.Cells(2).Value = TBPESQ1.Fields("descricao_adicional").Value
+                            Linha.Cells(3).Value = Format(TBPESQ1.Fields("valor_adicional").Value, "#0.00")
 
-                            dbg_adicionar.Rows.Add(Rows)
+                            dbg_adicionar.Rows.Add(Linha)
 
                         TBPESQ1.MoveNext()
                     End While

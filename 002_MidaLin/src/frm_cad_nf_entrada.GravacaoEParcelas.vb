@@ -174,7 +174,6 @@ Partial Public Class frm_cad_nf_entrada
         ' On cancel the dialog's FileName keeps its preset text, and that text is then put in the
         ' box. The file itself is not read here, only its path is kept.
         Dim Resposta As DialogResult = Dialogo_Abrir.ShowDialog
-        Dim FS As StreamReader
         Dim vArquivo As String = Dialogo_Abrir.FileName
         txt_arquivo_xml.Text = vArquivo
     End Sub
@@ -209,7 +208,7 @@ Partial Public Class frm_cad_nf_entrada
     Private Sub txt_valor_desconto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_desconto.KeyPress
         ' A zero from SoNumeros marks the key as rejected, and Handled stops it from reaching the
         ' box.
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True
@@ -273,7 +272,7 @@ Partial Public Class frm_cad_nf_entrada
         End If
     End Sub
     Private Sub txt_valor_titulo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor_titulo.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         KeyAscii = SoNumeros(KeyAscii)
         If KeyAscii = 0 Then
             e.Handled = True

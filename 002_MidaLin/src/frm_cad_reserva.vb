@@ -9,9 +9,6 @@ Public Class frm_cad_reserva
     Private Sub ImpReserva_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpReserva.PrintPage
         Dim fFonteCab As New Font("Arial", 12, FontStyle.Bold)
         Dim fFonteDet As New Font("Arial", 8, FontStyle.Regular)
-        Dim vCabec As Single
-
-        vCabec = e.MarginBounds.Left
 
         TBPESQ = New ADODB.Recordset
         ' A client-side cursor is used so that RecordCount holds the real row count.
@@ -61,10 +58,9 @@ Public Class frm_cad_reserva
         cmd.ActiveConnection = Conexao
         cmd.CommandText = vSql
         For Each vValor As String In vValores
-            Dim vTexto As String = CStr(vValor)
             ' An empty value still gets a parameter size of 1, because ADO rejects a
             ' variable-length parameter declared with size zero.
-            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vTexto)), vTexto))
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vValor)), vValor))
         Next
         cmd.Execute()
     End Sub

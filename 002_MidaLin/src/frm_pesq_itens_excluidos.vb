@@ -9,7 +9,7 @@ Public Class frm_pesq_itens_excluidos
     Private WithEvents ImpRel1 As PrintDocument
     Private vLinhaImp As Integer
 
-    Private Sub ImRel1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
         Dim fonte3 As New Font("Arial", 12, FontStyle.Bold)
         Dim fonte As New Font("Arial", 8, FontStyle.Regular)
         Dim yByte As Single
@@ -20,18 +20,17 @@ Public Class frm_pesq_itens_excluidos
         Dim ByteStart As Single
         Dim ByteCaneta As Pen
 
-        xByte = e.MarginBounds.Left
+        ByteStart = e.MarginBounds.Left
+        xByte = 0
         yByte = 0
-        ByteLargura = 0
-        ByteStart = 280
+        ByteLargura = 280
         ByteAltura = 125
 
-        ' In argument order these are x = 0, y = 0, width 280 and height 125, whatever the
-        ' variable names say.
-        ByteArea = New RectangleF(yByte, ByteLargura, ByteStart, ByteAltura)
+        ' In argument order these are x = 0, y = 0, width 280 and height 125.
+        ByteArea = New RectangleF(xByte, yByte, ByteLargura, ByteAltura)
         ByteCaneta = New Pen(Color.Black)
 
-        e.Graphics.DrawRectangle(ByteCaneta, yByte, ByteLargura, ByteStart, ByteAltura)
+        e.Graphics.DrawRectangle(ByteCaneta, xByte, yByte, ByteLargura, ByteAltura)
 
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -79,7 +78,7 @@ Public Class frm_pesq_itens_excluidos
             vMaisPaginas = True
         End If
         If Not vMaisPaginas Then
-            ' The printed total is the text box value. The text report at 569 sums column 6 again
+            ' The printed total is the text box value. The text report (Imprimir_Itens_Excluidos) sums column 6 again
             ' instead.
             e.Graphics.DrawString("Total............................" & txt_valor_cancelado.Text, fonte3, Brushes.Black, 3, pl, New StringFormat())
             vLinhaImp = 0
@@ -135,8 +134,8 @@ Public Class frm_pesq_itens_excluidos
                     NewRow.Cells(2).Value = Format(TB.Fields("data_exclusao").Value, "dd/MM/yyyy")
                     NewRow.Cells(3).Value = TB.Fields("quantidade").Value
                     NewRow.Cells(4).Value = TB.Fields("descricao_produto").Value
-                    NewRow.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "##0.00").ToString
-                    NewRow.Cells(6).Value = Format(TB.Fields("valor_total").Value, "##0.00").ToString
+                    NewRow.Cells(5).Value = Format(TB.Fields("valor_unitario").Value, "##0.00")
+                    NewRow.Cells(6).Value = Format(TB.Fields("valor_total").Value, "##0.00")
                     NewRow.Cells(7).Value = TB.Fields("hora_exclusao").Value
                     NewRow.Cells(8).Value = TB.Fields("id_referencia").Value
                     NewRow.Cells(9).Value = TB.Fields("turno").Value
@@ -198,8 +197,8 @@ Public Class frm_pesq_itens_excluidos
         Dim Arq2 As StreamWriter
         ' The name is the current time to the second plus a suffix. File.CreateText overwrites an
         ' existing file with the same name.
-        Dim MyString2 As Object = Format(Now, "ddMMyyyyhhmmss") & "ITENSEXCLU.txt"
-        Arq2 = File.CreateText("c:\MidaLin\Comandas\" & MyString2)
+        Dim VNomeArq As Object = Format(Now, "ddMMyyyyhhmmss") & "ITENSEXCLU.txt"
+        Arq2 = File.CreateText("c:\MidaLin\Comandas\" & VNomeArq)
         Arq2.WriteLine()
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
@@ -226,11 +225,11 @@ Public Class frm_pesq_itens_excluidos
             Arq2.WriteLine(Mid(Me.dbg_itens_excluidos.Rows(X).Cells(2).Value, 1, 10).ToString.PadRight(10, " "c) & " " & Me.dbg_itens_excluidos.Rows(X).Cells(7).Value.ToString.PadLeft(5, " "c) _
              & " " & Me.dbg_itens_excluidos.Rows(X).Cells(1).Value.ToString.PadLeft(6, " "c) & " " & Me.dbg_itens_excluidos.Rows(X).Cells(0).Value.ToString.PadLeft(6, " "c))
             Arq2.WriteLine()
-            ' Column 6 holds text formatted as "##0.00" at 486, and CDbl reads it back here.
+            ' Column 6 holds text formatted as "##0.00" by Rotina_Atualizar_Grid, and CDbl reads it back here.
             vSoma_Valor = vSoma_Valor + CDbl(Me.dbg_itens_excluidos.Rows(X).Cells(6).Value)
         Next
         Arq2.WriteLine("-----------------------------------------")
-        Arq2.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").ToString.PadLeft(8, " "c))
+        Arq2.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").PadLeft(8, " "c))
         Arq2.WriteLine()
         Arq2.WriteLine()
         Arq2.WriteLine()
@@ -241,12 +240,12 @@ Public Class frm_pesq_itens_excluidos
         Arq2.Close()
         ' The finished file is copied to the path held in cmb_impressora, whose list
         ' Carregar_Caixa loads from caixa.txt. An existing file there is overwritten.
-        File.Copy("c:\MidaLin\Comandas\" & MyString2, cmb_impressora.Text, True)
+        File.Copy("c:\MidaLin\Comandas\" & VNomeArq, cmb_impressora.Text, True)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Assigning a WithEvents field attaches the Handles ImpRel1.PrintPage handler, so Print
-        ' runs ImRel1_PrintPage.
+        ' runs ImpRel1_PrintPage.
         ImpRel1 = New PrintDocument
         vLinhaImp = 0
         ImpRel1.Print()

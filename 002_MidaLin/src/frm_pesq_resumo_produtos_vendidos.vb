@@ -11,7 +11,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
     Public Property PaperSize As PaperSize
     ''' <summary>
     ''' Running value and quantity of the family group being printed. They live on the form so they
-    ''' persist from row to row in ImRel1_PrintPage.
+    ''' persist from row to row in ImpRel1_PrintPage.
     ''' </summary>
     Dim vValor_Parcial As Double
     Dim vQtde_Parcial As Double
@@ -21,7 +21,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
     ''' the total and the average. HasMorePages is always False, so rows below the page bottom are
     ''' not carried to another page.
     ''' </summary>
-    Private Sub ImRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
         ' Reset so the first group heading prints no subtotal.
         vValor_Parcial = 0
         vQtde_Parcial = 0
@@ -239,7 +239,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             vSoma_Valor = vSoma_Valor + dbg_pesquisa.Rows(vContador).Cells(4).Value
         Next
         vArq_Fisico.WriteLine("-----------------------------------------")
-        vArq_Fisico.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").ToString.PadLeft(8, " "))
+        vArq_Fisico.WriteLine("Total............................" & Format(vSoma_Valor, "##0.00").PadLeft(8, " "))
         vArq_Fisico.WriteLine()
         vArq_Fisico.WriteLine()
         vArq_Fisico.WriteLine()
@@ -326,7 +326,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
     ''' <summary>
     ''' Counts comanda_a rows in range by the length of id_referencia. Exactly 4 characters goes to
-    ''' vQtde_Delivery and longer goes to vQtde_Mesa; shorter is not counted. With no rows the label
+    ''' vQtde_Mesa and longer goes to vQtde_Delivery; shorter is not counted. With no rows the label
     ''' keeps its previous value.
     ''' </summary>
     Private Sub Somar_Quantidade_Atendimento()
@@ -341,10 +341,10 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
             While TB.EOF = False
                 If Len(TB("id_referencia").Value) = 4 Then
-                    vQtde_Delivery = vQtde_Delivery + 1
+                    vQtde_Mesa = vQtde_Mesa + 1
                 Else
                     If Len(TB("id_referencia").Value) > 4 Then
-                        vQtde_Mesa = vQtde_Mesa + 1
+                        vQtde_Delivery = vQtde_Delivery + 1
                     End If
                 End If
                 TB.MoveNext()
@@ -392,8 +392,8 @@ Public Class frm_pesq_resumo_produtos_vendidos
         Dim vProduto_Atual As String
         Dim vProduto_Ativo As String
         Dim vValor_Custo As Double
+        Dim vValor_Venda_Parcial As Double
         Dim vValor_Custo_Parcial As Double
-        Dim vValor_Lucro_Parcial As Double
         Dim vValor_Qtde_Parcial As Double
         ' With no matching rows the grid stays empty and the labels show zero.
         If TB.RecordCount > 0 Then
@@ -428,13 +428,12 @@ Public Class frm_pesq_resumo_produtos_vendidos
                             TBPESQ1.MoveFirst()
                             vProduto_Ativo = TBPESQ1("produto_ativo").Value
                             vValor_Custo = TBPESQ1("valor_custo").Value
-                            ' These two go by the code, not the names: vValor_Custo_Parcial
-                            ' collects sales (valor_total) and vValor_Lucro_Parcial collects cost
-                            ' (quantity × valor_custo). They only grow when the product row is
+                            ' vValor_Venda_Parcial collects sales (valor_total) and vValor_Custo_Parcial collects
+                            ' cost (quantity × valor_custo). They only grow when the product row is
                             ' found. They are added before the active check, so they also count
                             ' products the grid leaves out when chk_incluir_inativos is off.
-                            vValor_Custo_Parcial = vValor_Custo_Parcial + vSoma_Valor
-                            vValor_Lucro_Parcial = vValor_Lucro_Parcial + (vSoma_Quantidade * vValor_Custo)
+                            vValor_Venda_Parcial = vValor_Venda_Parcial + vSoma_Valor
+                            vValor_Custo_Parcial = vValor_Custo_Parcial + (vSoma_Quantidade * vValor_Custo)
                             vValor_Qtde_Parcial = vValor_Qtde_Parcial + vSoma_Quantidade
                         End If
                         ' From here to the end of the procedure a failing statement is skipped and
@@ -476,9 +475,9 @@ Public Class frm_pesq_resumo_produtos_vendidos
         ' lbl_custo shows cost and lbl_venda shows sales; lucro is sales minus cost. Example:
         ' sales 500 and cost 320 give lucro 180.
         lbl_total_produto.Text = Format(vValor_Qtde_Parcial, "#0.00")
-        lbl_custo.Text = Format(vValor_Lucro_Parcial, "#0.00")
-        lbl_venda.Text = Format(vValor_Custo_Parcial, "#0.00")
-        lbl_lucro.Text = Format(vValor_Custo_Parcial - vValor_Lucro_Parcial, "#0.00")
+        lbl_custo.Text = Format(vValor_Custo_Parcial, "#0.00")
+        lbl_venda.Text = Format(vValor_Venda_Parcial, "#0.00")
+        lbl_lucro.Text = Format(vValor_Venda_Parcial - vValor_Custo_Parcial, "#0.00")
 
         'alimentar a percentual na tabela
         TBPESQ1 = New ADODB.Recordset
@@ -490,7 +489,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
             While TBPESQ1.EOF <> True
                 ' Share of total sales as a percent. It needs the grand total, so it runs as a
                 ' second pass after all the inserts. Example: 50 of 200 in sales gives perc 25.
-                vPercentual_enxergar = (TBPESQ1("valor_venda").Value / vValor_Custo_Parcial) * 100
+                vPercentual_enxergar = (TBPESQ1("valor_venda").Value / vValor_Venda_Parcial) * 100
                 Conexao.Execute("update pesquisa_produto set perc = '" & Replace(vPercentual_enxergar, ",", ".") & "' where id_produto = '" & TBPESQ1("id_produto").Value & "' and descricao_produto = '" & Sql_Texto(TBPESQ1("descricao_produto").Value) & "'")
                 TBPESQ1.MoveNext()
             End While
@@ -601,9 +600,9 @@ Public Class frm_pesq_resumo_produtos_vendidos
                     End While
                     If vSoma_Quantidade > 0 Then
 
-                        vSoma_Valor_Parcial = vSoma_Valor_Parcial + (vSoma_Quantidade * vValor_Custo)
-                        vSoma_Custo_Parcial = vSoma_Custo_Parcial + vSoma_Valor
-                        vSoma_Lucro_Parcial = vSoma_Custo_Parcial - vSoma_Valor_Parcial
+                        vSoma_Custo_Parcial = vSoma_Custo_Parcial + (vSoma_Quantidade * vValor_Custo)
+                        vSoma_Valor_Parcial = vSoma_Valor_Parcial + vSoma_Valor
+                        vSoma_Lucro_Parcial = vSoma_Valor_Parcial - vSoma_Custo_Parcial
                         vSoma_Qtde_Parcial = vSoma_Qtde_Parcial + vSoma_Quantidade
 
                     End If
@@ -611,8 +610,8 @@ Public Class frm_pesq_resumo_produtos_vendidos
                 TB.MoveNext()
 
             End While
-            lbl_custo.Text = Format(vSoma_Valor_Parcial, "#0.00")
-            lbl_venda.Text = Format(vSoma_Custo_Parcial, "#0.00")
+            lbl_custo.Text = Format(vSoma_Custo_Parcial, "#0.00")
+            lbl_venda.Text = Format(vSoma_Valor_Parcial, "#0.00")
             lbl_lucro.Text = Format(vSoma_Lucro_Parcial, "#0.00")
             lbl_total_produto.Text = Format(vSoma_Qtde_Parcial, "#0.00")
             lbl_mensagem.Text = "Aguarde .... Gerando Pesquisa."
@@ -680,7 +679,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
-        ' Assigning the WithEvents field attaches ImRel1_PrintPage to the new document. With
+        ' Assigning the WithEvents field attaches ImpRel1_PrintPage to the new document. With
         ' default settings it prints to the system default printer.
         ImpRel1 = New PrintDocument()
 

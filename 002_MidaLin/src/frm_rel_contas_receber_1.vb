@@ -27,7 +27,7 @@ Public Class frm_rel_contas_receber_1
     ''' with duplicate names the first row wins, and with no match txt_id_cliente keeps whatever it
     ''' held.
     ''' </summary>
-    Private Sub ImRel1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
+    Private Sub ImpRel1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ImpRel1.PrintPage
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TBPESQ.Open("Select * from cliente where razao_social = '" & Escapar_Sql(cmb_fornecedor_inicial.Text) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -48,8 +48,8 @@ Public Class frm_rel_contas_receber_1
         larguraX = 280
         alturaX = 50
         Dim Area As New System.Drawing.RectangleF(X, Y, larguraX, alturaX)
-        Dim RetanguloX As New Pen(Color.Black)
-        e.Graphics.DrawRectangle(RetanguloX, X, Y, larguraX, alturaX)
+        Dim CanetaX As New Pen(Color.Black)
+        e.Graphics.DrawRectangle(CanetaX, X, Y, larguraX, alturaX)
         TBPESQ = New ADODB.Recordset
         TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TBPESQ.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockBatchOptimistic)
@@ -103,7 +103,7 @@ Public Class frm_rel_contas_receber_1
     End Sub
 
     Private Sub frm_rel_contas_receber_1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Carregar_Fornecedor()
+        Carregar_Clientes()
         cmb_impressora.DataSource = class_ler_arquivo_Impressora.lerArquivoCaixa("c:\MidaLin\caixa.txt", ",")
     End Sub
 
@@ -111,7 +111,7 @@ Public Class frm_rel_contas_receber_1
     ''' Both client boxes get the same names in the same order. The lists are not cleared first, so
     ''' a second call would add duplicates.
     ''' </summary>
-    Private Sub Carregar_Fornecedor()
+    Private Sub Carregar_Clientes()
         TB = New ADODB.Recordset
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB.Open("Select * from cliente order by razao_social", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -157,7 +157,7 @@ Public Class frm_rel_contas_receber_1
             frm_rel_contas_receber_2_mostra.Show()
         ElseIf chk_termica.Checked = True Then
             ' A new document is created on each print. Because the field is WithEvents, assigning
-            ' it re-attaches ImRel1_PrintPage. No printer is set, so the system default printer is
+            ' it re-attaches ImpRel1_PrintPage. No printer is set, so the system default printer is
             ' used.
             ImpRel1 = New Printing.PrintDocument
             ImpRel1.Print()
