@@ -89,7 +89,8 @@ Friend Module Programa
             Next
         Next
         ' The fonts and drawings the screens left are released here, while no screen draws: libgdiplus'
-        ' font release in the finalizer thread can corrupt memory when it meets a screen's drawing.
+        ' font release in the finalizer thread can corrupt memory when it meets a screen's drawing. The
+        ' test settings' nursery holds a whole test's garbage, so no other collection comes in a test.
         GC.Collect()
         GC.WaitForPendingFinalizers()
     End Sub
