@@ -46,7 +46,7 @@ Public Class frm_cad_caixa_juncao
                             ' the merge case as well.
                             vPesquisa = TBPESQ.Fields.Item("garcom_abriu").Value
 
-                            Comando("update mesa set mesa_aberta = 'Nao',id_comanda = 'Sim',pagamento_parcial = '0',pedido_fechamento = '' where id_mesa = ?", txt_mesa_origem.Text).Execute()
+                            Comando("update mesa set mesa_aberta = 'Nao',id_comanda = '',pagamento_parcial = '0',pedido_fechamento = '' where id_mesa = ?", txt_mesa_origem.Text).Execute()
                             ' The partial payment is added to what the destination already holds.
                             ' With 20.50 on the source and 10 on the destination, the destination
                             ' ends with 30.50. The comma is replaced because the Double is

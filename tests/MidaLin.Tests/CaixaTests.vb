@@ -684,6 +684,7 @@ Public Class CaixaTests
         origem = "1" : destino = "2"
         caixa.bt_juncao_mesa.PerformClick()
         Assert.Equal("Mesa encontra-se em aberto. Confirma?", Dialogs.Shown.Last())
+        Assert.Equal("", Env.Sql("select id_comanda from mesa where id_mesa = '0001'"))
         origem = "2" : destino = "4"
         caixa.bt_juncao_mesa.PerformClick()
 
