@@ -19,7 +19,7 @@ Public Class frm_cad_controle_entrega_impressao
             TB.Open("Select * from delivery where data_entrega = '" & Format(Me.dt_data.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Else
             If opt_retirada.Checked = True Then
-                TB.Open("Select * from delivery where data_entrega = '" & Format(Me.dt_data.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                TB.Open("Select * from delivery where data_retirada = '" & Format(Me.dt_data.Value, "yyyy/MM/dd") & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             End If
         End If
         If TB.RecordCount > 0 Then

@@ -71,6 +71,25 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("Fim", impresso)
     End Sub
 
+    ' By pickup, the route sheet lists the orders picked up on the date chosen, not those delivered on it.
+    <Fact>
+    Public Sub Romaneio_pela_retirada_lista_os_pedidos_retirados_na_data()
+        Env.Sql("insert into delivery(telefone, nome_cliente, data_entrega, data_retirada) values " &
+                "('67999990001', 'Ana Lima', curdate(), '2000-01-01'), ('67999990002', 'Bia Reis', '2000-01-01', curdate())")
+        Menu_do_Master().bt_entrega.PerformClick()
+        If Not IO.File.Exists("c:/MidaLin/caixa.txt") Then IO.File.WriteAllText("c:/MidaLin/caixa.txt", "c:\MidaLin\Impressoras\CAIXA")
+        Dim impressora = Impressora_Padrao()
+        Forms.frm_cad_controle_entrega.Button1.PerformClick()
+        Dim romaneio = Forms.frm_cad_controle_entrega_impressao
+        romaneio.opt_retirada.Checked = True
+        romaneio.Button1.PerformClick()
+
+        Dim pagina = Impressos(impressora, 1).Single()
+        Assert.Contains("COMANDA DE RETIRADA", pagina)
+        Assert.Contains("67999990002 Bia Reis", pagina)
+        Assert.DoesNotContain("Ana Lima", pagina)
+    End Sub
+
     ' With "Baixar Delivery" checked, a double-click marks the delivery delivered and the list of the
     ' status chosen is shown again without it.
     <Fact>
