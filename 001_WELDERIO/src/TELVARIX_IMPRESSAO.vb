@@ -400,7 +400,8 @@ Public Class TELVARIX_IMPRESSAO
 
                 Prod = xmlDoc.GetElementsByTagName("det")
                 For Each Det As Xml.XmlElement In Prod
-                    If Det("vItem12741") Is Nothing Then
+                    vItem12741 = ""
+                    If Det.GetElementsByTagName("vItem12741").Count > 0 Then
                         vItem12741 = Det.GetElementsByTagName("vItem12741").Item(0).InnerText.Replace(".", ",")
                         vProd12741 += CDbl(vItem12741)
                     End If

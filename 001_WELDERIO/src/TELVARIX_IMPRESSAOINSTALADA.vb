@@ -560,12 +560,13 @@ Public Class TELVARIX_IMPRESSAOINSTALADA
                 xmlnode = doc.GetElementsByTagName("det")
                 For Each node As XmlElement In xmlnode
 
-                    ' node(name) looks only at direct children, while GetElementsByTagName
-                    ' searches all descendants, so this branch reads a vItem12741 nested deeper
-                    ' inside det. The dot becomes a comma because the implicit String to Double
+                    ' GetElementsByTagName searches all descendants, so this branch reads the
+                    ' vItem12741 nested inside det's imposto; an item without one prints no value.
+                    ' The dot becomes a comma because the implicit String to Double
                     ' conversion follows the current culture. "1.25" adds 1.25 only where the
                     ' comma is the decimal separator.
-                    If node("vItem12741") Is Nothing Then
+                    VvItem12741 = ""
+                    If node.GetElementsByTagName("vItem12741").Count > 0 Then
 
                         VvItem12741 = node.GetElementsByTagName("vItem12741")(0).InnerText.Replace(".", ",")
 

@@ -43,6 +43,15 @@ Public Class ImpressaoTests
         Return String.Join(" ", Enumerable.Range(0, 11).Select(Function(i) chave.Substring(i * 4, 4)))
     End Function
 
+    ' Takes the approximate tax (vItem12741) out of the sale's last item, as a product without one is sent.
+    Private Shared Function SemTributoNoUltimoItem(ByVal c As Caixa, ByVal venda As TelmeTo.SalesDataSender) As String
+        Dim xml = c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml"
+        Dim texto = File.ReadAllText(xml)
+        Dim i = texto.LastIndexOf("<vItem12741>")
+        File.WriteAllText(xml, texto.Remove(i, texto.IndexOf("</vItem12741>", i) + 13 - i))
+        Return xml
+    End Function
+
     <Fact>
     Public Sub Extrato_da_venda_na_impressora_serial()
         Dim c As New Caixa
@@ -53,7 +62,7 @@ Public Class ImpressaoTests
         Dim ok As Boolean
         Try
             Environment.CurrentDirectory = c.Pasta
-            ok = New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml", "", "", "COM5", 0, False, "", 7, 115200)
+            ok = New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(SemTributoNoUltimoItem(c, venda), "", "", "COM5", 0, False, "", 7, 115200)
             Threading.Thread.Sleep(500)
         Finally
             Environment.CurrentDirectory = anterior
@@ -65,6 +74,7 @@ Public Class ImpressaoTests
         Assert.Contains("Extrato No. 000001", impresso)
         Assert.Contains("X-Burguer", impresso)
         Assert.Contains("2.0000 UN x 12.50 (0,00)* = 25.00", impresso)
+        Assert.Contains("1.0000 UN x 6.00 ()* = 6.00", impresso)
         Assert.Contains("Total".PadRight(20) & "31.00".PadLeft(35), impresso)
         Assert.Contains("Dinheiro".PadRight(20) & "50.00".PadLeft(35), impresso)
         Assert.Contains("Troco".PadRight(20) & "19.00".PadLeft(35), impresso)
@@ -80,7 +90,7 @@ Public Class ImpressaoTests
         Dim c As New Caixa
         Dim venda = c.VendaAutorizada()
 
-        Dim texto = ImprimirInstalada(c, c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml")
+        Dim texto = ImprimirInstalada(c, SemTributoNoUltimoItem(c, venda))
 
         Assert.Contains("EXTRATO NO. 000001", texto)
         Assert.Contains("X-Burguer", texto)
