@@ -348,7 +348,8 @@ Public Class TELVARIX_IMPRESSAO
                 elemList1 = xDoc.GetElementsByTagName("det")
                 For Each Det As XmlElement In elemList1
                     EscreveSemPularLinha(cCmdEspacoNormal)
-                    If (Det("vItem12741")) Is Nothing Then
+                    vItem12741 = ""
+                    If (Det.GetElementsByTagName("vItem12741").Count > 0) Then
                         vItem12741 = Det.GetElementsByTagName("vItem12741")(0).InnerText
                         vItem12741 = vItem12741.Replace(".", ",")
                         vCFeLei12741_ItensDet += vItem12741
