@@ -101,6 +101,9 @@ Partial Public Class frm_gerenciado_impressao
                         TBPESQ.MoveFirst()
                         ' A slip is printed only while the table is still open.
                         If Convert.ToString(TBPESQ.Fields("mesa_aberta").Value) = "Sim" Then
+                            vCODIGO_REFERENCIA = TB3.Fields("id_referencia").Value
+                            wQuantidade_Cozinheiro = TB3.Fields("quantidade").Value
+                            wDescricao_Cozinheiro = TB3.Fields("descricao_produto").Value
                             ' A print that fails is listed in DbgErro and the loop goes on with
                             ' the next row.
                             Try
