@@ -125,10 +125,9 @@ Public Class frm_pesq_escolhe_produto
         cmd.Parameters.Append(cmd.CreateParameter("id_familia", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vPesquisa)), vPesquisa))
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' When the family has no active products, the panel is left as it was and still shows the
-        ' previous family's tiles.
+        ' The previous family's tiles go first, so a family with no active products shows none.
+        flw_produto.Controls.Clear()
         If TB.RecordCount > 0 Then
-            flw_produto.Controls.Clear()
             TB.MoveFirst()
             Do
                 Dim button As New Button

@@ -185,6 +185,21 @@ Public Class LorsaRioTests
     End Sub
 
     <Fact>
+    Public Sub AFamilyWithoutActiveProductsShowsNoneOfTheFamilyTappedBefore()
+        Env.Sql("update produto set produto_ativo = 'Nao' where id_familia = '02'")
+        Abrir_Pdv()
+        Dim tiles = -1
+        Na_Tela(Of frm_pesq_escolhe_produto)(
+            Sub(f)
+                Clique_No_Controle(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "LANCHES"))
+                Clique_No_Controle(f.flw_familia.Controls.Cast(Of Control).First(Function(c) c.Text = "BEBIDAS"))
+                tiles = f.flw_produto.Controls.Count
+            End Sub)
+        Clicar(pdv.bt_escolhe_produto)
+        Assert.Equal(0, tiles)
+    End Sub
+
+    <Fact>
     Public Sub TableMapAndTableListShowWhatIsOpenAndOwed()
         Abrir_Pdv()
         Pedido("000001", "0002")
