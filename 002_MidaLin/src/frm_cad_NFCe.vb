@@ -31,9 +31,6 @@ Partial Public Class frm_cad_NFCe
             vCaminhoPasta = Format(vAno, "0000") & Format(mes, "00")
         End If
 
-        ' The folder name used from here on is the current year and month in yyyyMM form.
-        vCaminhoPasta = Format(Now, "yyyy") & Format(Now, "MM")
-
         ' The zip is made beside the folder, then moved into it. Throws if it is there already, for
         ' example when this runs twice in a month; it sits before On Error and is not skipped.
         ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip")

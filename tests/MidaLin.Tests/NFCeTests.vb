@@ -143,7 +143,8 @@ Public Class NFCeTests
 
     <Fact>
     Public Sub Envia_os_xml_do_mes_compactados_ao_contador()
-        Dim mes = "c:/MidaLin/nfe/aprovados/" & Now.ToString("yyyyMM")
+        ' The month sent is the one before this one, complete.
+        Dim mes = Directory.CreateDirectory("c:/MidaLin/nfe/aprovados/" & Now.AddMonths(-1).ToString("yyyyMM")).FullName
         For Each f In Directory.GetFiles(mes)
             File.Delete(f)
         Next
