@@ -12,14 +12,13 @@ Public Class frm_pesq_prod_welriza
         TB.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         Dim cmd As New ADODB.Command
         cmd.ActiveConnection = ConexaoK
-        ' This matches every name that sorts at or after the typed text, not only names that start
-        ' with it. The placeholders are bound by position, in the order the parameters are
-        ' appended.
-        cmd.CommandText = "Select * from produto where id_restaurante = ? and nome_produto >= ?"
-        ' The size is at least 1 so an empty code or search text still gets a positive parameter
-        ' size. An empty search then lists every named product.
+        ' This matches the names that start with the typed text. The placeholders are bound by
+        ' position, in the order the parameters are appended.
+        cmd.CommandText = "Select * from produto where id_restaurante = ? and nome_produto like ?"
+        ' The size is at least 1 so an empty code still gets a positive parameter size; the search
+        ' text's covers the wildcard. An empty search then lists every named product.
         cmd.Parameters.Append(cmd.CreateParameter("id_restaurante", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vCodigoEmpresa)), vCodigoEmpresa))
-        cmd.Parameters.Append(cmd.CreateParameter("nome_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(txt_pesquisa_produto.Text)), txt_pesquisa_produto.Text))
+        cmd.Parameters.Append(cmd.CreateParameter("nome_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_pesquisa_produto.Text) + 1, txt_pesquisa_produto.Text & "%"))
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False

@@ -142,7 +142,7 @@ Public Class VendaOnlineTests
     End Sub
 
     <Fact>
-    Public Sub Produtos_na_plataforma_lista_os_do_restaurante_a_partir_do_nome_digitado()
+    Public Sub Produtos_na_plataforma_lista_os_do_restaurante_que_comecam_pelo_nome_digitado()
         Env.Sql("insert into evrevo_evrevo.produto(id_restaurante, id_produto, nome_produto, valor_produto, valor_produto_link, venda_pausada_produto) values " &
                 "('" & Loja & "', '000001', 'AGUA', 4, 4.5, 'Nao'), ('" & Loja & "', '000002', 'PIZZA', 50, 55, 'Sim'), ('" & Loja & "', '000003', 'SUCO', 8, 9, 'Nao'), ('000000099', '000004', 'TORTA', 20, 20, 'Nao')")
 
@@ -154,7 +154,7 @@ Public Class VendaOnlineTests
         online.bt_pesquisar_familia.PerformClick()
 
         Dim linhas = online.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList()
-        Assert.Equal({"PIZZA", "SUCO"}, linhas.Select(Function(r) CStr(r.Cells(1).Value)))
+        Assert.Equal({"PIZZA"}, linhas.Select(Function(r) CStr(r.Cells(1).Value)))
         Assert.Equal(55.0, CDbl(linhas(0).Cells(3).Value))
         Assert.Equal("Sim", linhas(0).Cells(4).Value)
     End Sub
