@@ -107,9 +107,9 @@ Public Class frm_cad_dup_familia
                         ' This only pads, never cuts, so a code longer than six digits is kept
                         ' whole.
                         txt_id_codigo.Text = txt_id_codigo.Text.PadLeft(6, "0")
-                        ' From here to the end of the procedure, errors are skipped. A field read
-                        ' that fails leaves its variable with the previous product's value. A
-                        ' failing insert is skipped and the loop goes on to the next product.
+                        ' From here to the insert, errors are skipped. A field read that fails
+                        ' leaves its variable with the previous product's value. A failing insert
+                        ' stops the copy and is raised to the user.
                         On Error Resume Next
                         vcodigobarras = TB.Fields("codigo_barras").Value
                         vncm = TB.Fields("ncm").Value
@@ -142,6 +142,7 @@ Public Class frm_cad_dup_familia
                         vimpcompl = TB.Fields("imp_compl").Value
                         vflacionar = TB.Fields("flacionar_produto").Value
                         vimprimircupomfiscal = TB.Fields("imprimir_no_cupom_fiscal").Value
+                        On Error GoTo 0
 
 
                         sql = "insert into produto (id_produto,descricao,codigo_barras,ncm,um,produto_ativo,id_familia,valor_custo,margem_venda,valor_venda,quantidade_estoque, " & _

@@ -300,6 +300,9 @@ Public Class EstoqueTests
 
         Assert.Equal("000005	MINI BURGUER	000003	10.00	0" & vbLf & "000006	MINI SALADA	000003	12.00	0",
                      Env.Sql("select id_produto, descricao, id_familia, valor_venda, quantidade_estoque from produto where id_produto > '000004' order by id_produto"))
+        ' A product that can't be copied (it has no price) stops the copy with its error.
+        Env.Sql("update produto set valor_venda = null where id_produto = '000004'")
+        Assert.Throws(Of InvalidCastException)(Sub() duplicar.bt_salvar.PerformClick())
     End Sub
 
     ' Compor em lote replaces the recipe of the product on screen with the quantities typed against
