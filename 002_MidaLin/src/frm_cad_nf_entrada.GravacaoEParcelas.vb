@@ -133,10 +133,8 @@ Partial Public Class frm_cad_nf_entrada
                           "ultimo_fornecedor = '" & Sql_Texto(txt_fornecedor.Text) & "', ultima_quantidade_comprada = '" & Sql_Texto(Replace(TB.Fields("quantidade").Value, ",", ".")) & "', quantidade_estoque = '" & Replace(vEstoque, ",", ".") & "' where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'"
                     Conexao.Execute(sql)
 
-                    ' On Error Resume Next stays in effect for the rest of Rotina_Salvar, across
-                    ' later loop passes and the form clearing too, so any error after this point
-                    ' is skipped silently instead of stopping the save.
-                    On Error Resume Next
+                    ' Errors are not skipped here: any one stops the save and is raised to the user.
+                    On Error GoTo 0
                     TBPESQ = New ADODB.Recordset
                     TBPESQ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
                     TBPESQ.Open("Select * from produto where id_produto = '" & Sql_Texto(TB.Fields("id_produto").Value) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)

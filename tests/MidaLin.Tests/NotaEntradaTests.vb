@@ -75,6 +75,14 @@ Public Class NotaEntradaTests
         Assert.Equal("", nota.txt_n_nota_fiscal.Text)
     End Sub
 
+    ' An error on a later item (its product has no stock figure) stops the save with the error.
+    <Fact>
+    Public Sub Erro_num_item_seguinte_para_a_gravacao()
+        Dim nota = Lancar_Nota()
+        Env.Sql("update produto set quantidade_estoque = null where id_produto = '000002'")
+        Assert.Throws(Of InvalidCastException)(Sub() nota.bt_salvar.PerformClick())
+    End Sub
+
     <Fact>
     Public Sub Nota_sem_fornecedor_parcela_vazia_e_nota_repetida_recebem_a_mensagem_do_programa()
         Menu_do_Master().NotaFiscalEletronicaENTRADAToolStripMenuItem.PerformClick()
