@@ -9,10 +9,10 @@ Public Class frm_pesq_prod_adicional
         ' relies on.
         TB.CursorLocation = CursorLocationEnum.adUseClient
 
-        ' The filter is ">=", so it lists descriptions that sort at or after the typed text rather
-        ' than ones containing it. Backslashes and quotes are doubled to stay inside the MySQL
-        ' string literal.
-        TB.Open("Select * from produto_adicional where descricao_adicional >= '" & Replace(Replace(txt_pesquisa_produto.Text, "\", "\\"), "'", "''") & "'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+        ' It lists the descriptions that start with the typed text. Quotes are doubled to stay
+        ' inside the MySQL string literal, and backslashes doubled twice to stay literal in it and
+        ' in the pattern.
+        TB.Open("Select * from produto_adicional where descricao_adicional like '" & Replace(Replace(txt_pesquisa_produto.Text, "\", "\\\\"), "'", "''") & "%'", Conexao, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
 
         If TB.RecordCount > 0 Then
             Do While TB.EOF = False

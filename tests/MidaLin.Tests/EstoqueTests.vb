@@ -227,7 +227,7 @@ Public Class EstoqueTests
     <Fact>
     Public Sub Adicional_pesquisado_lista_cada_grupo_uma_vez()
         Env.Sql("insert into categoria_opcao(id_categoria, descricao_categoria) values ('000001', 'PONTO'), ('000002', 'MOLHOS')")
-        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5)")
+        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5), ('000001', '', '000002', 'CHEDDAR', 2.5)")
         Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
         Forms.frm_cad_produto.bt_adicionais_de_produto.PerformClick()
         Dim adicional = Forms.frm_cad_adicional
@@ -235,6 +235,8 @@ Public Class EstoqueTests
         Dim pesquisa = Forms.frm_pesq_prod_adicional
         pesquisa.txt_pesquisa_produto.Text = "B"
         pesquisa.bt_pesquisar_familia.PerformClick()
+        ' Only the add-ons whose name starts with the text are listed.
+        Assert.Equal(1, pesquisa.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
 
         Assert.Equal("BACON", adicional.txt_descricao.Text)
