@@ -227,7 +227,7 @@ Public Class EstoqueTests
     <Fact>
     Public Sub Adicional_pesquisado_lista_cada_grupo_uma_vez()
         Env.Sql("insert into categoria_opcao(id_categoria, descricao_categoria) values ('000001', 'PONTO'), ('000002', 'MOLHOS')")
-        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5)")
+        Env.Sql("insert into produto_adicional(id_categoria, id_produto, id_adicional, descricao_adicional, valor_adicional) values ('000001', '', '000001', 'BACON', 3.5), ('000001', '', '000002', 'CHEDDAR', 2.5)")
         Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
         Forms.frm_cad_produto.bt_adicionais_de_produto.PerformClick()
         Dim adicional = Forms.frm_cad_adicional
@@ -235,6 +235,8 @@ Public Class EstoqueTests
         Dim pesquisa = Forms.frm_pesq_prod_adicional
         pesquisa.txt_pesquisa_produto.Text = "B"
         pesquisa.bt_pesquisar_familia.PerformClick()
+        ' Only the add-ons whose name starts with the text are listed.
+        Assert.Equal(1, pesquisa.dbg_pesq_produto.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Duplo_Clique(pesquisa.dbg_pesq_produto, 0)
 
         Assert.Equal("BACON", adicional.txt_descricao.Text)
@@ -300,6 +302,9 @@ Public Class EstoqueTests
 
         Assert.Equal("000005	MINI BURGUER	000003	10.00	0" & vbLf & "000006	MINI SALADA	000003	12.00	0",
                      Env.Sql("select id_produto, descricao, id_familia, valor_venda, quantidade_estoque from produto where id_produto > '000004' order by id_produto"))
+        ' A product that can't be copied (it has no price) stops the copy with its error.
+        Env.Sql("update produto set valor_venda = null where id_produto = '000004'")
+        Assert.Throws(Of InvalidCastException)(Sub() duplicar.bt_salvar.PerformClick())
     End Sub
 
     ' Compor em lote replaces the recipe of the product on screen with the quantities typed against
