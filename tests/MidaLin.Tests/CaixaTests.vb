@@ -1125,6 +1125,28 @@ Public Class CaixaTests
         Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
         Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
     End Sub
+    ' A register closed in the afternoon (the clock put at 15h through the time zone) keeps the
+    ' closing hour in 24-hour form.
+    <Fact>
+    Public Sub Fechamento_a_tarde_grava_a_hora_de_24_horas()
+        Dim tz = Environment.GetEnvironmentVariable("TZ")
+        Dim fuso = (24 - Date.UtcNow.Hour) Mod 24 - 9
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & If(fuso > 0, "-", "+") & Math.Abs(fuso))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            Dim caixa = Abrir_Caixa()
+            Lancar(caixa, "1", "2", "1")
+            Abrir_Mesa(caixa, "0001")
+            Clicar(caixa.Label7)
+            caixa.bt_fechar_mesa.PerformClick()
+            caixa.bt_fechar_caixa.PerformClick()
+            Assert.Equal(Format(CDate(caixa.lbl_hora.Text), "HH:mm"), Env.Sql("select hora_fechamento from caixa_af"))
+            Assert.True(Hour(CDate(caixa.lbl_hora.Text)) >= 12)
+        Finally
+            Environment.SetEnvironmentVariable("TZ", tz)
+            TimeZoneInfo.ClearCachedData()
+        End Try
+    End Sub
     <Fact>
     Public Sub Reimprimir_um_fechamento_de_caixa()
         Env.Sql("update empresa set imprimir_fechamento_caixa = 'Sim', tp_imp_caixa = 'MATRICIAL'")
