@@ -1124,6 +1124,8 @@ Public Class CaixaTests
         Assert.Contains("FECHAMENTO DE CAIXA=000000002", linhas)
         Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
         Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
+        ' Neither closing wrote a file to the cashier's printer, so neither saves a file path.
+        Assert.Equal("0", Env.Sql("select count(*) from caixa_af where caminho_arquivo <> ''"))
     End Sub
     ' A register closed in the afternoon (the clock put at 15h through the time zone) keeps the
     ' closing hour in 24-hour form.
