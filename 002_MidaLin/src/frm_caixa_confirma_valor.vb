@@ -19,15 +19,15 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_dinheiro_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_dinheiro.LostFocus
 
-        If txt_valor_dinheiro.Text <> "" Then
+        If IsNumeric(txt_valor_dinheiro.Text) Then
             ' The String-to-Double conversion follows the current culture, so "12,5" becomes 12.5
-            ' and is shown as "12,50" on a comma-decimal system. Text that is not a number throws
-            ' here. The same pattern repeats for every value field below.
+            ' and is shown as "12,50" on a comma-decimal system. The same pattern repeats for every
+            ' value field below.
             Dim Valor As Double = txt_valor_dinheiro.Text
             txt_valor_dinheiro.Text = Valor.ToString("#0.00")
         Else
-            ' An empty field is reset to zero, so the field is never left blank when the operator
-            ' leaves it.
+            ' An empty or non-numeric field is reset to zero, so the field is never left blank or
+            ' unreadable when the operator leaves it.
             txt_valor_dinheiro.Text = "0,00"
         End If
 
@@ -38,7 +38,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_cheque_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_cheque.LostFocus
 
-        If txt_valor_cheque.Text <> "" Then
+        If IsNumeric(txt_valor_cheque.Text) Then
             Dim Valor As Double = txt_valor_cheque.Text
             txt_valor_cheque.Text = Valor.ToString("#0.00")
         Else
@@ -52,7 +52,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_cartao_debito_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_cartao_debito.LostFocus
 
-        If txt_valor_cartao_debito.Text <> "" Then
+        If IsNumeric(txt_valor_cartao_debito.Text) Then
             Dim Valor As Double = txt_valor_cartao_debito.Text
             txt_valor_cartao_debito.Text = Valor.ToString("#0.00")
         Else
@@ -66,7 +66,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_cartao_credito_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_cartao_credito.LostFocus
 
-        If txt_valor_cartao_credito.Text <> "" Then
+        If IsNumeric(txt_valor_cartao_credito.Text) Then
             Dim Valor As Double = txt_valor_cartao_credito.Text
             txt_valor_cartao_credito.Text = Valor.ToString("#0.00")
         Else
@@ -80,7 +80,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_ticket_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_ticket.LostFocus
 
-        If txt_valor_ticket.Text <> "" Then
+        If IsNumeric(txt_valor_ticket.Text) Then
             Dim Valor As Double = txt_valor_ticket.Text
             txt_valor_ticket.Text = Valor.ToString("#0.00")
         Else
@@ -94,7 +94,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_app_delivery_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_app_delivery.LostFocus
 
-        If txt_valor_app_delivery.Text <> "" Then
+        If IsNumeric(txt_valor_app_delivery.Text) Then
             Dim Valor As Double = txt_valor_app_delivery.Text
             txt_valor_app_delivery.Text = Valor.ToString("#0.00")
         Else
@@ -108,7 +108,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_assina_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_assina.LostFocus
 
-        If txt_valor_assina.Text <> "" Then
+        If IsNumeric(txt_valor_assina.Text) Then
             Dim Valor As Double = txt_valor_assina.Text
             txt_valor_assina.Text = Valor.ToString("#0.00")
         Else
@@ -122,7 +122,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_sangria_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_sangria.LostFocus
 
-        If txt_valor_sangria.Text <> "" Then
+        If IsNumeric(txt_valor_sangria.Text) Then
             Dim Valor As Double = txt_valor_sangria.Text
             txt_valor_sangria.Text = Valor.ToString("#0.00")
         Else
@@ -136,7 +136,7 @@ Public Class frm_caixa_confirma_valor
 
     Private Sub txt_valor_entrada_LostFocus(sender As Object, e As EventArgs) Handles txt_valor_entrada.LostFocus
 
-        If txt_valor_entrada.Text <> "" Then
+        If IsNumeric(txt_valor_entrada.Text) Then
             Dim Valor As Double = txt_valor_entrada.Text
             txt_valor_entrada.Text = Valor.ToString("#0.00")
         Else

@@ -1040,6 +1040,10 @@ Public Class CaixaTests
             caixa.bt_fechar_caixa.PerformClick()
             Dim contado = Forms.frm_caixa_confirma_valor
             Assert.True(contado.Visible)
+            ' Letters typed in an amount are read as zero when the field is left.
+            contado.txt_valor_dinheiro.Text = "abc"
+            Sair(contado.txt_valor_dinheiro)
+            Assert.Equal("0,00", contado.txt_valor_dinheiro.Text)
             contado.txt_valor_dinheiro.Text = "30"
             Sair(contado.txt_valor_dinheiro)
             contado.txt_valor_cartao_debito.Text = "6"
