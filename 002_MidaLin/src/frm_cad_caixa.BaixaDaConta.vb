@@ -240,6 +240,8 @@ Partial Public Class frm_cad_caixa
 
                     vCLIENTERETIROU = TB.Fields("retira").Value
 
+                    On Error GoTo 0
+
                 End If
 
                 ' Writes the pending customer credit, then resets the credit fields so the next

@@ -484,6 +484,19 @@ Public Class CaixaTests
         Assert.Contains("Dinheiro 50,00", recibo)
         Assert.Contains("Troco -19,85", recibo)
     End Sub
+    ' A product deleted from the catalogue after it was launched: the ledger entry of the bill's
+    ' close fails, and the close stops on that error instead of going on past it unnoticed.
+    <Fact>
+    Public Sub Falha_ao_gravar_na_baixa_da_conta_nao_passa_calada()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "1")
+        Env.Sql("delete from produto where id_produto = '000002'")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() caixa.bt_fechar_mesa.PerformClick())
+        Assert.Contains("EOF", erro.Message)
+        Assert.Equal("0", Env.Sql("select count(*) from caixa"))
+    End Sub
     <Fact>
     Public Sub Fechar_contas_no_cartao_com_bandeira_pix_ticket_e_app()
         Env.Sql("update empresa set separar_cartao = 'Sim'")
