@@ -559,6 +559,8 @@ Partial Public Class frm_cad_caixa
 
                     End If
 
+                    On Error GoTo 0
+
                 End If
 
                 vTipo = ""
