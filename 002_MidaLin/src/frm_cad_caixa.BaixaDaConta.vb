@@ -240,6 +240,8 @@ Partial Public Class frm_cad_caixa
 
                     vCLIENTERETIROU = TB.Fields("retira").Value
 
+                    On Error GoTo 0
+
                 End If
 
                 ' Writes the pending customer credit, then resets the credit fields so the next
@@ -556,6 +558,8 @@ Partial Public Class frm_cad_caixa
                         Executar_Comando_Parametros(ConexaoK, "update cliente set meus_creditos = ?, credito_acumulado = ?, primeiro_pedido =  'Nao' where telefone_cliente = ?", Replace(wCreditos_acumulados, ",", "."), Replace(wCredito_Acumulado_Total, ",", "."), wCliente_KK)
 
                     End If
+
+                    On Error GoTo 0
 
                 End If
 

@@ -170,7 +170,7 @@ Partial Public Class frm_cad_caixa
         End If
 
         'baixo total valor do caixa no cadastro mestre.
-        Conexao.Execute("update caixa_af set valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', valor_dinheiro = '" & Replace(VVALOR_DINHEIRO, ",", ".") & "', valor_cheque = '" & Replace(vVALOR_CHEQUE, ",", ".") & "', valor_cartao_debito = '" & Replace(vVALOR_CARTAO_DEBITO, ",", ".") & "', valor_cartao_credito = '" & Replace(vVALOR_CARTAO_CREDITO, ",", ".") & "', valor_ticket = '" & Replace(vVALOR_TICKET, ",", ".") & "', valor_sangria = '" & Replace(vVALOR_SANGRIA, ",", ".") & "', valor_entrada = '" & Replace(vVALOR_ENTRADA, ",", ".") & "', valor_garcom = '" & Replace(vVALOR_GARCOM, ",", ".") & "', valor_entrega = '" & Replace(vVALOR_ENTREGA, ",", ".") & "', valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', hora_fechamento = '" & Format(CDate(lbl_hora.Text), "hh:mm") & "', data_fechamento = '" & Format(CDate(lbl_data.Text), "yyyy/MM/dd") & "', valor_troco = '" & Replace(vVALOR_TROCO, ",", ".") & "', valor_fiado = '" & Replace(vVALOR_FIADO, ",", ".") & "', valor_desconto = '" & Replace(vValor_Desconto, ",", ".") & "', valor_app_delivery = '" & Replace(vVALOR_APP_DELIVERY, ",", ".") & "', valor_pagamento_parcial = '" & Replace(vVALOR_PAGAMENTO_PARCIAL, ",", ".") & "', debito_mastercard = '" & Replace(vValor_Total_Debito_Mastercard, ",", ".") & "', debito_visa = '" & Replace(vValor_Total_Debito_Visa, ",", ".") & "', debito_elo = '" & Replace(vValor_Total_Debito_Elo, ",", ".") & "', debito_outros = '" & Replace(vValor_Total_Debito_Outros, ",", ".") & "', credito_mastercard = '" & Replace(vValor_Total_Credito_Mastercard, ",", ".") & "', credito_visa = '" & Replace(vValor_Total_Credito_Visa, ",", ".") & "', credito_elo = '" & Replace(vValor_Total_Credito_Elo, ",", ".") & "', credito_outros = '" & Replace(vValor_Total_Credito_Outros, ",", ".") & "', qtde_pessoa = '" & Replace(vSoma_Qtde_Pessoas_Na_Mesa, ",", ".") & "', status = 'Fechado' where id_caixa = '" & vCODIGOCAIXA & "'")
+        Conexao.Execute("update caixa_af set valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', valor_dinheiro = '" & Replace(VVALOR_DINHEIRO, ",", ".") & "', valor_cheque = '" & Replace(vVALOR_CHEQUE, ",", ".") & "', valor_cartao_debito = '" & Replace(vVALOR_CARTAO_DEBITO, ",", ".") & "', valor_cartao_credito = '" & Replace(vVALOR_CARTAO_CREDITO, ",", ".") & "', valor_ticket = '" & Replace(vVALOR_TICKET, ",", ".") & "', valor_sangria = '" & Replace(vVALOR_SANGRIA, ",", ".") & "', valor_entrada = '" & Replace(vVALOR_ENTRADA, ",", ".") & "', valor_garcom = '" & Replace(vVALOR_GARCOM, ",", ".") & "', valor_entrega = '" & Replace(vVALOR_ENTREGA, ",", ".") & "', valor_total = '" & Replace(vVALOR_TOTAL, ",", ".") & "', hora_fechamento = '" & Format(CDate(lbl_hora.Text), "HH:mm") & "', data_fechamento = '" & Format(CDate(lbl_data.Text), "yyyy/MM/dd") & "', valor_troco = '" & Replace(vVALOR_TROCO, ",", ".") & "', valor_fiado = '" & Replace(vVALOR_FIADO, ",", ".") & "', valor_desconto = '" & Replace(vValor_Desconto, ",", ".") & "', valor_app_delivery = '" & Replace(vVALOR_APP_DELIVERY, ",", ".") & "', valor_pagamento_parcial = '" & Replace(vVALOR_PAGAMENTO_PARCIAL, ",", ".") & "', debito_mastercard = '" & Replace(vValor_Total_Debito_Mastercard, ",", ".") & "', debito_visa = '" & Replace(vValor_Total_Debito_Visa, ",", ".") & "', debito_elo = '" & Replace(vValor_Total_Debito_Elo, ",", ".") & "', debito_outros = '" & Replace(vValor_Total_Debito_Outros, ",", ".") & "', credito_mastercard = '" & Replace(vValor_Total_Credito_Mastercard, ",", ".") & "', credito_visa = '" & Replace(vValor_Total_Credito_Visa, ",", ".") & "', credito_elo = '" & Replace(vValor_Total_Credito_Elo, ",", ".") & "', credito_outros = '" & Replace(vValor_Total_Credito_Outros, ",", ".") & "', qtde_pessoa = '" & Replace(vSoma_Qtde_Pessoas_Na_Mesa, ",", ".") & "', status = 'Fechado' where id_caixa = '" & vCODIGOCAIXA & "'")
 
         vLocal_Acesso = "servidor.example"
         MyConex.Driver1 = "{MySQL ODBC 3.51 Driver}"
@@ -190,9 +190,9 @@ Partial Public Class frm_cad_caixa
                          " cnpj) values (?,?,?,?,?,?,?,?,?,?,?,?,?,'Fechado',?,?,?,?,?,?,?,?,?,'',?,?,?,?,?,?,?,?,?,?,?)"
         AdicionarParametroTexto(cmdCaixaRemoto, lbl_prox_caixa.Text)
         AdicionarParametroTexto(cmdCaixaRemoto, txt_usuario.Text)
-        AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(vHora_Abertura), "hh:mm"))
+        AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(vHora_Abertura), "HH:mm"))
         AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(vData_Abertura), "yyyy/MM/dd"))
-        AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(lbl_hora.Text), "hh:mm"))
+        AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(lbl_hora.Text), "HH:mm"))
         AdicionarParametroTexto(cmdCaixaRemoto, Format(CDate(lbl_data.Text), "yyyy/MM/dd"))
         AdicionarParametroTexto(cmdCaixaRemoto, Replace(vVALOR_TOTAL, ",", "."))
         AdicionarParametroTexto(cmdCaixaRemoto, Replace(vValor_Desconto, ",", "."))
@@ -867,9 +867,13 @@ Partial Public Class frm_cad_caixa
         Log()
 
         On Error Resume Next
-        VCaminhoArquivo = "c:\MidaLin\Caixa\" & vCodigoImpressao
-        File.Copy("c:\MidaLin\Caixa\" & vCodigoImpressao, cmb_impressora_caixa.Text, True)
-        Conexao.Execute("update caixa_af set caminho_arquivo = '" & Replace(VCaminhoArquivo, "\", "\\") & "' where id_caixa = '" & vCODIGOCAIXA & "'")
+        ' Only the matrix closing without the summary has its file still to send: the one with the
+        ' summary sent it above, and the thermal one and the one on the screen name none here.
+        If vImprimir_Fechamento_Caixa = "Sim" And vTp_Imp_Caixa = "MATRICIAL" And vImp_Resumo_Caixa <> "Sim" Then
+            VCaminhoArquivo = "c:\MidaLin\Caixa\" & vCodigoImpressao
+            File.Copy("c:\MidaLin\Caixa\" & vCodigoImpressao, cmb_impressora_caixa.Text, True)
+            Conexao.Execute("update caixa_af set caminho_arquivo = '" & Replace(VCaminhoArquivo, "\", "\\") & "' where id_caixa = '" & vCODIGOCAIXA & "'")
+        End If
 
         sql = ("delete From comanda_b_temp where id_caixa = '" & vCODIGOCAIXA & "'")
         Conexao.Execute(sql)

@@ -484,6 +484,19 @@ Public Class CaixaTests
         Assert.Contains("Dinheiro 50,00", recibo)
         Assert.Contains("Troco -19,85", recibo)
     End Sub
+    ' A product deleted from the catalogue after it was launched: the ledger entry of the bill's
+    ' close fails, and the close stops on that error instead of going on past it unnoticed.
+    <Fact>
+    Public Sub Falha_ao_gravar_na_baixa_da_conta_nao_passa_calada()
+        Dim caixa = Abrir_Caixa()
+        Lancar(caixa, "1", "2", "1")
+        Env.Sql("delete from produto where id_produto = '000002'")
+        Abrir_Mesa(caixa, "0001")
+        Clicar(caixa.Label7)
+        Dim erro = Assert.ThrowsAny(Of Exception)(Sub() caixa.bt_fechar_mesa.PerformClick())
+        Assert.Contains("EOF", erro.Message)
+        Assert.Equal("0", Env.Sql("select count(*) from caixa"))
+    End Sub
     <Fact>
     Public Sub Fechar_contas_no_cartao_com_bandeira_pix_ticket_e_app()
         Env.Sql("update empresa set separar_cartao = 'Sim'")
@@ -1041,6 +1054,10 @@ Public Class CaixaTests
             caixa.bt_fechar_caixa.PerformClick()
             Dim contado = Forms.frm_caixa_confirma_valor
             Assert.True(contado.Visible)
+            ' Letters typed in an amount are read as zero when the field is left.
+            contado.txt_valor_dinheiro.Text = "abc"
+            Sair(contado.txt_valor_dinheiro)
+            Assert.Equal("0,00", contado.txt_valor_dinheiro.Text)
             contado.txt_valor_dinheiro.Text = "30"
             Sair(contado.txt_valor_dinheiro)
             contado.txt_valor_cartao_debito.Text = "6"
@@ -1125,6 +1142,30 @@ Public Class CaixaTests
         Assert.Contains("FECHAMENTO DE CAIXA=000000002", linhas)
         Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
         Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
+        ' Neither closing wrote a file to the cashier's printer, so neither saves a file path.
+        Assert.Equal("0", Env.Sql("select count(*) from caixa_af where caminho_arquivo <> ''"))
+    End Sub
+    ' A register closed in the afternoon (the clock put at 15h through the time zone) keeps the
+    ' closing hour in 24-hour form.
+    <Fact>
+    Public Sub Fechamento_a_tarde_grava_a_hora_de_24_horas()
+        Dim tz = Environment.GetEnvironmentVariable("TZ")
+        Dim fuso = (24 - Date.UtcNow.Hour) Mod 24 - 9
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & If(fuso > 0, "-", "+") & Math.Abs(fuso))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            Dim caixa = Abrir_Caixa()
+            Lancar(caixa, "1", "2", "1")
+            Abrir_Mesa(caixa, "0001")
+            Clicar(caixa.Label7)
+            caixa.bt_fechar_mesa.PerformClick()
+            caixa.bt_fechar_caixa.PerformClick()
+            Assert.Equal(Format(CDate(caixa.lbl_hora.Text), "HH:mm"), Env.Sql("select hora_fechamento from caixa_af"))
+            Assert.True(Hour(CDate(caixa.lbl_hora.Text)) >= 12)
+        Finally
+            Environment.SetEnvironmentVariable("TZ", tz)
+            TimeZoneInfo.ClearCachedData()
+        End Try
     End Sub
     <Fact>
     Public Sub Reimprimir_um_fechamento_de_caixa()
