@@ -867,9 +867,9 @@ Partial Public Class frm_cad_caixa
         Log()
 
         On Error Resume Next
-        ' Only the matrix closing without the summary has its file still to send: the one with the
-        ' summary sent it above, and the thermal one and the one on the screen name none here.
-        If vImprimir_Fechamento_Caixa = "Sim" And vTp_Imp_Caixa = "MATRICIAL" And vImp_Resumo_Caixa <> "Sim" Then
+        ' Only a matrix closing wrote a file to send; the thermal one and the one on the screen name
+        ' none here.
+        If vImprimir_Fechamento_Caixa = "Sim" And vTp_Imp_Caixa = "MATRICIAL" Then
             VCaminhoArquivo = "c:\MidaLin\Caixa\" & vCodigoImpressao
             File.Copy("c:\MidaLin\Caixa\" & vCodigoImpressao, cmb_impressora_caixa.Text, True)
             Conexao.Execute("update caixa_af set caminho_arquivo = '" & Replace(VCaminhoArquivo, "\", "\\") & "' where id_caixa = '" & vCODIGOCAIXA & "'")
