@@ -52,20 +52,25 @@ Public Class BarraDeFerramentasTests
         Assert.Contains("67999990002 Bia Reis", pagina)
     End Sub
 
-    ' A route sheet longer than a page goes on over the next pages, down to its last customer.
-    <Fact>
-    Public Sub Romaneio_maior_que_uma_pagina_segue_nas_paginas_seguintes()
-        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega) values " &
-                String.Join(", ", Enumerable.Range(1, 30).Select(Function(i) "('" & i.ToString("0000") & "', '6799999" & i.ToString("0000") & "', 'Cliente " & i & "', 10, 'Nao', 'Aberto', curdate())")))
+    ' The day's route sheet, by delivery or by pickup, printed from the delivery control as its user does.
+    Private Function Imprimir_Romaneio(ByVal pela_retirada As Boolean) As String
         Menu_do_Master().bt_entrega.PerformClick()
         If Not IO.File.Exists("c:/MidaLin/caixa.txt") Then IO.File.WriteAllText("c:/MidaLin/caixa.txt", "c:\MidaLin\Impressoras\CAIXA")
         Dim impressora = Impressora_Padrao()
         Forms.frm_cad_controle_entrega.Button1.PerformClick()
         Dim romaneio = Forms.frm_cad_controle_entrega_impressao
-        romaneio.opt_entrega.Checked = True
+        Dim opcao = If(pela_retirada, romaneio.opt_retirada, romaneio.opt_entrega)
+        opcao.Checked = True
         romaneio.Button1.PerformClick()
+        Return Impressos(impressora, 1).Single()
+    End Function
 
-        Dim impresso = Impressos(impressora, 1).Single()
+    ' A route sheet longer than a page goes on over the next pages, down to its last customer.
+    <Fact>
+    Public Sub Romaneio_maior_que_uma_pagina_segue_nas_paginas_seguintes()
+        Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega) values " &
+                String.Join(", ", Enumerable.Range(1, 30).Select(Function(i) "('" & i.ToString("0000") & "', '6799999" & i.ToString("0000") & "', 'Cliente " & i & "', 10, 'Nao', 'Aberto', curdate())")))
+        Dim impresso = Imprimir_Romaneio(False)
         Assert.Contains("67999990001 Cliente 1", impresso)
         Assert.Contains("67999990030 Cliente 30", impresso)
         Assert.Contains("Fim", impresso)
@@ -76,15 +81,7 @@ Public Class BarraDeFerramentasTests
     Public Sub Romaneio_pela_retirada_lista_os_pedidos_retirados_na_data()
         Env.Sql("insert into delivery(telefone, nome_cliente, data_entrega, data_retirada) values " &
                 "('67999990001', 'Ana Lima', curdate(), '2000-01-01'), ('67999990002', 'Bia Reis', '2000-01-01', curdate())")
-        Menu_do_Master().bt_entrega.PerformClick()
-        If Not IO.File.Exists("c:/MidaLin/caixa.txt") Then IO.File.WriteAllText("c:/MidaLin/caixa.txt", "c:\MidaLin\Impressoras\CAIXA")
-        Dim impressora = Impressora_Padrao()
-        Forms.frm_cad_controle_entrega.Button1.PerformClick()
-        Dim romaneio = Forms.frm_cad_controle_entrega_impressao
-        romaneio.opt_retirada.Checked = True
-        romaneio.Button1.PerformClick()
-
-        Dim pagina = Impressos(impressora, 1).Single()
+        Dim pagina = Imprimir_Romaneio(True)
         Assert.Contains("COMANDA DE RETIRADA", pagina)
         Assert.Contains("67999990002 Bia Reis", pagina)
         Assert.DoesNotContain("Ana Lima", pagina)
