@@ -16,7 +16,7 @@ Public Class frm_pesq_prod_welriza
         ' position, in the order the parameters are appended.
         cmd.CommandText = "Select * from produto where id_restaurante = ? and nome_produto like ?"
         ' The size is at least 1 so an empty code still gets a positive parameter size; the search
-        ' text's covers the wildcard. An empty search then lists every named product.
+        ' text's size counts the wildcard. An empty search then lists every named product.
         cmd.Parameters.Append(cmd.CreateParameter("id_restaurante", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(1, Len(vCodigoEmpresa)), vCodigoEmpresa))
         cmd.Parameters.Append(cmd.CreateParameter("nome_produto", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, Len(txt_pesquisa_produto.Text) + 1, txt_pesquisa_produto.Text & "%"))
         TB.Open(cmd, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
