@@ -123,7 +123,7 @@ Public Class frm_cad_controle_entrega
                 Myrow.Cells(2).Value = Format(TB.Fields("valor").Value, "##0.00")
                 Myrow.Cells(3).Value = TB.Fields("pago").Value
                 Myrow.Cells(4).Value = TB.Fields("id_usuario_atendente").Value
-                Myrow.Cells(5).Value = Format(TB.Fields("horario_pedido").Value, "hh:mm")
+                Myrow.Cells(5).Value = Format(TB.Fields("horario_pedido").Value, "HH:mm")
                 Myrow.Cells(6).Value = TB.Fields("status_acompanhamento").Value
                 Myrow.Cells(7).Value = TB.Fields("status_pago_motoboy").Value
                 Myrow.Cells(8).Value = Format(TB.Fields("valor_taxa").Value, "##0.00")
@@ -183,7 +183,7 @@ Public Class frm_cad_controle_entrega
             Myrow.Cells(2).Value = Format(TB.Fields("valor").Value, "##0.00")
             Myrow.Cells(3).Value = TB.Fields("pago").Value
             Myrow.Cells(4).Value = TB.Fields("id_usuario_atendente").Value
-            Myrow.Cells(5).Value = Format(TB.Fields("horario_pedido").Value, "hh:mm")
+            Myrow.Cells(5).Value = Format(TB.Fields("horario_pedido").Value, "HH:mm")
             Myrow.Cells(6).Value = TB.Fields("status_acompanhamento").Value
             Myrow.Cells(7).Value = TB.Fields("status_pago_motoboy").Value
             Myrow.Cells(8).Value = Format(TB.Fields("valor_taxa").Value, "##0.00")
@@ -246,7 +246,7 @@ Public Class frm_cad_controle_entrega
 
         If TB.RecordCount > 0 Then
             TB.MoveFirst()
-            Carregar_Grid_Entrega()
+            Montar_Grid()
         End If
     End Sub
     Private Sub cmb_status_LostFocus(sender As Object, e As EventArgs) Handles cmb_status.LostFocus

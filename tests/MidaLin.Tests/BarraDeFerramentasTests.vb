@@ -104,19 +104,24 @@ Public Class BarraDeFerramentasTests
     End Sub
 
     ' A delivery not yet picked up (data_retirada left at the schema's default) is listed when
-    ' the dispatch screen's date field is left, with its order time and date.
+    ' the dispatch screen's date field is left, with its order time and date; unpaid orders of
+    ' another day or already on their way stay out of the list.
     <Fact>
     Public Sub Entrega_lista_pela_data_o_pedido_ainda_nao_retirado()
         Env.Sql("insert into delivery(id_comanda, telefone, nome_cliente, valor, pago, status_acompanhamento, data_entrega, horario_pedido) values " &
-                "('0103', '67999990003', 'Caio Souza', 20, 'Nao', 'Aberto', curdate(), '09:30')")
+                "('0103', '67999990003', 'Caio Souza', 20, 'Nao', 'Aberto', curdate(), '09:30'), " &
+                "('0104', '67999990004', 'Davi Melo', 15, 'Nao', 'Aberto', curdate() - interval 1 day, '10:00'), " &
+                "('0105', '67999990005', 'Eva Rocha', 25, 'Nao', 'Viagem', curdate(), '11:00'), " &
+                "('0106', '67999990006', 'Fabio Luz', 18, 'Nao', 'Aberto', curdate(), '14:30')")
         Menu_do_Master().bt_entrega.PerformClick()
         Dim entrega = Forms.frm_cad_controle_entrega
+        Assert.Equal({"09:30", "10:00", "11:00", "14:30"}, Coluna(entrega.dbg_pesquisa, 5))
         entrega.dt_data_entrega.Value = Today
         Sair(entrega.dt_data_entrega)
 
-        Assert.Equal({"Caio Souza"}, Coluna(entrega.dbg_pesquisa, 1))
-        Assert.Equal({"09:30"}, Coluna(entrega.dbg_pesquisa, 5))
-        Assert.Equal({Today.ToString("dd/MM/yyyy")}, Coluna(entrega.dbg_pesquisa, 14))
+        Assert.Equal({"Caio Souza", "Fabio Luz"}, Coluna(entrega.dbg_pesquisa, 1))
+        Assert.Equal({"09:30", "14:30"}, Coluna(entrega.dbg_pesquisa, 5))
+        Assert.Equal({Today.ToString("dd/MM/yyyy"), Today.ToString("dd/MM/yyyy")}, Coluna(entrega.dbg_pesquisa, 14))
     End Sub
 
     <Fact>
