@@ -107,41 +107,41 @@ Public Class frm_cad_dup_familia
                         ' This only pads, never cuts, so a code longer than six digits is kept
                         ' whole.
                         txt_id_codigo.Text = txt_id_codigo.Text.PadLeft(6, "0")
-                        ' From here to the insert, errors are skipped. A field read that fails
-                        ' leaves its variable with the previous product's value. A failing insert
-                        ' stops the copy and is raised to the user.
+                        ' From here to the insert, errors are skipped. A null text field is read
+                        ' as empty, so the copy never takes the previous product's value. A
+                        ' failing insert stops the copy and is raised to the user.
                         On Error Resume Next
-                        vcodigobarras = TB.Fields("codigo_barras").Value
-                        vncm = TB.Fields("ncm").Value
-                        vum = TB.Fields("um").Value
-                        vativo = TB.Fields("produto_ativo").Value
-                        vidfamilia = TB.Fields("id_familia").Value
+                        vcodigobarras = TB.Fields("codigo_barras").Value & ""
+                        vncm = TB.Fields("ncm").Value & ""
+                        vum = TB.Fields("um").Value & ""
+                        vativo = TB.Fields("produto_ativo").Value & ""
+                        vidfamilia = TB.Fields("id_familia").Value & ""
                         vvalorcusto = TB.Fields("valor_custo").Value
                         vmargemvenda = TB.Fields("margem_venda").Value
                         vvalorvenda = TB.Fields("valor_venda").Value
                         vqtdestoque = TB.Fields("quantidade_estoque").Value
-                        vportasaida = TB.Fields("porta_saida").Value
-                        vremover = TB.Fields("remover_produto").Value
-                        vadicionar = TB.Fields("adicionar_produto").Value
+                        vportasaida = TB.Fields("porta_saida").Value & ""
+                        vremover = TB.Fields("remover_produto").Value & ""
+                        vadicionar = TB.Fields("adicionar_produto").Value & ""
                         ' Copies always start with no additional value.
                         vvalorajuste = 0
-                        vtaxaservico = TB.Fields("taxa_servico").Value
-                        vidcfop = TB.Fields("id_cfop").Value
-                        vdescricaocfop = TB.Fields("descricao_cfop").Value
-                        vidorigemicms = TB.Fields("id_origem_icms").Value
-                        vdescricaoorigemicms = TB.Fields("descricao_origem_icms").Value
-                        vidst = TB.Fields("id_st").Value
-                        vdescricaost = TB.Fields("descricao_st").Value
-                        vcomplemento = TB.Fields("descricao_completa").Value
-                        vprodcomodato = TB.Fields("produto_comodato").Value
-                        vvalorcomodato = TB.Fields("valor_comodato").Value
-                        vimprimir1 = TB.Fields("produto_Imprimir_1").Value
-                        vimprimir2 = TB.Fields("produto_Imprimir_2").Value
-                        vprazovalidade = TB.Fields("prazo_validade").Value
-                        velancar = TB.Fields("carregar_opcao_automatico").Value
-                        vimpcompl = TB.Fields("imp_compl").Value
-                        vflacionar = TB.Fields("flacionar_produto").Value
-                        vimprimircupomfiscal = TB.Fields("imprimir_no_cupom_fiscal").Value
+                        vtaxaservico = TB.Fields("taxa_servico").Value & ""
+                        vidcfop = TB.Fields("id_cfop").Value & ""
+                        vdescricaocfop = TB.Fields("descricao_cfop").Value & ""
+                        vidorigemicms = TB.Fields("id_origem_icms").Value & ""
+                        vdescricaoorigemicms = TB.Fields("descricao_origem_icms").Value & ""
+                        vidst = TB.Fields("id_st").Value & ""
+                        vdescricaost = TB.Fields("descricao_st").Value & ""
+                        vcomplemento = TB.Fields("descricao_completa").Value & ""
+                        vprodcomodato = TB.Fields("produto_comodato").Value & ""
+                        vvalorcomodato = TB.Fields("valor_comodato").Value & ""
+                        vimprimir1 = TB.Fields("produto_Imprimir_1").Value & ""
+                        vimprimir2 = TB.Fields("produto_Imprimir_2").Value & ""
+                        vprazovalidade = TB.Fields("prazo_validade").Value & ""
+                        velancar = TB.Fields("carregar_opcao_automatico").Value & ""
+                        vimpcompl = TB.Fields("imp_compl").Value & ""
+                        vflacionar = TB.Fields("flacionar_produto").Value & ""
+                        vimprimircupomfiscal = TB.Fields("imprimir_no_cupom_fiscal").Value & ""
                         On Error GoTo 0
 
 

@@ -285,7 +285,8 @@ Public Class EstoqueTests
     <Fact>
     Public Sub Duplicar_grupo_de_produtos()
         Tres_Grupos()
-        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda) values ('000004', 'X-SALADA', 'UN', 'Sim', '000001', 6, 12)")
+        Env.Sql("insert into produto(id_produto, descricao, um, produto_ativo, id_familia, valor_custo, valor_venda, codigo_barras) values ('000004', 'X-SALADA', 'UN', 'Sim', '000001', 6, 12, null)")
+        Env.Sql("update produto set codigo_barras = '7891000100103' where id_produto = '000001'")
         Menu_do_Master().CadProdutoToolStripMenuItem.PerformClick()
         Forms.frm_cad_produto.Button11.PerformClick()
         Dim duplicar = Forms.frm_cad_dup_familia
@@ -300,8 +301,9 @@ Public Class EstoqueTests
         duplicar.txt_entra.Text = "MINI "
         duplicar.bt_salvar.PerformClick()
 
-        Assert.Equal("000005	MINI BURGUER	000003	10.00	0" & vbLf & "000006	MINI SALADA	000003	12.00	0",
-                     Env.Sql("select id_produto, descricao, id_familia, valor_venda, quantidade_estoque from produto where id_produto > '000004' order by id_produto"))
+        ' A product with no barcode is copied with none, not with the barcode of the one before.
+        Assert.Equal("000005	MINI BURGUER	7891000100103	000003	10.00	0" & vbLf & "000006	MINI SALADA		000003	12.00	0",
+                     Env.Sql("select id_produto, descricao, codigo_barras, id_familia, valor_venda, quantidade_estoque from produto where id_produto > '000004' order by id_produto"))
         ' A product that can't be copied (it has no price) stops the copy with its error.
         Env.Sql("update produto set valor_venda = null where id_produto = '000004'")
         Assert.Throws(Of InvalidCastException)(Sub() duplicar.bt_salvar.PerformClick())
