@@ -119,22 +119,23 @@ Public Class frm_cad_transferencia_produto
                     If txt_de_1.Text <> "" And txt_para_1.Text <> "" Then
 
                         ' comanda_b and comanda_b_temp are always changed together, so the two
-                        ' tables stay in step.
+                        ' tables stay in step. The item is launched on the target before it
+                        ' leaves the source, so an insert that fails loses nothing.
                         If CDbl(txt_quantidade.Text) = CDbl(txt_transferir.Text) Then
+                            Call Lancar_Nova_Mesa()
                             Novo_Comando("delete from comanda_b where id_interno = ?", CStr(CInt(txt_id_interno.Text))).Execute()
                             Novo_Comando("delete from comanda_b_temp where id_interno = ?", CStr(CInt(txt_id_interno.Text))).Execute()
-                            Call Lancar_Nova_Mesa()
                         Else
                             ' The remaining quantity stays on the source item. For example, a unit
                             ' price of 12.50 with 3 ordered and 1 transferred leaves 2 at 25.00,
                             ' and the target gets 1 at 12.50.
                             If CDbl(txt_quantidade.Text) > CDbl(txt_transferir.Text) Then
                                 vVALOR_TOTAL = Valor_Unitario * (Quantidade - txt_transferir.Text)
+                                Call Lancar_Nova_Mesa()
                                 ' CStr uses the current culture, so a comma decimal such as "25,5"
                                 ' is turned into "25.5" before it reaches MySQL.
                                 Novo_Comando("update comanda_b set quantidade = ?, valor_total = ? where id_interno = ?", Replace(CStr(txt_quantidade.Text - txt_transferir.Text), ",", "."), Replace(CStr(vVALOR_TOTAL), ",", "."), CStr(CInt(txt_id_interno.Text))).Execute()
                                 Novo_Comando("update comanda_b_temp set quantidade = ?, valor_total = ? where id_interno = ?", Replace(CStr(txt_quantidade.Text - txt_transferir.Text), ",", "."), Replace(CStr(vVALOR_TOTAL), ",", "."), CStr(CInt(txt_id_interno.Text))).Execute()
-                                Call Lancar_Nova_Mesa()
                             ElseIf CDbl(txt_quantidade.Text) < CDbl(txt_transferir.Text) Then
                                 MsgBox("Valor da transferencia não pode ser maior que o valor lançado.", vbInformation + vbOKOnly, "Informação")
                                 txt_transferir.Focus()

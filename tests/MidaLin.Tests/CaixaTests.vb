@@ -716,11 +716,11 @@ Public Class CaixaTests
         Lancar(caixa, "1", "1", "3")
         Lancar(caixa, "1", "2", "1")
         Abrir_Mesa(caixa, "0001")
-        Dim quantidade = "", mesa = ""
+        Dim quantidade = "", mesa = "", lancado = "3,00"
         Acoes("frm_cad_transferencia_produto") = Sub(f)
                                                       Dim transferir = DirectCast(f, frm_cad_transferencia_produto)
                                                       Assert.Equal("X-Burguer", transferir.txt_descricao_produto.Text)
-                                                      Assert.Equal("3,00", transferir.txt_quantidade.Text)
+                                                      Assert.Equal(lancado, transferir.txt_quantidade.Text)
                                                       transferir.txt_transferir.Text = quantidade
                                                       transferir.txt_para_1.Text = mesa
                                                       Sair(transferir.txt_para_1)
@@ -744,6 +744,17 @@ Public Class CaixaTests
         Assert.Equal("Sim", Env.Sql("select mesa_aberta from mesa where id_mesa = '0003'"))
         Abrir_Mesa(caixa, "0003")
         Assert.Equal("13,75", caixa.txt_valor_total.Text)
+
+        ' The two X-Burguers left go whole to table 3, already open: launched there, gone from table 1.
+        quantidade = "2" : lancado = "2,00"
+        Abrir_Mesa(caixa, "0001")
+        Duplo_Clique(caixa.dbg_itens, 1, 0)
+        Assert.Equal("0001" & vbTab & "Refrigerante" & vbTab & "1.00" & vbTab & "6.00" & vbLf &
+                     "0003" & vbTab & "X-Burguer" & vbTab & "1.00" & vbTab & "12.50" & vbLf &
+                     "0003" & vbTab & "X-Burguer" & vbTab & "2.00" & vbTab & "25.00",
+                     Env.Sql("select id_referencia, descricao_produto, quantidade, valor_total from comanda_b_temp order by id_referencia, id_interno"))
+        Assert.Equal("2", Env.Sql("select count(*) from comanda_b where id_referencia = '0003'"))
+        Assert.Equal("0", Env.Sql("select count(*) from comanda_b where id_referencia = '0001' and descricao_produto = 'X-Burguer'"))
     End Sub
     <Fact>
     Public Sub Separar_a_conta_e_devolver_itens()
