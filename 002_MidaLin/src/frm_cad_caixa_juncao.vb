@@ -74,8 +74,9 @@ Public Class frm_cad_caixa_juncao
                     TBPESQ.Open(Comando("Select * from mesa where id_mesa = ?", txt_mesa_origem.Text), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                     If TBPESQ.RecordCount > 0 Then
                         TBPESQ.MoveFirst()
-                        ' From here to the end of the handler, any runtime error is skipped and
-                        ' the next statement runs.
+                        ' Through the field reads, a runtime error is skipped and the next
+                        ' statement runs, so a null field keeps the empty or zero value set here.
+                        ' A failing update stops the transfer and is raised to the user.
                         On Error Resume Next
                         Dim vmesa As String = ""
                         Dim vcomanda As String = ""
@@ -85,7 +86,8 @@ Public Class frm_cad_caixa_juncao
                         vcomanda = TBPESQ.Fields.Item("id_comanda").Value
                         vpagamento_parcial = TBPESQ.Fields.Item("pagamento_parcial").Value
 
-                        vPesquisa = TBPESQ.Fields.Item("garcom_abriu").Value
+                        vPesquisa = TBPESQ.Fields.Item("garcom_abriu").Value & ""
+                        On Error GoTo 0
 
                         Comando("update mesa set mesa_aberta = 'Nao',id_comanda = '',pagamento_parcial = '0' where id_mesa = ?", txt_mesa_origem.Text).Execute()
                         ' Unlike the merge, a plain transfer also carries the source's id_comanda
