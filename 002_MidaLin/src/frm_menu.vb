@@ -34,10 +34,11 @@ Public Class frm_menu
                 frm_rel_contrato.ShowDialog()
             End If
 
+            vNome_Empresa = TB.Fields("razao_social").Value
+
         End If
 
-        Text = "Menu do sistema - USUÁRIO: " & vUsuario & " - EMPRESA: " & TB.Fields("razao_social").Value
-        vNome_Empresa = TB.Fields("razao_social").Value
+        Text = "Menu do sistema - USUÁRIO: " & vUsuario & " - EMPRESA: " & vNome_Empresa
 
         Montar_Menu()
 
@@ -235,7 +236,7 @@ Public Class frm_menu
             End If
 
 
-            If Permissao_Liberada("pesq_cliente") Then
+            If Permissao_Liberada("pesq_cliente") Or Permissao_Liberada("cad_cliente") Then
                 CadClienteToolStripMenuItem.Enabled = True
             Else
                 CadClienteToolStripMenuItem.Enabled = False
@@ -880,9 +881,9 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
         TB2.CursorLocation = ADODB.CursorLocationEnum.adUseClient
         TB2.Open("Select * from empresa", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        TB2.MoveFirst()
+        If TB2.RecordCount > 0 Then TB2.MoveFirst()
 
-        If TB2.Fields("impfiscal").Value = "SAT" Then
+        If TB2.RecordCount > 0 AndAlso TB2.Fields("impfiscal").Value = "SAT" Then
             frm_cad_cupom_sat.MdiParent = Me
             frm_cad_cupom_sat.Show()
         Else

@@ -40,6 +40,15 @@ Public Class LoginTests
         Assert.True(menu.Visible)
         Assert.Contains("USUÁRIO: MASTER10", menu.Text)
         Assert.True(menu.CadUsuarioToolStripMenuItem.Enabled)
+
+        ' With the company row deleted, the menu still opens.
+        Fechar_Telas()
+        Env.Sql("delete from empresa")
+        login = Entrar("MASTER10", "MASTER11")
+        Assert.False(login.Visible)
+        Assert.True(Forms.frm_menu.Visible)
+        Forms.frm_menu.FerramentasDoCupomToolStripMenuItem.PerformClick()
+        Assert.True(Forms.frm_cad_NFCe.Visible)
     End Sub
 
     <Fact>
@@ -73,6 +82,7 @@ Public Class LoginTests
         Dim permissao = Forms.frm_cad_permissao
         permissao.chk_cad_bairro.Checked = True
         permissao.chk_rel_cliente.Checked = True
+        permissao.chk_cad_cliente.Checked = True
         permissao.bt_salvar.PerformClick()
         Fechar_Telas()
 
@@ -83,6 +93,8 @@ Public Class LoginTests
         Assert.Contains("USUÁRIO: ANA", menu.Text)
         Assert.True(menu.CadBairroToolStripMenuItem.Enabled)
         Assert.True(menu.RelClienteToolStripMenuItem.Enabled)
+        ' Registering customers is allowed without the customer search permission.
+        Assert.True(menu.CadClienteToolStripMenuItem.Enabled)
         Assert.False(menu.CadEmpresaToolStripMenuItem.Enabled)
         Assert.False(menu.CadUsuarioToolStripMenuItem.Enabled)
         Assert.False(menu.CadProdutoToolStripMenuItem.Enabled)
