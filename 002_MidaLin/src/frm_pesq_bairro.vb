@@ -127,9 +127,11 @@ Public Class frm_pesq_bairro
 
         For i As Integer = 0 To dbg_pesquisa_bairro.RowCount - 1
             ' The grid shows fees in the local decimal format, such as "5,50", and MySQL needs a
-            ' dot, so "5,50" is sent as '5.50'. This first pass writes every row, even one whose
-            ' fee cell is empty.
-            Conexao.Execute("update bairro set taxa_entrega = '" & EscaparSql(Replace(dbg_pesquisa_bairro.Rows(i).Cells(2).Value, ",", ".")) & "' where id_bairro = '" & EscaparSql(CStr(dbg_pesquisa_bairro.Rows(i).Cells(0).Value)) & "'")
+            ' dot, so "5,50" is sent as '5.50'. A neighbourhood whose fee cell is empty keeps its
+            ' current fee, as its customers do below.
+            If dbg_pesquisa_bairro.Rows(i).Cells(2).Value <> "" Then
+                Conexao.Execute("update bairro set taxa_entrega = '" & EscaparSql(Replace(dbg_pesquisa_bairro.Rows(i).Cells(2).Value, ",", ".")) & "' where id_bairro = '" & EscaparSql(CStr(dbg_pesquisa_bairro.Rows(i).Cells(0).Value)) & "'")
+            End If
         Next
 
         For i As Integer = 0 To dbg_pesquisa_bairro.RowCount - 1

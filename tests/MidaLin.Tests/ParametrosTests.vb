@@ -238,9 +238,13 @@ Public Class ParametrosTests
         bairro.bt_pesquisar.PerformClick()
         Dim pesquisa = Forms.frm_pesq_bairro
         Assert.Equal(2, pesquisa.dbg_pesquisa_bairro.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
-        ' A fee typed over in the grid is saved by "Atualizar em Lote".
+        ' A fee typed over in the grid is saved by "Atualizar em Lote"; a fee cell left empty keeps
+        ' the district's fee, as its customers keep theirs.
+        Digitar_Na_Celula(pesquisa.dbg_pesquisa_bairro, 2, 0, "")
         Digitar_Na_Celula(pesquisa.dbg_pesquisa_bairro, 2, 1, "7,50")
         Clique_No_Controle(pesquisa.Button1)
+        Assert.Equal("Fim de processo", Dialogs.Shown.Last())
+        Assert.Equal("4.50" & vbLf & "3.00", Env.Sql("select taxa_entrega from bairro where id_bairro = '0001' union all select taxa_entrega from cliente"))
         pesquisa.txt_pesquisa_bairro.Text = "Cen"
         Assert.Equal("4,50", pesquisa.dbg_pesquisa_bairro.Rows(0).Cells(2).Value)
         ' The highlighted first row is picked too (the grid puts no edit box on it under the pointer).
