@@ -232,8 +232,13 @@ Partial Public Class frm_cad_produto
             End If
 
         End If
-        ' Example: sale 10,00 gives 10,869, which is shown as 10,87.
-        txt_valor_produto_welriza.Text = Format(txt_valor_venda.Text * 1.0869, "0.00")
+        ' The online price follows the sale price as in Calcular_Venda: equal to it when
+        ' vAdicionarTaxaPreco is zero, otherwise 10,00 becomes 10,00 * 1,0639 = 10,64.
+        If vAdicionarTaxaPreco = 0 Then
+            txt_valor_produto_welriza.Text = txt_valor_venda.Text
+        Else
+            txt_valor_produto_welriza.Text = Format(txt_valor_venda.Text * 1.0639, "0.00")
+        End If
         ' The link price always mirrors the sale price text.
         txt_valor_produto_link.Text = txt_valor_venda.Text
     End Sub

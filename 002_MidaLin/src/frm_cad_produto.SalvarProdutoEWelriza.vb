@@ -57,8 +57,8 @@ Partial Public Class frm_cad_produto
                 Exit Sub
             End If
 
-            ' Publishing online needs a price, a paused/not-paused choice and an image, because
-            ' the image is uploaded and referenced online.
+            ' Publishing online needs a price, a paused/not-paused choice, an image, because
+            ' the image is uploaded and referenced online, and the two fraction choices.
             If chk_cadastrar_produto_welriza.CheckState = CheckState.Checked Then
                 If txt_valor_produto_welriza.Text = "" Then
                     MsgBox("Informe o valor do produto no Welriza", vbInformation, "Erro.")
@@ -76,6 +76,18 @@ Partial Public Class frm_cad_produto
                 If txt_caminho_imagem.Text = "" Then
                     MsgBox("Por favor, escolha uma imagem para o produto. É obrigatório escolher qualquer imagem. Se não quiser colocar uma de produto, aconselhamos colocar seu logo.", vbInformation, "Informação.")
                     txt_caminho_imagem.Focus()
+                    Exit Sub
+                End If
+
+                If cmb_flacionar_produto.Text = "" Then
+                    MsgBox("Informe se este produto aceita fracionamento.", vbInformation, "Erro.")
+                    cmb_flacionar_produto.Focus()
+                    Exit Sub
+                End If
+
+                If cmb_maior_preco.Text = "" Then
+                    MsgBox("Informe se o maior preço é considerado no fracionamento.", vbInformation, "Erro.")
+                    cmb_maior_preco.Focus()
                     Exit Sub
                 End If
 
@@ -295,7 +307,7 @@ Partial Public Class frm_cad_produto
 
 
             ' If any of these fields is empty, nothing is published and no_welriza is left alone,
-            ' with no message. The last two combos are not checked in bt_salvar.
+            ' with no message. The save button asks for each of them first; F2 saves without its checks.
             If txt_id_codigo.Text <> "" And txt_descricao.Text <> "" And Not txt_caminho_imagem.Text = "" And Not txt_id_familia.Text = "" And cmb_maior_preco.Text <> "" And cmb_flacionar_produto.Text <> "" Then
 
                 TB = New ADODB.Recordset

@@ -95,6 +95,10 @@ Public Class EstoqueTests
         Assert.Equal({"Informe se este é um produto ativo ou não."}, Dialogs.Shown)
 
         Preencher_Produto(produto, "PAO", "0,50", "100")
+        ' The sale price typed over (the same 1,00) gives the online price the same way, with no fee.
+        produto.txt_valor_venda.Text = "1,00"
+        Sair(produto.txt_valor_venda)
+        Assert.Equal("1,00", produto.txt_valor_produto_welriza.Text)
         produto.bt_salvar.PerformClick()
         Preencher_Produto(produto, "X-BURGUER", "8", "50")
         produto.txt_estoque_minimo.Text = "5,00"
@@ -108,6 +112,12 @@ Public Class EstoqueTests
         produto.cmb_venda_pausada_welriza.Text = "Sim"
         produto.chk_cadastrar_produto_welriza.Checked = True
         produto.txt_caminho_imagem.Text = "c:\evrevo\fotos_evrevo\xburguer.jpg"
+        ' Publishing asks for the fraction choice before anything is saved.
+        produto.cmb_flacionar_produto.Text = ""
+        produto.bt_salvar.PerformClick()
+        Assert.Equal("Informe se este produto aceita fracionamento.", Dialogs.Shown.Last())
+        Assert.Equal("X-BURGUER", produto.txt_descricao.Text)
+        produto.cmb_flacionar_produto.Text = "Nao"
         produto.bt_salvar.PerformClick()
 
         produto.bt_pesquisar.PerformClick()
@@ -148,7 +158,7 @@ Public Class EstoqueTests
         Dialogs.Answers.Enqueue(DialogResult.Yes)
         produto.bt_excluir.PerformClick()
 
-        Assert.Equal({"Fim de processo", "Deseja realmente excluir este registro?"}, Dialogs.Shown.Skip(1))
+        Assert.Equal({"Fim de processo", "Deseja realmente excluir este registro?"}, Dialogs.Shown.Skip(2))
         Assert.Equal("000002	X-BURGUER	000001	8.00	12.00	5	Sim",
                      Env.Sql("select id_produto, descricao, id_familia, valor_custo, valor_venda, estoque_minimo, no_welriza from produto order by id_produto"))
         Assert.Equal("21069090	500	01	Sim	Sim	xburguer.jpg",
