@@ -15,16 +15,24 @@ Public Class frm_pesq_resumo_produtos_vendidos
     ''' </summary>
     Dim vValor_Parcial As Double
     Dim vQtde_Parcial As Double
+    ''' <summary>
+    ''' The grid row the next page starts from, and the family group being printed, carried from
+    ''' page to page. Button1 starts the print at row 0.
+    ''' </summary>
+    Dim vLinhaImp As Integer
+    Dim vFamilia As String
 
     ''' <summary>
-    ''' Draws the report on one page: company name, title, date range, one line per grid row, then
-    ''' the total and the average. HasMorePages is always False, so rows below the page bottom are
-    ''' not carried to another page.
+    ''' Draws a page of the report: company name, title, date range, one line per grid row from
+    ''' vLinhaImp, then the total and the average. When a page is full, HasMorePages is set and the
+    ''' next page goes on from vLinhaImp; the last page ends with the total and HasMorePages False.
     ''' </summary>
     Private Sub ImpRel1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles ImpRel1.PrintPage
-        ' Reset so the first group heading prints no subtotal.
-        vValor_Parcial = 0
-        vQtde_Parcial = 0
+        ' Reset on the first page so the first group heading prints no subtotal.
+        If vLinhaImp = 0 Then
+            vValor_Parcial = 0
+            vQtde_Parcial = 0
+        End If
 
         Dim vFont_Titulo As New Font("Arial", 12, FontStyle.Bold)
         Dim vFont As New Font("Arial", 8, FontStyle.Regular)
@@ -68,10 +76,16 @@ Public Class frm_pesq_resumo_produtos_vendidos
         ' Item lines start at y=160 and move down 17 units each. Columns sit at x=3 for the name,
         ' 185 for quantity and 225 for sales.
         Dim vLinha_imprimir As Integer = 160
-        vSoma_Valor = 0
+        If vLinhaImp = 0 Then vSoma_Valor = 0
         If chk_imprimir_familia_x_produto.Checked = False Then
-            For vContador As Integer = 0 To dbg_pesquisa.RowCount - 1
+            For vContador As Integer = vLinhaImp To dbg_pesquisa.RowCount - 1
 
+                ' A row takes up to two lines of 17.
+                If vLinha_imprimir > 160 AndAlso vLinha_imprimir + 2 * 17 > e.MarginBounds.Bottom Then
+                    vLinhaImp = vContador
+                    e.HasMorePages = True
+                    Exit Sub
+                End If
                 ' From here on a drawing error is skipped, so a row with a missing cell is drawn
                 ' in part instead of stopping the print.
                 On Error Resume Next
@@ -100,9 +114,15 @@ Public Class frm_pesq_resumo_produtos_vendidos
             Next
         Else
 
-            Dim vFamilia As String = ""
-            For vContador As Integer = 0 To dbg_pesquisa.RowCount - 1
+            If vLinhaImp = 0 Then vFamilia = ""
+            For vContador As Integer = vLinhaImp To dbg_pesquisa.RowCount - 1
 
+                ' A row takes up to a subtotal of 35, a heading and two lines of 17.
+                If vLinha_imprimir > 160 AndAlso vLinha_imprimir + 35 + 3 * 17 > e.MarginBounds.Bottom Then
+                    vLinhaImp = vContador
+                    e.HasMorePages = True
+                    Exit Sub
+                End If
                 ' Group break: whenever Cells(12) changes, the pending subtotal is printed (only
                 ' if it is positive) and reset. A heading with the first 30 characters of that
                 ' cell is then drawn. Rows group correctly only when equal values are adjacent.
@@ -138,6 +158,13 @@ Public Class frm_pesq_resumo_produtos_vendidos
             Imprimir_Total_Familia(e.Graphics, vFont10, vLinha_imprimir)
 
 
+        End If
+
+        ' The total and the average take three lines of 17.
+        If vLinha_imprimir > 160 AndAlso vLinha_imprimir + 3 * 17 > e.MarginBounds.Bottom Then
+            vLinhaImp = dbg_pesquisa.RowCount
+            e.HasMorePages = True
+            Exit Sub
         End If
 
         e.Graphics.DrawString("Total", vFont_Titulo, Brushes.Black, 3, vLinha_imprimir, New StringFormat)
@@ -682,6 +709,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
         ' Assigning the WithEvents field attaches ImpRel1_PrintPage to the new document. With
         ' default settings it prints to the system default printer.
         ImpRel1 = New PrintDocument()
+        vLinhaImp = 0
 
         ImpRel1.Print()
 

@@ -315,10 +315,17 @@ Public Class MeuNegocioTests
         Assert.Equal({"REFRIGERANTE", "PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
     End Sub
 
-    ' Printed by group, sorted by product first: each group's name heads its products.
+    ' Printed by group, sorted by product first: each group's name heads its products. A third group
+    ' of 60 juices goes past the first page; the list goes on to the next pages, the last ending
+    ' with the total.
     <Fact>
     Public Sub Resumo_de_produtos_vendidos_impresso_por_grupo_mostra_os_grupos()
         Dois_Dias_de_Vendas()
+        Dim sucos = Enumerable.Range(1, 60).Select(Function(i) Format(i, "00")).ToList()
+        Env.Sql("insert into familia (id_familia,descricao_familia,aparecer_app) values ('000003','SUCOS','Nao');" &
+            "insert into produto (id_produto,descricao,um,produto_ativo,id_familia,valor_custo,valor_venda) values " &
+            String.Join(",", sucos.Select(Function(c) "('1000" & c & "','SUCO " & c & "','UN','Sim','000003','1.00','4.00')")))
+        Venda("0020", "000000104", "000000008", "2025-03-11", "240.00", "240.00", "0", "N", sucos.Select(Function(c) "1|1000" & c & "|SUCO " & c & "|4.00|000003").ToArray())
         Impressora_Padrao()
         Dim resumo = Resumo_de_Marco()
         resumo.chk_imprimir_familia_x_produto.Checked = True
@@ -330,6 +337,11 @@ Public Class MeuNegocioTests
         Assert.Contains("MASSAS", pagina)
         Assert.Contains("BEBIDAS", pagina)
         Assert.Contains("Qtde.: 7", pagina)
+        Dim paginas = pagina.Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.True(paginas.Length > 1)
+        Assert.Contains("SUCO 60", paginas.Last())
+        Assert.Contains("Qtde.: 60", paginas.Last())
+        Assert.Contains("Valor médio", paginas.Last())
     End Sub
 
     <Fact>
