@@ -24,7 +24,8 @@ Public Class frm_cad_excluir_venda_finalizada
     Dim vSoma_Qtde_Pessoas_Na_Mesa As Integer
 
     ''' <summary>
-    ''' These hold the sale and register ids of the last double-clicked row in dbg_pedidos.
+    ''' These hold the sale and register ids of the last double-clicked row in dbg_pedidos. Any
+    ''' change of the phone, the clearing after a delete too, empties them.
     ''' </summary>
     Dim vIdComanda As String
     Dim vIdCaixa As String
@@ -169,7 +170,8 @@ Public Class frm_cad_excluir_venda_finalizada
             Rotina_Excluir_Venda_Apenas()
         End If
 
-        ' Clearing the phone forces a new lookup before another sale can be picked.
+        ' Clearing the phone forces a new lookup before another sale can be picked, and forgets the
+        ' sale just deleted.
         txt_telefone.Text = ""
         dbg_pedidos.Rows.Clear()
         dbg_produtos.Rows.Clear()
@@ -177,8 +179,8 @@ Public Class frm_cad_excluir_venda_finalizada
 
     Private Sub Rotina_Excluir_Venda_e_Recalcular()
         ' All three values are required. vIdComanda and vIdCaixa are set only by double-clicking a
-        ' sale, and they keep the last row's values. If any of them is empty, nothing is deleted
-        ' and no message is shown.
+        ' sale of the phone typed, and a change of the phone empties them. If any of them is empty,
+        ' nothing is deleted and no message is shown.
         If txt_telefone.Text <> "" Then
             If vIdComanda <> "" Then
                 If vIdCaixa <> "" Then
@@ -359,7 +361,8 @@ Public Class frm_cad_excluir_venda_finalizada
     End Sub
 
     Private Sub txt_telefone_TextChanged(sender As Object, e As EventArgs) Handles txt_telefone.TextChanged
-
+        vIdComanda = ""
+        vIdCaixa = ""
     End Sub
 
     Private Sub dbg_pedidos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pedidos.CellContentClick

@@ -561,6 +561,17 @@ Public Class MeuNegocioTests
         Assert.Equal("000003" & vbTab & "LASANHA" & vbTab & "1" & vbTab & "35.00" & vbTab & "10" & vbTab & "11" & vbTab & "X",
                      Env.Sql("select id_produto, descricao_produto, quantidade, valor_unitario, estoque_anterior, estoque_atual, tipo_movimento from kardex"))
         Assert.Equal("0" & vbTab & "0" & vbTab & "0", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000102'), (select count(*) from comanda_b where id_comanda = '000000102'), (select count(*) from delivery)"))
+
+        ' Another customer's phone, then the delete button with no sale picked: the sale deleted
+        ' before is not put back in stock nor logged again.
+        Env.Sql("insert into cliente (id_cliente,data_cadastro,razao_social,telefone_1,status) values ('000002','2025/01/10','JOSE SOUZA','11999990002','Sim')")
+        Digitar(excluir.txt_telefone, "11999990002")
+        Assert.Equal("JOSE SOUZA", excluir.lbl_nome.Text)
+        excluir.bt_excluir.PerformClick()
+        Assert.Equal({"Telefone não encontrado.", "Venda excluída."}, Dialogs.Shown)
+        Assert.Equal("11", Env.Sql("select quantidade_estoque from produto where id_produto = '000003'"))
+        Assert.Equal("1", Env.Sql("select count(*) from kardex"))
+
     End Sub
 
     ' Register 9 held only the customer's 29,00 delivery: deleting it leaves the register at zero.
