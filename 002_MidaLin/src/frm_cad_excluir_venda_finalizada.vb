@@ -278,7 +278,7 @@ Public Class frm_cad_excluir_venda_finalizada
                             TBProd.CursorLocation = CursorLocationEnum.adUseClient
                             ' Each item's product is looked up and its stock is raised by the sold
                             ' quantity. For example, stock 10 with quantidade 2 becomes 12. A
-                            ' product id with no match leaves stock unchanged.
+                            ' product id with no match leaves stock unchanged and logs no kardex row.
                             TBProd.Open("Select * from produto where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             If TBProd.RecordCount > 0 Then
                                 TBProd.MoveFirst()
@@ -286,11 +286,11 @@ Public Class frm_cad_excluir_venda_finalizada
                                 xEstoque = TBProd.Fields("quantidade_estoque").Value
                                 sql = "update produto set quantidade_estoque = '" & Replace(xEstoque + TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'"
                                 Conexao.Execute(sql)
-                            End If
 
-                            ' Each item writes a kardex row dated yyyy/MM/dd, with tipo_movimento
-                            ' 'X' and the sale id stored in id_cliente.
-                            Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                                ' Each item writes a kardex row dated yyyy/MM/dd, with tipo_movimento
+                                ' 'X' and the sale id stored in id_cliente.
+                                Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                            End If
 
                             TB.MoveNext()
                         Loop
@@ -338,9 +338,9 @@ Public Class frm_cad_excluir_venda_finalizada
                                 xEstoque = TBProd.Fields("quantidade_estoque").Value
                                 sql = "update produto set quantidade_estoque = '" & Replace(xEstoque + TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'"
                                 Conexao.Execute(sql)
-                            End If
 
-                            Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                                Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                            End If
 
                             TB.MoveNext()
                         Loop

@@ -572,6 +572,16 @@ Public Class MeuNegocioTests
         Assert.Equal("11", Env.Sql("select quantidade_estoque from produto where id_produto = '000003'"))
         Assert.Equal("1", Env.Sql("select count(*) from kardex"))
 
+        ' A sale of a product since removed from the catalog is deleted too, by the option that
+        ' keeps the register's totals; no stock is put back and nothing is logged for it.
+        Venda("11999990001", "000000104", "000000007", "2025-03-10", "8.00", "8.00", "0", "N", {"1|000009|SUCO|8.00|000002"})
+        Digitar(excluir.txt_telefone, "11999990001")
+        Clicar(excluir.dbg_pedidos, 0, Array.IndexOf(Coluna(excluir.dbg_pedidos, 2), "000000104"), duasVezes:=True)
+        Assert.Equal({"SUCO"}, Coluna(excluir.dbg_produtos, 0))
+        excluir.opt_2.Checked = True
+        excluir.bt_excluir.PerformClick()
+        Assert.Equal({"Telefone não encontrado.", "Venda excluída.", "Venda excluída."}, Dialogs.Shown)
+        Assert.Equal("0" & vbTab & "0" & vbTab & "1", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000104'), (select count(*) from comanda_b where id_comanda = '000000104'), (select count(*) from kardex)"))
     End Sub
 
     ' Register 9 held only the customer's 29,00 delivery: deleting it leaves the register at zero.
