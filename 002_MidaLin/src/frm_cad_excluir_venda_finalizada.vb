@@ -222,11 +222,10 @@ Public Class frm_cad_excluir_venda_finalizada
                         vValor_Total_Credito_Outros = 0
                         vSoma_Qtde_Pessoas_Na_Mesa = 0
                         Do While Not TB.EOF
-                            ' Once this line runs it stays in force for the rest of the procedure.
                             ' A failing field addition, such as one on a Null column, is skipped
-                            ' for that row, and any later error in the update, restock or delete
-                            ' steps is skipped too. If no caixa rows remain, the loop never runs
-                            ' and this handler is never set.
+                            ' for that row, so that column adds nothing. It holds only for this
+                            ' loop: an error in the update, restock or delete steps after it stops
+                            ' the deletion before its message.
                             On Error Resume Next
                             vVALOR_TOTAL += TB.Fields("valor_total").Value
                             VVALOR_DINHEIRO += TB.Fields("valor_dinheiro").Value
@@ -255,6 +254,7 @@ Public Class frm_cad_excluir_venda_finalizada
                             vContagem += 1
                             TB.MoveNext()
                         Loop
+                        On Error GoTo 0
                         ' Change is folded back into cash after summing. For example,
                         ' valor_dinheiro summing to 150.00 with valor_troco summing to 10.00
                         ' stores 160.00 as valor_dinheiro, while valor_troco is still stored on
