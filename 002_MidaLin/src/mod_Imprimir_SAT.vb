@@ -78,7 +78,8 @@ Module mod_Imprimir_SAT
         Call xml.TELVARIX_Total("")
         Call xml.TELVARIX_Pagamento_Abre()
         ' Each box is checked against the exact text "0,00". Any other text, even an empty one, is
-        ' sent as a payment. Cash uses code 1 and every other box uses code 2.
+        ' sent as a payment, with its CF-e code: cash 1, cheque 2, debit card 4, credit card 3 and
+        ' ticket 11 (vale refeição, as the cashier's SAT receipt sends it).
         If Not frm_cad_caixa.txt_valor_dinheiro.Text = "0,00" Then
             Call xml.TELVARIX_Pagamento(1, frm_cad_caixa.txt_valor_dinheiro.Text, "", "0")
         End If
@@ -86,13 +87,13 @@ Module mod_Imprimir_SAT
             Call xml.TELVARIX_Pagamento(2, frm_cad_caixa.txt_valor_cheque.Text, "", "0")
         End If
         If Not frm_cad_caixa.txt_valor_cartao_debito.Text = "0,00" Then
-            Call xml.TELVARIX_Pagamento(2, frm_cad_caixa.txt_valor_cartao_debito.Text, "", "0")
+            Call xml.TELVARIX_Pagamento(4, frm_cad_caixa.txt_valor_cartao_debito.Text, "", "0")
         End If
         If Not frm_cad_caixa.txt_valor_cartao_credito.Text = "0,00" Then
-            Call xml.TELVARIX_Pagamento(2, frm_cad_caixa.txt_valor_cartao_credito.Text, "", "0")
+            Call xml.TELVARIX_Pagamento(3, frm_cad_caixa.txt_valor_cartao_credito.Text, "", "0")
         End If
         If Not frm_cad_caixa.txt_valor_ticket.Text = "0,00" Then
-            Call xml.TELVARIX_Pagamento(2, frm_cad_caixa.txt_valor_ticket.Text, "", "0")
+            Call xml.TELVARIX_Pagamento(11, frm_cad_caixa.txt_valor_ticket.Text, "", "0")
         End If
         Call xml.TELVARIX_Pagamento_Fecha()
         Call xml.TELVARIX_FECHA_XML()
