@@ -35,9 +35,9 @@ Partial Public Class frm_cad_NFCe
         ' example when this runs twice in a month; it sits before On Error and is not skipped.
         ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip")
         File.Move("C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
-        ' From here on any runtime error is skipped and execution continues, so a failed
-        ' attachment or send is not reported; the function never assigns a return value and yields
-        ' False.
+        ' From here on any runtime error is skipped and execution continues; Err keeps the error, so
+        ' after the send a failed recipient, attachment or send is shown to the user and the
+        ' function yields False, True when all went through.
         On Error Resume Next
         Dim mail As New MailMessage()
 
@@ -68,6 +68,11 @@ Partial Public Class frm_cad_NFCe
         client.Timeout = 30000
         client.Send(mail)
         client.Dispose()
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível enviar o e-mail ao contador: " & Err.Description, vbExclamation, "Aviso.")
+        Else
+            EnviarEmail = True
+        End If
     End Function
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

@@ -134,9 +134,9 @@ Public Class frm_cad_cupom_sat
     End Sub
 
     Public Function EnviarEmailSAT() As Boolean
-        ' On Error Resume Next lets every failing step below run on silently, whether the folder
-        ' is missing, the zip fails or the send fails. The function never sets its result, so it
-        ' returns False.
+        ' On Error Resume Next lets every failing step below run on, whether the folder is missing,
+        ' the zip fails or the send fails. Err keeps the error, so after the send the failure is
+        ' shown to the user and the function returns False, True when all went through.
         On Error Resume Next
 
         Dim ano As Integer
@@ -187,6 +187,11 @@ Public Class frm_cad_cupom_sat
         smtp.Timeout = 30000
         smtp.Send(mail)
         smtp.Dispose()
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível enviar o e-mail ao contador: " & Err.Description, vbExclamation, "Aviso.")
+        Else
+            EnviarEmailSAT = True
+        End If
 
     End Function
 

@@ -164,6 +164,14 @@ Public Class NFCeTests
             Assert.Contains("xmlcompactado.zip", email)
             Assert.Contains("NFe2-procNFe.xml", email)
             Assert.Equal(xmls, Executar("unzip", "-Z1 """ & Path.Combine(mes, "xmlcompactado.zip") & """").Split(CChar(vbLf)).OrderBy(Function(n) n))
+            Assert.DoesNotContain(Dialogs.Shown, Function(m) m.StartsWith("Não foi possível enviar o e-mail"))
+
+            ' With the mail server down the e-mail is not sent, and the user is told so.
+            correio.Parar()
+            File.Delete(Path.Combine(mes, "xmlcompactado.zip"))
+            Dim antes = Dialogs.Shown.Count
+            nfce.Button11.PerformClick()
+            Assert.StartsWith("Não foi possível enviar o e-mail ao contador", Assert.Single(Dialogs.Shown.Skip(antes)))
         Finally
             correio.Parar()
             File.Delete(Path.Combine(mes, "xmlcompactado.zip"))
