@@ -50,9 +50,11 @@ Public Class frm_cad_cupom_sat
 
     Private Sub bt_consultar_numero_sessao_Click(sender As Object, e As EventArgs) Handles bt_consultar_numero_sessao.Click
         Dim Consulta_Numero_Sessao As New TelmeTo.SessionNumberQuery
-        vValor = InputBox("Informe o numero da sessão.", "Pesquisando numero da sessão.")
-        ' CInt raises an error on empty or non-numeric input. InputBox returns "" on Cancel.
-        vValor = CInt(vValor)
+        Dim vNumero_Sessao As Integer
+        ' InputBox returns "" on Cancel; that, or a text that is not a whole number, asks the device
+        ' nothing.
+        If Not Integer.TryParse(InputBox("Informe o numero da sessão.", "Pesquisando numero da sessão."), vNumero_Sessao) Then Exit Sub
+        vValor = vNumero_Sessao
         Call Consulta_Numero_Sessao.ConsultarNumeroSessao(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text,
                                                           vValor, "", 0)
     End Sub

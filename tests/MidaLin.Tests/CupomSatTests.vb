@@ -36,6 +36,9 @@ Public Class CupomSatTests
         Assert.Equal("SAT em operacao", sat.txt_consulta.Text)
         sat.bt_consultar_status_operacional.PerformClick()
         Assert.Equal("900004019", sat.txt_consulta.Text)
+        ' The session box cancelled, or answered with no number, asks the device nothing.
+        Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, Nothing))
+        Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, "sete"))
         Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, "7"))
 
         sat.bt_extrair_logs.PerformClick()
