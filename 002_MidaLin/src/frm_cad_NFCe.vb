@@ -31,8 +31,10 @@ Partial Public Class frm_cad_NFCe
             vCaminhoPasta = Format(vAno, "0000") & Format(mes, "00")
         End If
 
-        ' The zip is made beside the folder, then moved into it. Throws if it is there already, for
-        ' example when this runs twice in a month; it sits before On Error and is not skipped.
+        ' The zip is made beside the folder, then moved into it. The one an earlier send of the
+        ' month left there is deleted first, so it is neither packed into the new one nor in the way
+        ' of the move. These lines sit before On Error and are not skipped.
+        File.Delete("C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip")
         File.Move("C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         ' From here on any runtime error is skipped and execution continues; Err keeps the error, so

@@ -161,7 +161,9 @@ Public Class frm_cad_cupom_sat
         End If
 
         ' The zip is made beside the folder it compresses, then moved into it, so the GetFiles call
-        ' below lists it along with the loose XML files.
+        ' below lists it along with the loose XML files. The one an earlier send of the month left
+        ' there is deleted first, so it is neither packed into the new one nor in the way of the move.
+        File.Delete("C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         Call System.IO.Compression.ZipFile.CreateFromDirectory("C:\midalin\sat\aprovados\" & vCaminhoPasta, "C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip")
         File.Move("C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
 

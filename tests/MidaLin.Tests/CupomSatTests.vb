@@ -125,15 +125,17 @@ Public Class CupomSatTests
             Assert.Equal(cupons.Select(Function(c) Path.GetFileName(c)).OrderBy(Function(n) n), zip.Split({vbLf}, StringSplitOptions.None).OrderBy(Function(n) n))
             Assert.DoesNotContain(Dialogs.Shown, Function(m) m.StartsWith("Não foi possível enviar o e-mail"))
 
-            ' With the mail server down the e-mail is not sent, and the user is told so.
+            ' Sent again in the month, with the mail server down: the zip is made anew and moved
+            ' into the folder, the e-mail is not sent, and the user is told so.
             servidor.Parar()
-            File.Delete(Path.Combine(pasta, "xmlcompactado.zip"))
             Dim antes = Dialogs.Shown.Count
             sat.Button5.PerformClick()
             Assert.StartsWith("Não foi possível enviar o e-mail ao contador", Assert.Single(Dialogs.Shown.Skip(antes)))
+            Assert.False(File.Exists(pasta & ".zip"))
         Finally
             servidor.Parar()
             File.Delete(Path.Combine(pasta, "xmlcompactado.zip"))
+            File.Delete(pasta & ".zip")
         End Try
     End Sub
 End Class

@@ -166,12 +166,13 @@ Public Class NFCeTests
             Assert.Equal(xmls, Executar("unzip", "-Z1 """ & Path.Combine(mes, "xmlcompactado.zip") & """").Split(CChar(vbLf)).OrderBy(Function(n) n))
             Assert.DoesNotContain(Dialogs.Shown, Function(m) m.StartsWith("Não foi possível enviar o e-mail"))
 
-            ' With the mail server down the e-mail is not sent, and the user is told so.
+            ' Sent again in the month, with the mail server down: the zip is made anew, the e-mail
+            ' is not sent, and the user is told so.
             correio.Parar()
-            File.Delete(Path.Combine(mes, "xmlcompactado.zip"))
             Dim antes = Dialogs.Shown.Count
             nfce.Button11.PerformClick()
             Assert.StartsWith("Não foi possível enviar o e-mail ao contador", Assert.Single(Dialogs.Shown.Skip(antes)))
+            Assert.Equal(xmls, Executar("unzip", "-Z1 """ & Path.Combine(mes, "xmlcompactado.zip") & """").Split(CChar(vbLf)).OrderBy(Function(n) n))
         Finally
             correio.Parar()
             File.Delete(Path.Combine(mes, "xmlcompactado.zip"))
