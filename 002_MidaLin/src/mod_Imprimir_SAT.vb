@@ -9,9 +9,9 @@ Module mod_Imprimir_SAT
         TB2.MoveFirst()
         vPROX_CUPOM = TB2.Fields("prox_cupom").Value
         ' PadLeft only adds zeros and never cuts. For example "42" becomes "000042" and the file
-        ' name becomes "000042-TELVARIX_CFe.xml".
+        ' name becomes "000042-CFe.xml", the name TELVARIX_INICIA_XML writes.
         vPROX_CUPOM = vPROX_CUPOM.PadLeft(6, "0"c)
-        vARQUIVOCUPOM = vPROX_CUPOM & "-TELVARIX_CFe.xml"
+        vARQUIVOCUPOM = vPROX_CUPOM & "-CFe.xml"
         ' The string plus 1 is worked out as a number, so "000042" stores 43 without zeros, and
         ' the padding is added again on the next read. The counter moves on before the receipt is
         ' built or sent, so a later failure still uses up the number.
@@ -22,7 +22,7 @@ Module mod_Imprimir_SAT
         ' buyer's CPF.
         vCPF_SAT = InputBox("Informe o cpf para o cupom fiscal", "Nota Fiscal Paulista?")
         Dim xml As TelmeTo.TELVARIX_GERAXML = New TelmeTo.TELVARIX_GERAXML()
-        xml.TELVARIX_INICIA_XML("c:\lanlevo\SAT", "00000000000000", frm_cad_caixa.cmb_assinatura_digital.Text, "001", vPROX_CUPOM, "0.07")
+        xml.TELVARIX_INICIA_XML("C:\LANLEVO\SAT\CaixaDeEntrada", "00000000000000", frm_cad_caixa.cmb_assinatura_digital.Text, "001", vPROX_CUPOM, "0.07")
         Call xml.TELVARIX_Emitente(TB2.Fields("cnpj").Value, TB2.Fields("razao_social").Value, TB2.Fields("nome_fantasia").Value, TB2.Fields("endereco").Value, TB2.Fields("numero_predio").Value, "", TB2.Fields("bairro").Value, TB2.Fields("cidade").Value, TB2.Fields("cep").Value, TB2.Fields("ie").Value, "", "", "S", "")
         TB2.Close()
         Call xml.TELVARIX_Destinatario(vCPF_SAT, "")
@@ -98,8 +98,8 @@ Module mod_Imprimir_SAT
         Call xml.TELVARIX_Pagamento_Fecha()
         Call xml.TELVARIX_FECHA_XML()
         Dim dev As TelmeTo.SalesDataSender = New TelmeTo.SalesDataSender()
-        ' The file is looked up by vARQUIVOCUPOM, which was built from the same number passed to
-        ' TELVARIX_INICIA_XML. Both must stay in step.
+        ' The file is looked up by vARQUIVOCUPOM in the folder given to TELVARIX_INICIA_XML, built
+        ' from the same number passed to it. Both must stay in step.
         dev.EnviarDadosVenda(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text, "C:\LANLEVO\SAT\CaixaDeEntrada\" & vARQUIVOCUPOM, "C:\LANLEVO\SAT\Aprovados\", 2, "C:\LANLEVO\SAT\Aprovados\", "")
         MsgBox(dev.RETORNO.Retorno)
         Dim imp As WELDERIO.TELVARIX_IMPRESSAO = New WELDERIO.TELVARIX_IMPRESSAO()
