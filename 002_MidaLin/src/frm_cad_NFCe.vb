@@ -31,13 +31,15 @@ Partial Public Class frm_cad_NFCe
             vCaminhoPasta = Format(vAno, "0000") & Format(mes, "00")
         End If
 
-        ' The zip is made beside the folder, then moved into it. Throws if it is there already, for
-        ' example when this runs twice in a month; it sits before On Error and is not skipped.
+        ' The zip is made beside the folder, then moved into it. The one an earlier send of the
+        ' month left there is deleted first, so it is neither packed into the new one nor in the way
+        ' of the move. These lines sit before On Error and are not skipped.
+        File.Delete("C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         ZipFile.CreateFromDirectory("C:\midalin\nfe\aprovados\" & vCaminhoPasta, "C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip")
         File.Move("C:\midalin\nfe\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\nfe\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
-        ' From here on any runtime error is skipped and execution continues, so a failed
-        ' attachment or send is not reported; the function never assigns a return value and yields
-        ' False.
+        ' From here on any runtime error is skipped and execution continues; Err keeps the error, so
+        ' after the send a failed recipient, attachment or send is shown to the user and the
+        ' function yields False, True when all went through.
         On Error Resume Next
         Dim mail As New MailMessage()
 
@@ -68,6 +70,11 @@ Partial Public Class frm_cad_NFCe
         client.Timeout = 30000
         client.Send(mail)
         client.Dispose()
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível enviar o e-mail ao contador: " & Err.Description, vbExclamation, "Aviso.")
+        Else
+            EnviarEmail = True
+        End If
     End Function
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

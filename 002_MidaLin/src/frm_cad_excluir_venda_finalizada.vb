@@ -24,7 +24,8 @@ Public Class frm_cad_excluir_venda_finalizada
     Dim vSoma_Qtde_Pessoas_Na_Mesa As Integer
 
     ''' <summary>
-    ''' These hold the sale and register ids of the last double-clicked row in dbg_pedidos.
+    ''' These hold the sale and register ids of the last double-clicked row in dbg_pedidos. Any
+    ''' change of the phone, the clearing after a delete too, empties them.
     ''' </summary>
     Dim vIdComanda As String
     Dim vIdCaixa As String
@@ -169,7 +170,8 @@ Public Class frm_cad_excluir_venda_finalizada
             Rotina_Excluir_Venda_Apenas()
         End If
 
-        ' Clearing the phone forces a new lookup before another sale can be picked.
+        ' Clearing the phone forces a new lookup before another sale can be picked, and forgets the
+        ' sale just deleted.
         txt_telefone.Text = ""
         dbg_pedidos.Rows.Clear()
         dbg_produtos.Rows.Clear()
@@ -177,8 +179,8 @@ Public Class frm_cad_excluir_venda_finalizada
 
     Private Sub Rotina_Excluir_Venda_e_Recalcular()
         ' All three values are required. vIdComanda and vIdCaixa are set only by double-clicking a
-        ' sale, and they keep the last row's values. If any of them is empty, nothing is deleted
-        ' and no message is shown.
+        ' sale of the phone typed, and a change of the phone empties them. If any of them is empty,
+        ' nothing is deleted and no message is shown.
         If txt_telefone.Text <> "" Then
             If vIdComanda <> "" Then
                 If vIdCaixa <> "" Then
@@ -220,11 +222,10 @@ Public Class frm_cad_excluir_venda_finalizada
                         vValor_Total_Credito_Outros = 0
                         vSoma_Qtde_Pessoas_Na_Mesa = 0
                         Do While Not TB.EOF
-                            ' Once this line runs it stays in force for the rest of the procedure.
                             ' A failing field addition, such as one on a Null column, is skipped
-                            ' for that row, and any later error in the update, restock or delete
-                            ' steps is skipped too. If no caixa rows remain, the loop never runs
-                            ' and this handler is never set.
+                            ' for that row, so that column adds nothing. It holds only for this
+                            ' loop: an error in the update, restock or delete steps after it stops
+                            ' the deletion before its message.
                             On Error Resume Next
                             vVALOR_TOTAL += TB.Fields("valor_total").Value
                             VVALOR_DINHEIRO += TB.Fields("valor_dinheiro").Value
@@ -253,6 +254,7 @@ Public Class frm_cad_excluir_venda_finalizada
                             vContagem += 1
                             TB.MoveNext()
                         Loop
+                        On Error GoTo 0
                         ' Change is folded back into cash after summing. For example,
                         ' valor_dinheiro summing to 150.00 with valor_troco summing to 10.00
                         ' stores 160.00 as valor_dinheiro, while valor_troco is still stored on
@@ -276,7 +278,7 @@ Public Class frm_cad_excluir_venda_finalizada
                             TBProd.CursorLocation = CursorLocationEnum.adUseClient
                             ' Each item's product is looked up and its stock is raised by the sold
                             ' quantity. For example, stock 10 with quantidade 2 becomes 12. A
-                            ' product id with no match leaves stock unchanged.
+                            ' product id with no match leaves stock unchanged and logs no kardex row.
                             TBProd.Open("Select * from produto where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'", Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             If TBProd.RecordCount > 0 Then
                                 TBProd.MoveFirst()
@@ -284,11 +286,11 @@ Public Class frm_cad_excluir_venda_finalizada
                                 xEstoque = TBProd.Fields("quantidade_estoque").Value
                                 sql = "update produto set quantidade_estoque = '" & Replace(xEstoque + TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'"
                                 Conexao.Execute(sql)
-                            End If
 
-                            ' Each item writes a kardex row dated yyyy/MM/dd, with tipo_movimento
-                            ' 'X' and the sale id stored in id_cliente.
-                            Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                                ' Each item writes a kardex row dated yyyy/MM/dd, with tipo_movimento
+                                ' 'X' and the sale id stored in id_cliente.
+                                Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                            End If
 
                             TB.MoveNext()
                         Loop
@@ -336,9 +338,9 @@ Public Class frm_cad_excluir_venda_finalizada
                                 xEstoque = TBProd.Fields("quantidade_estoque").Value
                                 sql = "update produto set quantidade_estoque = '" & Replace(xEstoque + TB.Fields("quantidade").Value, ",", ".") & "' where id_produto = '" & Texto_Sql(Convert.ToString(TB.Fields("id_produto").Value)) & "'"
                                 Conexao.Execute(sql)
-                            End If
 
-                            Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                                Conexao.Execute("insert into kardex (data,id_produto,descricao_produto,um,quantidade,valor_unitario,valor_total,estoque_anterior,estoque_atual,tipo_movimento,id_fornecedor,nome_fornecedor, id_cliente) values ('" & Format(Now, "yyyy/MM/dd") & "', '" & Texto_Sql(Convert.ToString(TBProd.Fields("id_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TB.Fields("descricao_produto").Value)) & "','" & Texto_Sql(Convert.ToString(TBProd.Fields("um").Value)) & "', " & "'" & Replace(TB.Fields("quantidade").Value, ",", ".") & "','" & Replace(TB.Fields("valor_unitario").Value, ",", ".") & "','" & Replace(TB.Fields("quantidade").Value * TB.Fields("valor_unitario").Value, ",", ".") & "', " & "'" & Replace(TBProd.Fields("quantidade_estoque").Value, ",", ".") & "','" & Replace(TBProd.Fields("quantidade_estoque").Value + TB.Fields("quantidade").Value, ",", ".") & "', '" & "X" & "','" & "" & "', " & "'" & "" & "','" & Texto_Sql(vIdComanda) & "')")
+                            End If
 
                             TB.MoveNext()
                         Loop
@@ -359,7 +361,8 @@ Public Class frm_cad_excluir_venda_finalizada
     End Sub
 
     Private Sub txt_telefone_TextChanged(sender As Object, e As EventArgs) Handles txt_telefone.TextChanged
-
+        vIdComanda = ""
+        vIdCaixa = ""
     End Sub
 
     Private Sub dbg_pedidos_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dbg_pedidos.CellContentClick

@@ -36,6 +36,9 @@ Public Class CupomSatTests
         Assert.Equal("SAT em operacao", sat.txt_consulta.Text)
         sat.bt_consultar_status_operacional.PerformClick()
         Assert.Equal("900004019", sat.txt_consulta.Text)
+        ' The session box cancelled, or answered with no number, asks the device nothing.
+        Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, Nothing))
+        Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, "sete"))
         Na_Tela(Of Form)(AddressOf sat.bt_consultar_numero_sessao.PerformClick, Sub(caixa) Responder(caixa, "7"))
 
         sat.bt_extrair_logs.PerformClick()
@@ -120,9 +123,19 @@ Public Class CupomSatTests
             Next
             Dim zip = Executar("unzip", "-Z1 """ & Path.Combine(pasta, "xmlcompactado.zip") & """")
             Assert.Equal(cupons.Select(Function(c) Path.GetFileName(c)).OrderBy(Function(n) n), zip.Split({vbLf}, StringSplitOptions.None).OrderBy(Function(n) n))
+            Assert.DoesNotContain(Dialogs.Shown, Function(m) m.StartsWith("Não foi possível enviar o e-mail"))
+
+            ' Sent again in the month, with the mail server down: the zip is made anew and moved
+            ' into the folder, the e-mail is not sent, and the user is told so.
+            servidor.Parar()
+            Dim antes = Dialogs.Shown.Count
+            sat.Button5.PerformClick()
+            Assert.StartsWith("Não foi possível enviar o e-mail ao contador", Assert.Single(Dialogs.Shown.Skip(antes)))
+            Assert.False(File.Exists(pasta & ".zip"))
         Finally
             servidor.Parar()
             File.Delete(Path.Combine(pasta, "xmlcompactado.zip"))
+            File.Delete(pasta & ".zip")
         End Try
     End Sub
 End Class
