@@ -187,10 +187,16 @@ Partial Public Class TELVARIX_DIVERSOS
 
     Public Shared Function AssinaturaQR(ByVal testo As String) As String
 
+        If Trim(TELVARIX_Certificado.sSubject) = "" Then
+            If Not TELVARIX_Certificado.SelecionarCertificado("") Then
+                Return ""
+            End If
+        End If
+
         Dim utf8Encoding As Encoding = Encoding.UTF8
         Dim bytesText() As Byte = utf8Encoding.GetBytes(testo)
 
-        Dim signer As New RSACryptoServiceProvider
+        Dim signer As RSACryptoServiceProvider = TELVARIX_Certificado.oCertificado.PrivateKey
         Dim sha As SHA256Managed = New SHA256Managed()
         Dim digest() As Byte = sha.ComputeHash(bytesText)
         Dim signB() As Byte = signer.SignHash(digest, CryptoConfig.MapNameToOID("SHA256"))

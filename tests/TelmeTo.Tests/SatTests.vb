@@ -137,4 +137,17 @@ Public Class SatTests
             Environment.SetEnvironmentVariable("SAT_EMIT_XNOME", Nothing)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Assinatura_do_AC_confere_com_o_certificado_da_empresa()
+        ' The test A1 certificate that the NF-e jobs use, in the user's store.
+        Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Env.RepoRoot, "stubs", "Sefaz", "certificado") & """") With {.UseShellExecute = False}).WaitForExit()
+        Dim cnpjs = "16716114000172" & "14200166000166"
+
+        Dim assinatura = AssinaturaQR(cnpjs)
+
+        Dim chave = CType(DalveTro.TELVARIX_Certificado.oCertificado.PublicKey.Key, Security.Cryptography.RSA)
+        Assert.True(chave.VerifyData(Text.Encoding.UTF8.GetBytes(cnpjs), Convert.FromBase64String(assinatura),
+                                     Security.Cryptography.HashAlgorithmName.SHA256, Security.Cryptography.RSASignaturePadding.Pkcs1))
+    End Sub
 End Class
