@@ -652,7 +652,7 @@ Public Class TELVARIX_IMPRESSAO
                 PulaLinha()
                 CodeBarra128Daruma(chaveAcesso)
             ElseIf Modimpr = eImpressora.Bematech Then
-                CodeBarra128Sweda(chaveAcesso)
+                CodeBarra128Bematech(chaveAcesso)
             ElseIf Modimpr = eImpressora.Epson Then
                 CodeBarra128Epson(chaveAcesso)
             End If

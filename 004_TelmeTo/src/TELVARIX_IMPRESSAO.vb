@@ -523,7 +523,7 @@ Public Class TELVARIX_IMPRESSAO
                 PulaLinha()
                 CodeBarra128Daruma(tChave)
             ElseIf (Modimpr = eImpressora.Bematech) Then
-                CodeBarra128Sweda(tChave)
+                CodeBarra128Bematech(tChave)
             End If
             Dim DadosQrCode As String = "CFe" & tChave & "|" & Id & vCFe & "|" & tVlrTotal & "|" & Trim(tCpfConsumidor) & "|" & tAssinatura.Trim
             If (Modimpr = eImpressora.Sweda) Then
@@ -558,7 +558,7 @@ Public Class TELVARIX_IMPRESSAO
                 ElseIf (Modimpr = eImpressora.Daruma) Then
                     CodeBarra128Daruma(tChaveCanc)
                 ElseIf (Modimpr = eImpressora.Bematech) Then
-                    CodeBarra128Bematech(tChave)
+                    CodeBarra128Bematech(tChaveCanc)
                 End If
                 Dim DadosQrCodeC As String = "CFe" & tChaveCanc & "|" & Id & vCFe & "|" & tVlrTotal & "|" & Trim(tCpfConsumidor) & "|" & tAssinatura.Trim
                 If (Modimpr = eImpressora.Sweda) Then

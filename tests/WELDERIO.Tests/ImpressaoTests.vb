@@ -83,6 +83,22 @@ Public Class ImpressaoTests
         Assert.Contains(Chr(&H31) & Chr(&H50) & Chr(&H30) & venda.RETORNO.chaveConsulta & "|", impresso)
         ' Paper cut at the end.
         Assert.EndsWith(Chr(29) & "V1" & vbLf, impresso)
+
+        ' On a Bematech printer the key goes out as its CODE128 barcode (GS k I), not as the Sweda's
+        ' half key in plain text. Its QR code is drawn by Bematech's MP2032 library, which is not
+        ' here, so the print stops there.
+        Dim capturaBematech = Path.Combine(c.Pasta, "com5-bematech.bin")
+        Stub("SerialPrinter/serialprinter", """" & c.Pasta & """ """ & capturaBematech & """")
+        Try
+            Environment.CurrentDirectory = c.Pasta
+            Call New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml", "", "", "COM5", WELDERIO.TELVARIX_IMPRESSAO.eImpressora.Bematech, False, "", 7, 115200)
+            Threading.Thread.Sleep(500)
+        Finally
+            Environment.CurrentDirectory = anterior
+            Stub("SerialPrinter/serialprinter", "stop """ & c.Pasta & """")
+        End Try
+        Dim impressoBematech = Text.Encoding.ASCII.GetString(File.ReadAllBytes(capturaBematech))
+        Assert.Contains(Chr(29) & "kI" & Chr(28) & venda.RETORNO.chaveConsulta.Substring(3), impressoBematech)
     End Sub
 
     <Fact>
