@@ -26,6 +26,7 @@ Public Class TELVARIX_IMPRESSAO
     Dim bAjustaLinha As Boolean
     Dim Modimpr As eImpressora
     Dim PortaConectar As String
+    Dim VelocidadeConectar As Integer
 
     Dim cCmdImpZera = ""            ' Zerar Impressora
     Dim cCmdEspacoLinha = ""        ' Configura espacamento das linhas
@@ -232,7 +233,7 @@ Public Class TELVARIX_IMPRESSAO
 
         Ret = ImprimeCodigoQRCODE(errorCorrectionLevel, moduleSize, codeType, QRCodeVersion, encodingModes, qrdata)
         Cont = FechaPorta()
-        If Not Inicializa(PortaConectar, Modimpr) Then
+        If Not Inicializa(PortaConectar, Modimpr, VelocidadeConectar) Then
             Exit Sub
         End If
     End Sub
@@ -270,6 +271,7 @@ Public Class TELVARIX_IMPRESSAO
             End If
 
             PortaConectar = PortaCom
+            VelocidadeConectar = iVelocidade
             sObservacao = Observacao
 
             If xml.Trim = "" Then
