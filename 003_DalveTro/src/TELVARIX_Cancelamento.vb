@@ -103,7 +103,7 @@ Public Class TELVARIX_Cancelamento
             oSTW.WriteLine("<detEvento versao=""" + VersaoEvento + """>")
             oSTW.WriteLine("<descEvento>Cancelamento</descEvento>")
             oSTW.WriteLine("<nProt>" + NumeroProtocoloAutorizacao.Trim + "</nProt>")
-            oSTW.WriteLine("<xJust>" + Justificativa.Trim + "</xJust>")
+            oSTW.WriteLine("<xJust>" + Security.SecurityElement.Escape(Justificativa.Trim) + "</xJust>")
             oSTW.WriteLine("</detEvento>")
             oSTW.WriteLine("</infEvento>")
             oSTW.WriteLine("</evento>")

@@ -59,7 +59,7 @@
             "<infInut Id=""" & Id & """><tpAmb>" & CInt(Ambiente) & "</tpAmb><xServ>INUTILIZAR</xServ><cUF>" & CodigoEstado & "</cUF>" &
             "<ano>" & sAno & "</ano><CNPJ>" & CNPJ & "</CNPJ><mod>" & sModelo & "</mod><serie>" & CInt(Serie) & "</serie>" &
             "<nNFIni>" & CLng(NumeroInicial) & "</nNFIni><nNFFin>" & CLng(NumeroFinal) & "</nNFFin>" &
-            "<xJust>" & TELVARIX_DIVERSOS.TiraAcentos(Justificativa) & "</xJust></infInut></inutNFe>"
+            "<xJust>" & Security.SecurityElement.Escape(TELVARIX_DIVERSOS.TiraAcentos(Justificativa)) & "</xJust></infInut></inutNFe>"
 
         If Trim(TELVARIX_Certificado.sSubject & "") = "" Then
             If Not TELVARIX_Certificado.SelecionarCertificado("") Then

@@ -77,11 +77,12 @@ Public Class ServicosTests
         Dim cancela As New TELVARIX_Cancelamento
 
         Assert.True(cancela.TELVARIX_Cancelamento(assinado, aprovados, pasta & "\esquema2\", CType("2", Util.eAmbiente), CType("50", Byte), Nfce.CNPJ, nota.Chave, CType(Date.Now, String), "1",
-                                                  "Cliente desistiu da compra", autorizada.nProt, "110111", "1.00", Util.TipoEmissao.Normal, TELVARIX_DIVERSOS.eTZD.HorarioDeBrasilia, Util.NFeNFCE.NFCe))
+                                                  "Cliente desistiu da compra & pediu o estorno", autorizada.nProt, "110111", "1.00", Util.TipoEmissao.Normal, TELVARIX_DIVERSOS.eTZD.HorarioDeBrasilia, Util.NFeNFCE.NFCe))
         Assert.Equal("135", cancela.Retorno.cStat)
         Dim proc = XDocument.Load(Path.Combine(pasta, "Aprovados", "110111" & nota.Chave & "01-procEventoNfe.xml"))
         Assert.Equal(cancela.Retorno.nProt, proc.Root.Element(NS + "retEvento").Descendants(NS + "nProt").Single().Value)
         Assert.Equal(autorizada.nProt, proc.Root.Element(NS + "evento").Descendants(NS + "nProt").Single().Value)
+        Assert.Equal("Cliente desistiu da compra & pediu o estorno", proc.Root.Element(NS + "evento").Descendants(NS + "xJust").Single().Value)
 
         Dim outro As New TELVARIX_Cancelamento
         Assert.False(outro.TELVARIX_Cancelamento(assinado, aprovados, pasta & "\esquema2\", CType("2", Util.eAmbiente), CType("50", Byte), Nfce.CNPJ, nota.Chave, CType(Date.Now, String), "1",
@@ -95,12 +96,13 @@ Public Class ServicosTests
         Dim inutiliza As New DalveTro.TELVARIX_Inutiliza
 
         Assert.True(inutiliza.InutilizaNFe(pasta & "\Aprovados\", pasta & "\esquema2\", "65", "001", "900001", "900005", Now.ToString("yyyy"), "11.222.333/0001-81",
-                                           "Falha na sequencia de numeracao", "50", "2", Util.TipoEmissao.Normal, "4.00", Util.NFeNFCE.NFCe))
+                                           "Falha na sequencia de numeracao, notas < 900006 nao emitidas", "50", "2", Util.TipoEmissao.Normal, "4.00", Util.NFeNFCE.NFCe))
         Assert.Equal("102", inutiliza.Retorno.cStat)
         Assert.NotEqual("", inutiliza.Retorno.nProt)
         Dim id = "ID50" & Now.ToString("yy") & Nfce.CNPJ & "65001000900001000900005"
         Assert.True(File.Exists(Path.Combine(pasta, "Aprovados", id & "-inu.xml")))
         Assert.Contains("<Signature", File.ReadAllText(Path.Combine(pasta, "Aprovados", id & "-ped-inu.xml")))
+        Assert.Equal("Falha na sequencia de numeracao, notas < 900006 nao emitidas", XDocument.Load(Path.Combine(pasta, "Aprovados", id & "-ped-inu.xml")).Descendants(NS + "xJust").Single().Value)
 
         Dim nota = Nfce.NotaAssinada(pasta)
         Nfce.Autorizada(pasta, nota)
