@@ -252,7 +252,7 @@ Public Class frm_pesq_resumo_produtos_vendidos
         End If
         TBPESQ.Close()
         vArq_Fisico.WriteLine("-----RELACAO DE PRODUTOS VENDIDOS----")
-        vArq_Fisico.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "hh:mm"))
+        vArq_Fisico.WriteLine("Data:" & Format(Now, "dd/MM/yyyy") & " - " & Format(Now, "HH:mm"))
         vArq_Fisico.WriteLine("------------------------------------------")
         vArq_Fisico.WriteLine("Data Inicial " & dt_data_inicial.Value)
         vArq_Fisico.WriteLine("Data Final   " & dt_data_final.Value)
