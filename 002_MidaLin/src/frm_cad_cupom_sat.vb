@@ -50,9 +50,11 @@ Public Class frm_cad_cupom_sat
 
     Private Sub bt_consultar_numero_sessao_Click(sender As Object, e As EventArgs) Handles bt_consultar_numero_sessao.Click
         Dim Consulta_Numero_Sessao As New TelmeTo.SessionNumberQuery
-        vValor = InputBox("Informe o numero da sessão.", "Pesquisando numero da sessão.")
-        ' CInt raises an error on empty or non-numeric input. InputBox returns "" on Cancel.
-        vValor = CInt(vValor)
+        Dim vNumero_Sessao As Integer
+        ' InputBox returns "" on Cancel; that, or a text that is not a whole number, asks the device
+        ' nothing.
+        If Not Integer.TryParse(InputBox("Informe o numero da sessão.", "Pesquisando numero da sessão."), vNumero_Sessao) Then Exit Sub
+        vValor = vNumero_Sessao
         Call Consulta_Numero_Sessao.ConsultarNumeroSessao(frm_cad_caixa.CMB_IMPFISCALCODIGOATIVACAO.Text,
                                                           vValor, "", 0)
     End Sub
@@ -134,9 +136,9 @@ Public Class frm_cad_cupom_sat
     End Sub
 
     Public Function EnviarEmailSAT() As Boolean
-        ' On Error Resume Next lets every failing step below run on silently, whether the folder
-        ' is missing, the zip fails or the send fails. The function never sets its result, so it
-        ' returns False.
+        ' On Error Resume Next lets every failing step below run on, whether the folder is missing,
+        ' the zip fails or the send fails. Err keeps the error, so after the send the failure is
+        ' shown to the user and the function returns False, True when all went through.
         On Error Resume Next
 
         Dim ano As Integer
@@ -159,7 +161,9 @@ Public Class frm_cad_cupom_sat
         End If
 
         ' The zip is made beside the folder it compresses, then moved into it, so the GetFiles call
-        ' below lists it along with the loose XML files.
+        ' below lists it along with the loose XML files. The one an earlier send of the month left
+        ' there is deleted first, so it is neither packed into the new one nor in the way of the move.
+        File.Delete("C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
         Call System.IO.Compression.ZipFile.CreateFromDirectory("C:\midalin\sat\aprovados\" & vCaminhoPasta, "C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip")
         File.Move("C:\midalin\sat\aprovados\" & vCaminhoPasta & ".zip", "C:\midalin\sat\aprovados\" & vCaminhoPasta & "\xmlcompactado.zip")
 
@@ -187,6 +191,11 @@ Public Class frm_cad_cupom_sat
         smtp.Timeout = 30000
         smtp.Send(mail)
         smtp.Dispose()
+        If Err.Number <> 0 Then
+            MsgBox("Não foi possível enviar o e-mail ao contador: " & Err.Description, vbExclamation, "Aviso.")
+        Else
+            EnviarEmailSAT = True
+        End If
 
     End Function
 

@@ -315,10 +315,17 @@ Public Class MeuNegocioTests
         Assert.Equal({"REFRIGERANTE", "PIZZA", "LASANHA"}, Coluna(resumo.dbg_pesquisa, 1))
     End Sub
 
-    ' Printed by group, sorted by product first: each group's name heads its products.
+    ' Printed by group, sorted by product first: each group's name heads its products. A third group
+    ' of 60 juices goes past the first page; the list goes on to the next pages, the last ending
+    ' with the total.
     <Fact>
     Public Sub Resumo_de_produtos_vendidos_impresso_por_grupo_mostra_os_grupos()
         Dois_Dias_de_Vendas()
+        Dim sucos = Enumerable.Range(1, 60).Select(Function(i) Format(i, "00")).ToList()
+        Env.Sql("insert into familia (id_familia,descricao_familia,aparecer_app) values ('000003','SUCOS','Nao');" &
+            "insert into produto (id_produto,descricao,um,produto_ativo,id_familia,valor_custo,valor_venda) values " &
+            String.Join(",", sucos.Select(Function(c) "('1000" & c & "','SUCO " & c & "','UN','Sim','000003','1.00','4.00')")))
+        Venda("0020", "000000104", "000000008", "2025-03-11", "240.00", "240.00", "0", "N", sucos.Select(Function(c) "1|1000" & c & "|SUCO " & c & "|4.00|000003").ToArray())
         Impressora_Padrao()
         Dim resumo = Resumo_de_Marco()
         resumo.chk_imprimir_familia_x_produto.Checked = True
@@ -330,6 +337,11 @@ Public Class MeuNegocioTests
         Assert.Contains("MASSAS", pagina)
         Assert.Contains("BEBIDAS", pagina)
         Assert.Contains("Qtde.: 7", pagina)
+        Dim paginas = pagina.Split(ChrW(12)).Where(Function(p) p.Trim() <> "").ToArray()
+        Assert.True(paginas.Length > 1)
+        Assert.Contains("SUCO 60", paginas.Last())
+        Assert.Contains("Qtde.: 60", paginas.Last())
+        Assert.Contains("Valor médio", paginas.Last())
     End Sub
 
     <Fact>
@@ -561,6 +573,27 @@ Public Class MeuNegocioTests
         Assert.Equal("000003" & vbTab & "LASANHA" & vbTab & "1" & vbTab & "35.00" & vbTab & "10" & vbTab & "11" & vbTab & "X",
                      Env.Sql("select id_produto, descricao_produto, quantidade, valor_unitario, estoque_anterior, estoque_atual, tipo_movimento from kardex"))
         Assert.Equal("0" & vbTab & "0" & vbTab & "0", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000102'), (select count(*) from comanda_b where id_comanda = '000000102'), (select count(*) from delivery)"))
+
+        ' Another customer's phone, then the delete button with no sale picked: the sale deleted
+        ' before is not put back in stock nor logged again.
+        Env.Sql("insert into cliente (id_cliente,data_cadastro,razao_social,telefone_1,status) values ('000002','2025/01/10','JOSE SOUZA','11999990002','Sim')")
+        Digitar(excluir.txt_telefone, "11999990002")
+        Assert.Equal("JOSE SOUZA", excluir.lbl_nome.Text)
+        excluir.bt_excluir.PerformClick()
+        Assert.Equal({"Telefone não encontrado.", "Venda excluída."}, Dialogs.Shown)
+        Assert.Equal("11", Env.Sql("select quantidade_estoque from produto where id_produto = '000003'"))
+        Assert.Equal("1", Env.Sql("select count(*) from kardex"))
+
+        ' A sale of a product since removed from the catalog is deleted too, by the option that
+        ' keeps the register's totals; no stock is put back and nothing is logged for it.
+        Venda("11999990001", "000000104", "000000007", "2025-03-10", "8.00", "8.00", "0", "N", {"1|000009|SUCO|8.00|000002"})
+        Digitar(excluir.txt_telefone, "11999990001")
+        Clicar(excluir.dbg_pedidos, 0, Array.IndexOf(Coluna(excluir.dbg_pedidos, 2), "000000104"), duasVezes:=True)
+        Assert.Equal({"SUCO"}, Coluna(excluir.dbg_produtos, 0))
+        excluir.opt_2.Checked = True
+        excluir.bt_excluir.PerformClick()
+        Assert.Equal({"Telefone não encontrado.", "Venda excluída.", "Venda excluída."}, Dialogs.Shown)
+        Assert.Equal("0" & vbTab & "0" & vbTab & "1", Env.Sql("select (select count(*) from comanda_a where id_comanda = '000000104'), (select count(*) from comanda_b where id_comanda = '000000104'), (select count(*) from kardex)"))
     End Sub
 
     ' Register 9 held only the customer's 29,00 delivery: deleting it leaves the register at zero.
