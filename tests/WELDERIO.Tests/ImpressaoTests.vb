@@ -37,6 +37,23 @@ Public Class ImpressaoTests
         Return texto
     End Function
 
+    ' Prints on the serial printer's stand-in at COM5 (115200 baud) as the given model, and gives back
+    ' the bytes it got; ok takes ImprimeXML's result.
+    Private Shared Function ImprimirSerial(ByVal c As Caixa, ByVal xml As String, ByVal modelo As WELDERIO.TELVARIX_IMPRESSAO.eImpressora, ByRef ok As Boolean) As String
+        Dim captura = Path.Combine(c.Pasta, "com5-" & modelo.ToString() & ".bin")
+        Stub("SerialPrinter/serialprinter", """" & c.Pasta & """ """ & captura & """")
+        Dim anterior = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = c.Pasta
+            ok = New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(xml, "", "", "COM5", modelo, False, "", 7, 115200)
+            Threading.Thread.Sleep(500)
+        Finally
+            Environment.CurrentDirectory = anterior
+            Stub("SerialPrinter/serialprinter", "stop """ & c.Pasta & """")
+        End Try
+        Return Text.Encoding.ASCII.GetString(File.ReadAllBytes(captura))
+    End Function
+
     ' The 44 digits of the key in groups of four, as both printers write them under the barcode.
     Private Shared Function ChaveAgrupada(ByVal chaveConsulta As String) As String
         Dim chave = chaveConsulta.Substring(3)
@@ -56,19 +73,8 @@ Public Class ImpressaoTests
     Public Sub Extrato_da_venda_na_impressora_serial()
         Dim c As New Caixa
         Dim venda = c.VendaAutorizada()
-        Dim captura = Path.Combine(c.Pasta, "com5.bin")
-        Stub("SerialPrinter/serialprinter", """" & c.Pasta & """ """ & captura & """")
-        Dim anterior = Environment.CurrentDirectory
         Dim ok As Boolean
-        Try
-            Environment.CurrentDirectory = c.Pasta
-            ok = New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(SemTributoNoUltimoItem(c, venda), "", "", "COM5", 0, False, "", 7, 115200)
-            Threading.Thread.Sleep(500)
-        Finally
-            Environment.CurrentDirectory = anterior
-            Stub("SerialPrinter/serialprinter", "stop """ & c.Pasta & """")
-        End Try
-        Dim impresso = Text.Encoding.ASCII.GetString(File.ReadAllBytes(captura))
+        Dim impresso = ImprimirSerial(c, SemTributoNoUltimoItem(c, venda), WELDERIO.TELVARIX_IMPRESSAO.eImpressora.Sweda, ok)
 
         Assert.True(ok, String.Join(" / ", Dialogs.Shown))
         Assert.Contains("Extrato No. 000001", impresso)
@@ -87,17 +93,7 @@ Public Class ImpressaoTests
         ' On a Bematech printer the key goes out as its CODE128 barcode (GS k I), not as the Sweda's
         ' half key in plain text. Its QR code is drawn by Bematech's MP2032 library, which is not
         ' here, so the print stops there.
-        Dim capturaBematech = Path.Combine(c.Pasta, "com5-bematech.bin")
-        Stub("SerialPrinter/serialprinter", """" & c.Pasta & """ """ & capturaBematech & """")
-        Try
-            Environment.CurrentDirectory = c.Pasta
-            Call New WELDERIO.TELVARIX_IMPRESSAO().ImprimeXML(c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml", "", "", "COM5", WELDERIO.TELVARIX_IMPRESSAO.eImpressora.Bematech, False, "", 7, 115200)
-            Threading.Thread.Sleep(500)
-        Finally
-            Environment.CurrentDirectory = anterior
-            Stub("SerialPrinter/serialprinter", "stop """ & c.Pasta & """")
-        End Try
-        Dim impressoBematech = Text.Encoding.ASCII.GetString(File.ReadAllBytes(capturaBematech))
+        Dim impressoBematech = ImprimirSerial(c, c.Pasta & "\Aprovados\" & venda.RETORNO.chaveConsulta & ".xml", WELDERIO.TELVARIX_IMPRESSAO.eImpressora.Bematech, ok)
         Assert.Contains(Chr(29) & "kI" & Chr(28) & venda.RETORNO.chaveConsulta.Substring(3), impressoBematech)
     End Sub
 
