@@ -60,7 +60,8 @@ Partial Public Class frm_cad_caixa
             Do Until TB.EOF
                 On Error Resume Next
                 vVALOR_TOTAL = vVALOR_TOTAL + TB.Fields("valor_total").Value
-                If vMesaAcimaDe > 0 Then
+                ' A row with no amount counts in no table line (a skipped comparison would enter each one).
+                If vMesaAcimaDe > 0 And Not IsDBNull(TB.Fields("valor_total").Value) Then
                     If TB.Fields("valor_total").Value > vMesaAcimaDe Then
                         If TB.Fields("valor_total").Value > vMesaAcimaDe * 1 Then
                             If TB.Fields("valor_total").Value <= vMesaAcimaDe * 2 Then

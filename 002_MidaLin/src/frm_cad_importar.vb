@@ -307,7 +307,7 @@ Public Class frm_cad_importar
         ' moves when a family is actually inserted.
         Dim cod_familia As String = "000001"
         For i As Integer = 0 To dt.Rows.Count - 1
-            If dbg_dados.Rows(i).Cells(6).Value <> "" Then
+            If dbg_dados.Rows(i).Cells(6).Value & "" <> "" Then
                 TB = New Recordset
                 TB.CursorLocation = CursorLocationEnum.adUseClient
                 ' This check makes each distinct family name in column 6 produce at most one
@@ -328,7 +328,7 @@ Public Class frm_cad_importar
 
         For i As Integer = 0 To dt.Rows.Count - 1
             ' The empty check on the name skips blank lines.
-            If dbg_dados.Rows(i).Cells(1).Value <> "" Then
+            If dbg_dados.Rows(i).Cells(1).Value & "" <> "" Then
                 ' Only column 3 has "R$" removed. The comma is turned into a dot so the database
                 ' reads "12,50" as 12.50.
                 Dim valor As String = Replace(dbg_dados.Rows(i).Cells(3).Value, "R$", "")

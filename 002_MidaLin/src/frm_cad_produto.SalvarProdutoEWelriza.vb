@@ -155,7 +155,7 @@ Partial Public Class frm_cad_produto
 
         If txt_familia_inicial.Text <> "" Then
             If txt_familia_final.Text <> "" Then
-                If txt_percentual_aumento.Text <> "" Then
+                If IsNumeric(txt_percentual_aumento.Text) Then
                     ' The percentage becomes a multiplier, so 10 gives 1.1 and 12,5 gives 1.125.
                     ' The comma is swapped for a dot because the number turns into text using the
                     ' machine's culture, and SQL needs a dot. Both family bounds are inclusive and

@@ -808,9 +808,14 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
             Do While TB.EOF = False
                 Imp_Compl = New Printing.PrintDocument
                 Imp_Compl.Print()
+                ' Each printed complement is marked alone, so one added while these print waits for the next round.
+                Dim CmdCompl As New ADODB.Command
+                CmdCompl.ActiveConnection = Conexao
+                CmdCompl.CommandText = "update comanda_b set status_compl = 'Sim' where id_interno = ?"
+                CmdCompl.Parameters.Append(CmdCompl.CreateParameter("id_interno", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , TB.Fields("id_interno").Value))
+                CmdCompl.Execute()
                 TB.MoveNext()
             Loop
-            Conexao.Execute("update comanda_b set status_compl = 'Sim'")
         End If
     End Sub
     ''' <summary>
@@ -970,8 +975,12 @@ Conexao, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic
             ArquivoSqlB = DialogSql.FileName
             On Error Resume Next
             Dim cmd As String = "C:\Program Files (x86)\MySQL\MySQL Server 5.0\bin\mysqldump.exe --user=root --password=root --host=localhost  --databases MySQL MidaLin -r """ & ArquivoSqlB & """ "
-            Shell(cmd, AppWinStyle.MinimizedFocus)
-            MsgBox("Backup Realizado com Sucesso.", MsgBoxStyle.Information)
+            Shell(cmd, AppWinStyle.MinimizedFocus, True)
+            If Err.Number = 0 And IO.File.Exists(ArquivoSqlB) Then
+                MsgBox("Backup Realizado com Sucesso.", MsgBoxStyle.Information)
+            Else
+                MsgBox("Erro ao fazer o backup da base de dados.", vbCritical, "Erro")
+            End If
         Else
             MsgBox("Backup cancelado.", MsgBoxStyle.Information)
         End If

@@ -217,15 +217,20 @@ Public Class BarraDeFerramentasTests
         Env.Sql("insert into comanda_b(id_referencia, quantidade, imp_compl, observacao, status_compl) values " &
                 "('0004', 1, 'BORDA CATUPIRY', '', 'Nao'), ('0009', 2, 'BACON EXTRA', 'bem passado', 'Nao'), ('0010', 1, 'OVO', '', 'Sim')")
         Dim impressora = Impressora_Padrao()
+        ' Another terminal holds the printed OVO row until it has added a complement of its own.
+        Dim terminal = Process.Start(New ProcessStartInfo("mariadb", "-n -uroot -proot MidaLin -e ""begin; select imp_compl from comanda_b where imp_compl = 'OVO' for update; do sleep(3); " &
+            "insert into comanda_b(id_referencia, quantidade, imp_compl, observacao, status_compl) values ('0011', 1, 'CHEDDAR', '', 'Nao'); commit""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        terminal.StandardOutput.ReadLine()
 
         Menu_do_Master().ToolStripButton10.PerformClick()
+        terminal.WaitForExit()
 
         Dim paginas = Impressos(impressora, 2)
         Assert.Equal(2, paginas.Count)
         Assert.Contains("MESA: 0004", paginas(0))
         Assert.Contains("1 - BORDA CATUPIRY", paginas(0))
         Assert.Contains("2 - BACON EXTRA (bem passado)", paginas(1))
-        Assert.Equal("0", Env.Sql("select count(*) from comanda_b where status_compl = 'Nao'"))
+        Assert.Equal("CHEDDAR", Env.Sql("select imp_compl from comanda_b where status_compl = 'Nao'"))
     End Sub
 
     <Fact>

@@ -1130,8 +1130,9 @@ Public Class CaixaTests
         Assert.Contains("Valor de Taxa Servico......R$ 2,50", termica)
         Assert.Contains("000003 1 E Suco", termica)
 
-        ' The next register, closed on the screen.
-        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Nao'")
+        ' The next register, closed on the screen, counts its tables above 10,00; a till row with no
+        ' amount counts in none.
+        Env.Sql("update empresa set imprimir_fechamento_caixa = 'Nao', mesa_acima_de = 10, imp_acima_de = 'Sim'")
         Dialogs.Shown.Clear()
         Forms.frm_menu.bt_caixa.PerformClick()
         caixa = Forms.frm_cad_caixa
@@ -1145,6 +1146,7 @@ Public Class CaixaTests
         Abrir_Mesa(caixa, "0003")
         Clicar(caixa.Label8)
         caixa.bt_fechar_mesa.PerformClick()
+        Env.Sql("insert into caixa(id_caixa, id_referencia, valor_total, valor_dinheiro) values ('000000002', '0004', null, null)")
         caixa.bt_fechar_caixa.PerformClick()
 
         Dim tela = Forms.frm_rel_fechamento_caixa
@@ -1152,6 +1154,7 @@ Public Class CaixaTests
         Dim linhas = tela.lst_fechamento_caixa.Items.Cast(Of ListViewItem).Select(Function(l) l.Text & "=" & If(l.SubItems.Count > 1, l.SubItems(1).Text, "")).ToList()
         Assert.Contains("FECHAMENTO DE CAIXA=000000002", linhas)
         Assert.Contains("VALOR DE ABERTURA=R$ 30,00", linhas)
+        Assert.Equal({"Qtde. Mesa acima de 10,00 1="}, linhas.Where(Function(l) l.StartsWith("Qtde. Mesa")))
         Assert.Equal("Fechado" & vbTab & "12.00", Env.Sql("select status, valor_cheque from caixa_af where id_caixa = '000000002'"))
         ' Neither closing wrote a file to the cashier's printer, so neither saves a file path.
         Assert.Equal("0", Env.Sql("select count(*) from caixa_af where caminho_arquivo <> ''"))

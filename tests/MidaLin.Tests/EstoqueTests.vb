@@ -274,8 +274,7 @@ Public Class EstoqueTests
         aumento_geral()
         Assert.True(produto.pnl_aumento_geral.Visible)
         produto.bt_salvar.PerformClick()
-        Assert.Equal({"Informe a familia inicial."}, Dialogs.Shown)
-        For Each faixa In {"1|2|10", "3|3|12,5"}
+        For Each faixa In {"1|2|dez", "1|2|10", "3|3|12,5"}
             Dim c = faixa.Split("|"c)
             aumento_geral()
             produto.txt_familia_inicial.Text = c(0)
@@ -286,6 +285,7 @@ Public Class EstoqueTests
             produto.bt_salvar.PerformClick()
         Next
 
+        Assert.Equal({"Informe a familia inicial.", "Informe o percentual de aumento."}, Dialogs.Shown)
         Assert.False(produto.pnl_aumento_geral.Visible)
         Assert.Equal("11.00" & vbLf & "22.00" & vbLf & "33.75", Env.Sql("select valor_venda from produto order by id_produto"))
     End Sub

@@ -290,7 +290,7 @@ Public Class ParametrosTests
     Public Sub Importacao_de_bairros_grupos_produtos_impostos_e_clientes()
         File.WriteAllText("bairros.txt", "Centro;4,50" & vbLf & "Vila Nova;7,00" & vbLf & "Jardim;5,00" & vbLf)
         File.WriteAllText("grupos.txt", "4;PORCOES" & vbLf & "5;SOBREMESAS" & vbLf)
-        File.WriteAllText("produtos.txt", "789100;X-BURGUER;;R$ 10,00;12,00;16025000;LANCHES" & vbLf & "789200;SUCO;;R$ 4,00;6,00;20098990;BEBIDAS" & vbLf & "789300;PUDIM;;R$ 5,00;7,00;19019090;DOCES" & vbLf)
+        File.WriteAllText("produtos.txt", "789100;X-BURGUER;;R$ 10,00;12,00;16025000;LANCHES" & vbLf & "789200;SUCO;;R$ 4,00;6,00;20098990;BEBIDAS" & vbLf & "789300;PUDIM;;R$ 5,00;7,00;19019090;DOCES" & vbLf & "789400;AGUA;;R$ 2,00;3,00" & vbLf & vbLf)
         File.WriteAllText("impostos.txt", "2;SUCO;22021000;5405" & vbLf & "3;PUDIM;21069090;5102" & vbLf)
         File.WriteAllText("clientes.txt", "1;Ana;x;(11) 5555-0100" & vbLf & "2;Bruno;x;(11) 5555-0200" & vbLf)
         Menu_do_Master().CadEmpresaToolStripMenuItem.PerformClick()
@@ -309,7 +309,8 @@ Public Class ParametrosTests
         Assert.Equal("000001	LANCHES" & vbLf & "000002	BEBIDAS" & vbLf & "000003	DOCES" & vbLf & "000004	PORCOES" & vbLf & "000005	SOBREMESAS", Env.Sql("select id_familia, descricao_familia from familia order by id_familia"))
         Assert.Equal("000001	789100	X-BURGUER	000001	12.00	10.00	16025000	5102" & vbLf &
                      "000002	789200	SUCO	000002	6.00	4.00	22021000	5405" & vbLf &
-                     "000003	789300	PUDIM	000003	7.00	5.00	21069090	5102",
+                     "000003	789300	PUDIM	000003	7.00	5.00	21069090	5102" & vbLf &
+                     "000004	789400	AGUA		3.00	2.00		5102",
                      Env.Sql("select id_produto, codigo_barras, descricao, id_familia, valor_venda, valor_base, ncm, id_cfop from produto order by id_produto"))
         Assert.Equal("000001	Ana	11 55550100" & vbLf & "000002	Bruno	11 55550200", Env.Sql("select id_cliente, razao_social, telefone_1 from cliente order by id_cliente"))
     End Sub

@@ -82,15 +82,23 @@ Public Class SobreTests
 
         Na_Tela(Of Form)(AddressOf menu.FazerBackupToolStripMenuItem.PerformClick, Sub(dialogo) Escolher_Arquivo(dialogo, arquivo))
         Assert.Equal({"Backup cancelado.", "Backup Realizado com Sucesso."}, Dialogs.Shown)
-        ' mysqldump runs on its own (Shell does not wait); its file ends with "Dump completed".
-        Dim limite = Date.Now.AddSeconds(60)
-        Do Until (File.Exists(arquivo) AndAlso File.ReadAllText(arquivo).Contains("-- Dump completed")) OrElse Date.Now > limite
-            Thread.Sleep(200)
-        Loop
         Dim dump = File.ReadAllText(arquivo)
         Assert.Contains("CREATE DATABASE /*!32312 IF NOT EXISTS*/ `midalin`", dump)
         Assert.Contains("'000777'", dump)
         Assert.Contains("Cliente Do Backup", dump)
+        Assert.Contains("-- Dump completed", dump)
+
+        ' Without the dump tool no file is written, and the backup says so.
+        Dim ferramenta = "c:/Program Files (x86)/MySQL/MySQL Server 5.0/bin/mysqldump.exe"
+        File.Delete(arquivo)
+        File.Move(ferramenta, ferramenta & ".fora")
+        Try
+            Na_Tela(Of Form)(AddressOf menu.FazerBackupToolStripMenuItem.PerformClick, Sub(dialogo) Escolher_Arquivo(dialogo, arquivo))
+        Finally
+            File.Move(ferramenta & ".fora", ferramenta)
+        End Try
+        Assert.Equal("Erro ao fazer o backup da base de dados.", Dialogs.Shown.Last())
+        Assert.False(File.Exists(arquivo))
     End Sub
 
     <Fact>
